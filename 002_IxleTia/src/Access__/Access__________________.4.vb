@@ -1,0 +1,51 @@
+Imports System.Collections
+
+Namespace Access基準
+''' <summary>
+'''   フォームコントロールの前景色の判定を行う。
+''' </summary>
+Public Class フォーム_コントロール_前景色
+ Inherits Office基準
+  Protected ReadOnly Property App() As Microsoft.Office.Interop.Access.Application
+    Get
+      Return CType(m_Office構造.App, Microsoft.Office.Interop.Access.Application)
+    End Get
+  End Property
+
+  Private ReadOnly Property Access操作() As Access操作
+    Get
+      Return CType(Dalrorio.App構造.App操作, Access操作)
+    End Get
+  End Property
+  Public Sub New(ByVal Office構造 As Office構造)
+    MyBase.New(Office構造)
+    m_Office基準ID = "フォーム_コントロール_前景色"
+    m_ArgmentsPattern判定 = "ByVal 色 As Integer, ByVal コントロール名 As String, ByVal フォーム名 As String"
+    m_ArgmentsPatternSetup = ""
+    m_ArgmentsPatternRemove = ""
+    m_備考 = ""
+  End Sub
+  Public Overrides Function 判定(ByVal Argments As String) As Boolean
+    Try
+      Dim ArrayList As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+      ' The form must be open before App.Forms can find it, so it is opened hidden first.
+      Call Access操作.フォームを開く(CType(ArrayList(2), String), Microsoft.Office.Interop.Access.AcWindowMode.acHidden, Microsoft.Office.Interop.Access.AcFormView.acNormal)
+      ' ForeColor packs red + green × 256 + blue × 65536 into one Integer, so pure red is 255 and
+      ' pure blue 16711680. The argument must use the same packing.
+      Return App.Forms(ArrayList(2)).Controls(ArrayList(1)).ForeColor = ArrayList(0)
+    Catch ex As System.Exception
+      Return False
+    End Try
+  End Function
+  Public Overrides Function 判定検査(ByVal Argments As String) As String
+    Try
+      Dim ArrayList As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+      Call Access操作.フォームを開く(CType(ArrayList(2), String), Microsoft.Office.Interop.Access.AcWindowMode.acHidden, Microsoft.Office.Interop.Access.AcFormView.acNormal)
+      ' The colour is reported as that packed number, not as separate RGB parts.
+      Return Get判定検査(Argments, CType(App.Forms(ArrayList(2)).Controls(ArrayList(1)).ForeColor, String))
+    Catch exception As System.Exception
+      Return Get判定検査(Argments, exception.Message)
+    End Try
+  End Function
+End Class
+End Namespace

@@ -1,0 +1,57 @@
+Imports Microsoft.Office.Interop
+
+Namespace Access基準
+Public Class レポート_グループレベル_同一ページ印刷
+    Inherits Office基準
+
+
+    Sub New(ByVal Office構造 As Office構造)
+        MyBase.New(Office構造)
+        m_Office基準ID = "レポート_グループレベル_同一ページ印刷"
+        ' Args(0) is the KeepTogether value, Args(1) the group level index and Args(2) the report
+        ' name.
+        m_ArgmentsPattern判定 = "ByVal 同一ページ印刷 As Byte, ByVal グループレベル番号 As Integer, ByVal レポート名 As String"
+        m_ArgmentsPatternSetup = ""
+        m_ArgmentsPatternRemove = ""
+        m_備考 = ""
+    End Sub
+
+    Public Overrides Function 判定(ByVal Argments As String) As Boolean
+        Try
+            Dim Args = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Access操作.レポートを開く(CStr(Args(2)), Access.AcWindowMode.acHidden, Access.AcView.acViewPreview)
+
+            ' GroupLevel is zero-based, so 0 is the first grouping level. An index past the
+            ' report's last level throws, and the check gives False.
+            Return App.Reports(Args(2)).GroupLevel(Args(1)).KeepTogether = Args(0)
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    Public Overrides Function 判定検査(ByVal Argments As String) As String
+        Try
+            Dim Args = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Access操作.レポートを開く(CStr(Args(2)), Access.AcWindowMode.acHidden, Access.AcView.acViewPreview)
+
+            ' The raw number is reported, or the exception message if the lookup fails.
+            Return Get判定検査(Argments, CStr(App.Reports(Args(2)).GroupLevel(Args(1)).KeepTogether))
+        Catch ex As Exception
+            Return Get判定検査(Argments, ex.Message)
+        End Try
+    End Function
+
+    Protected ReadOnly Property App As Access.Application
+        Get
+            Return Me.m_Office構造.App
+        End Get
+    End Property
+
+    Private ReadOnly Property Access操作 As Access操作
+        Get
+            Return Dalrorio.App構造.App操作
+        End Get
+    End Property
+
+End Class
+End Namespace

@@ -1,0 +1,67 @@
+Namespace Access基準
+    ''' <summary>
+    ''' Grading rule that passes when a named control on a form is bound to the expected control
+    ''' source.
+    ''' </summary>
+    Public Class フォーム_コントロール_ソース
+        Inherits Office基準
+
+        '----------------------------------------------------------------------------------------------------
+        Public Sub New(ByVal Office構造 As Office構造)
+            MyBase.New(Office構造)
+            m_Office基準ID = "フォーム_コントロール_ソース"
+            ' Index 0 is the expected source, 1 the control name and 2 the form name, in the order
+            ' GetArgments fills the list.
+            m_ArgmentsPattern判定 = "ByVal ソース As String, ByVal コントロール名 As String, ByVal フォーム名 As String"
+            m_ArgmentsPatternSetup = ""
+            m_ArgmentsPatternRemove = ""
+            m_備考 = ""
+        End Sub
+
+        '----------------------------------------------------------------------------------------------------
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim myListArg As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+
+                ' Forms only holds open forms, so the form is opened hidden in normal view first.
+                Me.Access操作.フォームを開く(myListArg(2), Microsoft.Office.Interop.Access.AcWindowMode.acHidden, Microsoft.Office.Interop.Access.AcFormView.acNormal)
+                ' The source is compared as stored text, so a field name or an expression such as
+                ' "=[A]+[B]" must match as written.
+                Return App.Forms(myListArg(2)).Controls(myListArg(1)).ControlSource = myListArg(0)
+
+            Catch ex As Exception
+                ' A missing form or control, or one without ControlSource, fails the rule.
+                Return False
+            End Try
+        End Function
+
+        '----------------------------------------------------------------------------------------------------
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim myListArg As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+
+                Me.Access操作.フォームを開く(myListArg(2), Microsoft.Office.Interop.Access.AcWindowMode.acHidden, Microsoft.Office.Interop.Access.AcFormView.acNormal)
+                Return Get判定検査(Argments, App.Forms(myListArg(2)).Controls(myListArg(1)).ControlSource)
+
+            Catch ex As Exception
+                ' The exception message is reported in place of a source.
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
+
+        '----------------------------------------------------------------------------------------------------
+        Protected ReadOnly Property App() As Microsoft.Office.Interop.Access.Application
+            Get
+                Return m_Office構造.App
+            End Get
+        End Property
+
+        '----------------------------------------------------------------------------------------------------
+        Private ReadOnly Property Access操作() As Access操作
+            Get
+                Return Dalrorio.App構造.App操作
+            End Get
+        End Property
+
+    End Class
+End Namespace

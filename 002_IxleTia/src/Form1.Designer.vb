@@ -1,0 +1,51 @@
+Partial Class frm_スタートメニュー
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents menuMSIビルダ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu疑似ClientPC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuライセンス認証スタッフ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuオフラインシリアルNO発行 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuオフラインシリアルNO暗号化CSV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuオフラインシリアルNO暗号化XML As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuシリアルNO検索 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuシリアルNO発行 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorStaffLogin As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menuオフラインシリアルNOチェック As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuライセンス認証取消 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menuWorkingを出力 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuデモがあるかチェック As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuスタッフログイン As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rb試験 As System.Windows.Forms.RadioButton
+    Friend WithEvents rb学習 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents menu試験ビルダ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rbすべて As System.Windows.Forms.RadioButton
+    Friend WithEvents rtxtLearningInfomation As System.Windows.Forms.RichTextBox
+    Friend WithEvents llbl学習計画 As System.Windows.Forms.LinkLabel
+    Friend WithEvents llblポイントについて As System.Windows.Forms.LinkLabel
+    Friend WithEvents llblランキング As System.Windows.Forms.LinkLabel
+    Friend WithEvents pn習熟度バー As System.Windows.Forms.Panel
+    Friend WithEvents pnHirakegoma As System.Windows.Forms.Panel
+    Friend WithEvents menuスタートアップスキルチェックアンケート結果 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menuスタートアップスキルアップ結果を削除 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuローカライズ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuローカライズ_言語を指定する As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuローカライズ_言語リストを出力する As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuローカライズ_クラス名を出力する As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuローカライズ_ControlsPropertiesManagerを起動 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuローカライズ_ResourceManagerを起動 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuナレローへのフィードバック As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menuローカライズ_リソースバインドコードをコピー As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuOfficeファイルベリファイ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuOfficeファイルベリファイ_Excel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuOfficeファイルベリファイ_Word As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuOfficeファイルベリファイ_PowerPoint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuExcelカレントセルの配置 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu試験を無効にする As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu完成例を表示しない As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,51 @@
+Namespace Windows7
+Partial Class キーワードの絞り込み
+    Inherits Simulation基準
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'Windows フォーム デザイナを使用して変更できます。  
+    'コード エディタを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.txtキーワード = New System.Windows.Forms.TextBox()
+        CType(Me.MainPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'txtキーワード
+        '
+        Me.txtキーワード.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.txtキーワード.Location = New System.Drawing.Point(203, 305)
+        Me.txtキーワード.Name = "txtキーワード"
+        Me.txtキーワード.Size = New System.Drawing.Size(279, 12)
+        Me.txtキーワード.TabIndex = 3
+        '
+        'キーワードの絞り込み
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
+        Me.ClientSize = New System.Drawing.Size(1016, 608)
+        Me.Controls.Add(Me.txtキーワード)
+        Me.Name = "キーワードの絞り込み"
+        Me.Controls.SetChildIndex(Me.MainPictureBox, 0)
+        Me.Controls.SetChildIndex(Me.txtキーワード, 0)
+        CType(Me.MainPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents txtキーワード As System.Windows.Forms.TextBox
+
+End Class
+End Namespace

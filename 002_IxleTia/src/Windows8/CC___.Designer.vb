@@ -1,0 +1,71 @@
+Namespace Windows8
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class CCの利用
+    Inherits IxleTia.Simulation基準
+
+    'Form 重写 Dispose，以清理组件列表。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents 宛先 As System.Windows.Forms.TextBox
+    Friend WithEvents CC As System.Windows.Forms.TextBox
+    '注意: 以下过程是 Windows 窗体设计器所必需的
+    '可以使用 Windows 窗体设计器修改它。  
+    '不要使用代码编辑器修改它。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CCの利用))
+        Me.宛先 = New System.Windows.Forms.TextBox()
+        Me.CC = New System.Windows.Forms.TextBox()
+        CType(Me.MainPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'MainPictureBox
+        '
+        Me.MainPictureBox.Image = CType(resources.GetObject("MainPictureBox.Image"), System.Drawing.Image)
+        '
+        '宛先
+        '
+        Me.宛先.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.宛先.Location = New System.Drawing.Point(196, 180)
+        Me.宛先.Name = "宛先"
+        Me.宛先.Size = New System.Drawing.Size(691, 12)
+        Me.宛先.TabIndex = 2
+        '
+        'CC
+        '
+        Me.CC.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.CC.Location = New System.Drawing.Point(196, 207)
+        Me.CC.Name = "CC"
+        Me.CC.Size = New System.Drawing.Size(691, 12)
+        Me.CC.TabIndex = 3
+        '
+        'CCの利用
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
+        Me.ClientSize = New System.Drawing.Size(1016, 608)
+        Me.Controls.Add(Me.CC)
+        Me.Controls.Add(Me.宛先)
+        Me.Name = "CCの利用"
+        Me.Controls.SetChildIndex(Me.MainPictureBox, 0)
+        Me.Controls.SetChildIndex(Me.宛先, 0)
+        Me.Controls.SetChildIndex(Me.CC, 0)
+        CType(Me.MainPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+End Class
+End Namespace

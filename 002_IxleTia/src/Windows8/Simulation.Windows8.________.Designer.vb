@@ -1,0 +1,40 @@
+Namespace Windows8
+    Partial Class 前のページへ戻る
+
+#Region " Windows フォーム デザイナーで生成されたコード "
+
+        'フォームはコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+        Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then
+                If Not (components Is Nothing) Then
+                    components.Dispose()
+                End If
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+
+        'Windows フォーム デザイナで必要です。
+        Private components As System.ComponentModel.IContainer
+
+        'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
+        'Windows フォーム デザイナを使用して変更できます。  
+        'コード エディタを使って変更しないでください。
+        <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+            CType(Me.MainPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+            Me.SuspendLayout()
+            '
+            'Word終了
+            '
+            Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
+            Me.ClientSize = New System.Drawing.Size(1016, 608)
+            Me.Name = "Word終了"
+            Me.ShowInTaskbar = False
+            CType(Me.MainPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+            Me.ResumeLayout(False)
+
+        End Sub
+
+#End Region
+
+    End Class
+End Namespace

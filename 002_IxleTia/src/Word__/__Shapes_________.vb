@@ -1,0 +1,29 @@
+Namespace Word基準
+''' <summary>
+''' Argument pattern takes a shape number plus a Single size, so half sizes such as 10.5 fit.
+''' </summary>
+Public Class 図形Shapes_フォント_サイズ
+    Inherits Office基準
+
+    Sub New(ByVal Office構造 As Office構造)
+        MyBase.new(Office構造)
+
+        Me.m_Office基準ID = "図形Shapes_フォント_サイズ"
+
+        Me.m_ArgmentsPattern判定 = "図形番号 As Integer, サイズ As Single"
+        Me.m_ArgmentsPatternSetup = ""
+        Me.m_ArgmentsPatternRemove = ""
+        Me.m_備考 = ""
+    End Sub
+
+#Region "便利ツール"
+    Protected ReadOnly Property App As Microsoft.Office.Interop.Word.Application
+        Get
+            Return m_Office構造.App
+        End Get
+    End Property
+
+#End Region
+
+End Class
+End Namespace

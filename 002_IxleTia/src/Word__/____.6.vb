@@ -1,0 +1,61 @@
+Namespace Word基準
+''' <summary>
+''' Passes only when the column count of the given table equals 列数 exactly.
+''' </summary>
+Public Class 表_列数
+    Inherits Office基準
+
+    Public Sub New(ByVal Office構造 As Office構造)
+
+        MyBase.New(Office構造)
+
+        m_Office基準ID = "表_列数"
+        m_ArgmentsPattern判定 = "ByVal 表番号 As Integer, ByVal 列数 As Integer"
+        m_ArgmentsPatternSetup = ""
+        m_ArgmentsPatternRemove = ""
+
+    End Sub
+
+    Public Overrides Function 判定(ByVal Argments As String) As Boolean
+
+        Try
+
+            Dim l As ArrayList : l = IxleTia.CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+
+            ' Word tables are numbered from 1; a missing table throws, and the exception becomes a
+            ' failed check instead of stopping the run.
+            Return (App.ActiveDocument.Tables(l.Item(0)).Columns.Count = l.Item(1))
+
+        Catch ex As Exception
+
+            Return False
+
+        End Try
+
+    End Function
+
+    Public Overrides Function 判定検査(ByVal Argments As String) As String
+
+        Try
+
+            Dim l As ArrayList : l = IxleTia.CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+
+            Return Get判定検査(Argments, App.ActiveDocument.Tables(l.Item(0)).Columns.Count)
+
+        Catch ex As Exception
+
+            ' The exception message takes the place of the actual count in the report.
+            Return Get判定検査(Argments, ex.Message)
+
+        End Try
+
+    End Function
+
+    Protected ReadOnly Property App As Microsoft.Office.Interop.Word.Application
+        Get
+            Return m_Office構造.App
+        End Get
+    End Property
+
+End Class
+End Namespace

@@ -1,0 +1,44 @@
+Imports System.IO.Compression
+Imports Word = Microsoft.Office.Interop.Word
+Namespace Word基準
+    Public Class フォント下線
+        Inherits Office基準
+        Public Sub New(ByVal Office構造 As Office構造)
+            MyBase.New(Office構造)
+            m_Office基準ID = "フォント下線"
+            m_ArgmentsPattern判定 = "ByVal 開始位置 As Integer, ByVal 終了位置 As Integer, ByVal 下線種別 As Word.WdUnderline"
+            m_ArgmentsPatternSetup = ""
+            m_ArgmentsPatternRemove = ""
+            m_備考 = ""
+        End Sub
+        ''' <summary>
+        ''' Positions are 0-based with the end exclusive, so Range(3, 8) checks five characters. A
+        ''' range with mixed underlining reports wdUndefined and fails unless that value is
+        ''' expected.
+        ''' </summary>
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArraysArgments As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Dim Rng As Word.Range = App.ActiveDocument.Range(ArraysArgments.Item(0), ArraysArgments.Item(1))
+                Return (Rng.Font.Underline = ArraysArgments.Item(2))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArraysArgments As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Dim Rng As Word.Range = App.ActiveDocument.Range(ArraysArgments.Item(0), ArraysArgments.Item(1))
+                ' CInt reports the numeric WdUnderline value.
+                Return Get判定検査(Argments, CInt(Rng.Font.Underline))
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
+        Protected ReadOnly Property App() As Word.Application
+            Get
+                Return Me.m_Office構造.App
+            End Get
+        End Property
+    End Class
+End Namespace

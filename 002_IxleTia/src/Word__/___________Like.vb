@@ -1,0 +1,29 @@
+Namespace Word基準
+''' <summary>
+''' Argument pattern takes a bookmark number, then the expected text as a String, in that order.
+''' </summary>
+Public Class ブックマーク_文字列_Like
+    Inherits Office基準
+
+    Sub New(ByVal Office構造 As Office構造)
+        MyBase.new(Office構造)
+
+        Me.m_Office基準ID = "ブックマーク_文字列_Like"
+
+        Me.m_ArgmentsPattern判定 = "ByVal ブックマーク番号 As Integer, ByVal 文字列 As String"
+        Me.m_ArgmentsPatternSetup = ""
+        Me.m_ArgmentsPatternRemove = ""
+        Me.m_備考 = ""
+    End Sub
+
+#Region "便利ツール"
+    Protected ReadOnly Property App As Microsoft.Office.Interop.Word.Application
+        Get
+            Return m_Office構造.App
+        End Get
+    End Property
+
+#End Region
+
+End Class
+End Namespace

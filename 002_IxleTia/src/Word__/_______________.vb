@@ -1,0 +1,48 @@
+Imports Microsoft.Office.Interop
+Imports Microsoft.Office.Core
+Imports Microsoft.Office.Interop.Word
+Imports System.Drawing.Drawing2D
+
+
+Namespace Word基準
+''' <summary>
+'''  0と1の基準
+''' </summary>
+Public Class フッター_先頭ページのみ別指定
+    Inherits Office基準
+    Public Sub New(ByVal Office構造 As Office構造)
+        MyBase.New(Office構造)
+        m_Office基準ID = "フッター_先頭ページのみ別指定"
+        m_ArgmentsPattern判定 = "ByVal セクション番号 As Integer, ByVal 判定 As Boolean"
+        m_ArgmentsPatternSetup = ""
+        m_ArgmentsPatternRemove = ""
+        m_備考 = ""
+    End Sub
+    ''' <summary>
+    ''' The stored flag is inverted before comparing. When ShowFirstPageNumber is False, the first
+    ''' page counts as set apart, so Arg(1) = True passes exactly when that page hides its number.
+    ''' </summary>
+    Public Overrides Function 判定(ByVal Argments As String) As Boolean
+        Try
+            Dim Arg As ArrayList = GetArgments(Argments, m_ArgmentsPattern判定)
+            Return Not (App.ActiveDocument.Sections(Arg(0)).Footers(WdHeaderFooterIndex.wdHeaderFooterPrimary).PageNumbers.ShowFirstPageNumber = Arg(1))
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+    Public Overrides Function 判定検査(ByVal Argments As String) As String
+        Try
+            Dim Arg As ArrayList = GetArgments(Argments, m_ArgmentsPattern判定)
+            ' Reports the inverted value so it reads on the same scale as Arg(1).
+            Return Get判定検査(Argments, Not (App.ActiveDocument.Sections(Arg(0)).Footers(WdHeaderFooterIndex.wdHeaderFooterPrimary).PageNumbers.ShowFirstPageNumber))
+        Catch ex As Exception
+            Return Get判定検査(Argments, ex.Message)
+        End Try
+    End Function
+    Protected ReadOnly Property App As Microsoft.Office.Interop.Word.Application
+        Get
+            Return DirectCast(m_Office構造.App, Microsoft.Office.Interop.Word.Application)
+        End Get
+    End Property
+End Class
+End Namespace

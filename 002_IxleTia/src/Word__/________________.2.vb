@@ -1,0 +1,59 @@
+Option Explicit On
+Imports Microsoft.Office.Interop
+Imports Microsoft.Office.Interop.Word
+
+Namespace Word基準
+Public Class 表_セル_垂直方向配置_行列指定 : Inherits Office基準
+
+  Public Sub New(ByVal Office構造 As Office構造)
+    MyBase.New(Office構造)
+
+    m_Office基準ID = "表_セル_垂直方向配置_行列指定"
+
+    ' This order fixes the indexes below: Args(0) alignment, Args(1) row, Args(2) column, Args(3)
+    ' table. Reordering the string means changing every Args index.
+    m_ArgmentsPattern判定 = "ByVal 配置 As Word.WdCellVerticalAlignment, ByVal 行番号 As Integer, ByVal 列番号 As Integer, ByVal 表番号 As Integer"
+    m_ArgmentsPatternSetup = ""
+    m_ArgmentsPatternRemove = ""
+
+    m_備考 = ""
+  End Sub
+
+  Public Overrides Function 判定(ByVal Argments As String) As Boolean
+    Try
+      Dim Args As ArrayList
+      Args = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+
+      ' Cell(row, column) uses grid position; a position lost through merging raises an error and
+      ' ends in the catch.
+      Return (App.ActiveDocument.Tables(Args(3)).Cell(Args(1), Args(2)).VerticalAlignment = Args(0))
+
+    Catch ex As Exception
+      ' A missing table or cell reads as a mismatch.
+      Return False
+    End Try
+  End Function
+
+  '-----------------------------------------------------------
+  Public Overrides Function 判定検査(ByVal Argments As String) As String
+    Try
+      Dim Args As ArrayList
+      Args = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+
+      Return Get判定検査(Argments, _
+             App.ActiveDocument.Tables(Args(3)).Cell(Args(1), Args(2)).VerticalAlignment)
+
+    Catch ex As Exception
+      Return Get判定検査(Argments, ex.Message)
+    End Try
+  End Function
+
+  '-----------------------------------------------------------
+  Protected ReadOnly Property App() As Word.Application
+    Get
+      Return m_Office構造.App
+    End Get
+  End Property
+
+End Class
+End Namespace

@@ -1,0 +1,50 @@
+Partial Class frm_スタートメニュー
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents menuグループツール As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu認証を取り消す_すべて As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuアンインストールする_すべて As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu研究開発 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu研究開発_telvibex As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu研究開発権限アップロード As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuタスクバーを常に表示する As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents contextスタッフツール As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents menu科目_アップロード As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_ダウンロード As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menu科目_インポート As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_アップロード_コンテンツ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_アップロード_QuestionData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_アップロード_正解 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_ダウンロード_コンテンツ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_ダウンロード_QuestionData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_ダウンロード_正解 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_削除 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_クリーニング As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_クリーニング_クラウド As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_クリーニング_ローカル As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_インポート_コンテンツ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_インポート_QuestionData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目_インポート_QuestionDataコンペア As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuファイル名の置換 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menu研究開発_学習問題ログ1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu研究開発_学習問題ログ2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu研究開発_アイテムバンク As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu個人情報同意書 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuアンケート As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuCAT環境設定 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu研究開発_CAT環境設定 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbl利用者識別子 As System.Windows.Forms.Label
+    Friend WithEvents menuDalrorioUniqueKey As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuナレローの削除 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu複数のExcelワークブックを結合 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuQuickGuideUser As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuQuickGuideAdministrator As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuQuickGuideOperator As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents separatorManual As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menuOfficeインストールチェックを無効にする As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu研究開発_CATログ分析ツール As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu研究開発_CATログ分析_スクール As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu習熟度分析 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,63 @@
+Partial Class ps運用ツール
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents lbl同時アクセス数 As System.Windows.Forms.Label
+    Friend WithEvents txt同時アクセス数 As System.Windows.Forms.TextBox
+    Friend WithEvents ck同時アクセス有効 As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl現在のアクセス As System.Windows.Forms.Label
+    Friend WithEvents lbl拒否されたアクセス As System.Windows.Forms.Label
+    Friend WithEvents lv現在のアクセス As System.Windows.Forms.ListView
+    Friend WithEvents lv拒否されたアクセス As System.Windows.Forms.ListView
+    Friend WithEvents ck利用者によるアカウント作成有効 As System.Windows.Forms.CheckBox
+    Friend WithEvents menuQuickGuideOperator As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ck過去の試験結果を表示する As System.Windows.Forms.CheckBox
+    Friend WithEvents ck試験直後に試験結果を表示しない As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl管理者名簿パス As System.Windows.Forms.Label
+    Friend WithEvents lbl利用者名簿パス As System.Windows.Forms.Label
+    Friend WithEvents menuコースを取消u As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuコースを登録u As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menu購入チェック情報表示u As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu購入チェック済製品の変更u As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel19 As System.Windows.Forms.Panel
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents cmb自動ロック時間 As System.Windows.Forms.ComboBox
+    Friend WithEvents ck自動ロック As System.Windows.Forms.CheckBox
+    Friend WithEvents btn試験のロックと解除 As System.Windows.Forms.Button
+    Friend WithEvents lv試験 As System.Windows.Forms.ListView
+    Friend WithEvents ckダミー As System.Windows.Forms.CheckBox
+    Friend WithEvents SeparatorStaff_a As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menuスタッフ専用a As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu利用期限継続a As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu利用期限継続a_staff As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu利用期限継続u As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents separator購入チェック_スタッフ As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menu利用期限継続u_staff As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu登録日変更a_staff As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu登録日変更u_staff As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents separatorStaff As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menuスタッフ専用 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu利用者管理者登録履歴staff As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu利用者管理者登録履歴 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbl正答確率低い As System.Windows.Forms.Label
+    Friend WithEvents lbl正答確率高い As System.Windows.Forms.Label
+    Friend WithEvents lbl目標正答確率指定値 As System.Windows.Forms.Label
+    Friend WithEvents TrackBar目標正答確率指定値 As System.Windows.Forms.TrackBar
+    Friend WithEvents ck目標正答確率を指定する As System.Windows.Forms.CheckBox
+    Friend WithEvents menuCATGuideOperator As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtパスワード設定コメント As System.Windows.Forms.TextBox
+    Friend WithEvents ckパスワード設定コメント有効 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckサマリーツール権限制限有効 As System.Windows.Forms.CheckBox
+    Friend WithEvents menuCSV出力u_staff As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu購入チェックシリアルNO検索u As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents lv利用者c As System.Windows.Forms.ListView
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents cmbFilterコース As System.Windows.Forms.ComboBox
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class psスタッフツール
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents タイトル As System.Windows.Forms.Label
+    Friend WithEvents Contextツールs As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents menu削除 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuエラーログ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuメール送信テスト As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuクラウド判定 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents btnツール As System.Windows.Forms.Button
+    Friend WithEvents btn閉じる As System.Windows.Forms.Button
+    Friend WithEvents btn削除 As System.Windows.Forms.Button
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
+    Friend WithEvents menuファイルアップロード As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuファイルダウンロード As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目テンプレート As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuメールメッセージ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu運用ツール As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu管理ツール As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menu学習ログバグ修正 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuログインログ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menuログインログ削除 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuログインログスクール As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu診断ログ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menuスクール科目 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuスクール年度 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu定期メールサポートテスト As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuスクール情報を出力 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuグループ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu分析ツール As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu分析ツール_学習問題ログ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menu大学生協リスト作成 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu高校リスト作成 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu科目 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuユーザー登録情報を出力 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuスクールビルダ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuスクール科目_製品マスター As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents menuアクセス管理 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents lvスクール As System.Windows.Forms.ListView
+    Friend WithEvents lvスクール科目 As System.Windows.Forms.ListView
+    Friend WithEvents pnスクール明細 As System.Windows.Forms.Panel
+    Friend WithEvents btnテンプレート_適用 As System.Windows.Forms.Button
+    Friend WithEvents ck個人情報を暗号化する As System.Windows.Forms.CheckBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+End Class
