@@ -109,6 +109,8 @@ namespace JalteLio {
                         } else if (Operators.CompareString(withBlock, "Uninstall", false) == 0) {
                             var formWaiting = new WaitingForm();
                             try {
+                                formWaiting.Show();
+                                Application.DoEvents();
                                 // The updater runs its own uninstall step first. プログラムを実行 waits
                                 // for it to exit before any file is deleted here, and it swallows
                                 // any failure to start the updater.
