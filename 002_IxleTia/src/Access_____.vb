@@ -189,7 +189,7 @@ Public Class Access操作
         Dim 標準のディレクトリ As String
         標準のディレクトリ = Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "")
         If Dalrorio.ClientPC.AccessVersionName <> "" Then
-            CommonCode.レジストリ書き込み("Software\Microsoft\Office\" & Dalrorio.ClientPC.AccessVersionName & "\Access\Settings", "Default Database Directory", 標準のディレクトリ, CommonCode.レジストリ種別.CurrentUser) '必ず必要
+            CommonCode.レジストリ書き込み("Software\Microsoft\Office\" & Dalrorio.ClientPC.AccessVersionName & "\Access\Settings", "Default Database Directory", 標準のディレクトリ, レジストリ種別.CurrentUser) '必ず必要
         End If
 
 
@@ -213,8 +213,8 @@ L0:
         If (エラー番号 = 1) Then
             StartCount = StartCount + 1
             If (StartCount < 20) Then
-                Time = Timer
-                Do Until Timer - Time > 0.5
+                Time = DateAndTime.Timer
+                Do Until DateAndTime.Timer - Time > 0.5
                 Loop
                 Resume
             Else
@@ -303,10 +303,10 @@ L0:
             Try
 
                 If Dir(テキストファイルのパス) = "" Then
-                    Dim レジストリ読み込み As Integer = CommonCode.レジストリ読み込み(RegKey, RegName, OffValue, CommonCode.レジストリ種別.CurrentUser)
+                    Dim レジストリ読み込み As Integer = CommonCode.レジストリ読み込み(RegKey, RegName, OffValue, レジストリ種別.CurrentUser)
                     CommonCode.テキストファイルに書き込み({レジストリ読み込み.ToString}, テキストファイルのパス)
                 End If
-                CommonCode.レジストリ書き込み(RegKey, RegName, OnValue, CommonCode.レジストリ種別.CurrentUser)
+                CommonCode.レジストリ書き込み(RegKey, RegName, OnValue, レジストリ種別.CurrentUser)
             Catch ex As Exception
 
             End Try
@@ -339,13 +339,13 @@ L0:
                 Else
                     レジストリ書き込む値 = OffValue
                 End If
-                CommonCode.レジストリ書き込み(RegKey, RegName, レジストリ書き込む値, CommonCode.レジストリ種別.CurrentUser)
+                CommonCode.レジストリ書き込み(RegKey, RegName, レジストリ書き込む値, レジストリ種別.CurrentUser)
 
                 If Dir(テキストファイルのパス) <> "" Then
                     Kill(テキストファイルのパス)
                 End If
             Catch ex As Exception
-                CommonCode.レジストリ書き込み(RegKey, RegName, OffValue, CommonCode.レジストリ種別.CurrentUser)
+                CommonCode.レジストリ書き込み(RegKey, RegName, OffValue, レジストリ種別.CurrentUser)
                 Dalrorio.エラーを記録する(ex, "")
             End Try
 
@@ -562,7 +562,7 @@ L0:
 #Region "設定"
     Public Sub 既定のパスを設定(ByVal パス As String)
         Try
-            App.SetOption(Option:="Default Database Directory", Value:=パス)
+            App.SetOption(OptionName:="Default Database Directory", Setting:=パス)
         Catch ex As Exception
         End Try
     End Sub
@@ -571,7 +571,7 @@ L0:
             If Dalrorio.ClientPC.AccessVersionName <> "" Then
                 Dim 標準のディレクトリ As String
                 標準のディレクトリ = System.Environment.GetFolderPath((System.Environment.SpecialFolder.Personal)) & "\"
-                CommonCode.レジストリ書き込み("Software\Microsoft\Office\" & Dalrorio.ClientPC.AccessVersionName & "\Access\Settings", "Default Database Directory", 標準のディレクトリ, CommonCode.レジストリ種別.CurrentUser)
+                CommonCode.レジストリ書き込み("Software\Microsoft\Office\" & Dalrorio.ClientPC.AccessVersionName & "\Access\Settings", "Default Database Directory", 標準のディレクトリ, レジストリ種別.CurrentUser)
             End If
         Catch ex As Exception
         End Try

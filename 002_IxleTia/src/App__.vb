@@ -50,10 +50,10 @@ Public Class App構造
   Public Sub App構造ビルド(問題の設定区分 As 問題の設定区分)
 
     Try
-      Dim 直前の問題 As 問題 = 問題c.直前の問題
-      Dim 現在の問題 As 問題 = 問題c.現在の問題
+      Dim 直前の問題 As 問題 = Dalrorio.問題c.直前の問題
+      Dim 現在の問題 As 問題 = Dalrorio.問題c.現在の問題
 
-      Dim 正解検査モード As Boolean = 学習.判定検査モード区分 = 判定検査モード区分.正解検査
+      Dim 正解検査モード As Boolean = Dalrorio.学習.判定検査モード区分 = 判定検査モード区分.正解検査
 
       Select Case App構造ビルド区分取得(問題の設定区分)
 
@@ -80,7 +80,7 @@ Public Class App構造
           '
           '最初の問題の設定なので最初の問題の設定検査
           '
-          問題c.最初の問題の設定()
+          Dalrorio.問題c.最初の問題の設定()
 
 
         Case App構造ビルド区分._Simulation
@@ -106,7 +106,7 @@ Public Class App構造
           '
           '最初の問題の設定なので最初の問題の設定検査
           '
-          問題c.最初の問題の設定()
+          Dalrorio.問題c.最初の問題の設定()
 
         Case App構造ビルド区分.Office_Office
           '
@@ -136,7 +136,7 @@ Public Class App構造
           '更新した問題の設定の場合に更新した問題の設定検査
           '
           If 問題の設定区分 = 問題の設定区分.更新した問題の設定 Then
-            問題c.更新した問題の設定()
+            Dalrorio.問題c.更新した問題の設定()
           End If
 
         Case App構造ビルド区分.Office_Simulation
@@ -170,7 +170,7 @@ Public Class App構造
           '更新した問題の設定の場合に更新した問題の設定検査
           '
           If 問題の設定区分 = 問題の設定区分.更新した問題の設定 Then
-            問題c.更新した問題の設定()
+            Dalrorio.問題c.更新した問題の設定()
           End If
 
         Case App構造ビルド区分.Office_他Office
@@ -201,7 +201,7 @@ Public Class App構造
           '更新した問題の設定の場合に更新した問題の設定検査
           '
           If 問題の設定区分 = 問題の設定区分.更新した問題の設定 Then
-            問題c.更新した問題の設定()
+            Dalrorio.問題c.更新した問題の設定()
           End If
 
         Case App構造ビルド区分.Simulation_Simulation
@@ -234,7 +234,7 @@ Public Class App構造
           '更新した問題の設定の場合に更新した問題の設定検査
           '
           If 問題の設定区分 = 問題の設定区分.更新した問題の設定 Then
-            問題c.更新した問題の設定()
+            Dalrorio.問題c.更新した問題の設定()
           End If
 
         Case App構造ビルド区分.Simulation_Office
@@ -265,7 +265,7 @@ Public Class App構造
           '問題の設定の区分が更新した問題の設定の場合に更新した問題の設定検査
           '
           If 問題の設定区分 = 問題の設定区分.更新した問題の設定 Then
-            問題c.更新した問題の設定()
+            Dalrorio.問題c.更新した問題の設定()
           End If
 
         Case Else
@@ -308,7 +308,7 @@ Public Class App構造
 
   Private Function App構造ビルド区分取得(問題の設定区分 As IxleTia.問題の設定区分) As App構造ビルド区分
     Dim 現在のアプリケーション区分 As アプリケーション区分 = m_アプリケーション区分
-    Dim 新しいアプリケーション区分 As アプリケーション区分 = 問題c.現在の問題.アプリケーション区分
+    Dim 新しいアプリケーション区分 As アプリケーション区分 = Dalrorio.問題c.現在の問題.アプリケーション区分
 
 
     If 問題の設定区分 = 問題の設定区分.最初の問題の設定 Then
@@ -335,7 +335,7 @@ Public Class App構造
   End Function
 
   Private Sub App構造Factory()
-    Select Case 問題c.現在の問題.アプリケーション区分
+    Select Case Dalrorio.問題c.現在の問題.アプリケーション区分
       Case アプリケーション区分.Word
         m_アプリケーション区分 = アプリケーション区分.Word
         m_Office構造 = New Word構造()
@@ -351,13 +351,13 @@ Public Class App構造
       Case アプリケーション区分.シミュレーション
         m_アプリケーション区分 = アプリケーション区分.シミュレーション
         m_Office構造 = Nothing
-        Simulation構造.SetSimulation基準(問題c.現在の問題.Simulation基準ID)
+        Simulation構造.SetSimulation基準(Dalrorio.問題c.現在の問題.Simulation基準ID)
       Case Else
     End Select
   End Sub
 
   Private Sub 既定のフォルダの構築()
-    Dim 現在の問題 As 問題 = 問題c.現在の問題
+    Dim 現在の問題 As 問題 = Dalrorio.問題c.現在の問題
     '
     '既定のフォルダの中のファイルを消す
     '

@@ -18,7 +18,7 @@ Partial Public Class CATログ分析ツール
     Friend WithEvents separator削除 As ToolStripSeparator
     Friend WithEvents menu削除_完全_取消 As ToolStripMenuItem
     Friend WithEvents btn最新のランキング As Button
-    Friend WithEvents separatorLanvitro As ToolStripSeparator
+    Friend WithEvents separatorUnivcoop As ToolStripSeparator
     Friend WithEvents menu大学生協スタッフ管理 As ToolStripMenuItem
     Friend WithEvents gp表示方法 As GroupBox
     Friend WithEvents Label1 As Label

@@ -1,5 +1,5 @@
 Imports System.IO
-Imports CATManager
+Imports IxleTia.CATManager
 Partial Public Class CATログ分析ツール
     Inherits System.Windows.Forms.Form
 

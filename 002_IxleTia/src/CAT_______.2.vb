@@ -160,7 +160,7 @@ Partial Public Class CATログ分析ツール
         If Boolean.Parse(x(s)) Then
             ' Only CAT_利用者 logs are checked for duration; other kinds always pass. The test is
             ' strict, so with "10" a log of exactly 10 is dropped.
-            logs = logs.Where(Function(y) y.利用者識別区分 <> psService.自動採番クラス.利用者識別区分.CAT_利用者 OrElse y.実施時間 > CInt(x("cmb実施時間が短いログを含めない2"))).ToArray
+            logs = logs.Where(Function(y) y.利用者識別区分 <> psService.自動採番クラス.利用者識別区分.CAT_利用者 OrElse y.試験実施時間_秒 > CInt(x("cmb実施時間が短いログを含めない2"))).ToArray
         End If
 
         s = "ckフィルタ条件_学年を指定する"
@@ -179,7 +179,7 @@ Partial Public Class CATログ分析ツール
                 ' ends are inclusive.
                 Dim 開始 = Date.Parse(期間.Split("～")(0))
                 Dim 終了 = Date.Parse(期間.Split("～")(1))
-                logs = logs.Where(Function(y) 開始 <= y.バージョン情報男子受検日時 AndAlso y.バージョン情報男子受検日時 <= 終了).ToArray
+                logs = logs.Where(Function(y) 開始 <= y.試験開始時間 AndAlso y.試験開始時間 <= 終了).ToArray
             End If
         End If
 

@@ -164,13 +164,7 @@ Partial Public Class CATログ分析ツール
 
         Dim a As psService.アンケート() = Nothing
 
-        Dim uids = Me.CATログModel.CATログc.Select(Function(l) New psService.利用者識別子 With {
-                                                        .ログインID = l.ログインID,
-                                                        .利用者ID = l.利用者ID,
-                                                        .教師 = l.教師,
-                                                        .スクールID = l.スクールID,
-                                                        .コースID = l.コースID
-                                                    }).Distinct.ToArray
+        Dim uids = Me.CATログModel.CATログc.Select(Function(l) psService.利用者識別子.Get利用者識別子FromCATログ(l)).Distinct.ToArray
 
         Dim r As New ServiceClientRunFuncUnits(Of psService.利用者識別子, psService.アンケート())(uids.ToArray, 50)
 

@@ -408,6 +408,7 @@ Public Class ClientPC
             End If
         End Get
     End Property
+#If Not VALRADEX Then
     ''' <summary>
     ''' WMI is queried on every access. Fields are joined with "," and the first field has no
     ''' leading comma, giving for example "OS：X,バージョン：Y,マザーボードの製造元：Z".
@@ -474,7 +475,7 @@ Public Class ClientPC
             ' The split happens on every comma, so a WMI value that itself contains a comma is
             ' broken across two lines. Each non-empty field gets a leading CrLf, so the result
             ' starts with a line break; an empty PC情報 gives "".
-            For Each str In PC情報.Split(","c)
+            For Each str As String In PC情報.Split(","c)
                 If str = "" Then
                     ' Empty pieces, whether from an empty PC情報 or from consecutive commas, add
                     ' nothing.
@@ -486,6 +487,7 @@ Public Class ClientPC
             Return result
         End Get
     End Property
+#End If
     Public ReadOnly Property PC名 As String
         Get
             Return Environment.MachineName

@@ -105,7 +105,7 @@ Partial Public Class CommonCode
 
             Dim V1 As String = SourceFile
             Dim V2 As String = TargetFolder
-            Using zip As ZipFile = ZipFile.Read(V1, System.Text.Encoding.GetEncoding("shift_jis"))
+            Using zip As ZipFile = ZipFile.Read(V1, New ReadOptions With {.Encoding = System.Text.Encoding.GetEncoding("shift_jis")})
 
                 If Not プログレス非表示 Then
                     AddHandler zip.ExtractProgress, AddressOf zip_ExtractProgress
@@ -138,7 +138,7 @@ Partial Public Class CommonCode
 
             Dim V1 As String = SourceFile
             Dim V2 As String = TargetFolder
-            Using zip As ZipFile = ZipFile.Read(V1, System.Text.Encoding.UTF8)
+            Using zip As ZipFile = ZipFile.Read(V1, New ReadOptions With {.Encoding = System.Text.Encoding.UTF8})
 
                 If Not プログレス非表示 Then
                     AddHandler zip.ExtractProgress, AddressOf zip_ExtractProgress
@@ -199,7 +199,7 @@ Partial Public Class CommonCode
         Using zip = New ZipFile()
             zip.UseUnicodeAsNecessary = True
             zip.AddDirectory(V1)
-            zip.SaveSelfExtractor(V2, V3, V4, V5, V6)
+            zip.SaveSelfExtractor(V2, New SelfExtractorSaveOptions With {.Flavor = V3, .DefaultExtractDirectory = V4, .PostExtractCommandLine = V5, .IconFile = V6})
         End Using
     End Sub
 

@@ -679,7 +679,7 @@ Public Class Dalrorio
                 If Json = "" Then
                     Return ""
                 Else
-                    Dim TempDalrorioUniqueKeys = DataContract非シリアル化FromString(Of List(Of DalrorioUniqueKey.TempDalrorioUniqueKey))(Json)
+                    Dim TempDalrorioUniqueKeys = DataContract非シリアル化FromString(Of List(Of IxleTia.TempDalrorioUniqueKey))(Json)
                     Dim CurrentKey = (From x In TempDalrorioUniqueKeys Where x.IsCurrentKey).FirstOrDefault
                     If CurrentKey Is Nothing Then
                         Return ""

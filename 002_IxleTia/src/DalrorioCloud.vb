@@ -13,9 +13,9 @@ Public Class DalrorioCloud
 
     Private Shared m_Service As DalrorioCloudService.DalrorioCloudServiceClient
 
-    Public Const DalrorioStorageAccountName As String = "YOUR_STORAGE_ACCOUNT_NAME"
-    Public Const DalrorioStorageAccessKey As String = "YOUR_STORAGE_ACCESS_KEY"
-    Public Const DalrorioStorageUrl As String = "https://cloudstorage.example/"
+    Public Shared ReadOnly DalrorioStorageAccountName As String = System.Configuration.ConfigurationManager.AppSettings("DalrorioStorageAccountName")
+    Public Shared ReadOnly DalrorioStorageAccessKey As String = System.Configuration.ConfigurationManager.AppSettings("DalrorioStorageAccessKey")
+    Public Shared ReadOnly DalrorioStorageUrl As String = System.Configuration.ConfigurationManager.AppSettings("DalrorioStorageUrl")
 
     Public Shared ReadOnly Property Service As DalrorioCloudService.DalrorioCloudServiceClient
         Get
@@ -30,7 +30,7 @@ Public Class DalrorioCloud
 
         'ストレージアカウントを取得
         Dim StrageAccount As Microsoft.WindowsAzure.StorageCredentialsAccountAndKey = New Microsoft.WindowsAzure.StorageCredentialsAccountAndKey(DalrorioStorageAccountName, DalrorioStorageAccessKey)
-        Dim CloudStorageAccount As Microsoft.WindowsAzure.CloudStorageAccount = New Microsoft.WindowsAzure.CloudStorageAccount(StrageAccount, False)
+        Dim CloudStorageAccount As Microsoft.WindowsAzure.CloudStorageAccount = New Microsoft.WindowsAzure.CloudStorageAccount(StrageAccount, New Uri(DalrorioStorageUrl), Nothing, Nothing)
 
         'Blobコンテナの参照を取得
         Dim BlobClient As Microsoft.WindowsAzure.StorageClient.CloudBlobClient = CloudStorageAccount.CreateCloudBlobClient
@@ -134,7 +134,7 @@ Public Class DalrorioCloud
 
         'ストレージアカウントを取得
         Dim StrageAccount As Microsoft.WindowsAzure.StorageCredentialsAccountAndKey = New Microsoft.WindowsAzure.StorageCredentialsAccountAndKey(DalrorioStorageAccountName, DalrorioStorageAccessKey)
-        Dim CloudStorageAccount As Microsoft.WindowsAzure.CloudStorageAccount = New Microsoft.WindowsAzure.CloudStorageAccount(StrageAccount, False)
+        Dim CloudStorageAccount As Microsoft.WindowsAzure.CloudStorageAccount = New Microsoft.WindowsAzure.CloudStorageAccount(StrageAccount, New Uri(DalrorioStorageUrl), Nothing, Nothing)
 
         'Blobコンテナの参照を取得
         Dim BlobClient As Microsoft.WindowsAzure.StorageClient.CloudBlobClient = CloudStorageAccount.CreateCloudBlobClient
@@ -165,7 +165,7 @@ Public Class DalrorioCloud
 
         'ストレージアカウントを取得
         Dim StrageAccount As Microsoft.WindowsAzure.StorageCredentialsAccountAndKey = New Microsoft.WindowsAzure.StorageCredentialsAccountAndKey(DalrorioStorageAccountName, DalrorioStorageAccessKey)
-        Dim CloudStorageAccount As Microsoft.WindowsAzure.CloudStorageAccount = New Microsoft.WindowsAzure.CloudStorageAccount(StrageAccount, False)
+        Dim CloudStorageAccount As Microsoft.WindowsAzure.CloudStorageAccount = New Microsoft.WindowsAzure.CloudStorageAccount(StrageAccount, New Uri(DalrorioStorageUrl), Nothing, Nothing)
 
         'Blobコンテナの参照を取得
         Dim BlobClient As Microsoft.WindowsAzure.StorageClient.CloudBlobClient = CloudStorageAccount.CreateCloudBlobClient
@@ -298,7 +298,7 @@ Public Class DalrorioCloud
             End If
 
 
-            updates = Dalrorio.DalrorioCloud.UpdateCheck_準自動アップデート(プログラムのみ)
+            updates = DalrorioCloud.UpdateCheck_準自動アップデート(プログラムのみ)
 
         Else
 
@@ -309,7 +309,7 @@ Public Class DalrorioCloud
             End If
 
 
-            updates = Dalrorio.DalrorioCloud.UpdateCheck_自動アップデート(プログラムのみ)
+            updates = DalrorioCloud.UpdateCheck_自動アップデート(プログラムのみ)
 
         End If
 
@@ -324,9 +324,9 @@ Public Class DalrorioCloud
 
         Dim UpdateDetail As String
         If 準自動アップデート Then
-            UpdateDetail = Dalrorio.DalrorioCloud.Get準自動アップデートメッセージ(プログラムのみ, False)
+            UpdateDetail = DalrorioCloud.Get準自動アップデートメッセージ(プログラムのみ, False)
         Else
-            UpdateDetail = Dalrorio.DalrorioCloud.Get自動アップデートメッセージ(プログラムのみ, False)
+            UpdateDetail = DalrorioCloud.Get自動アップデートメッセージ(プログラムのみ, False)
         End If
 
         If UpdateDetail <> "" Then
@@ -386,11 +386,11 @@ Public Class DalrorioCloud
         Do
             Try
                 If 準自動アップデート Then
-                    U = sc.RunFunc1(AddressOf Dalrorio.DalrorioCloud.Service.Get準自動アップデート, SubjectAply, IxleTia.CommonCode.GetResourceString("r161120054718465", "IxleTia.LocalizeResourceString") & "：" & IxleTia.CommonCode.GetResourceString("r161122162936109", "IxleTia.LocalizeResourceString"))
+                    U = sc.RunFunc1(AddressOf DalrorioCloud.Service.Get準自動アップデート, SubjectAply, IxleTia.CommonCode.GetResourceString("r161120054718465", "IxleTia.LocalizeResourceString") & "：" & IxleTia.CommonCode.GetResourceString("r161122162936109", "IxleTia.LocalizeResourceString"))
                 Else
-                    U = sc.RunFunc1(AddressOf Dalrorio.DalrorioCloud.Service.Get自動アップデート, SubjectAply, IxleTia.CommonCode.GetResourceString("r161120054718465", "IxleTia.LocalizeResourceString") & "：" & IxleTia.CommonCode.GetResourceString("r161122162936109", "IxleTia.LocalizeResourceString"))
+                    U = sc.RunFunc1(AddressOf DalrorioCloud.Service.Get自動アップデート, SubjectAply, IxleTia.CommonCode.GetResourceString("r161120054718465", "IxleTia.LocalizeResourceString") & "：" & IxleTia.CommonCode.GetResourceString("r161122162936109", "IxleTia.LocalizeResourceString"))
                 End If
-            Catch ex As IxleTia.CommonCode.ServiceClientRun.ServiceClientRunException
+            Catch ex As IxleTia.ServiceClientRunException
                 Continue Do
             Catch ex As Exception
                 Throw ex
@@ -426,12 +426,12 @@ Public Class DalrorioCloud
         Do
             Try
                 If 準自動アップデート Then
-                    U = sc.RunFunc1(AddressOf Dalrorio.DalrorioCloud.Service.Get準自動アップデート_メッセージ用, SubjectAply, IxleTia.CommonCode.GetResourceString("r161120054718465", "IxleTia.LocalizeResourceString") & "：" & IxleTia.CommonCode.GetResourceString("r161122162936109", "IxleTia.LocalizeResourceString"))
+                    U = sc.RunFunc1(AddressOf DalrorioCloud.Service.Get準自動アップデート_メッセージ用, SubjectAply, IxleTia.CommonCode.GetResourceString("r161120054718465", "IxleTia.LocalizeResourceString") & "：" & IxleTia.CommonCode.GetResourceString("r161122162936109", "IxleTia.LocalizeResourceString"))
                 Else
-                    U = sc.RunFunc1(AddressOf Dalrorio.DalrorioCloud.Service.Get自動アップデート_メッセージ用, SubjectAply, IxleTia.CommonCode.GetResourceString("r161120054718465", "IxleTia.LocalizeResourceString") & "：" & IxleTia.CommonCode.GetResourceString("r161122162936109", "IxleTia.LocalizeResourceString"))
+                    U = sc.RunFunc1(AddressOf DalrorioCloud.Service.Get自動アップデート_メッセージ用, SubjectAply, IxleTia.CommonCode.GetResourceString("r161120054718465", "IxleTia.LocalizeResourceString") & "：" & IxleTia.CommonCode.GetResourceString("r161122162936109", "IxleTia.LocalizeResourceString"))
 
                 End If
-            Catch ex As IxleTia.CommonCode.ServiceClientRun.ServiceClientRunException
+            Catch ex As IxleTia.ServiceClientRunException
                 Continue Do
             Catch ex As Exception
                 Throw ex
@@ -490,7 +490,7 @@ Public Class DalrorioCloud
 
         Dim r As String
         Try
-            r = Dalrorio.AdminActionManager.AdminAction実行(command)       '管理者操作の実行（エラーはすべて例外として発生）
+            Dalrorio.AdminActionManager.AdminAction実行(command)       '管理者操作の実行（エラーはすべて例外として発生）
         Catch ex As Exception
             'キャンセル（エラーを含む）
             Return False
@@ -530,7 +530,7 @@ Public Class DalrorioCloud
 
         Dim r As String
         Try
-            r = Dalrorio.AdminActionManager.AdminAction実行(command)       '管理者操作の実行（エラーはすべて例外として発生）
+            Dalrorio.AdminActionManager.AdminAction実行(command)       '管理者操作の実行（エラーはすべて例外として発生）
         Catch ex As Exception
             'キャンセル（エラーを含む）
             Return False
@@ -622,7 +622,7 @@ Public Class DalrorioCloud
         Do
             Try
                 list.AddRange(Await sc.RunFunc3Async(AddressOf DalrorioCloud.Service.GetアップデートAsync, DalrorioCloudService.UpdateType.ProgramData, Nothing, Dalrorio.ProgramSyncTime, ""))
-            Catch ex As ServiceClientRun.ServiceClientRunException
+            Catch ex As ServiceClientRunException
                 Continue Do
             Catch ex As Exception
                 Throw ex
@@ -675,7 +675,7 @@ Public Class DalrorioCloud
                     list.AddRange(Await sc.RunFunc3Async(AddressOf DalrorioCloud.Service.GetアップデートAsync, DalrorioCloudService.UpdateType.QuestionData, sid, sb.SubjectSyncTime, ""))
 
 
-                Catch ex As ServiceClientRun.ServiceClientRunException
+                Catch ex As ServiceClientRunException
                     Continue Do
                 Catch ex As Exception
                     Throw ex
@@ -709,8 +709,8 @@ Public Class DalrorioCloud
 
         Do
             Try
-                Await sc.RunSub1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRangeアップデートAsync, アップデート, CommonCode.GetResourceString("r161120054703795", "IxleTia.LocalizeResourceString") & "：" & CommonCode.GetResourceString("r161122162936109", "IxleTia.LocalizeResourceString"))
-            Catch ex As ServiceClientRun.ServiceClientRunException
+                Await sc.RunSub1Async(AddressOf DalrorioCloud.Service.AddRangeアップデートAsync, アップデート, CommonCode.GetResourceString("r161120054703795", "IxleTia.LocalizeResourceString") & "：" & CommonCode.GetResourceString("r161122162936109", "IxleTia.LocalizeResourceString"))
+            Catch ex As ServiceClientRunException
                 Continue Do
             Catch ex As Exception
                 Throw ex
@@ -755,86 +755,86 @@ Public Class DalrorioCloud
                     w.msg.Text = "関連問題をクリアしています：" & id
                     w.Refresh()
 
-                    Await sc.RunSub2Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear関連問題Async, msubjectid, id, "")
+                    Await sc.RunSub2Async(AddressOf DalrorioCloud.Service.Clear関連問題Async, msubjectid, id, "")
 
                     w.msg.Text = "問題エリアをクリアしています：" & id
                     w.Refresh()
 
-                    Await sc.RunSub2Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear問題エリアAsync, msubjectid, id, "")
+                    Await sc.RunSub2Async(AddressOf DalrorioCloud.Service.Clear問題エリアAsync, msubjectid, id, "")
 
                     w.msg.Text = "問題スライドをクリアしています：" & id
                     w.Refresh()
 
-                    Await sc.RunSub2Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear問題スライドAsync, msubjectid, id, "")
+                    Await sc.RunSub2Async(AddressOf DalrorioCloud.Service.Clear問題スライドAsync, msubjectid, id, "")
 
                     w.msg.Text = "設問設定をクリアしています：" & id
                     w.Refresh()
 
-                    Await sc.RunSub2Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear設問設定Async, msubjectid, id, "")
+                    Await sc.RunSub2Async(AddressOf DalrorioCloud.Service.Clear設問設定Async, msubjectid, id, "")
 
                     w.msg.Text = "設問基準をクリアしています：" & id
                     w.Refresh()
 
-                    Await sc.RunSub2Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear設問基準Async, msubjectid, id, "")
+                    Await sc.RunSub2Async(AddressOf DalrorioCloud.Service.Clear設問基準Async, msubjectid, id, "")
 
                     w.msg.Text = "設問判定をクリアしています：" & id
                     w.Refresh()
 
-                    Await sc.RunSub2Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear設問判定Async, msubjectid, id, "")
+                    Await sc.RunSub2Async(AddressOf DalrorioCloud.Service.Clear設問判定Async, msubjectid, id, "")
 
                     w.msg.Text = "設問をクリアしています：" & id
                     w.Refresh()
 
-                    Await sc.RunSub2Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear設問Async, msubjectid, id, "")
+                    Await sc.RunSub2Async(AddressOf DalrorioCloud.Service.Clear設問Async, msubjectid, id, "")
 
                     w.msg.Text = "問題をクリアしています：" & id
                     w.Refresh()
 
-                    Await sc.RunSub2Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear問題Async, msubjectid, id, "")
+                    Await sc.RunSub2Async(AddressOf DalrorioCloud.Service.Clear問題Async, msubjectid, id, "")
 
                     w.msg.Text = "問題を追加しています：" & id
                     w.Refresh()
 
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.Add問題Async, (From x In QD.問題 Where x.問題ID = id).FirstOrDefault(), "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.Add問題Async, (From x In QD.問題 Where x.問題ID = id).FirstOrDefault(), "")
 
                     w.msg.Text = "設問を追加しています：" & id
                     w.Refresh()
 
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange設問Async, (From x In QD.設問 Where x.問題ID = id).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange設問Async, (From x In QD.設問 Where x.問題ID = id).ToArray, "")
 
                     w.msg.Text = "設問判定を追加しています：" & id
                     w.Refresh()
 
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange設問判定Async, (From x In QD.設問判定 Where x.問題ID = id).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange設問判定Async, (From x In QD.設問判定 Where x.問題ID = id).ToArray, "")
 
                     w.msg.Text = "設問基準を追加しています：" & id
                     w.Refresh()
 
                     Dim sekj As DalrorioCloudService.設問基準() = (From x In QD.設問基準 Where x.問題ID = id).ToArray
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange設問基準Async, sekj, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange設問基準Async, sekj, "")
 
                     w.msg.Text = "設問設定を追加しています：" & id
                     w.Refresh()
 
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange設問設定Async, (From x In QD.設問設定 Where x.問題ID = id).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange設問設定Async, (From x In QD.設問設定 Where x.問題ID = id).ToArray, "")
 
                     w.msg.Text = "問題スライドを追加しています：" & id
                     w.Refresh()
 
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange問題スライドAsync, (From x In QD.問題スライド Where x.問題ID = id).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange問題スライドAsync, (From x In QD.問題スライド Where x.問題ID = id).ToArray, "")
 
                     w.msg.Text = "問題エリアを追加しています：" & id
                     w.Refresh()
 
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange問題エリアAsync, (From x In QD.問題エリア Where x.問題ID = id).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange問題エリアAsync, (From x In QD.問題エリア Where x.問題ID = id).ToArray, "")
 
                     w.msg.Text = "関連問題を追加しています：" & id
                     w.Refresh()
 
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange関連問題Async, (From x In QD.関連問題 Where x.関連元の問題ID = id).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange関連問題Async, (From x In QD.関連問題 Where x.関連元の問題ID = id).ToArray, "")
 
                 Next
-            Catch ex As ServiceClientRun.ServiceClientRunException
+            Catch ex As ServiceClientRunException
                 Continue Do
             Catch ex As Exception
                 Throw ex
@@ -891,134 +891,134 @@ Public Class DalrorioCloud
                     '学習分野をクリアする
                     w.msg.Text = "学習分野をクリアしています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunSub1Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear学習分野Async, msubjectid, "")
+                    Await sc.RunSub1Async(AddressOf DalrorioCloud.Service.Clear学習分野Async, msubjectid, "")
 
 
                     '評価スキルをクリアする
                     w.msg.Text = "評価スキルをクリアしています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunSub1Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear評価スキルAsync, msubjectid, "")
+                    Await sc.RunSub1Async(AddressOf DalrorioCloud.Service.Clear評価スキルAsync, msubjectid, "")
 
 
                     '評価タスクをクリアする
                     w.msg.Text = "評価タスクをクリアしています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunSub1Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear評価タスクAsync, msubjectid, "")
+                    Await sc.RunSub1Async(AddressOf DalrorioCloud.Service.Clear評価タスクAsync, msubjectid, "")
 
 
                     '関連問題をクリアする
                     w.msg.Text = "関連問題をクリアしています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunSub1Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear関連問題By科目IDAsync, msubjectid, "")
+                    Await sc.RunSub1Async(AddressOf DalrorioCloud.Service.Clear関連問題By科目IDAsync, msubjectid, "")
 
 
                     '問題エリアをクリアする
                     w.msg.Text = "問題エリアをクリアしています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunSub1Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear問題エリアBy科目IDAsync, msubjectid, "")
+                    Await sc.RunSub1Async(AddressOf DalrorioCloud.Service.Clear問題エリアBy科目IDAsync, msubjectid, "")
 
 
                     '問題スライドをクリアする
                     w.msg.Text = "問題スライドをクリアしています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunSub1Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear問題スライドBy科目IDAsync, msubjectid, "")
+                    Await sc.RunSub1Async(AddressOf DalrorioCloud.Service.Clear問題スライドBy科目IDAsync, msubjectid, "")
 
 
                     '設問設定をクリアする
                     w.msg.Text = "設問設定をクリアしています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunSub1Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear設問設定By科目IDAsync, msubjectid, "")
+                    Await sc.RunSub1Async(AddressOf DalrorioCloud.Service.Clear設問設定By科目IDAsync, msubjectid, "")
 
 
                     '設問基準をクリアする
                     w.msg.Text = "設問基準をクリアしています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunSub1Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear設問基準By科目IDAsync, msubjectid, "")
+                    Await sc.RunSub1Async(AddressOf DalrorioCloud.Service.Clear設問基準By科目IDAsync, msubjectid, "")
 
 
                     '設問判定をクリアする
                     w.msg.Text = "設問判定をクリアしています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunSub1Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear設問判定By科目IDAsync, msubjectid, "")
+                    Await sc.RunSub1Async(AddressOf DalrorioCloud.Service.Clear設問判定By科目IDAsync, msubjectid, "")
 
 
                     '設問をクリアする
                     w.msg.Text = "設問をクリアしています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunSub1Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear設問By科目IDAsync, msubjectid, "")
+                    Await sc.RunSub1Async(AddressOf DalrorioCloud.Service.Clear設問By科目IDAsync, msubjectid, "")
 
                     '問題をクリアする
                     w.msg.Text = "問題をクリアしています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunSub1Async(AddressOf Dalrorio.DalrorioCloud.Service.Clear問題By科目IDAsync, msubjectid, "")
+                    Await sc.RunSub1Async(AddressOf DalrorioCloud.Service.Clear問題By科目IDAsync, msubjectid, "")
 
 
                     '学習分野を追加する（QuestionDataに科目IDを含める）
                     w.msg.Text = "学習分野を追加しています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange学習分野Async, QD.学習分野.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange学習分野Async, QD.学習分野.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
 
 
                     '評価スキルを追加する（QuestionDataに科目IDを含める）
                     w.msg.Text = "評価スキルを追加しています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange評価スキルAsync, QD.評価スキル.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange評価スキルAsync, QD.評価スキル.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
 
 
                     '評価タスクを追加する（QuestionDataに科目IDを含める）
                     w.msg.Text = "評価タスクを追加しています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange評価タスクAsync, QD.評価タスク.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange評価タスクAsync, QD.評価タスク.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
 
 
                     '問題を追加する（QuestionDataに科目IDを含める）
                     w.msg.Text = "問題を追加しています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange問題Async, QD.問題.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange問題Async, QD.問題.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
 
 
                     '設問を追加する（QuestionDataに科目IDを含める）
                     w.msg.Text = "設問を追加しています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange設問Async, QD.設問.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange設問Async, QD.設問.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
 
 
                     '設問判定を追加する（QuestionDataに科目IDを含める）
                     w.msg.Text = "設問判定を追加しています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange設問判定Async, QD.設問判定.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange設問判定Async, QD.設問判定.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
 
 
                     '設問基準を追加する（QuestionDataに科目IDを含める）
                     w.msg.Text = "設問基準を追加しています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange設問基準Async, QD.設問基準.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange設問基準Async, QD.設問基準.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
 
 
                     '設問設定を追加する（QuestionDataに科目IDを含める）
                     w.msg.Text = "設問設定を追加しています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange設問設定Async, QD.設問設定.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange設問設定Async, QD.設問設定.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
 
 
                     '問題スライドを追加する（QuestionDataに科目IDを含める）
                     w.msg.Text = "問題スライドを追加しています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange問題スライドAsync, QD.問題スライド.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange問題スライドAsync, QD.問題スライド.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
 
 
                     '問題エリアを追加する（QuestionDataに科目IDを含める）
                     w.msg.Text = "問題エリアを追加しています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange問題エリアAsync, QD.問題エリア.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange問題エリアAsync, QD.問題エリア.Where(Function(x) x.科目ID = msubjectid).ToArray, "")
 
 
                     '関連問題を追加する（QuestionDataに科目IDを含める）
                     w.msg.Text = "関連問題を追加しています：" & BS.科目名
                     w.Refresh()
-                    Await sc.RunFunc1Async(AddressOf Dalrorio.DalrorioCloud.Service.AddRange関連問題Async, QD.関連問題.Where(Function(x) x.関連元の科目ID = msubjectid).ToArray, "")
+                    Await sc.RunFunc1Async(AddressOf DalrorioCloud.Service.AddRange関連問題Async, QD.関連問題.Where(Function(x) x.関連元の科目ID = msubjectid).ToArray, "")
 
-                Catch ex As ServiceClientRun.ServiceClientRunException
+                Catch ex As ServiceClientRunException
                     Continue Do
                 Catch ex As Exception
                     Throw ex

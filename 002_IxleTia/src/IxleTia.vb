@@ -11,6 +11,8 @@ Public Enum スクール区分
     University
     ''' <summary>大学生協版</summary>
     Univcoop
+    ''' <summary>大学生協版 (the school ID "Lanvitro")</summary>
+    Lanvitro = Univcoop
     ''' <summary>法人版</summary>
     Corporation
     ''' <summary>高校生版</summary>
@@ -460,6 +462,10 @@ Public Enum 科目ステータス区分
     ダミー科目
     ''' <summary>非表示科目</summary>
     非表示科目
+    ''' <summary>支払中科目: a paid (activated) subject</summary>
+    支払中科目 = 認証済
+    ''' <summary>通常: a subject in normal use (activated)</summary>
+    通常 = 認証済
 End Enum
 
 ''' <summary>
@@ -503,6 +509,8 @@ Public Enum 利用者識別区分
     PremiumSystem
     ''' <summary>Univcoop</summary>
     Univcoop
+    ''' <summary>Univcoop (the school ID "Lanvitro")</summary>
+    Lanvitro = Univcoop
     ''' <summary>Unknown</summary>
     Unknown
 End Enum

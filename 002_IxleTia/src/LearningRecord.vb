@@ -138,7 +138,7 @@ Public Class LearningRecord
             Return dr_GetItem("習熟度A")
         End Get
         Set(ByVal value As Integer)
-            dr("A") = value
+            dr("習熟度A") = value
         End Set
     End Property
 
@@ -147,7 +147,7 @@ Public Class LearningRecord
             Return dr_GetItem("習熟度B")
         End Get
         Set(ByVal value As Integer)
-            dr("B") = value
+            dr("習熟度B") = value
         End Set
     End Property
 

@@ -49,7 +49,7 @@ Public Class 習熟度
         Get
             ' DBNull becomes Nothing, so an unset level reads as Nothing and falls to Case
             ' Else in the colour and image properties.
-            Return DBNullToNothing(DataRow_習熟度データ(columnName))
+            Return DBNullToNothing(DataRow_習熟度データ()(columnName))
         End Get
     End Property
 

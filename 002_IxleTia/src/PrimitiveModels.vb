@@ -377,3 +377,16 @@ Partial Public Class frm_スタートメニュー
 #End Region
 
 End Class
+
+''' <summary>A file the subject import copies: its folder, and its name under the source and target subject IDs.</summary>
+Public Class ImportItem
+    Public Property Folder As String
+    Public Property SourceFilename As String
+    Public Property TargetFilename As String
+End Class
+
+''' <summary>A file or blob the cleaning lists: its folder (or container) and its path (or blob name).</summary>
+Public Class CleaningItem
+    Public Property FolderOrContainer As String
+    Public Property FileName As String
+End Class

@@ -7,7 +7,7 @@ Public Class QuestionaryManager
         Select Case スクールアンケート区分
             Case "University"
                 Return "University3"
-            Case "Univcoop"
+            Case "Univcoop", "Lanvitro"
                 Return "Univcoop3"
             Case "Corporation"
                 Return "Corporation"
@@ -24,7 +24,7 @@ Public Class QuestionaryManager
         Select Case スクールアンケート区分
             Case "University"
                 Return Questionary_University3.Downloadアンケート
-            Case "Univcoop"
+            Case "Univcoop", "Lanvitro"
                 Return Questionary_Univcoop3.Downloadアンケート
             Case "Corporation"
                 Return Questionary_Corporation.Downloadアンケート
@@ -40,7 +40,7 @@ Public Class QuestionaryManager
         Select Case スクールアンケート区分
             Case "University"
                 Return New Questionary_University3
-            Case "Univcoop"
+            Case "Univcoop", "Lanvitro"
                 Return New Questionary_Univcoop3
             Case "Corporation"
                 Return New Questionary_Corporation

@@ -46,7 +46,7 @@ Module StartUp
 
             ' Subject data is bound before updating. A True result from either update call ends
             ' this launch without showing any screen.
-            If Dalrorio.自動アップデート区分 <> 自動アップデート区分.なし AndAlso Dalrorio.インターネットに接続されているか Then
+            If Dalrorio.自動アップデート区分 <> 自動アップデート区分.無効 AndAlso Dalrorio.インターネットに接続されているか Then
                 Dalrorio.科目c.バインド()
                 Select Case Dalrorio.自動アップデート区分
                     Case 自動アップデート区分.自動

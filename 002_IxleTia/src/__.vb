@@ -99,7 +99,6 @@ Partial Public Class frm_問題
     Private コメントDisplay As テキストDisplay 'frm_デモ解説の基本クラス
 
     Private 判定機能拡張_正解で次の問題へ移動しない_正解済 As Boolean
-    Private Property 次の画面遷移区分 As 画面遷移区分
 
     'キーインターセプトの追加
     Private Declare Function RegisterHotKey Lib "user32" (ByVal hwnd As IntPtr, _

@@ -23,7 +23,7 @@ Public Class 学習分野
     ''' changing them.
     ''' </summary>
     Public Sub 更新()
-        科目.DalrorioCloudQuestionDataシリアル化()
+        Dalrorio.科目.DalrorioCloudQuestionDataシリアル化()
     End Sub
 
     Public Overrides Function ToString() As String
@@ -45,7 +45,7 @@ Public Class 学習分野
             For Each 問題 In DalrorioCloudQuestionData.問題
                 ' Only the grades "A", "B" and "C" are counted. Any other value adds to no
                 ' counter.
-                Dim 習熟度 = 習熟度c.Get習熟度(問題.問題ID)
+                Dim 習熟度 = Dalrorio.習熟度c.Get習熟度(問題.問題ID)
 
                 Select Case 習熟度
                     Case "A"
@@ -58,7 +58,7 @@ Public Class 学習分野
 
                 ' The flag count is kept separately from the grade count, so a question can add to
                 ' both.
-                If ふせんc.Getふせん(問題.問題ID) Then
+                If Dalrorio.ふせんc.Getふせん(問題.問題ID) Then
                     構成.ふせん数 += 1
                 End If
             Next

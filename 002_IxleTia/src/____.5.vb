@@ -18,7 +18,7 @@ Public Class 設問設定
     ''' Serializes the whole question data set, not only this item.
     ''' </summary>
     Public Sub 更新()
-        科目.DalrorioCloudQuestionDataシリアル化()
+        Dalrorio.科目.DalrorioCloudQuestionDataシリアル化()
     End Sub
 
     Public ReadOnly Property DalrorioCloudObj() As DalrorioCloudService.設問設定
@@ -100,7 +100,7 @@ Public Class 設問設定
         If (m_Office設定 Is Nothing) Then
             ' Built once from Office設定ID at first use. A later change of Office設定ID has no effect
             ' until Remove clears the cache.
-            m_Office設定 = App構造.Office構造.Office設定Factory(Office設定ID)
+            m_Office設定 = Dalrorio.App構造.Office構造.Office設定Factory(Office設定ID)
         End If
 
         Return m_Office設定

@@ -41,13 +41,13 @@ Public Class スライド
     ''' </summary>
     Public ReadOnly Property イメージのファイル名() As String
         Get
-            If 問題c.現在の問題.関連問題かどうか Then
-                Return 問題c.現在の問題.関連先の科目ID & "." & 問題c.現在の問題.関連先の問題ID & "." & スライドID & ".bmp"
+            If Dalrorio.問題c.現在の問題.関連問題かどうか Then
+                Return Dalrorio.問題c.現在の問題.関連先の科目ID & "." & Dalrorio.問題c.現在の問題.関連先の問題ID & "." & スライドID & ".bmp"
             End If
-            If 科目マスター.カスタム科目 OrElse 科目マスター.CAL Then
-                Return 問題c.現在の問題.参照元の科目ID & "." & 問題c.現在の問題.参照元の問題ID & "." & スライドID & ".bmp"
+            If Dalrorio.科目マスター.カスタム科目 OrElse Dalrorio.科目マスター.CAL Then
+                Return Dalrorio.問題c.現在の問題.参照元の科目ID & "." & Dalrorio.問題c.現在の問題.参照元の問題ID & "." & スライドID & ".bmp"
             Else
-                Return 科目.科目ID & "." & 問題c.現在の問題.問題ID & "." & スライドID & ".bmp"
+                Return Dalrorio.科目.科目ID & "." & Dalrorio.問題c.現在の問題.問題ID & "." & スライドID & ".bmp"
             End If
         End Get
     End Property
@@ -56,7 +56,7 @@ Public Class スライド
         Get
             ' Cloud subjects read their images from a separate folder, but the file name is
             ' the same.
-            If 科目.クラウド Then
+            If Dalrorio.科目.クラウド Then
                 Return GetPath(DalrorioPath.SimulationCloud, "") & "\" & イメージのファイル名
             Else
                 Return GetPath(DalrorioPath.Simulation, "") & "\" & イメージのファイル名

@@ -61,17 +61,17 @@ Public Class クラウドCAL科目
 
             ' Every array starts empty, so a course with no matching items returns empty arrays
             ' rather than Nothing.
-            ret.問題 = New 問題() {}
-            ret.問題スライド = New 問題スライド() {}
-            ret.問題エリア = New 問題エリア() {}
-            ret.設問 = New 設問() {}
-            ret.設問判定 = New 設問判定() {}
-            ret.設問基準 = New 設問基準() {}
-            ret.設問設定 = New 設問設定() {}
-            ret.学習分野 = New 学習分野() {}
-            ret.評価スキル = New 評価スキル() {}
-            ret.評価タスク = New 評価タスク() {}
-            ret.関連問題 = New 関連問題() {}
+            ret.問題 = New DalrorioCloudService.問題() {}
+            ret.問題スライド = New DalrorioCloudService.問題スライド() {}
+            ret.問題エリア = New DalrorioCloudService.問題エリア() {}
+            ret.設問 = New DalrorioCloudService.設問() {}
+            ret.設問判定 = New DalrorioCloudService.設問判定() {}
+            ret.設問基準 = New DalrorioCloudService.設問基準() {}
+            ret.設問設定 = New DalrorioCloudService.設問設定() {}
+            ret.学習分野 = New DalrorioCloudService.学習分野() {}
+            ret.評価スキル = New DalrorioCloudService.評価スキル() {}
+            ret.評価タスク = New DalrorioCloudService.評価タスク() {}
+            ret.関連問題 = New DalrorioCloudService.関連問題() {}
 
             Dim 科目 = Dalrorio.科目マスターc.FindBy科目ID(科目ID)
 
@@ -83,7 +83,7 @@ Public Class クラウドCAL科目
             Dim 学習分野ID As Integer
             If Not 単純な科目 Then
                 学習分野ID = 1
-                ret.学習分野 = {New 学習分野 With {.学習分野ID = 学習分野ID, .学習分野名 = Format(学習分野ID, "00") + " . " + 科目.科目名}}
+                ret.学習分野 = {New DalrorioCloudService.学習分野 With {.学習分野ID = 学習分野ID, .学習分野名 = Format(学習分野ID, "00") + " . " + 科目.科目名}}
             End If
 
             ' Display order follows difficulty, and 表示順 advances once per item, so every question
@@ -91,7 +91,7 @@ Public Class クラウドCAL科目
             For Each item In アイテムc.OrderBy(Function(x) x.難易度)
                 '----- Questionを作る -----
                 For Each x In qd.問題.Where(Function(c) c.科目ID = item.参照元の科目ID AndAlso c.問題ID = item.参照元の問題ID)
-                    Dim q = New 問題
+                    Dim q = New DalrorioCloudService.問題
                     プロパティ値をコピーする(q, x)
                     q.科目ID = item.科目ID
                     q.問題ID = item.問題ID
@@ -108,7 +108,7 @@ Public Class クラウドCAL科目
                         ' Several items can come from the same source area, and each area must be
                         ' added only once.
                         If Not ret.学習分野.Select(Function(z) z.学習分野ID).Contains(分野number) Then
-                            配列の末尾に値を追加(Of 学習分野)(ret.学習分野, New 学習分野 With {.学習分野ID = 分野number, .学習分野名 = 科目マスター.科目名 + " . " + 旧分野.学習分野名})
+                            配列の末尾に値を追加(Of DalrorioCloudService.学習分野)(ret.学習分野, New DalrorioCloudService.学習分野 With {.学習分野ID = 分野number, .学習分野名 = 科目マスター.科目名 + " . " + 旧分野.学習分野名})
                         End If
                         q.学習分野ID = 分野number
                     Else
@@ -118,73 +118,73 @@ Public Class クラウドCAL科目
                     q.参照元の科目ID = x.科目ID
                     q.参照元の問題ID = x.問題ID
 
-                    配列の末尾に値を追加(Of 問題)(ret.問題, q)
+                    配列の末尾に値を追加(Of DalrorioCloudService.問題)(ret.問題, q)
                 Next
 
                 '----- QuestionSlideを作る -----
                 For Each x In qd.問題スライド.Where(Function(c) c.科目ID = item.参照元の科目ID AndAlso c.問題ID = item.参照元の問題ID)
                     ' Each part keeps its copied fields except the course and question IDs, which
                     ' move to this course.
-                    Dim r = New 問題スライド
+                    Dim r = New DalrorioCloudService.問題スライド
                     プロパティ値をコピーする(r, x)
                     r.科目ID = item.科目ID
                     r.問題ID = item.問題ID
-                    配列の末尾に値を追加(Of 問題スライド)(ret.問題スライド, r)
+                    配列の末尾に値を追加(Of DalrorioCloudService.問題スライド)(ret.問題スライド, r)
                 Next
 
                 '----- QuestionAreaを作る -----
                 For Each x In qd.問題エリア.Where(Function(c) c.科目ID = item.参照元の科目ID AndAlso c.問題ID = item.参照元の問題ID)
-                    Dim r = New 問題エリア
+                    Dim r = New DalrorioCloudService.問題エリア
                     プロパティ値をコピーする(r, x)
                     r.科目ID = item.科目ID
                     r.問題ID = item.問題ID
-                    配列の末尾に値を追加(Of 問題エリア)(ret.問題エリア, r)
+                    配列の末尾に値を追加(Of DalrorioCloudService.問題エリア)(ret.問題エリア, r)
                 Next
 
                 '----- Mondaiを作る -----
                 For Each x In qd.設問.Where(Function(c) c.科目ID = item.参照元の科目ID AndAlso c.問題ID = item.参照元の問題ID)
-                    Dim r = New 設問
+                    Dim r = New DalrorioCloudService.設問
                     プロパティ値をコピーする(r, x)
                     r.科目ID = item.科目ID
                     r.問題ID = item.問題ID
-                    配列の末尾に値を追加(Of 設問)(ret.設問, r)
+                    配列の末尾に値を追加(Of DalrorioCloudService.設問)(ret.設問, r)
                 Next
 
                 '----- MondaiHanteiを作る -----
                 For Each x In qd.設問判定.Where(Function(c) c.科目ID = item.参照元の科目ID AndAlso c.問題ID = item.参照元の問題ID)
-                    Dim r = New 設問判定
+                    Dim r = New DalrorioCloudService.設問判定
                     プロパティ値をコピーする(r, x)
                     r.科目ID = item.科目ID
                     r.問題ID = item.問題ID
-                    配列の末尾に値を追加(Of 設問判定)(ret.設問判定, r)
+                    配列の末尾に値を追加(Of DalrorioCloudService.設問判定)(ret.設問判定, r)
                 Next
 
                 '----- MondaiKijunを作る -----
                 For Each x In qd.設問基準.Where(Function(c) c.科目ID = item.参照元の科目ID AndAlso c.問題ID = item.参照元の問題ID)
-                    Dim r = New 設問基準
+                    Dim r = New DalrorioCloudService.設問基準
                     プロパティ値をコピーする(r, x)
                     r.科目ID = item.科目ID
                     r.問題ID = item.問題ID
-                    配列の末尾に値を追加(Of 設問基準)(ret.設問基準, r)
+                    配列の末尾に値を追加(Of DalrorioCloudService.設問基準)(ret.設問基準, r)
                 Next
 
                 '----- MondaiSettei -----
                 For Each x In qd.設問設定.Where(Function(c) c.科目ID = item.参照元の科目ID AndAlso c.問題ID = item.参照元の問題ID)
-                    Dim r = New 設問設定
+                    Dim r = New DalrorioCloudService.設問設定
                     プロパティ値をコピーする(r, x)
                     r.科目ID = item.科目ID
                     r.問題ID = item.問題ID
-                    配列の末尾に値を追加(Of 設問設定)(ret.設問設定, r)
+                    配列の末尾に値を追加(Of DalrorioCloudService.設問設定)(ret.設問設定, r)
                 Next
 
                 '----- KanrenMondaiを作る -----
                 For Each x In qd.関連問題.Where(Function(c) c.関連元の科目ID = item.参照元の科目ID AndAlso c.関連元の問題ID = item.参照元の問題ID)
-                    Dim r = New 関連問題
+                    Dim r = New DalrorioCloudService.関連問題
                     プロパティ値をコピーする(r, x)
                     ' Only the 関連元 side is remapped; all other fields keep their copied values.
                     r.関連元の科目ID = item.科目ID
                     r.関連元の問題ID = item.問題ID
-                    配列の末尾に値を追加(Of 関連問題)(ret.関連問題, r)
+                    配列の末尾に値を追加(Of DalrorioCloudService.関連問題)(ret.関連問題, r)
                 Next
 
                 表示順 += 1

@@ -11,7 +11,7 @@ Public Class 評価スキル
     End Sub
 
     Public Sub 更新()
-        科目.DalrorioCloudQuestionDataシリアル化()
+        Dalrorio.科目.DalrorioCloudQuestionDataシリアル化()
     End Sub
     Public ReadOnly Property DalrorioCloudObj() As DalrorioCloudService.評価スキル
         Get

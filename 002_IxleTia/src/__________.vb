@@ -29,7 +29,7 @@ Public Class クラウドカスタム科目
     Public ReadOnly Property QuestionDataをダウンロードする問題ID As KeyValuePair(Of String, Integer)()
         Get
             Dim _QuestionDataをダウンロードする問題ID = New List(Of KeyValuePair(Of String, Integer))
-            For Each 科目ID In QuestionDataをダウンロードする科目ID
+            For Each 科目ID As String In QuestionDataをダウンロードする科目ID
                 For Each 問題ID In カスタム問題c.Where(Function(x) x.科目ID = 科目ID).Select(Function(x) x.問題ID).Distinct
                     _QuestionDataをダウンロードする問題ID.Add(New KeyValuePair(Of String, Integer)(科目ID, 問題ID))
                 Next

@@ -78,7 +78,7 @@ Public Class スライドc
     ''' </summary>
     Public Sub SetCurrentスライド(ByVal スライドID As Integer)
         m_Currentスライド = FindByスライドID(スライドID)
-        問題c.現在の問題.問題スライドc.SetCurrent問題スライド(スライドID)
+        Dalrorio.問題c.現在の問題.問題スライドc.SetCurrent問題スライド(スライドID)
     End Sub
 
     Private m_Currentスライド As スライド

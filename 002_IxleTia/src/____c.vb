@@ -47,11 +47,11 @@ Imports System
         ' new entry.
         Dim Keys() As Object = {新規ID取得()}
         Dim DalrorioCloudObj As New DalrorioCloudService.学習分野
-        DalrorioCloudObj.科目ID = 科目.科目ID
+        DalrorioCloudObj.科目ID = Dalrorio.科目.科目ID
         DalrorioCloudObj.学習分野ID = Keys(0)
         CommonCode.配列の末尾に値を追加(DalrorioCloudObjs, DalrorioCloudObj)
 
-        科目.DalrorioCloudQuestionDataシリアル化()
+        Dalrorio.科目.DalrorioCloudQuestionDataシリアル化()
 
         Dim mobj As New 学習分野(Keys)
         List.Add(mobj)
@@ -93,7 +93,7 @@ Imports System
         CommonCode.配列の指定要素を削除(DalrorioCloudObjs, _
             Function(x) x.学習分野ID = Keys(0))
 
-        科目.DalrorioCloudQuestionDataシリアル化()
+        Dalrorio.科目.DalrorioCloudQuestionDataシリアル化()
     End Sub
 
     Public Function Find(ByVal Keys() As Object) As 学習分野

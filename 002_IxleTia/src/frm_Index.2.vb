@@ -10,11 +10,6 @@ Partial Public Class frm_Index
     Public DoubleClicking As Boolean = False
 
     ''' <summary>
-    ''' 問題より遷移</summary>
-    ''' <remarks></remarks>
-    Protected 問題より遷移 As Boolean = False
-
-    ''' <summary>
     ''' InitializeComponent creates the controls and assigns them to the WithEvents fields below, so
     ''' any code that touches those controls must run after this call.
     ''' </summary>

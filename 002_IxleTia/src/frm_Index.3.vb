@@ -22,7 +22,7 @@ Partial Public Class frm_Index
         Me.Text = GetResourceString("r161116115418267", "IxleTia.LocalizeResourceString")
 
         Me.lblクリアスター.Text = ""
-        Dim 科目名 As String = 科目マスターc.CurrentObject.科目名
+        Dim 科目名 As String = Dalrorio.科目マスターc.CurrentObject.科目名
         If Dalrorio.科目 IsNot Nothing AndAlso Dalrorio.科目.指導書が搭載されている Then
             Me.タイトル.Text = " " + GetResourceString("r161116115418267", "IxleTia.LocalizeResourceString") + vbCrLf + " " + 科目名 + " " + GetResourceString("r161116115534327", "IxleTia.LocalizeResourceString")
         Else
@@ -165,11 +165,11 @@ Partial Public Class frm_Index
         If Dalrorio.科目マスター.CAL Then
             ' This assumes 基準CATログ exists and its start time has a value. The time is parsed, then
             ' converted to local time. The count is the rows currently in myListView.
-            lblCAL情報.Text = "直前CAT偏差値：" + 小数点以下文字列表現(CALManager.基準CAT偏差値, 2) + "　実施日：" + CType(DateTime.Parse(CStr(CALManager.基準CATログ.試験開始時間.Value)).ToLocalTime, String) + "　問題数：" + CStr(myListView.Items.Count) + "問"
+            lblCAL情報.Text = "直前CAT偏差値：" + 小数点以下文字列表現(Dalrorio.CALManager.基準CAT偏差値, 2) + "　実施日：" + CType(DateTime.Parse(CStr(Dalrorio.CALManager.基準CATログ.試験開始時間.Value)).ToLocalTime, String) + "　問題数：" + CStr(myListView.Items.Count) + "問"
             ' OrElse binds looser than AndAlso, so 研究開発_telvibex alone is enough. Otherwise the
             ' setting must be non-Nothing and true. A result of 0.75 shows as "75%".
-            If 研究開発_telvibex OrElse CALManager.CAT環境設定.目標正答確率指定有効 IsNot Nothing AndAlso CBool(CALManager.CAT環境設定.目標正答確率指定有効) Then
-                lblCAL情報.Text += "　目標正答確率：" + CStr(CALManager.目標正答確率結果 * 100) + "%"
+            If 研究開発_telvibex OrElse Dalrorio.CALManager.CAT環境設定.目標正答確率指定有効 IsNot Nothing AndAlso CBool(Dalrorio.CALManager.CAT環境設定.目標正答確率指定有効) Then
+                lblCAL情報.Text += "　目標正答確率：" + CStr(Dalrorio.CALManager.目標正答確率結果 * 100) + "%"
             End If
 
             Dim Aクリア数 As Integer

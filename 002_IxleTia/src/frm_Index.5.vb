@@ -64,7 +64,7 @@ Partial Public Class frm_Index
                 ' Each row's text is converted to Integer here, so it must be a numeric question
                 ' ID.
                 For Each Current As Integer In aList
-                    Dim q As 問題 = 問題ALLc.FindBy問題ID(Current)
+                    Dim q As 問題 = Dalrorio.問題ALLc.FindBy問題ID(Current)
                     ' Questions marked 出題しない are left out, with no heading.
                     If Not q.出題しない Then
                         waiting.msg.Text = GetResourceString("r161116140759994", "IxleTia.LocalizeResourceString") & "：" & q.問題ID
@@ -90,7 +90,7 @@ Partial Public Class frm_Index
                             ' The wildcard also matches files whose question ID only contains this
                             ' one (ID 12 matches "S.112.x.doc"), so the exact second segment is
                             ' checked below.
-                            Dim paths As String() = Directory.GetFiles(GetPath(DalrorioPath.Guide, ""), 科目.科目ID & ".*" & q.問題ID & ".*")
+                            Dim paths As String() = Directory.GetFiles(GetPath(DalrorioPath.Guide, ""), Dalrorio.科目.科目ID & ".*" & q.問題ID & ".*")
                             For Each filePath As String In paths
                                 Dim fn As String = Path.GetFileNameWithoutExtension(filePath)
 
@@ -234,7 +234,7 @@ Partial Public Class frm_Index
                 Doc.Range.Font.Color = Word.WdColor.wdColorBlack
                 Doc.Range.Font.Size = 10.5
                 ' Only the first section's primary header gets the subject name.
-                Doc.Sections(1).Headers(Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).Range.Text = 科目.科目マスター.科目名
+                Doc.Sections(1).Headers(Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).Range.Text = Dalrorio.科目.科目マスター.科目名
                 Doc.Sections(1).Headers(Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).Range.ParagraphFormat.Alignment = Word.WdParagraphAlignment.wdAlignParagraphRight
                 waiting.Close()
                 App.Visible = True

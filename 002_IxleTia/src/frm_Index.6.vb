@@ -30,7 +30,7 @@ Partial Public Class frm_Index
 
         Dim arry問題IDs As New ArrayList
 
-        For Each p In 問題ALLc
+        For Each p In Dalrorio.問題ALLc
             If only_husen_flag = True Then
                 If p.ふせん Then
                     arry問題IDs.Add(p.問題ID)
@@ -62,7 +62,7 @@ Partial Public Class frm_Index
         For Each id As Integer In arry問題IDs
             waitingForm.msg.Text = GetResourceString("r161116174829908", "IxleTia.LocalizeResourceString") & "：" & id
             waitingForm.Refresh()
-            p = 問題ALLc.FindBy問題ID(id)
+            p = Dalrorio.問題ALLc.FindBy問題ID(id)
             ' Excluded questions are skipped before their heading is written.
             If p.出題しない Then
                 GoTo neko
@@ -82,7 +82,7 @@ Partial Public Class frm_Index
                 GoTo nyan
             End If
             'arrayにファイル名を収容します。
-            Dim filePaths As String() = System.IO.Directory.GetFiles(GetPath(DalrorioPath.Guide, ""), 科目.科目ID & ".*")
+            Dim filePaths As String() = System.IO.Directory.GetFiles(GetPath(DalrorioPath.Guide, ""), Dalrorio.科目.科目ID & ".*")
             Dim fileName As String
 
             'ファイル名だけを取り出し、含まれる問題IDが対象問題と一致したら、そのファイルを処理対象とする。
@@ -130,7 +130,7 @@ neko:
         newDoc.Range.Font.Size = 12
 
         newDoc.Sections(1).Headers(Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).Range.Text =
-            科目.科目マスター.科目名
+            Dalrorio.科目.科目マスター.科目名
         newDoc.Sections(1).Headers(Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).Range.
             ParagraphFormat.Alignment =
             Word.WdParagraphAlignment.wdAlignParagraphRight

@@ -35,7 +35,7 @@ Partial Public Class frm_Index
                 Dim dt = New DataTable
                 dt.Columns.Add(New DataColumn(CommonCode.GetResourceString("r161116142206095", "IxleTia.LocalizeResourceString"), GetType(Integer)))
                 dt.Columns.Add(New DataColumn(CommonCode.GetResourceString("r161116175835676", "IxleTia.LocalizeResourceString"), GetType(Integer)))
-                For Each data In 問題ALLc
+                For Each data In Dalrorio.問題ALLc
                     ' Questions marked 出題しない are left out even when all questions are chosen.
                     If data.出題しない = False Then
                         If f_flag Then
@@ -79,7 +79,7 @@ Partial Public Class frm_Index
                         dialog.Refresh()
                         cnt = cnt + 1
                         Dim a問題ID As Integer = CInt(row1(CommonCode.GetResourceString("r161116142206095", "IxleTia.LocalizeResourceString")))
-                        Dim data1 = 問題ALLc.FindBy問題ID(a問題ID)
+                        Dim data1 = Dalrorio.問題ALLc.FindBy問題ID(a問題ID)
                         'ページ構成の設定
                         With WoD.ActiveWindow.Selection.PageSetup
                             ' There are 72 points in an inch. The side margins of 54 pt are 0.75
@@ -111,7 +111,7 @@ Partial Public Class frm_Index
                             .Underline = Word.WdUnderline.wdUnderlineNone
                         End With
                         '対応する解説ファイルを検索し見つかった場合はコピーし貼り付ける
-                        Dim search = Directory.GetFiles(GetPath(DalrorioPath.Guide, ""), 科目.科目ID + ".*")
+                        Dim search = Directory.GetFiles(GetPath(DalrorioPath.Guide, ""), Dalrorio.科目.科目ID + ".*")
                         For Each file In search
                             Dim file_name As String = Path.GetFileNameWithoutExtension(file)
                             Try
@@ -212,7 +212,7 @@ Partial Public Class frm_Index
 
 
                     ' Only the primary header and footer of section 1 are set.
-                    WoD.Sections(1).Headers(Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).Range.Text = 科目.科目マスター.科目名
+                    WoD.Sections(1).Headers(Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).Range.Text = Dalrorio.科目.科目マスター.科目名
                     WoD.Sections(1).Headers(Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).Range.ParagraphFormat.Alignment = Word.WdParagraphAlignment.wdAlignParagraphRight
                     WoD.Sections(1).Footers(Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).PageNumbers.Add()
                     WoD.Sections(1).Footers(Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).PageNumbers(1).Alignment = Word.WdPageNumberAlignment.wdAlignPageNumberCenter

@@ -403,7 +403,7 @@ Partial Public Class frm_Index
 
     Private Sub menu学習情報リセット_習熟度_Click(sender As System.Object, e As System.EventArgs) Handles menu学習情報リセット_習熟度.Click
         Dim dataList As New List(Of Integer)
-        For Each data In Dalrorio.科目.DalrorioCloudQuestionData.問題
+        For Each data As DalrorioCloudService.問題 In Dalrorio.科目.DalrorioCloudQuestionData.問題
             dataList.Add(data.問題ID)
         Next
         ' The list is redrawn after each reset so the cleared values show at once.
@@ -436,6 +436,88 @@ Partial Public Class frm_Index
             Call リスト形成(学習モード区分)
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Builds the run for the mode (問題c, the questions 学習開始 starts on) and lists it: the ID with
+    ''' its sticky note (state image), order, mastery, content, learning field and comment mark,
+    ''' grouped by learning field.
+    ''' </summary>
+    Private Sub リスト形成(ByVal 学習モード区分 As 学習モード区分)
+        Dalrorio.学習.学習モード = 学習モード区分
+        Dalrorio.問題c.Build(学習モード区分)
+        リスト列設定()
+        For Each P As 問題 In Dalrorio.問題c
+            Dim 新しい行 As New ListViewItem(CStr(P.問題ID))
+            新しい行.UseItemStyleForSubItems = False
+            新しい行.StateImageIndex = If(P.ふせん, 1, 0)
+            新しい行.SubItems(0).Name = "ふせん" 'myListView_MouseClickで使う
+            新しい行.SubItems.Add(CStr(P.出題順 + 1))
+            Dim 習熟度 = 新しい行.SubItems.Add(P.習熟度)
+            習熟度.ForeColor = P.習熟度カラー_ForeColor
+            習熟度.BackColor = P.習熟度カラー_BackColor
+            新しい行.SubItems.Add(P.学習内容)
+            新しい行.SubItems.Add(P.学習分野名)
+            新しい行.SubItems.Add(If(P.コメント <> "", "*", ""))
+            myListView.Items.Add(新しい行)
+        Next
+        リストのグループ設定()
+    End Sub
+
+    ''' <summary>
+    ''' The list of a dummy subject, which is not installed: its contents from
+    ''' LearningItems\&lt;科目ID&gt;.xml (what the LearningItems builder writes), without learning data.
+    ''' </summary>
+    Private Sub 仮リスト形成()
+        リスト列設定()
+        Dim LearningItemsPath As String = GetPath(DalrorioPath.LearningItems, "") & "\" & Dalrorio.科目マスター.科目ID & ".xml"
+        If IO.File.Exists(LearningItemsPath) Then
+            Dim DataSetLearningItems As New DataSetLearningItems
+            DataSetLearningItems.ReadXml(LearningItemsPath)
+            Dim 学習分野tbl As DataTable = DataSetLearningItems.Tables("学習分野tbl")
+            For Each dr As DataRow In DataSetLearningItems.Tables("問題tbl").Rows
+                Dim 新しい行 As New ListViewItem(CStr(dr("問題ID")))
+                新しい行.StateImageIndex = 0
+                新しい行.SubItems.Add("")
+                新しい行.SubItems.Add("")
+                新しい行.SubItems.Add(CStr(dr("学習内容")))
+                Dim 学習分野 As DataRow = If(IsDBNull(dr("学習分野ID")), Nothing, 学習分野tbl.Rows.Find(dr("学習分野ID")))
+                新しい行.SubItems.Add(If(学習分野 Is Nothing, "", CStr(学習分野("学習分野"))))
+                新しい行.SubItems.Add("")
+                myListView.Items.Add(新しい行)
+            Next
+        End If
+        リストのグループ設定()
+    End Sub
+
+    Private Sub リスト列設定()
+        ' The sticky note is drawn from the state images (0 Off, 1 On) instead of check boxes.
+        myListView.CheckBoxes = False
+        myListView.StateImageList = ImageList1
+        myListView.BeginUpdate()
+        myListView.Items.Clear()
+        myListView.Groups.Clear()
+        myListView.Columns.Clear()
+        myListView.Columns.Add(GetResourceString("r161117054319714", "IxleTia.LocalizeResourceString"), 60, HorizontalAlignment.Left)
+        myListView.Columns.Add(GetResourceString("r161116175835676", "IxleTia.LocalizeResourceString"), 50, HorizontalAlignment.Right)
+        myListView.Columns.Add(GetResourceString("r161117054347407", "IxleTia.LocalizeResourceString"), 50, HorizontalAlignment.Center)
+        myListView.Columns.Add(GetResourceString("r161116135459917", "IxleTia.LocalizeResourceString"), 300, HorizontalAlignment.Left)
+        myListView.Columns.Add(GetResourceString("r161117054555625", "IxleTia.LocalizeResourceString"), 0, HorizontalAlignment.Left)
+        myListView.Columns.Add(GetResourceString("r161117054635094", "IxleTia.LocalizeResourceString"), 60, HorizontalAlignment.Center)
+    End Sub
+
+    ''' <summary>Groups the rows by learning field (column 4) and shows the "no questions" label when empty.</summary>
+    Private Sub リストのグループ設定()
+        groupColumn = 4
+        myListView.ShowGroups = isRunningXPOrLater
+        For Each lvi As ListViewItem In myListView.Items
+            Dim groupName As String = lvi.SubItems(groupColumn).Text
+            Dim group As ListViewGroup = myListView.Groups(groupName)
+            If group Is Nothing Then group = myListView.Groups.Add(groupName, groupName)
+            lvi.Group = group
+        Next
+        myListView.EndUpdate()
+        lbl問題ありません.Visible = (myListView.Items.Count = 0)
     End Sub
 
 

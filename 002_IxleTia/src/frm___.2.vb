@@ -56,7 +56,7 @@ Partial Public Class frm_問題
                 スキップ数.Visible = False
             Else
                 '表示の設定
-                Select Case 学習.学習モード
+                Select Case Dalrorio.学習.学習モード
                     Case 学習モード区分.標準モード
                         学習モード.Text = "（" & CommonCode.GetResourceString("r161117131805839", "IxleTia.LocalizeResourceString") & "）"
                         Text = CommonCode.GetResourceString("r161117131805839", "IxleTia.LocalizeResourceString")
@@ -125,7 +125,7 @@ Partial Public Class frm_問題
             End If
 
 
-            If 学習.学習モード <> 学習モード区分.試験モード AndAlso 学習.学習モード <> 学習モード区分.CATモード AndAlso Dalrorio.GetRegistry(サブキー区分.CurrentUser_Dalrorio, "NotDisplayHowToLearn", False) = False Then
+            If Dalrorio.学習.学習モード <> 学習モード区分.試験モード AndAlso Dalrorio.学習.学習モード <> 学習モード区分.CATモード AndAlso Dalrorio.GetRegistry(サブキー区分.CurrentUser_Dalrorio, "NotDisplayHowToLearn", False) = False Then
                 Dim how As New ナレローへようこそ(False)
                 how.picご利用の手引き.Image = CommonCode.GetResourceObject(Of System.Drawing.Bitmap)("Study", "IxleTia.LocalizeResourceObject")
                 how.Owner = Me

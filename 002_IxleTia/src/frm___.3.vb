@@ -9,51 +9,51 @@ Partial Public Class frm_問題
     Inherits System.Windows.Forms.Form
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        If 科目 IsNot Nothing AndAlso 問題c IsNot Nothing Then
-            If 問題c.現在の問題 IsNot Nothing Then
-                If 問題c.問題準備中 Then
+        If Dalrorio.科目 IsNot Nothing AndAlso Dalrorio.問題c IsNot Nothing Then
+            If Dalrorio.問題c.現在の問題 IsNot Nothing Then
+                If Dalrorio.問題c.問題準備中 Then
                     Exit Sub
                 End If
-                If 学習.学習モード = 学習モード区分.試験モード OrElse 学習.学習モード = 学習モード区分.CATモード Then
-                    問題c.現在の問題.問題滞在時間 += 1
+                If Dalrorio.学習.学習モード = 学習モード区分.試験モード OrElse Dalrorio.学習.学習モード = 学習モード区分.CATモード Then
+                    Dalrorio.問題c.現在の問題.問題滞在時間 += 1
 
-                    If 学習.学習モード = 学習モード区分.CATモード AndAlso (CATManager.CAT環境設定.終了方法_試験時間 = False) Then
+                    If Dalrorio.学習.学習モード = 学習モード区分.CATモード AndAlso (CATManager.CAT環境設定.終了方法_試験時間 = False) Then
                         時間.Text = ""
                     Else
-                        学習.学習経過時間 -= 1
-                        If 学習.学習経過時間 < 0 Then
+                        Dalrorio.学習.学習経過時間 -= 1
+                        If Dalrorio.学習.学習経過時間 < 0 Then
                             Timer1.Stop()
-                            学習.試験終了区分 = 試験終了区分.タイムオーバー
+                            Dalrorio.学習.試験終了区分 = 試験終了区分.タイムオーバー
                             メインメニューへ戻る(True)
                         Else
-                            時間.Text = 経過時間の文字列表現(学習.学習経過時間)
+                            時間.Text = 経過時間の文字列表現(Dalrorio.学習.学習経過時間)
                         End If
                     End If
 
-                    If 問題c.現在の問題.問題残り時間 IsNot Nothing Then
-                        問題c.現在の問題.問題残り時間 -= 1
-                        If 問題c.現在の問題.問題残り時間 <= CATManager.メッセージを表示する問題残り時間 Then
-                            If 問題c.現在の問題.問題残り時間 > CATManager.カウントダウンする問題残り時間 Then
+                    If Dalrorio.問題c.現在の問題.問題残り時間 IsNot Nothing Then
+                        Dalrorio.問題c.現在の問題.問題残り時間 -= 1
+                        If Dalrorio.問題c.現在の問題.問題残り時間 <= CATManager.メッセージを表示する問題残り時間 Then
+                            If Dalrorio.問題c.現在の問題.問題残り時間 > CATManager.カウントダウンする問題残り時間 Then
                                 frm_判定経過.Instance.表示文字列 = "残り時間：" & CATManager.メッセージを表示する問題残り時間 & "秒"
                                 frm_判定経過.Instance.Show()
                                 frm_判定経過.Instance.文字列を表示する()
                             Else
-                                frm_判定経過.Instance.表示文字列 = "残り時間：" & 問題c.現在の問題.問題残り時間 & "秒"
+                                frm_判定経過.Instance.表示文字列 = "残り時間：" & Dalrorio.問題c.現在の問題.問題残り時間 & "秒"
                                 frm_判定経過.Instance.Show()
                                 frm_判定経過.Instance.文字列を表示する()
                             End If
                         Else
                             If CAT開発支援Manager.常に問題残り時間を表示する Then
-                                frm_判定経過.Instance.表示文字列 = 問題c.現在の問題.問題残り時間 & "秒 / " & 問題c.現在の問題.問題制限時間 & "秒"
+                                frm_判定経過.Instance.表示文字列 = Dalrorio.問題c.現在の問題.問題残り時間 & "秒 / " & Dalrorio.問題c.現在の問題.問題制限時間 & "秒"
                                 frm_判定経過.Instance.Show()
                                 frm_判定経過.Instance.文字列を表示する()
                             Else
                                 frm_判定経過.Instance.Close()
                             End If
                         End If
-                        If 問題c.現在の問題.問題残り時間 <= 0 Then
-                            問題c.現在の問題.問題タイムオーバー = True
-                            App構造.App操作.Office強制終了()
+                        If Dalrorio.問題c.現在の問題.問題残り時間 <= 0 Then
+                            Dalrorio.問題c.現在の問題.問題タイムオーバー = True
+                            Dalrorio.App構造.App操作.Office強制終了()
                             Call 次へ_Click(Nothing, Nothing)
                         End If
                     Else
@@ -69,11 +69,11 @@ Partial Public Class frm_問題
 
                 Else
                     If suspend.Suspend = False Then
-                        学習.学習経過時間 += 1
-                        時間.Text = 経過時間の文字列表現(学習.学習経過時間)
-                        問題c.現在の問題.問題滞在時間 += 1
+                        Dalrorio.学習.学習経過時間 += 1
+                        時間.Text = 経過時間の文字列表現(Dalrorio.学習.学習経過時間)
+                        Dalrorio.問題c.現在の問題.問題滞在時間 += 1
                         If 判定機能拡張_有効 Then
-                            If Not 科目.科目マスター.判定機能拡張 Then
+                            If Not Dalrorio.科目.科目マスター.判定機能拡張 Then
                                 Exit Sub
                             End If
                             If 判定機能拡張_正解で次の問題へ移動しない_正解済 = True Then
@@ -84,8 +84,8 @@ Partial Public Class frm_問題
                             End If
 
                             If judgmentCounter = judgmentInterval Then
-                                問題c.現在の問題.判定()
-                                Select Case 問題c.現在の問題.判定後処理区分
+                                Dalrorio.問題c.現在の問題.判定()
+                                Select Case Dalrorio.問題c.現在の問題.判定後処理区分
                                     Case 判定後処理区分.正解,
                                         判定後処理区分.正解_連続アップ不可,
                                         判定後処理区分.正解アップ,
@@ -95,7 +95,7 @@ Partial Public Class frm_問題
                                         判定後処理()
                                     Case Else
                                         If 判定機能拡張_途中経過を表示 Then
-                                            Dim 正答率 As Double = 問題c.現在の問題.設問判定_正答率
+                                            Dim 正答率 As Double = Dalrorio.問題c.現在の問題.設問判定_正答率
                                             frm_判定経過.Instance.表示文字列 = (正答率 * 100) & "% " & Format(Now, "mm:ss")
                                             frm_判定経過.Instance.Show()
                                             frm_判定経過.Instance.文字列を表示する()
@@ -119,12 +119,12 @@ Partial Public Class frm_問題
     End Sub
 
     Private Sub 問題表示(ByVal 問題の設定区分 As 問題の設定区分)
-        If 問題c.現在の出題順 = 1 Then
+        If Dalrorio.問題c.現在の出題順 = 1 Then
             前.Enabled = False
         Else
             前.Enabled = True
         End If
-        If 問題c.現在の出題順 = 問題c.Count Then
+        If Dalrorio.問題c.現在の出題順 = Dalrorio.問題c.Count Then
             次.Enabled = False
         Else
             次.Enabled = True
@@ -151,9 +151,9 @@ Partial Public Class frm_問題
         Dim fa As New WaitingForm
 
         Try
-            問題c.問題準備中 = True
+            Dalrorio.問題c.問題準備中 = True
             Me.Hide()
-            App構造.App構造ビルド(問題の設定区分)
+            Dalrorio.App構造.App構造ビルド(問題の設定区分)
             fa.msg.Text = GetResourceString("r161117165603474", "IxleTia.LocalizeResourceString")
             fa.Show()
             fa.Refresh()
@@ -162,17 +162,17 @@ Partial Public Class frm_問題
             問題フォーム構築()
             問題文_文字列の高さ = 文字列の高さを取得(問題文.Text, 問題文.Font.FontFamily.Name, 問題文.Font.Size)
 
-            問題c.現在の問題.問題フォームを最大化 = False
-            Appと問題フォームを配置(タスクバーを表示.Checked, 問題c.現在の問題.問題フォームを最大化)
-            If 科目.プレミアムシステム有効 Then
-                If 科目.科目マスター.試験 = False Then
-                    rtxtLearningInfomation.Text = 科目.ポイントサマリー情報_Vertical
+            Dalrorio.問題c.現在の問題.問題フォームを最大化 = False
+            Appと問題フォームを配置(タスクバーを表示.Checked, Dalrorio.問題c.現在の問題.問題フォームを最大化)
+            If Dalrorio.科目.プレミアムシステム有効 Then
+                If Dalrorio.科目.科目マスター.試験 = False Then
+                    rtxtLearningInfomation.Text = Dalrorio.科目.ポイントサマリー情報_Vertical
                 End If
             End If
             fa.Close()
             Show()
 
-            If 学習.判定検査モード区分 <> 判定検査モード区分.無効 Then
+            If Dalrorio.学習.判定検査モード区分 <> 判定検査モード区分.無効 Then
                 Call 次へ_Click(Nothing, Nothing)
             End If
 
@@ -181,7 +181,7 @@ Partial Public Class frm_問題
             エラーを記録する(ex, "")
         Finally
             fa.Close()
-            問題c.問題準備中 = False
+            Dalrorio.問題c.問題準備中 = False
         End Try
     End Sub
 
@@ -191,15 +191,15 @@ Partial Public Class frm_問題
             If 問題フォームを最大化 = False Then
                 pic問題文スクロール.Image = My.Resources.Resources.Scroll_Ue
                 Me.ToolTip1.SetToolTip(Me.pic問題文スクロール, GetResourceString("r161117165706279", "IxleTia.LocalizeResourceString"))
-                Call App構造.App操作.App配置(Me, タスクバーを表示, False)
+                Call Dalrorio.App構造.App操作.App配置(Me, タスクバーを表示, False)
             Else
                 pic問題文スクロール.Image = My.Resources.Resources.Scroll_Shita
                 Me.ToolTip1.SetToolTip(Me.pic問題文スクロール, GetResourceString("r161117165734174", "IxleTia.LocalizeResourceString"))
-                Call App構造.App操作.App配置(Me, タスクバーを表示, True)
+                Call Dalrorio.App構造.App操作.App配置(Me, タスクバーを表示, True)
             End If
         Else
             pic問題文スクロール.Visible = False
-            Call App構造.App操作.App配置(Me, タスクバーを表示, False)
+            Call Dalrorio.App構造.App操作.App配置(Me, タスクバーを表示, False)
         End If
     End Sub
 
@@ -414,7 +414,7 @@ Partial Public Class frm_問題
         pb.キャンバスカラー = BaseColor2
         pb.クリア = 0
         pb.最大クリア = 0
-        With 問題ALLc.習熟度構成
+        With Dalrorio.問題ALLc.習熟度構成
             pb習熟度.Image = pb.Get習熟度バーWithキャンバス(.習熟度A, .習熟度B, .習熟度C)
         End With
     End Sub
@@ -425,7 +425,7 @@ Partial Public Class frm_問題
 
         '２）習熟度アップ / 問題の内部正誤記録　と　次の問題へ
 
-        If 問題c.現在の問題.正誤 Then
+        If Dalrorio.問題c.現在の問題.正誤 Then
             Dalrorio.問題c.現在の問題.正答数_問題ログ += 1
         Else
             Dalrorio.問題c.現在の問題.誤答数_問題ログ += 1
@@ -434,18 +434,18 @@ Partial Public Class frm_問題
         Dim 正解アップ待機時間 As Integer = 10
         Dim 不正解待機時間 As Integer = 18
         Dim 判定後停止ミリ秒 As Integer = 0
-        Select Case 問題c.現在の問題.判定後処理区分
+        Select Case Dalrorio.問題c.現在の問題.判定後処理区分
             Case 判定後処理区分.正解,
                  判定後処理区分.正解_連続アップ不可
 
-                Select Case 学習.学習モード
+                Select Case Dalrorio.学習.学習モード
                     Case 学習モード区分.試験モード, 学習モード区分.CATモード
 
                         次へ移動()
                     Case Else
-                        If 学習.判定検査モード区分 = 判定検査モード区分.無効 Then
+                        If Dalrorio.学習.判定検査モード区分 = 判定検査モード区分.無効 Then
                             Dim hnt As New frm_正解()
-                            hnt.正解コメント.Text = 問題c.現在の問題.判定コメント
+                            hnt.正解コメント.Text = Dalrorio.問題c.現在の問題.判定コメント
                             hnt.Owner = Me
                             hnt.Show()
                             hnt.Refresh()
@@ -458,7 +458,7 @@ Partial Public Class frm_問題
 
                             hnt.Close()
                             hnt.Dispose()
-                            If Not 問題c.現在の問題.関連問題かどうか Then
+                            If Not Dalrorio.問題c.現在の問題.関連問題かどうか Then
                                 If クリア処理() = True Then
                                     メインメニューへ戻る(False)
                                 Else
@@ -472,13 +472,13 @@ Partial Public Class frm_問題
                         End If
                 End Select
             Case 判定後処理区分.正解アップ
-                Select Case 学習.学習モード
+                Select Case Dalrorio.学習.学習モード
                     Case 学習モード区分.試験モード, 学習モード区分.CATモード
 
                         次へ移動()
                     Case Else
-                        If 学習.判定検査モード区分 = 判定検査モード区分.無効 Then
-                            If Not 問題c.現在の問題.関連問題かどうか Then
+                        If Dalrorio.学習.判定検査モード区分 = 判定検査モード区分.無効 Then
+                            If Not Dalrorio.問題c.現在の問題.関連問題かどうか Then
                                 Dalrorio.問題c.現在の問題.習熟度アップ()
                             End If
                             Dim lvup As New frm_正解アップ()
@@ -490,7 +490,7 @@ Partial Public Class frm_問題
                             lvup.Close()
                             lvup.Dispose()
 
-                            If Not 問題c.現在の問題.関連問題かどうか Then
+                            If Not Dalrorio.問題c.現在の問題.関連問題かどうか Then
                                 If Not 判定機能拡張_正解で次の問題へ移動しない Then
                                     次へ移動()
                                 End If
@@ -502,14 +502,14 @@ Partial Public Class frm_問題
 
                 End Select
             Case 判定後処理区分.正解アップSpecial
-                Select Case 学習.学習モード
+                Select Case Dalrorio.学習.学習モード
                     Case 学習モード区分.試験モード, 学習モード区分.CATモード
 
                         次へ移動()
                     Case Else
 
-                        If 学習.判定検査モード区分 = 判定検査モード区分.無効 Then
-                            If Not 問題c.現在の問題.関連問題かどうか Then
+                        If Dalrorio.学習.判定検査モード区分 = 判定検査モード区分.無効 Then
+                            If Not Dalrorio.問題c.現在の問題.関連問題かどうか Then
                                 Dalrorio.問題c.現在の問題.習熟度アップ()
                             End If
                             Dim lvup As New frm_正解アップSpecial()
@@ -521,7 +521,7 @@ Partial Public Class frm_問題
                             lvup.Close()
                             lvup.Dispose()
 
-                            If Not 問題c.現在の問題.関連問題かどうか Then
+                            If Not Dalrorio.問題c.現在の問題.関連問題かどうか Then
                                 If クリア処理() = True Then
                                     メインメニューへ戻る(False)
                                 Else
@@ -536,19 +536,19 @@ Partial Public Class frm_問題
                 End Select
             Case 判定後処理区分.不正解,
                  判定後処理区分.不正解_ダウン
-                Select Case 学習.学習モード
+                Select Case Dalrorio.学習.学習モード
                     Case 学習モード区分.試験モード, 学習モード区分.CATモード
 
                         次へ移動()
                     Case Else
 
-                        If 学習.判定検査モード区分 = 判定検査モード区分.無効 Then
+                        If Dalrorio.学習.判定検査モード区分 = 判定検査モード区分.無効 Then
                             If Dalrorio.問題c.現在の問題.判定後処理区分 = 判定後処理区分.不正解_ダウン Then
-                                If Not 問題c.現在の問題.関連問題かどうか Then
+                                If Not Dalrorio.問題c.現在の問題.関連問題かどうか Then
                                     Dalrorio.問題c.現在の問題.習熟度ダウン()
                                 End If
                                 Dim ldown As New frm_不正解ダウン()
-                                ldown.判定コメント.Text = 問題c.現在の問題.判定コメント
+                                ldown.判定コメント.Text = Dalrorio.問題c.現在の問題.判定コメント
                                 ldown.Owner = Me
                                 ldown.Show()
                                 ldown.Refresh()
@@ -558,7 +558,7 @@ Partial Public Class frm_問題
                                 ldown.Dispose()
                                 習熟度バー再描画()
                             Else
-                                If Not 問題c.現在の問題.関連問題かどうか Then
+                                If Not Dalrorio.問題c.現在の問題.関連問題かどうか Then
                                     Me.習熟度.Text = Dalrorio.問題c.現在の問題.習熟度
                                 End If
                                 Dim hnt As New frm_不正解
@@ -571,10 +571,10 @@ Partial Public Class frm_問題
                                 hnt.Dispose()
                             End If
                             If Dalrorio.問題c.現在の問題.アプリケーション区分 = アプリケーション区分.シミュレーション Then
-                                問題c.現在の出題順 = 問題c.現在の出題順
+                                Dalrorio.問題c.現在の出題順 = Dalrorio.問題c.現在の出題順
                                 問題表示(問題の設定区分.リセットした問題の設定)
                             End If
-                            App構造.App操作.Appアクティブ()
+                            Dalrorio.App構造.App操作.Appアクティブ()
                         Else
                             次へ移動()
                         End If

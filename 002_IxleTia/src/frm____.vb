@@ -22,7 +22,7 @@ Public Class frm_不正解
         End If
 
 
-        If 問題c.現在の問題.関連問題かどうか = True Then
+        If Dalrorio.問題c.現在の問題.関連問題かどうか = True Then
             '親が不正解になった場合問題文にも表示させることにしました
             Me.Text = CommonCode.GetResourceString("r161118151145575", "IxleTia.LocalizeResourceString") + "　" + CommonCode.GetResourceString("r161118154904034", "IxleTia.LocalizeResourceString") '関連問題(不正解)
         End If

@@ -24,10 +24,10 @@ Public Class frm_関連問題
         Dim temp関連問題c As 関連問題c
         ' On a related question, the origin's list is shown, so its sibling questions stay
         ' visible.
-        If 問題c.現在の問題.関連問題かどうか Then
-            temp関連問題c = 問題c.関連元の問題.関連問題c
+        If Dalrorio.問題c.現在の問題.関連問題かどうか Then
+            temp関連問題c = Dalrorio.問題c.関連元の問題.関連問題c
         Else
-            temp関連問題c = 問題c.現在の問題.関連問題c
+            temp関連問題c = Dalrorio.問題c.現在の問題.関連問題c
         End If
 
         Dim i As Integer = 1
@@ -154,7 +154,7 @@ Public Class frm_関連問題
 
         リスト再描画()
 
-        DalrorioSettings.AllControls設定(Me, Nothing, 問題c.現在の問題.関連問題かどうか)
+        DalrorioSettings.AllControls設定(Me, Nothing, Dalrorio.問題c.現在の問題.関連問題かどうか)
     End Sub
 
     Private Sub btn関連問題_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn関連問題.Click, btnGO.Click, myListView.DoubleClick
@@ -182,12 +182,12 @@ Public Class frm_関連問題
 
             ' The origin order and the related list are recorded only when leaving an ordinary
             ' question. When already on a related question, the existing origin is kept.
-            If 問題c.現在の問題.関連問題かどうか = False Then
-                問題c.関連元の出題順 = 問題c.現在の問題.出題順
-                問題c.関連問題Add(問題c.現在の問題.関連問題c)
+            If Dalrorio.問題c.現在の問題.関連問題かどうか = False Then
+                Dalrorio.問題c.関連元の出題順 = Dalrorio.問題c.現在の問題.出題順
+                Dalrorio.問題c.関連問題Add(Dalrorio.問題c.現在の問題.関連問題c)
             End If
 
-            問題c.現在の出題順 = CInt(myListView.SelectedItems(0).SubItems(5).Text)
+            Dalrorio.問題c.現在の出題順 = CInt(myListView.SelectedItems(0).SubItems(5).Text)
 
             frmWait.Close()
 
@@ -198,7 +198,7 @@ Public Class frm_関連問題
     End Sub
 
     Private Sub frm_ジャンプ_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
-        App構造.App操作.Appアクティブ()
+        Dalrorio.App構造.App操作.Appアクティブ()
 
     End Sub
 

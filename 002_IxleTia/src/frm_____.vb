@@ -37,7 +37,7 @@ Public Class frm_ジャンプ
         ' MultiSelect is False, so at most one row is selected; a nonzero count converts to True.
         If myListView.SelectedItems.Count Then
             ' The row text is the 問題ID; the caller gets 出題順, looked up from that ID.
-            m_選択された出題順 = 問題c.FindBy問題ID(CInt(myListView.SelectedItems(0).Text)).出題順
+            m_選択された出題順 = Dalrorio.問題c.FindBy問題ID(CInt(myListView.SelectedItems(0).Text)).出題順
             Me.DialogResult = DialogResult.OK
         Else
             Me.DialogResult = DialogResult.Cancel
@@ -46,7 +46,7 @@ Public Class frm_ジャンプ
 
     Private Sub frm_ジャンプ_Closed(sender As Object, e As System.EventArgs) Handles MyBase.Closed
         ' Runs on every close, whether the dialog ended with OK or Cancel.
-        App構造.App操作.Appアクティブ()
+        Dalrorio.App構造.App操作.Appアクティブ()
     End Sub
 
     Private Sub btn閉じる_Click(sender As Object, e As System.EventArgs) Handles btnClose.Click, btn閉じる.Click
@@ -61,10 +61,10 @@ Public Class frm_ジャンプ
         If subitem IsNot Nothing AndAlso subitem.Name = "ふせん" Then
             If Item.StateImageIndex = 0 Then
                 Item.StateImageIndex = 1
-                ふせんc.Setふせん(CType(Item.Text, Integer), True)
+                Dalrorio.ふせんc.Setふせん(CType(Item.Text, Integer), True)
             Else
                 Item.StateImageIndex = 0
-                ふせんc.Setふせん(CType(Item.Text, Integer), False)
+                Dalrorio.ふせんc.Setふせん(CType(Item.Text, Integer), False)
             End If
         End If
     End Sub
@@ -94,7 +94,7 @@ Public Class frm_ジャンプ
         AddHandler myListView.ColumnClick, AddressOf myListView_ColumnClick
 
         Dim 順番 As Integer = 0
-        For Each P As 問題 In 問題c
+        For Each P As 問題 In Dalrorio.問題c
             Dim 新しい行 As New ListViewItem(CStr(P.問題ID))
             新しい行.UseItemStyleForSubItems = False '個々のSubItemに色を付けるために必要
             If P.ふせん Then
@@ -187,7 +187,7 @@ Public Class frm_ジャンプ
 
             ' Only the current question's row is preselected and marked, and 順番 is taken from its
             ' 出題順.
-            If P.問題ID = 問題c.現在の問題.問題ID Then
+            If P.問題ID = Dalrorio.問題c.現在の問題.問題ID Then
                 状態stg = CommonCode.GetResourceString("r161118153325338", "IxleTia.LocalizeResourceString")
                 順番 = P.出題順 - 1
                 新しい行.Selected = True 'このタイミングで行を選択

@@ -193,7 +193,7 @@ Partial Public Class frm_スタートメニュー
     ''' <summary>
     ''' ControlsPropertiesManagerを起動する
     ''' </summary>
-    Private Sub ControlsPropertiesManagerを起動()
+    Private Sub ControlsPropertiesManagerを起動() Handles menuローカライズ_ControlsPropertiesManagerを起動.Click
         ' The path is re-read from the registry on every launch, so the field only holds the last
         ' value read.
         m_ControlsPropertiesManagerPath = Dalrorio.GetRegistry(サブキー区分.CurrentUser_Staff, "ControlsPropertiesManagerPath", "")
@@ -321,7 +321,7 @@ Partial Public Class frm_スタートメニュー
 
             Dim text = ""
 
-            For Each info In infos
+            For Each info As Globalization.CultureInfo In infos
 
                 ' The separator goes before every line except the first, so the file has no
                 ' trailing line break.

@@ -9,7 +9,7 @@ Partial Public Class frm_スタートメニュー
         Dim チェックボックスリスト As New チェックボックスリストSelecter
         チェックボックスリスト.Text = "科目を指定してください"
         Dim subjectIDs As String = GetRegistry(サブキー区分.CurrentUser_Staff, "GetResCleanupConditionsSubject", "")
-        For Each s科目マスター As 科目マスター In 科目マスターc
+        For Each s科目マスター As 科目マスター In Dalrorio.科目マスターc
             If s科目マスター.科目ステータス区分 = 科目ステータス区分.認証済 Then
                 ' An empty stored value means no previous choice, so every certified subject
                 ' starts checked. Otherwise the whole "ID.name" text must match, so a subject
@@ -38,7 +38,7 @@ Partial Public Class frm_スタートメニュー
             msgForm.DalrorioSettings無効 = True
             Dim リストファイル名 = New ArrayList
             For Each 科目ID As String In リスト科目ID
-                Dim s科目マスター = 科目マスターc.FindBy科目ID(科目ID)
+                Dim s科目マスター = Dalrorio.科目マスターc.FindBy科目ID(科目ID)
                 ' The pattern "ID.*" matches only names whose ID is followed by a dot. For ID 12
                 ' it takes "12.docx" but not "123.docx". Only .docx, .xlsx and .pptx are
                 ' processed; the extension comparison is case-sensitive, and other files only show

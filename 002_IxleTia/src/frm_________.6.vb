@@ -496,6 +496,19 @@ Partial Public Class frm_スタートメニュー
         Next
         wait.Close()
     End Sub
+    ''' <summary>The reverse of 正解アップロード: the subject's blobs of resourcecorrect into the ResourceCorrect folder.</summary>
+    Private Sub 正解ダウンロード(科目ID As String)
+        Dim 科目マスター As 科目マスター = Dalrorio.科目マスターc.FindBy科目ID(科目ID)
+        Dim wait As New WaitingForm(科目マスター.科目名 & "：")
+        wait.Show()
+        wait.Refresh()
+        For Each ファイル名 In DalrorioCloud.GetBlobList(DalrorioCloud.GetContainerName(DalrorioCloudContainerType.resourcecorrect)).Where(Function(x) x.StartsWith(科目ID & "."))
+            wait.msg.Text = 科目マスター.科目名 & "：" & ファイル名
+            wait.Refresh()
+            DalrorioCloud.DownloadFileFromBlob(DalrorioCloudContainerType.resourcecorrect, ファイル名, Dalrorio.GetPath(DalrorioPath.ResourceCorrect, "") & "\" & ファイル名)
+        Next
+        wait.Close()
+    End Sub
     Private Sub menu科目_ダウンロード_コンテンツ_Click(sender As System.Object, e As System.EventArgs) Handles menu科目_ダウンロード_コンテンツ.Click
         If myListView.SelectedItems.Count = 0 Then
             MsgBox("科目を選択してください")

@@ -34,7 +34,7 @@ Partial Public Class frm_スタートメニュー
         listSelecter.listリスト.Columns.Add("Before", 100, HorizontalAlignment.Left)
         listSelecter.listリスト.Columns.Add("After", 100, HorizontalAlignment.Left)
 
-        For Each 問題 As 問題 In インポート元QuestionData.問題
+        For Each 問題 As DalrorioCloudService.問題 In インポート元QuestionData.問題
             ' This hidden key lets the apply step find the row again, e.g. "B01" and "Q3" give
             ' "B01.Q3". Several rows can share a key, one per matching field.
             Dim cell As String = インポート先科目ID & "." & 問題.問題ID
@@ -98,7 +98,7 @@ Partial Public Class frm_スタートメニュー
             End If
         Next
 
-        For Each 設問基準 As 設問基準 In インポート元QuestionData.設問基準
+        For Each 設問基準 As DalrorioCloudService.設問基準 In インポート元QuestionData.設問基準
             ' The five-part key is course, 問題, 設問, 設問判定 and 設問基準 IDs. The apply step reads parts 1
             ' to 4 by position.
             Dim cell As String = インポート先科目ID & "." & 設問基準.問題ID & "." & 設問基準.設問ID & "." & 設問基準.設問判定ID & "." & 設問基準.設問基準ID
@@ -131,7 +131,7 @@ Partial Public Class frm_スタートメニュー
             End If
         Next
 
-        For Each 設問設定 As 設問設定 In インポート元QuestionData.設問設定
+        For Each 設問設定 As DalrorioCloudService.設問設定 In インポート元QuestionData.設問設定
             ' The four-part key is course, 問題, 設問 and 設問設定 IDs.
             Dim cell As String = インポート先科目ID & "." & 設問設定.問題ID & "." & 設問設定.設問ID & "." & 設問設定.設問設定ID
             If Not IsNothing(設問設定.ArgmentsSetup) AndAlso 設問設定.ArgmentsSetup.IndexOf(インポート元科目ID) <> -1 Then
@@ -194,50 +194,50 @@ Partial Public Class frm_スタートメニュー
 
         ' 科目ID is rewritten on every row without asking. Only the free-text fields go through the
         ' selection list.
-        For Each 学習分野 As 学習分野 In インポート元QuestionData.学習分野
+        For Each 学習分野 As DalrorioCloudService.学習分野 In インポート元QuestionData.学習分野
             学習分野.科目ID = インポート先科目ID
             配列の末尾に値を追加(新QuestionData.学習分野, 学習分野)
         Next
-        For Each 評価スキル As 評価スキル In インポート元QuestionData.評価スキル
+        For Each 評価スキル As DalrorioCloudService.評価スキル In インポート元QuestionData.評価スキル
             評価スキル.科目ID = インポート先科目ID
             配列の末尾に値を追加(新QuestionData.評価スキル, 評価スキル)
         Next
-        For Each 評価タスク As 評価タスク In インポート元QuestionData.評価タスク
+        For Each 評価タスク As DalrorioCloudService.評価タスク In インポート元QuestionData.評価タスク
             評価タスク.科目ID = インポート先科目ID
             配列の末尾に値を追加(新QuestionData.評価タスク, 評価タスク)
         Next
-        For Each 問題 As 問題 In インポート元QuestionData.問題
+        For Each 問題 As DalrorioCloudService.問題 In インポート元QuestionData.問題
             問題.科目ID = インポート先科目ID
             配列の末尾に値を追加(新QuestionData.問題, 問題)
         Next
-        For Each 設問 As 設問 In インポート元QuestionData.設問
+        For Each 設問 As DalrorioCloudService.設問 In インポート元QuestionData.設問
             設問.科目ID = インポート先科目ID
             配列の末尾に値を追加(新QuestionData.設問, 設問)
         Next
-        For Each 設問判定 As 設問判定 In インポート元QuestionData.設問判定
+        For Each 設問判定 As DalrorioCloudService.設問判定 In インポート元QuestionData.設問判定
             設問判定.科目ID = インポート先科目ID
             配列の末尾に値を追加(新QuestionData.設問判定, 設問判定)
         Next
-        For Each 設問基準 As 設問基準 In インポート元QuestionData.設問基準
+        For Each 設問基準 As DalrorioCloudService.設問基準 In インポート元QuestionData.設問基準
             設問基準.科目ID = インポート先科目ID
             配列の末尾に値を追加(新QuestionData.設問基準, 設問基準)
         Next
-        For Each 設問設定 As 設問設定 In インポート元QuestionData.設問設定
+        For Each 設問設定 As DalrorioCloudService.設問設定 In インポート元QuestionData.設問設定
             設問設定.科目ID = インポート先科目ID
             配列の末尾に値を追加(新QuestionData.設問設定, 設問設定)
         Next
-        For Each 問題スライド As 問題スライド In インポート元QuestionData.問題スライド
+        For Each 問題スライド As DalrorioCloudService.問題スライド In インポート元QuestionData.問題スライド
             問題スライド.科目ID = インポート先科目ID
             配列の末尾に値を追加(新QuestionData.問題スライド, 問題スライド)
         Next
-        For Each 問題エリア As 問題エリア In インポート元QuestionData.問題エリア
+        For Each 問題エリア As DalrorioCloudService.問題エリア In インポート元QuestionData.問題エリア
             問題エリア.科目ID = インポート先科目ID
             配列の末尾に値を追加(新QuestionData.問題エリア, 問題エリア)
         Next
         ' A 関連問題 row is kept only when its target course appears as a value in Correspondence, and
         ' the target is remapped to that entry's key. Rows pointing at any other course are
         ' dropped. If several keys share the value, the first one enumerated wins.
-        For Each 関連問題 As 関連問題 In インポート元QuestionData.関連問題
+        For Each 関連問題 As DalrorioCloudService.関連問題 In インポート元QuestionData.関連問題
             関連問題.関連元の科目ID = インポート先科目ID
             If Correspondence.ContainsValue(関連問題.関連先の科目ID) Then
                 関連問題.関連先の科目ID = Correspondence.ToArray().Where(
@@ -253,7 +253,7 @@ Partial Public Class frm_スタートメニュー
         For Each lvi As ListViewItem In listSelecter.listリスト.SelectedItems
             Select Case lvi.SubItems(1).Text
                 Case "問題"
-                    Dim 問題 As 問題 = 新QuestionData.問題.Where(
+                    Dim 問題 As DalrorioCloudService.問題 = 新QuestionData.問題.Where(
                         Function(x)
                             ' Index 0 of the key is the destination course ID, so the 問題ID sits at
                             ' index 1. No ID in the key may contain "." or the positions shift.
@@ -274,7 +274,7 @@ Partial Public Class frm_スタートメニュー
                             問題.SimulationArgments判定 = lvi.SubItems(4).Text
                     End Select
                 Case "設問基準"
-                    Dim 設問基準 As 設問基準 = 新QuestionData.設問基準.Where(
+                    Dim 設問基準 As DalrorioCloudService.設問基準 = 新QuestionData.設問基準.Where(
                         Function(x)
                             Return x.問題ID = lvi.SubItems(0).Text.Split(".")(1) AndAlso x.設問ID = lvi.SubItems(0).Text.Split(".")(2) AndAlso x.設問判定ID = lvi.SubItems(0).Text.Split(".")(3) AndAlso x.設問基準ID = lvi.SubItems(0).Text.Split(".")(4)
                         End Function).FirstOrDefault
@@ -287,7 +287,7 @@ Partial Public Class frm_スタートメニュー
                             設問基準.ArgmentsRemove = lvi.SubItems(4).Text
                     End Select
                 Case "設問設定"
-                    Dim 設問設定 As 設問設定 = 新QuestionData.設問設定.Where(
+                    Dim 設問設定 As DalrorioCloudService.設問設定 = 新QuestionData.設問設定.Where(
                         Function(x)
                             Return x.問題ID = lvi.SubItems(0).Text.Split(".")(1) AndAlso x.設問ID = lvi.SubItems(0).Text.Split(".")(2) AndAlso x.設問設定ID = lvi.SubItems(0).Text.Split(".")(3)
                         End Function).FirstOrDefault

@@ -5,7 +5,7 @@ Imports System.Management
 Partial Public Class psApp
 
     Public Shared Sub ポイントサマリー_アップロード(ByVal 科目ID As String)
-        Dim 科目 = 科目c.FindBy科目ID(科目ID)
+        Dim 科目 = Dalrorio.科目c.FindBy科目ID(科目ID)
         Dim 習熟度構成 = 科目.問題ALLc.習熟度構成
 
         Dim srv As New ServiceClientRun
@@ -65,7 +65,7 @@ Partial Public Class psApp
 
         If Course.管理者にもメールを送信する = True Then
             Dim mailAddress As New List(Of String)
-            For Each 管理者 In Administrators
+            For Each 管理者 As psService.管理者 In Administrators
                 mailAddress.Add(管理者.管理者メールアドレス1)
                 mailAddress.Add(管理者.管理者メールアドレス2)
             Next
@@ -166,7 +166,7 @@ Partial Public Class psApp
     Public Shared Async Function ポイントサマリー科目cバインド_すべての科目Async(ByVal Summarys As psService.ポイントサマリー()) As Task
         ポイントサマリー科目c = New Dictionary(Of String, psService.ポイントサマリー())
 
-        For Each 対象科目 As 科目 In 科目c
+        For Each 対象科目 As 科目 In Dalrorio.科目c
             WaitingForm.Instance.msg.Text = GetResourceString("r161119172358631", "IxleTia.LocalizeResourceString") & "：ランキング" & vbCrLf & "（" & 対象科目.科目マスター.科目名 & "）"
             WaitingForm.Instance.Refresh()
             If 対象科目.プレミアムシステム有効 AndAlso Not 対象科目.科目マスター.試験 Then

@@ -45,7 +45,7 @@ Public Class ps科目
     Private Async Sub btn同期_Click(sender As Object, e As EventArgs) Handles btn同期.Click
         Dim insert科目 As New List(Of psService.科目)
         ' OfficeVersion is copied to the server although the list never shows it.
-        For Each i As 科目マスター In 科目マスターc
+        For Each i As 科目マスター In Dalrorio.科目マスターc
             Dim o As New psService.科目
             o.科目ID = i.科目ID
             o.科目名 = i.科目名

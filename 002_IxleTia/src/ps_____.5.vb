@@ -34,7 +34,7 @@ Partial Public Class ps管理ツール
         If psApp.スクール Is Nothing Then
             psApp.スクール = New psService.スクール
             psApp.スクール.個人情報を登録しない = False
-            psApp.スクール.スクール科目 = 科目c.文字列表現()
+            psApp.スクール.スクール科目 = Dalrorio.科目c.文字列表現()
             Dim 今日 = Today
             ' April through December fall in the school year that starts this April, and January
             ' through March in the one that started last April. For example, 10 Feb 2024 gives 1

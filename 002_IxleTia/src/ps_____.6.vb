@@ -104,7 +104,7 @@ Public Class psエラーログ
         Try
             ' On ServiceClientRunException the error is ignored, and ErrorLogs keeps whatever it
             ' held before.
-            ErrorLogs = Await C.RunFuncAsync(Of psService.ErrorLogData())(AddressOf Service.GetErrorLogsAsync, "")
+            ErrorLogs = Await C.RunFuncAsync(Of psService.ErrorLogData())(AddressOf psApp.Service.GetErrorLogsAsync, "")
 
         Catch odx As ServiceClientRunException
 
@@ -153,7 +153,7 @@ Public Class psエラーログ
 
         Dim C As New ServiceClientRun
         Try
-            Await C.RunSub1Async(Of String())(AddressOf Service.DeleteErrorLogsAsync, Keys, "")
+            Await C.RunSub1Async(Of String())(AddressOf psApp.Service.DeleteErrorLogsAsync, Keys, "")
 
         Catch odx As ServiceClientRunException
 
@@ -178,7 +178,7 @@ Public Class psエラーログ
 
         Dim C As New ServiceClientRun
         Try
-            Await C.RunSub1Async(Of psService.ErrorLogData)(AddressOf Service.AddErrorLogAsync, EL, "")
+            Await C.RunSub1Async(Of psService.ErrorLogData)(AddressOf psApp.Service.AddErrorLogAsync, EL, "")
 
         Catch odx As ServiceClientRunException
 
@@ -212,7 +212,7 @@ Public Class psエラーログ
         ' skipped, and the loop goes on to the next unit.
         For I = 0 To U.Units.Length - 1
             Try
-                Await U.RunUnitsAsync(AddressOf Service.DeleteErrorLogsAsync, I, "エラーログを削除しています")
+                Await U.RunUnitsAsync(AddressOf psApp.Service.DeleteErrorLogsAsync, I, "エラーログを削除しています")
 
             Catch odx As ServiceClientRunException
 

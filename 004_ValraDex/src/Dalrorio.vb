@@ -40,6 +40,12 @@ Public Class Dalrorio
         End Get
     End Property
 
+    Public Shared ReadOnly Property Officeインストールチェックを無効にする As Boolean
+        Get
+            Return CBool(レジストリ読み込み("Software\Dalrorio\" & ProductName, "DisableOfficeCheck", False, レジストリ種別.CurrentUser))
+        End Get
+    End Property
+
     Private Shared m_製品マスター As 製品マスター
     Public Shared ReadOnly Property 製品マスター As 製品マスター
         Get

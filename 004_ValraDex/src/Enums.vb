@@ -82,3 +82,21 @@ Public Enum 自動アップデート区分
     自動 = 1
     準自動 = 2
 End Enum
+
+''' <summary>
+''' アップデート.アップデート区分の値。DalrorioCloudService.UpdateType と同じ値を持つ
+''' </summary>
+Public Enum アップデート区分
+    科目データ削除 = DalrorioCloudService.UpdateType.SubjectDataDelete
+    科目データ = DalrorioCloudService.UpdateType.SubjectData
+    問題データ = DalrorioCloudService.UpdateType.QuestionData
+End Enum
+
+Public Interface IUpdateStructure
+    ''' <summary>
+    ''' サービスパックのUpdateList.xmlだけに現れるアップデート区分（UpdateTypeのどの値とも重ならない）
+    ''' </summary>
+    Enum AddupdateKubun
+        SP専用 = 4
+    End Enum
+End Interface

@@ -1,5 +1,5 @@
 Public Class Install
-    Public Shared Sub v()
+    Public Shared Sub Install()
         'インストール時にサイレントモードにするかどうか
         Dim SilentInstall As Boolean = インストールの設定を読み込む(GetSourcePath(SourceType.InstallSettings_xml), _
                                            InstallSettingsProperty.SilentInstall)
@@ -20,7 +20,7 @@ Public Class Install
         Keyコマンドオプション実行フォルダ.SetValue("URL Protocol", "")
         Keyコマンドオプション実行フォルダ = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Classes\narerodirectlink\shell\open\command")
 
-        Dim StartupPath As String = System.Windows.Forms.Application.StartupPath
+        Dim StartupPath As String = GetTargetPath(Path.Target)
         'ValraDexのStartupPathは%SystemRoot%\System32になって
         'しまうため使用できない。
         'そのため、Dalrorio.exeのStartupPathを使用する。
@@ -115,10 +115,7 @@ Public Class Install
                     'DataTimeの内容:2001/11/11 2:11:11 または Nothing（＝無し）
                     Dim SubjectSyncTime_at_sql As Date? = DataContract非シリアル化(Of Date?)(GetSourcePath(SourceType.SyncTime_xml, 科目マスター.科目ID))
                     If SubjectSyncTime_at_sql > 科目.SubjectSyncTime Then
-                        Dalrorio.科目c.Add(New 科目 With {
-                            .科目ID = 科目マスター.科目ID,
-                            .IsTryingToInstall = True
-                        })
+                        科目.IsTryingToInstall = True
                     End If
                 End If
             End If

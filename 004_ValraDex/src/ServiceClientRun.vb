@@ -485,7 +485,7 @@ Partial Public Class ServiceClientRun
     ''' <summary>
     ''' Same as RunFuncAsync, with a1 passed after the account name and password.
     ''' </summary>
-    Public Async Function RunFuncAsync1(Of T1, TResult)(
+    Public Async Function RunFunc1Async(Of T1, TResult)(
         ByVal func As Func(Of String, String, T1, Task(Of TResult)),
         ByVal a1 As T1,
         Optional ByVal msg As String = "") As Task(Of TResult)
@@ -536,7 +536,7 @@ Partial Public Class ServiceClientRun
     ''' <summary>
     ''' Same as RunFuncAsync, with a1 and a2 passed after the account name and password.
     ''' </summary>
-    Public Async Function RunFuncAsync2(Of T1, T2, TResult)(
+    Public Async Function RunFunc2Async(Of T1, T2, TResult)(
         ByVal func As Func(Of String, String, T1, T2, Task(Of TResult)),
         ByVal a1 As T1,
         ByVal a2 As T2,
@@ -588,7 +588,7 @@ Partial Public Class ServiceClientRun
     ''' <summary>
     ''' Same as RunFuncAsync, with a1, a2 and a3 passed after the account name and password.
     ''' </summary>
-    Public Async Function RunFuncAsync3(Of T1, T2, T3, TResult)(
+    Public Async Function RunFunc3Async(Of T1, T2, T3, TResult)(
         ByVal func As Func(Of String, String, T1, T2, T3, Task(Of TResult)),
         ByVal a1 As T1,
         ByVal a2 As T2,
@@ -692,7 +692,7 @@ Partial Public Class ServiceClientRun
     ''' <summary>
     ''' Same as RunSubAsync, with a1 passed after the account name and password.
     ''' </summary>
-    Public Async Function RunSubAsync1(Of T1)(
+    Public Async Function RunSub1Async(Of T1)(
         ByVal _sub As Func(Of String, String, T1, Task),
         ByVal a1 As T1,
         Optional ByVal msg As String = "") As Task
@@ -739,7 +739,7 @@ Partial Public Class ServiceClientRun
     ''' <summary>
     ''' Same as RunSubAsync, with a1 and a2 passed after the account name and password.
     ''' </summary>
-    Public Async Function RunSubAsync2(Of T1, T2)(
+    Public Async Function RunSub2Async(Of T1, T2)(
         ByVal _sub As Func(Of String, String, T1, T2, Task),
         ByVal a1 As T1,
         ByVal a2 As T2,
@@ -787,7 +787,7 @@ Partial Public Class ServiceClientRun
     ''' <summary>
     ''' Same as RunSubAsync, with a1, a2 and a3 passed after the account name and password.
     ''' </summary>
-    Public Async Function RunSubAsync3(Of T1, T2, T3)(
+    Public Async Function RunSub3Async(Of T1, T2, T3)(
         ByVal _sub As Func(Of String, String, T1, T2, T3, Task),
         ByVal a1 As T1,
         ByVal a2 As T2,
@@ -830,6 +830,66 @@ Partial Public Class ServiceClientRun
             CatchException(ex)
 
         End Try
+    End Function
+
+#End Region
+
+#Region "Wider arities"
+
+    ''' <summary>
+    ''' RunFunc with a1 to a5 passed in that order after the account name and password.
+    ''' </summary>
+    Public Function RunFunc5(Of T1, T2, T3, T4, T5, TResult)(
+        ByVal func As Func(Of String, String, T1, T2, T3, T4, T5, TResult),
+        ByVal a1 As T1, ByVal a2 As T2, ByVal a3 As T3, ByVal a4 As T4, ByVal a5 As T5,
+        Optional ByVal msg As String = "") As TResult
+
+        Return RunFunc(Function(id, pw) func.Invoke(id, pw, a1, a2, a3, a4, a5), msg)
+    End Function
+
+    ''' <summary>
+    ''' RunSub with a1 to a4 passed in that order after the account name and password.
+    ''' </summary>
+    Public Sub RunSub4(Of T1, T2, T3, T4)(
+        ByVal _sub As Action(Of String, String, T1, T2, T3, T4),
+        ByVal a1 As T1, ByVal a2 As T2, ByVal a3 As T3, ByVal a4 As T4,
+        Optional ByVal msg As String = "")
+
+        RunSub(Of Object)(Sub(id, pw) _sub.Invoke(id, pw, a1, a2, a3, a4), msg)
+    End Sub
+
+    ''' <summary>
+    ''' RunSubAsync with a1 to a4 passed in that order after the account name and password.
+    ''' </summary>
+    Public Function RunSub4Async(Of T1, T2, T3, T4)(
+        ByVal _sub As Func(Of String, String, T1, T2, T3, T4, Task),
+        ByVal a1 As T1, ByVal a2 As T2, ByVal a3 As T3, ByVal a4 As T4,
+        Optional ByVal msg As String = "") As Task
+
+        Return RunSubAsync(Of Object)(Function(id, pw) _sub.Invoke(id, pw, a1, a2, a3, a4), msg)
+    End Function
+
+    ''' <summary>
+    ''' RunFuncAsync with a1 to a6 passed in that order after the account name and password.
+    ''' </summary>
+    Public Function RunFunc6Async(Of T1, T2, T3, T4, T5, T6, TResult)(
+        ByVal func As Func(Of String, String, T1, T2, T3, T4, T5, T6, Task(Of TResult)),
+        ByVal a1 As T1, ByVal a2 As T2, ByVal a3 As T3, ByVal a4 As T4, ByVal a5 As T5, ByVal a6 As T6,
+        Optional ByVal msg As String = "") As Task(Of TResult)
+
+        Return RunFuncAsync(Function(id, pw) func.Invoke(id, pw, a1, a2, a3, a4, a5, a6), msg)
+    End Function
+
+    ''' <summary>
+    ''' RunFuncAsync with a1 to a8 passed in that order after the account name and password.
+    ''' </summary>
+    Public Function RunFunc8Async(Of T1, T2, T3, T4, T5, T6, T7, T8, TResult)(
+        ByVal func As Func(Of String, String, T1, T2, T3, T4, T5, T6, T7, T8, Task(Of TResult)),
+        ByVal a1 As T1, ByVal a2 As T2, ByVal a3 As T3, ByVal a4 As T4,
+        ByVal a5 As T5, ByVal a6 As T6, ByVal a7 As T7, ByVal a8 As T8,
+        Optional ByVal msg As String = "") As Task(Of TResult)
+
+        Return RunFuncAsync(Function(id, pw) func.Invoke(id, pw, a1, a2, a3, a4, a5, a6, a7, a8), msg)
     End Function
 
 #End Region

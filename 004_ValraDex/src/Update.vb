@@ -7,7 +7,7 @@ Imports ValraDex.DalrorioCloudService
 
 Public Class Update
 
-    Public Shared Sub y(自動アップデート区分 As 自動アップデート区分)
+    Public Shared Sub Update(自動アップデート区分 As 自動アップデート区分)
         Try
             Dim SubjectIDList As New List(Of String)
             Dim SubjectsFilePath = GetTargetPath(Path.Target) + "\Subjects.ini"
@@ -17,14 +17,14 @@ Public Class Update
                 ds.ReadXml(SubjectsFilePath, XmlReadMode.IgnoreSchema)
                 For Each dr In dt.Rows
                     If IsDBNull(dr("クラウド")) OrElse dr("クラウド") = False Then
-                        Dalrorio.科目c.Add(New 科目 With {.科目ID = dr("科目ID"), .IsTryingToInstall = False})
+                        SubjectIDList.Add(dr("科目ID"))
                     End If
                 Next
             End If
 
             UpdateProgram(自動アップデート区分)
             If Not Dalrorio.クラウド製品 Then
-                UpdateSubject(Dalrorio.科目c.SubjectID, 自動アップデート区分)
+                UpdateSubject(SubjectIDList.ToArray, 自動アップデート区分)
             End If
 
             Dim il As New InstallLog(True)
@@ -41,7 +41,7 @@ Public Class Update
 
     Public Shared Sub UpdateRestart(ByVal RestartPath As String, 自動アップデート区分 As 自動アップデート区分)
         Try
-            y(自動アップデート区分)
+            Update(自動アップデート区分)
 
             プログラムを実行(RestartPath, "")
         Catch ex As Exception
@@ -62,7 +62,7 @@ Public Class Update
             Try
                 Select Case 自動アップデート区分
                     Case 自動アップデート区分.無効
-                        ap = sc.RunFunc3(AddressOf Service.Getアップデート, DalrorioCloudService.UpdateType.ProgramData, Nothing, Dalrorio.ProgramSyncTime, "")
+                        ap = sc.RunFunc3(AddressOf Service.Getアップデート, DalrorioCloudService.UpdateType.ProgramData, CStr(Nothing), Dalrorio.ProgramSyncTime, "")
                     Case 自動アップデート区分.自動
                         Dim idt As New Dictionary(Of String, Date?)
                         idt.Add("", Dalrorio.ProgramSyncTime)
@@ -106,9 +106,9 @@ Public Class Update
                     If Not Directory.Exists(langfolder) Then
                         Directory.CreateDirectory(langfolder)
                     End If
-                    bfl.Add(New BlobAndFile With {.containerUrl = "https://cloudstorage.example/" + a.コンテナ名, .blobName = a.ブロブ名, .localFolder = langfolder, .localFileName = "Dalrorio.resources.dll"})
+                    bfl.Add(New BlobAndFile With {.containerUrl = blobUrl + a.コンテナ名, .blobName = a.ブロブ名, .localFolder = langfolder, .localFileName = "Dalrorio.resources.dll"})
                 Else
-                    bfl.Add(New BlobAndFile With {.containerUrl = "https://cloudstorage.example/" + a.コンテナ名, .blobName = a.ブロブ名, .localFolder = UpdateSystemModule.GetLocalFolderByContainerName(a.コンテナ名), .localFileName = a.ブロブ名})
+                    bfl.Add(New BlobAndFile With {.containerUrl = blobUrl + a.コンテナ名, .blobName = a.ブロブ名, .localFolder = UpdateSystemModule.GetLocalFolderByContainerName(a.コンテナ名), .localFileName = a.ブロブ名})
                 End If
 
             Next
@@ -165,7 +165,7 @@ Public Class Update
         For Each sc1 In subjectID
 
             Dim sb As 科目 = Dalrorio.科目c.FindBy科目ID(sc1)
-
+            Dim SubjectSyncTime As Date? = sb.SubjectSyncTime '削除・データ・問題のどれも、この科目の前回の同期時刻以降を問い合わせる
 
             Dim sc As New ServiceClientRun
             Do
@@ -178,7 +178,7 @@ Public Class Update
                               row.アップデート区分 = アップデート区分.科目データ削除
                               Select row).ToArray()
                     Else
-                        ap3 = sc.RunFunc3(AddressOf Service.Getアップデート, UpdateType.SubjectDataDelete, sc1, sb.SubjectSyncTime, "")
+                        ap3 = sc.RunFunc3(AddressOf Service.Getアップデート, UpdateType.SubjectDataDelete, sc1, SubjectSyncTime, "")
                     End If
 
                     If Not ap3 Is Nothing AndAlso ap3.Count <> 0 Then
@@ -203,7 +203,7 @@ Public Class Update
                                                  Select row).ToArray()
 
                     Else
-                        ap4 = sc.RunFunc3(AddressOf Service.Getアップデート, UpdateType.SubjectData, sc1, sb.SubjectSyncTime, "")
+                        ap4 = sc.RunFunc3(AddressOf Service.Getアップデート, UpdateType.SubjectData, sc1, SubjectSyncTime, "")
 
                     End If
                     If Not ap4 Is Nothing AndAlso ap4.Count <> 0 Then
@@ -234,7 +234,7 @@ Public Class Update
 
                     Else
 
-                        ap4 = sc.RunFunc3(AddressOf Service.Getアップデート, UpdateType.QuestionData, sc1, sb.SubjectSyncTime, "")
+                        ap4 = sc.RunFunc3(AddressOf Service.Getアップデート, UpdateType.QuestionData, sc1, SubjectSyncTime, "")
 
                     End If
                     If Not ap4 Is Nothing AndAlso ap4.Count <> 0 Then

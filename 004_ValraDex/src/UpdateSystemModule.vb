@@ -425,7 +425,7 @@ Module UpdateSystemModule
 
     ''' <summary>ソースファイルへのパスをファイル単位で返します。末尾に\をつけることで、ディレクトリの考え方もできます</summary>
     ''' <param name="type">ファイルの区別</param>
-    Public Function GetSourcePath(type As SourceType, SubjectID As String) As String
+    Public Function GetSourcePath(type As SourceType, Optional SubjectID As String = "") As String
         Dim SourcePath1 As String
 
         If TestMode Then
@@ -526,15 +526,15 @@ Module UpdateSystemModule
         End Get
     End Property
 
-    Public Const blobUrl As String = "https://storage.example"
+    Public ReadOnly blobUrl As String = System.Configuration.ConfigurationManager.AppSettings("DalrorioStorageUrl")
 
-    Public Const DalrorioStorageAccountName As String = "YOUR_STORAGE_ACCOUNT_NAME"
-    Public Const DalrorioStorageAccessKey As String = "YOUR_STORAGE_ACCESS_KEY"
+    Public ReadOnly DalrorioStorageAccountName As String = System.Configuration.ConfigurationManager.AppSettings("DalrorioStorageAccountName")
+    Public ReadOnly DalrorioStorageAccessKey As String = System.Configuration.ConfigurationManager.AppSettings("DalrorioStorageAccessKey")
 
     Public Sub DownloadFileFromBlob(containerName As String, blobFileName As String, localFilePath As String)
 
         Dim cred As New StorageCredentialsAccountAndKey(DalrorioStorageAccountName, DalrorioStorageAccessKey)
-        Dim account As New CloudStorageAccount(cred, False)
+        Dim account As New CloudStorageAccount(cred, New Uri(blobUrl), Nothing, Nothing)
         Dim blobClient As Microsoft.WindowsAzure.StorageClient.CloudBlobClient = account.CreateCloudBlobClient()
 
         Dim container As CloudBlobContainer = blobClient.GetContainerReference(containerName)
@@ -574,7 +574,7 @@ Module UpdateSystemModule
     Public Function GetBlobList(containerName As String) As String()
 
         Dim cred As New StorageCredentialsAccountAndKey(DalrorioStorageAccountName, DalrorioStorageAccessKey)
-        Dim account As New CloudStorageAccount(cred, False)
+        Dim account As New CloudStorageAccount(cred, New Uri(blobUrl), Nothing, Nothing)
         Dim blobClient As Microsoft.WindowsAzure.StorageClient.CloudBlobClient = account.CreateCloudBlobClient()
 
         Dim container As CloudBlobContainer = blobClient.GetContainerReference(containerName)
@@ -777,6 +777,12 @@ Module UpdateSystemModule
             Case "instruction"
                 Return GetTargetPath(Path.Instruction_Target)
 
+            Case "resourcecorrect"
+                Return GetTargetPath(Path.ResourceCorrect_Target)
+
+            Case "questiondata"
+                Return GetTargetPath(Path.QuestionData_Target)
+
             Case Else
                 Return ""
 
@@ -900,7 +906,7 @@ Module UpdateSystemModule
             End If
 
             '解凍処理
-            Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(SourceFile, System.Text.Encoding.GetEncoding("shift_jis"))
+            Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(SourceFile, New Ionic.Zip.ReadOptions With {.Encoding = System.Text.Encoding.GetEncoding("shift_jis")})
                 If プログレス非表示 = False Then
                     AddHandler zip.ExtractProgress, AddressOf zip_ExtractProgress
                 End If
@@ -926,7 +932,7 @@ Module UpdateSystemModule
             End If
 
             '解凍処理
-            Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(SourceFile, System.Text.Encoding.UTF8)
+            Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(SourceFile, New Ionic.Zip.ReadOptions With {.Encoding = System.Text.Encoding.UTF8})
                 If プログレス非表示 = False Then
                     AddHandler zip.ExtractProgress, AddressOf zip_ExtractProgress
                 End If

@@ -374,7 +374,7 @@ Public Class マクロ_コード_Like
             ' example, the pattern "*DoCmd.OpenForm*" matches any text containing that call. The
             ' pattern may use *, ?, # and [ ]. A missing component or an invalid line range throws
             ' and gives False.
-            Return Me.App.VBE.ActiveVBProject.VBComponents.Item(arlArgments.Item(1)).CodeModule(CInt(arlArgments.Item(2)), CInt(arlArgments.Item(3))) Like arlArgments.Item(0)
+            Return Me.App.VBE.ActiveVBProject.VBComponents.Item(arlArgments.Item(1)).CodeModule.Lines(CInt(arlArgments.Item(2)), CInt(arlArgments.Item(3)) - CInt(arlArgments.Item(2)) + 1) Like arlArgments.Item(0)
         Catch ex As Exception
             Return False
         End Try
@@ -385,7 +385,7 @@ Public Class マクロ_コード_Like
             Dim arlArgments As ArrayList = GetArgments(Argments, Me.m_ArgmentsPattern判定)
             ' Reports the raw code text read from the module, so the caller can see why the
             ' pattern failed.
-            Return Me.Get判定検査(Argments, Me.App.VBE.ActiveVBProject.VBComponents.Item(arlArgments.Item(1)).CodeModule(CInt(arlArgments.Item(2)), CInt(arlArgments.Item(3))))
+            Return Me.Get判定検査(Argments, Me.App.VBE.ActiveVBProject.VBComponents.Item(arlArgments.Item(1)).CodeModule.Lines(CInt(arlArgments.Item(2)), CInt(arlArgments.Item(3)) - CInt(arlArgments.Item(2)) + 1))
         Catch ex As Exception
             Return Me.Get判定検査(Argments, ex.Message)
         End Try

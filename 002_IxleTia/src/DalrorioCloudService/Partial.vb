@@ -120,4 +120,12 @@ Partial Public Class 共有問題
         End Set
     End Property
 End Class
+'''<summary>
+''' The subject and question a copied 問題 came from (custom and CAL subjects, as アイテム has them).
+''' They have no DataMember, so they stay on this side like 共有問題's flags.
+'''</summary>
+Partial Public Class 問題
+    Public Property 参照元の科目ID As String
+    Public Property 参照元の問題ID As Integer?
+End Class
 End Namespace

@@ -21,8 +21,8 @@ Public Class Excel起動2
                 Return False
             End If
             ' An unrecognised newer Windows is treated like Windows 8.
-            If ClientPC.WindowsVersion = WindowsVersion.Windows8 OrElse
-               ClientPC.WindowsVersion = WindowsVersion.UnknownLatestVersion Then
+            If Dalrorio.ClientPC.WindowsVersion = WindowsVersion.Windows8 OrElse
+               Dalrorio.ClientPC.WindowsVersion = WindowsVersion.UnknownLatestVersion Then
                 Return True
             Else
                 Return False

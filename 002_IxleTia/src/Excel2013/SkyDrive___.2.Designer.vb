@@ -1,7 +1,7 @@
 Namespace Excel2013
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class SkyDriveを開く
-    Inherits Simulation.Simulation基準
+    Inherits IxleTia.Simulation基準
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -1,6 +1,6 @@
 Namespace Excel2013
 Public Class SkyDriveを開く
-    Inherits Simulation.Simulation基準
+    Inherits IxleTia.Simulation基準
 
     ''' <summary>
     ''' Starts on a single press and ticks after the system double-click time. A second press before

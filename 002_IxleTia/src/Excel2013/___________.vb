@@ -1,6 +1,6 @@
 Namespace Excel2013
 Public Class オンラインテンプレート
-    Inherits Simulation.Simulation基準
+    Inherits IxleTia.Simulation基準
 
     ''' <summary>
     ''' A Like pattern given by Setup. The typed keyword must match it before the search moves on.

@@ -2,7 +2,7 @@ Namespace Excel基準
     Public Class ズーム
         Inherits Office基準
 
-        Public Sub New(ByVal Office構造 As IxleTia.Office.構造.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
 
             m_Office基準ID = "ズーム"

@@ -10,7 +10,7 @@ Namespace Excel基準
         ''' </summary>
         Private m_擬似印刷の範囲 As Integer
 
-        Public Sub New(ByVal Office構造 As IxleTia.Office.構造.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
 
             m_Office基準ID = "擬似印刷"

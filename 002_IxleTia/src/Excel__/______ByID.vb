@@ -9,7 +9,7 @@ Namespace Excel基準
         ''' </summary>
         Private m_結果 As Boolean = False
 
-        Public Sub New(ByVal Office構造 As IxleTia.Office.構造.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
 
             m_Office基準ID = "コントロールByID"

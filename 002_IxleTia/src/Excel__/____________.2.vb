@@ -59,7 +59,7 @@ Namespace Excel基準
                 'フォルダを削除
                 If Dir(GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FolderName, FileAttribute.Directory) <> "" Then
                     Try
-                        フォルダを根こそぎ削除(New System.IO.DirectoryInfo(GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FolderName))
+                        CommonCode.フォルダを根こそぎ削除(New System.IO.DirectoryInfo(GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FolderName))
                     Catch Exception As Exception
                         Diagnostics.Debug.Print(Exception.Message)
                     End Try
@@ -101,7 +101,7 @@ Namespace Excel基準
                 'フォルダを削除
                 If Dir(GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FolderName, FileAttribute.Directory) <> "" Then
                     Try
-                        フォルダを根こそぎ削除(New System.IO.DirectoryInfo(GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FolderName))
+                        CommonCode.フォルダを根こそぎ削除(New System.IO.DirectoryInfo(GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FolderName))
                     Catch Exception As Exception
                         Diagnostics.Debug.Print(Exception.Message)
                     End Try

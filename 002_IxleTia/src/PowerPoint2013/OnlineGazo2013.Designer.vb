@@ -1,7 +1,7 @@
 Namespace PowerPoint2013
 Partial Class オンライン画像
 
-    Inherits Dalrorio.Simulation基準
+    Inherits IxleTia.Simulation基準
 
     Friend WithEvents キーワード As System.Windows.Forms.TextBox
     Friend WithEvents 画像コメント As System.Windows.Forms.Label

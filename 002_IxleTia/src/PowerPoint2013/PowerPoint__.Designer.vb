@@ -1,7 +1,7 @@
 Namespace PowerPoint2013
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class PowerPoint起動
-    Inherits IxleTia.PowerPoint2013.Simulation基準
+    Inherits IxleTia.Simulation基準
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -1,6 +1,6 @@
 Namespace PowerPoint2013
 Public Class PowerPoint起動
-    Inherits IxleTia.PowerPoint2013.Simulation基準
+    Inherits IxleTia.Simulation基準
     Private m_PowerPointが起動された As Boolean
 
     Public Sub New()

@@ -1,6 +1,6 @@
 Namespace PowerPoint2013
 Public Class オンラインテンプレート
-    Inherits IxleTia.PowerPoint2013.Simulation基準
+    Inherits IxleTia.Simulation基準
 
     Private m_キーワード As String
     Private m_オンラインテンプレート As Boolean

@@ -1,7 +1,7 @@
 Namespace Windows7
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class WindowsLiveメールの初期設定
-    Inherits Simulation.Simulation基準
+    Inherits IxleTia.Simulation基準
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -3,7 +3,7 @@ Imports Microsoft.WindowsAzure.StorageClient
 
 Namespace Windows7
 Public Class WindowsLiveメールの初期設定
-    Inherits Simulation.Simulation基準
+    Inherits IxleTia.Simulation基準
 
     ''' <summary>
     ''' This is shared by all slides, so an ignored click can come from any screen.

@@ -1,4 +1,5 @@
 Namespace Windows7
+    <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
     Partial Public Class WindowsUpdate自動更新
         Inherits Simulation基準
 

@@ -1,4 +1,5 @@
 Namespace Windows7
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class 署名の挿入
     Inherits Simulation基準
 

@@ -1,4 +1,5 @@
 Namespace Windows7
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class キーワード検索
     Inherits Simulation基準
 

@@ -1,7 +1,7 @@
 Namespace Windows7
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class リンク先へジャンプ
-    Inherits IxleTia.Windows7.Simulation基準
+    Inherits IxleTia.Simulation基準
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     <System.Diagnostics.DebuggerNonUserCode()> _

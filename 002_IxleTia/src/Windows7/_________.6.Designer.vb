@@ -1,4 +1,5 @@
 Namespace Windows7
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class 添付ファイルの送信
     Inherits Simulation基準
 

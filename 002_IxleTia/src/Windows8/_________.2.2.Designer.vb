@@ -20,7 +20,7 @@ Partial Class デスクトップの表示
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(アプリの起動))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(デスクトップの表示))
         CType(MainPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         SuspendLayout()
         '

@@ -20,7 +20,7 @@ Partial Class スタート画面の表示2
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(アプリの起動))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(スタート画面の表示2))
         CType(MainPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         SuspendLayout()
         '

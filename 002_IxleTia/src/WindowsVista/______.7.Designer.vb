@@ -1,4 +1,5 @@
 Namespace WindowsVista
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ブラウザ終了
     Inherits Simulation基準
 

@@ -34,7 +34,7 @@ Public Class フォルダの作成
         ' Any existing folder of that name is removed, so 判定 passes only on one the learner
         ' creates.
         If Dir(NewFolder, FileAttribute.Directory) <> "" Then
-            フォルダを根こそぎ削除(New DirectoryInfo(NewFolder))
+            CommonCode.フォルダを根こそぎ削除(New DirectoryInfo(NewFolder))
         End If
 
     End Sub
@@ -48,7 +48,7 @@ Public Class フォルダの作成
             Args(0)
 
         If Dir(NewFolder, FileAttribute.Directory) <> "" Then
-            フォルダを根こそぎ削除(New DirectoryInfo(NewFolder))
+            CommonCode.フォルダを根こそぎ削除(New DirectoryInfo(NewFolder))
         End If
 
     End Sub

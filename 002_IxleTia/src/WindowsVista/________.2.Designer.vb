@@ -1,4 +1,5 @@
 Namespace WindowsVista
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ごみ箱を空にする
     Inherits IxleTia.Simulation基準
 

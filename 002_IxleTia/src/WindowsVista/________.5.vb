@@ -46,7 +46,7 @@ Public Class フォルダ名の変更
         ' The target name is cleared so it exists only after the learner renames. If both names
         ' are equal, the folder just made is deleted here.
         If Dir(After, FileAttribute.Directory) <> "" Then
-            フォルダを根こそぎ削除(New DirectoryInfo(After))
+            CommonCode.フォルダを根こそぎ削除(New DirectoryInfo(After))
         End If
 
     End Sub
@@ -66,11 +66,11 @@ Public Class フォルダ名の変更
 
         ' Both names are cleared whatever the outcome, since the learner may have left either one.
         If Dir(Before, FileAttribute.Directory) <> "" Then
-            フォルダを根こそぎ削除(New DirectoryInfo(Before))
+            CommonCode.フォルダを根こそぎ削除(New DirectoryInfo(Before))
         End If
 
         If Dir(After, FileAttribute.Directory) <> "" Then
-            フォルダを根こそぎ削除(New DirectoryInfo(After))
+            CommonCode.フォルダを根こそぎ削除(New DirectoryInfo(After))
         End If
 
     End Sub

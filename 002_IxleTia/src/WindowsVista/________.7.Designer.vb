@@ -1,4 +1,5 @@
 Namespace WindowsVista
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class キーワードの入力
     Inherits Simulation基準
 

@@ -1,4 +1,5 @@
 Namespace WindowsVista
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class リンク先へジャンプ
     Inherits Simulation基準
 

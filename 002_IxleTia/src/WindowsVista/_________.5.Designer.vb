@@ -1,4 +1,5 @@
 Namespace WindowsVista
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ホームページの更新
     Inherits Simulation基準
 

@@ -1,6 +1,6 @@
 Namespace Word2013
 Partial Class SkyDriveを開く
-    Inherits Word2013.Simulation基準
+    Inherits IxleTia.Simulation基準
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

@@ -1,6 +1,6 @@
 Namespace Word2013
 Public Class SkyDriveに保存
-    Inherits Word2013.Simulation基準
+    Inherits IxleTia.Simulation基準
     Public Sub New()
 
         ' この呼び出しは、Windows フォーム デザイナで必要です。

@@ -17,7 +17,7 @@ Partial Public Class Word起動
             If スタッフ専用 AndAlso GetRegistry(サブキー区分.CurrentUser_Staff, "OfficeStartForWin7", False) = True Then Return False
             ' An unrecognised newer Windows version is treated like Windows 8 and gets the
             ' start-screen path.
-            If ClientPC.WindowsVersion = WindowsVersion.Windows8 OrElse ClientPC.WindowsVersion = WindowsVersion.UnknownLatestVersion Then Return True
+            If Dalrorio.ClientPC.WindowsVersion = WindowsVersion.Windows8 OrElse Dalrorio.ClientPC.WindowsVersion = WindowsVersion.UnknownLatestVersion Then Return True
             Return False
         End Get
     End Property

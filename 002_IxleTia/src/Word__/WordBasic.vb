@@ -14,7 +14,7 @@ Namespace Word基準
         ''' Registers the check's ID and the argument pattern that both 判定 and 判定検査 parse. Setup and
         ''' Remove take no arguments for this check.
         ''' </summary>
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "段落書式_罫線の太さ"
             ' The order in this pattern fixes the indexes used below: 段落番号 is ArgmentsArray(0),
@@ -73,7 +73,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 段落書式_罫線の影
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "段落書式_罫線の影"
             m_ArgmentsPattern判定 = "ByVal 段落番号 As Integer, ByVal 判定 As Boolean"
@@ -112,7 +112,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 段落書式_罫線スタイル
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "段落書式_罫線スタイル"
             m_ArgmentsPattern判定 = "ByVal 段落番号 As Integer, ByVal 罫線位置 As Word.WdBorderType, ByVal 罫線スタイル As Word.WdLineStyle"
@@ -151,7 +151,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 段落書式_罫線色
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "段落書式_罫線色"
             m_ArgmentsPattern判定 = "ByVal 段落番号 As Integer, ByVal 罫線位置 As Word.WdBorderType, ByVal 罫線色 As Word.WdColor"
@@ -190,7 +190,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 段落書式_行間
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "段落書式_行間"
             ' v行間 is a WdLineSpacing rule value, not a distance in points.
@@ -230,7 +230,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 段落書式_行間_固定値
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "段落書式_行間_固定値"
             ' ポイント is the spacing in points and is compared against LineSpacing as a number.
@@ -271,7 +271,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 段落番号_タイプ
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "段落番号_タイプ"
             m_ArgmentsPattern判定 = "ByVal 段落番号 As Integer, ByVal タイプ As Word.WdListType"
@@ -309,7 +309,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 段落番号_番号数
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "段落番号_番号数"
             ' リスト番号 selects a list in the document, and 番号 is the expected count of its
@@ -351,7 +351,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 段落番号_行頭文字_Like
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "段落番号_行頭文字_Like"
             ' 見出し is a Like pattern matched against the list number text Word shows, not against
@@ -393,7 +393,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 比較と反映_数
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "比較と反映_数"
             m_ArgmentsPattern判定 = "ByVal 文書名 As String, ByVal 数 As Integer"
@@ -401,6 +401,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.Documents(CStr(ArgmentsArray(0))).Revisions.Count = ArgmentsArray(1))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.Documents(CStr(ArgmentsArray(0))).Revisions.Count)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)
@@ -414,7 +430,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 比較と反映_数2
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "比較と反映_数2"
             m_ArgmentsPattern判定 = "ByVal 文書番号 As Integer, ByVal 数 As Integer"
@@ -422,6 +438,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.Documents(CInt(ArgmentsArray(0))).Revisions.Count = ArgmentsArray(1))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.Documents(CInt(ArgmentsArray(0))).Revisions.Count)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)
@@ -438,7 +470,7 @@ Namespace Word基準
         ''' <summary>
         ''' 開始位置 and 終了位置 are character positions in the whole document, not paragraph numbers.
         ''' </summary>
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "特殊文字"
             m_ArgmentsPattern判定 = "ByVal 開始位置 As Integer, ByVal 終了位置 As Integer, ByVal 文字コード As Integer"
@@ -482,7 +514,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 組織図_レイアウト
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "組織図_レイアウト"
             m_ArgmentsPattern判定 = "ByVal 図形番号 As Integer, ByVal ノード番号 As Integer, ByVal レイアウト As Microsoft.Office.Core.MsoOrgChartLayoutType"
@@ -490,6 +522,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Diagram.Nodes(CInt(ArgmentsArray(1))).Layout = ArgmentsArray(2))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Diagram.Nodes(CInt(ArgmentsArray(1))).Layout)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)
@@ -503,7 +551,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 組織図_数
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "組織図_数"
             ' 数 is compared with the count of every floating shape, whether or not it is an
@@ -544,7 +592,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 組織図_種類
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "組織図_種類"
             m_ArgmentsPattern判定 = "ByVal 図形番号 As Integer, ByVal 種類 As Microsoft.Office.Core.MsoDiagramType"
@@ -552,6 +600,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Diagram.Type = ArgmentsArray(1))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Diagram.Type)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)
@@ -565,7 +629,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 組織図_終了位置
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "組織図_終了位置"
             m_ArgmentsPattern判定 = "ByVal 図形番号 As Integer, ByVal 終了位置 As Integer"
@@ -573,6 +637,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Anchor.End = ArgmentsArray(1))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Anchor.End)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)
@@ -586,7 +666,7 @@ Namespace Word基準
     ''' =================================================================================
     Public Class 組織図_開始位置
         Inherits Office基準
-        Public Sub New(ByVal Office構造 As IxleTia.Office.Office構造)
+        Public Sub New(ByVal Office構造 As Office構造)
             MyBase.New(Office構造)
             m_Office基準ID = "組織図_開始位置"
             m_ArgmentsPattern判定 = "ByVal 図形番号 As Integer, ByVal 開始位置 As Integer"
@@ -594,6 +674,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Anchor.Start = ArgmentsArray(1))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Anchor.Start)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)

@@ -245,7 +245,7 @@ Public Class ヘッダー_配置
     End Property
 End Class
 ''' <summary>
-''' 判定 and 判定検査 are not overridden here, so both come from Office基準.
+''' Column width of a table in the given document (a label sheet is a table).
 ''' </summary>
 Public Class ラベル_幅
     Inherits Office基準
@@ -259,6 +259,22 @@ Public Class ラベル_幅
         m_備考 = ""
     End Sub
 
+    Public Overrides Function 判定(ByVal Argments As String) As Boolean
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return (App.Documents(CInt(ArgmentsArray(0))).Tables(CInt(ArgmentsArray(1))).Columns(CInt(ArgmentsArray(2))).Width = ArgmentsArray(3))
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+    Public Overrides Function 判定検査(ByVal Argments As String) As String
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return Get判定検査(Argments, App.Documents(CInt(ArgmentsArray(0))).Tables(CInt(ArgmentsArray(1))).Columns(CInt(ArgmentsArray(2))).Width)
+        Catch ex As Exception
+            Return Get判定検査(Argments, ex.Message)
+        End Try
+    End Function
     Protected ReadOnly Property App() As Word.Application
         Get
             Return m_Office構造.App
@@ -266,7 +282,7 @@ Public Class ラベル_幅
     End Property
 End Class
 ''' <summary>
-''' 判定 and 判定検査 are not overridden here, so both come from Office基準.
+''' Row height of a table in the given document (a label sheet is a table).
 ''' </summary>
 Public Class ラベル_高さ
     Inherits Office基準
@@ -280,6 +296,22 @@ Public Class ラベル_高さ
         m_備考 = ""
     End Sub
 
+    Public Overrides Function 判定(ByVal Argments As String) As Boolean
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return (App.Documents(CInt(ArgmentsArray(0))).Tables(CInt(ArgmentsArray(1))).Rows(CInt(ArgmentsArray(2))).Height = ArgmentsArray(3))
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+    Public Overrides Function 判定検査(ByVal Argments As String) As String
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return Get判定検査(Argments, App.Documents(CInt(ArgmentsArray(0))).Tables(CInt(ArgmentsArray(1))).Rows(CInt(ArgmentsArray(2))).Height)
+        Catch ex As Exception
+            Return Get判定検査(Argments, ex.Message)
+        End Try
+    End Function
     Protected ReadOnly Property App() As Word.Application
         Get
             Return m_Office構造.App

@@ -76,6 +76,22 @@ Namespace Word基準
             m_備考 = ""
         End Sub
 
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (Math.Abs(App.ActiveDocument.Shapes(CInt(ArgmentsArray(1))).Top - CSng(ArgmentsArray(0))) <= CSng(ArgmentsArray(2)))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(1))).Top)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App() As Microsoft.Office.Interop.Word.Application
             Get
                 Return m_Office構造.App
@@ -96,6 +112,22 @@ Namespace Word基準
             m_備考 = ""
         End Sub
 
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (Math.Abs(App.ActiveDocument.Shapes(CInt(ArgmentsArray(1))).Left - CSng(ArgmentsArray(0))) <= CSng(ArgmentsArray(2)))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(1))).Left)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App() As Microsoft.Office.Interop.Word.Application
             Get
                 Return m_Office構造.App
@@ -116,6 +148,22 @@ Namespace Word基準
             m_備考 = ""
         End Sub
 
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Left = ArgmentsArray(1))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Left)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App() As Microsoft.Office.Interop.Word.Application
             Get
                 Return m_Office構造.App
@@ -312,6 +360,22 @@ Namespace Word基準
             m_備考 = ""
         End Sub
 
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Diagram.Nodes.Count = ArgmentsArray(1))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Diagram.Nodes.Count)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App() As Microsoft.Office.Interop.Word.Application
             Get
                 Return m_Office構造.App
@@ -332,6 +396,22 @@ Namespace Word基準
             m_備考 = ""
         End Sub
 
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Diagram.Nodes(CInt(ArgmentsArray(1))).TextShape.TextFrame.TextRange.Text Like ArgmentsArray(2))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Diagram.Nodes(CInt(ArgmentsArray(1))).TextShape.TextFrame.TextRange.Text)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App() As Microsoft.Office.Interop.Word.Application
             Get
                 Return m_Office構造.App
@@ -352,6 +432,22 @@ Namespace Word基準
             m_備考 = ""
         End Sub
 
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Diagram.Type = ArgmentsArray(1))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).Diagram.Type)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App() As Microsoft.Office.Interop.Word.Application
             Get
                 Return m_Office構造.App

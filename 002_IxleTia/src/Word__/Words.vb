@@ -126,7 +126,7 @@ Namespace Word基準
     End Class
 
     ''' <summary>
-    ''' This class only declares its argument pattern and overrides no check.
+    ''' Number format of a list level of the style's list template.
     ''' </summary>
     Public Class スタイル_段落番号_番号書式 : Inherits Office基準
         Sub New(ByVal Office構造 As Office構造)
@@ -137,6 +137,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Styles(CStr(ArgmentsArray(0))).ListTemplate.ListLevels(CInt(ArgmentsArray(1))).NumberFormat = ArgmentsArray(2))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Styles(CStr(ArgmentsArray(0))).ListTemplate.ListLevels(CInt(ArgmentsArray(1))).NumberFormat)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)
@@ -153,6 +169,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Styles(CStr(ArgmentsArray(0))).ParagraphFormat.SpaceAfter = ArgmentsArray(1))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Styles(CStr(ArgmentsArray(0))).ParagraphFormat.SpaceAfter)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)
@@ -169,6 +201,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Styles(CStr(ArgmentsArray(0))).ParagraphFormat.SpaceBefore = ArgmentsArray(1))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Styles(CStr(ArgmentsArray(0))).ParagraphFormat.SpaceBefore)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)
@@ -185,6 +233,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (CBool(App.ActiveDocument.Styles(CStr(ArgmentsArray(0))).Font.Bold) = CBool(ArgmentsArray(1)))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, CBool(App.ActiveDocument.Styles(CStr(ArgmentsArray(0))).Font.Bold))
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)
@@ -201,6 +265,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Styles(CStr(ArgmentsArray(0))).Font.Size = ArgmentsArray(1))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Styles(CStr(ArgmentsArray(0))).Font.Size)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)
@@ -434,7 +514,7 @@ Namespace Word基準
     End Class
 
     ''' <summary>
-    ''' Declares its argument pattern only and overrides no check.
+    ''' Leader of a tab stop of the given range.
     ''' </summary>
     Public Class タブの設定_タブリーダー : Inherits Office基準
         Sub New(ByVal Office構造 As Office構造)
@@ -445,6 +525,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Range(CInt(ArgmentsArray(0)), CInt(ArgmentsArray(1))).ParagraphFormat.TabStops(CInt(ArgmentsArray(2))).Leader = ArgmentsArray(3))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Range(CInt(ArgmentsArray(0)), CInt(ArgmentsArray(1))).ParagraphFormat.TabStops(CInt(ArgmentsArray(2))).Leader)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)
@@ -462,6 +558,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return ((App.ActiveDocument.Range(CInt(ArgmentsArray(0)), CInt(ArgmentsArray(1))).ParagraphFormat.TabStops(CInt(ArgmentsArray(2))).Position = CSng(ArgmentsArray(3))) Xor CBool(ArgmentsArray(4)))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Range(CInt(ArgmentsArray(0)), CInt(ArgmentsArray(1))).ParagraphFormat.TabStops(CInt(ArgmentsArray(2))).Position)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)
@@ -517,6 +629,22 @@ Namespace Word基準
             m_ArgmentsPatternRemove = ""
             m_備考 = ""
         End Sub
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Range(CInt(ArgmentsArray(0)), CInt(ArgmentsArray(1))).ParagraphFormat.TabStops(CInt(ArgmentsArray(2))).Alignment = ArgmentsArray(3))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Range(CInt(ArgmentsArray(0)), CInt(ArgmentsArray(1))).ParagraphFormat.TabStops(CInt(ArgmentsArray(2))).Alignment)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App As Word.Application
             Get
                 Return CType(m_Office構造.App, Word.Application)

@@ -12,6 +12,22 @@ Namespace Word基準
             m_備考 = ""
         End Sub
 
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(1))).Anchor.Start = ArgmentsArray(0))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(1))).Anchor.Start)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App() As Microsoft.Office.Interop.Word.Application
             Get
                 Return m_Office構造.App
@@ -32,6 +48,22 @@ Namespace Word基準
             m_備考 = ""
         End Sub
 
+        Public Overrides Function 判定(ByVal Argments As String) As Boolean
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(1))).WrapFormat.Type = ArgmentsArray(0))
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        Public Overrides Function 判定検査(ByVal Argments As String) As String
+            Try
+                Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+                Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(1))).WrapFormat.Type)
+            Catch ex As Exception
+                Return Get判定検査(Argments, ex.Message)
+            End Try
+        End Function
         Protected ReadOnly Property App() As Microsoft.Office.Interop.Word.Application
             Get
                 Return m_Office構造.App

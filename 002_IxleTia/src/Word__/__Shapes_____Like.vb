@@ -21,6 +21,22 @@ Public Class 図形Shapes_文字列_Like
         m_備考 = ""
     End Sub
 
+    Public Overrides Function 判定(ByVal Argments As String) As Boolean
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).TextFrame.TextRange.Text Like ArgmentsArray(1))
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+    Public Overrides Function 判定検査(ByVal Argments As String) As String
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).TextFrame.TextRange.Text)
+        Catch ex As Exception
+            Return Get判定検査(Argments, ex.Message)
+        End Try
+    End Function
     Protected ReadOnly Property App() As Word.Application
         Get
             Return CType(m_Office構造.App, Word.Application)

@@ -11,8 +11,7 @@ Namespace Word基準
 Public Class 図形Shapes_文字列の方向
     Inherits Office基準
     ''' <summary>
-    ''' Declares a shape number and a value as arguments. 判定 and 判定検査 are not overridden here, so
-    ''' Office基準 supplies both.
+    ''' Declares a shape number and a value (MsoTextOrientation) as arguments.
     ''' </summary>
     Public Sub New(ByVal Office構造 As Office構造)
         MyBase.New(Office構造)
@@ -22,6 +21,22 @@ Public Class 図形Shapes_文字列の方向
         m_ArgmentsPatternRemove = ""
         m_備考 = ""
     End Sub
+    Public Overrides Function 判定(ByVal Argments As String) As Boolean
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).TextFrame.Orientation = ArgmentsArray(1))
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+    Public Overrides Function 判定検査(ByVal Argments As String) As String
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).TextFrame.Orientation)
+        Catch ex As Exception
+            Return Get判定検査(Argments, ex.Message)
+        End Try
+    End Function
     ''' <summary>
     ''' DirectCast throws InvalidCastException when the shared structure holds an application other
     ''' than Word.

@@ -17,6 +17,22 @@ Public Class 図形Shapes_フォント_サイズ
     End Sub
 
 #Region "便利ツール"
+    Public Overrides Function 判定(ByVal Argments As String) As Boolean
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).TextFrame.TextRange.Font.Size = ArgmentsArray(1))
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+    Public Overrides Function 判定検査(ByVal Argments As String) As String
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).TextFrame.TextRange.Font.Size)
+        Catch ex As Exception
+            Return Get判定検査(Argments, ex.Message)
+        End Try
+    End Function
     Protected ReadOnly Property App As Microsoft.Office.Interop.Word.Application
         Get
             Return m_Office構造.App

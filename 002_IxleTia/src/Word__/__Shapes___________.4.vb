@@ -11,8 +11,7 @@ Namespace Word基準
 Public Class 図形Shapes_文字列_垂直方向配置
     Inherits Office基準
     ''' <summary>
-    ''' Declares a shape number and a value as arguments. This class overrides neither 判定 nor 判定検査,
-    ''' so both come from Office基準.
+    ''' Declares a shape number and a value (MsoVerticalAnchor) as arguments.
     ''' </summary>
     Public Sub New(ByVal Office構造 As Office構造)
         MyBase.New(Office構造)
@@ -22,6 +21,22 @@ Public Class 図形Shapes_文字列_垂直方向配置
         m_ArgmentsPatternRemove = ""
         m_備考 = ""
     End Sub
+    Public Overrides Function 判定(ByVal Argments As String) As Boolean
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return (App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).TextFrame.VerticalAnchor = ArgmentsArray(1))
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+    Public Overrides Function 判定検査(ByVal Argments As String) As String
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return Get判定検査(Argments, App.ActiveDocument.Shapes(CInt(ArgmentsArray(0))).TextFrame.VerticalAnchor)
+        Catch ex As Exception
+            Return Get判定検査(Argments, ex.Message)
+        End Try
+    End Function
     ''' <summary>
     ''' DirectCast throws InvalidCastException when the shared structure holds an application other
     ''' than Word.

@@ -1,6 +1,6 @@
 Namespace Word基準
 ''' <summary>
-''' Sets only the ID and the argument pattern; it declares no 判定 or 判定検査 of its own.
+''' Text of the watermark (a WordArt shape in the section's primary header).
 ''' </summary>
 Public Class 透かし
     Inherits Office基準
@@ -17,6 +17,22 @@ Public Class 透かし
 
     End Sub
 
+    Public Overrides Function 判定(ByVal Argments As String) As Boolean
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return (App.ActiveDocument.Sections(CInt(ArgmentsArray(0))).Headers(Microsoft.Office.Interop.Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).Shapes(CInt(ArgmentsArray(1))).TextEffect.Text = ArgmentsArray(2))
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+    Public Overrides Function 判定検査(ByVal Argments As String) As String
+        Try
+            Dim ArgmentsArray As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
+            Return Get判定検査(Argments, App.ActiveDocument.Sections(CInt(ArgmentsArray(0))).Headers(Microsoft.Office.Interop.Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).Shapes(CInt(ArgmentsArray(1))).TextEffect.Text)
+        Catch ex As Exception
+            Return Get判定検査(Argments, ex.Message)
+        End Try
+    End Function
     Protected ReadOnly Property App As Microsoft.Office.Interop.Word.Application
         Get
             Return m_Office構造.App

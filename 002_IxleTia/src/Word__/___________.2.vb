@@ -61,7 +61,7 @@ Public Class 文書の保護_パスワード
             End If
             If FileSystem.Dir(GetPath(DalrorioPath.既定のフォルダ, "") & "\" & zipDocName, vbDirectory) <> "" Then
                 Try
-                    フォルダを根こそぎ削除(New System.IO.DirectoryInfo(GetPath(DalrorioPath.既定のフォルダ, "") & "\" & zipDocName))
+                    CommonCode.フォルダを根こそぎ削除(New System.IO.DirectoryInfo(GetPath(DalrorioPath.既定のフォルダ, "") & "\" & zipDocName))
                 Catch ex3 As Exception
                 End Try
             End If
@@ -95,7 +95,7 @@ Public Class 文書の保護_パスワード
             End If
             If FileSystem.Dir(GetPath(DalrorioPath.既定のフォルダ, "") & "\" & zipDocName, vbDirectory) <> "" Then
                 Try
-                    フォルダを根こそぎ削除(New System.IO.DirectoryInfo(GetPath(DalrorioPath.既定のフォルダ, "") & "\" & zipDocName))
+                    CommonCode.フォルダを根こそぎ削除(New System.IO.DirectoryInfo(GetPath(DalrorioPath.既定のフォルダ, "") & "\" & zipDocName))
                 Catch ex3 As Exception
                 End Try
             End If

@@ -86,7 +86,7 @@ Public Class マニュアルManager
     Public Shared Property マニュアルc() As マニュアル()
     Public Shared Property スクールc() As スクール()
     Public Shared Property マニュアルページc() As マニュアルページ()
-    Public Const baseAddress As String = "https://cloudstorage.example"
+    Public Shared ReadOnly baseAddress As String = DalrorioCloud.DalrorioStorageUrl.TrimEnd("/"c)
     Private Shared m_マニュアル区分() As String
 
     Public Shared ReadOnly Property マニュアル区分() As String()

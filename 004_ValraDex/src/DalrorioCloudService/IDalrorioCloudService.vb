@@ -1698,6 +1698,18 @@ Namespace DalrorioCloudService
         <System.ServiceModel.OperationContractAttribute(Action:="http://tempuri.org/IDalrorioCloudService/AddRangeシリアル", ReplyAction:="http://tempuri.org/IDalrorioCloudService/AddRangeシリアルResponse")>  _
         Function AddRangeシリアルAsync(ByVal NID As String, ByVal NPWD As String, ByVal シリアル() As シリアル) As System.Threading.Tasks.Task(Of シリアル())
         
+        <System.ServiceModel.OperationContractAttribute(Action:="http://tempuri.org/IDalrorioCloudService/Get科目バージョン", ReplyAction:="http://tempuri.org/IDalrorioCloudService/Get科目バージョンResponse")>  _
+        Function Get科目バージョン(ByVal NID As String, ByVal NPWD As String) As 科目バージョン()
+        
+        <System.ServiceModel.OperationContractAttribute(Action:="http://tempuri.org/IDalrorioCloudService/Get科目バージョン", ReplyAction:="http://tempuri.org/IDalrorioCloudService/Get科目バージョンResponse")>  _
+        Function Get科目バージョンAsync(ByVal NID As String, ByVal NPWD As String) As System.Threading.Tasks.Task(Of 科目バージョン())
+        
+        <System.ServiceModel.OperationContractAttribute(Action:="http://tempuri.org/IDalrorioCloudService/Get共有問題By科目ID", ReplyAction:="http://tempuri.org/IDalrorioCloudService/Get共有問題By科目IDResponse")>  _
+        Function Get共有問題By科目ID(ByVal NID As String, ByVal NPWD As String, ByVal 科目ID As String) As 共有問題()
+        
+        <System.ServiceModel.OperationContractAttribute(Action:="http://tempuri.org/IDalrorioCloudService/Get共有問題By科目ID", ReplyAction:="http://tempuri.org/IDalrorioCloudService/Get共有問題By科目IDResponse")>  _
+        Function Get共有問題By科目IDAsync(ByVal NID As String, ByVal NPWD As String, ByVal 科目ID As String) As System.Threading.Tasks.Task(Of 共有問題())
+        
     End Interface
     
 End Namespace

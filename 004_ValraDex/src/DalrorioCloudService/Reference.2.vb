@@ -301,7 +301,7 @@ Namespace DalrorioCloudService
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.SerializableAttribute(),  _
      System.Runtime.Serialization.DataContractAttribute(Name:="アイテム", [Namespace]:="http://schemas.datacontract.org/2004/07/WCFServiceWebRole1")>  _
-    Public Class アイテム
+    Partial Public Class アイテム
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
         

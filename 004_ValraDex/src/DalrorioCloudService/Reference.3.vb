@@ -254,7 +254,7 @@ Namespace DalrorioCloudService
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Runtime.Serialization.DataContractAttribute(Name:="問題", [Namespace]:="http://schemas.datacontract.org/2004/07/WCFServiceWebRole1"),  _
      System.SerializableAttribute()>  _
-    Public Class 問題
+    Partial Public Class 問題
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
         

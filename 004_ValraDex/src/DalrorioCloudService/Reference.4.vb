@@ -41,13 +41,13 @@ Namespace DalrorioCloudService
         ''' of 0 therefore cannot be told apart from one that was not sent.
         ''' </summary>
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
-        Private 問題Field As ValraDex.DalrorioCloudService.問題
+        Private 問題Field As 問題
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
         Private 問題IDField As Integer
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
-        Private 問題エリアField() As ValraDex.DalrorioCloudService.問題エリア
+        Private 問題エリアField() As 問題エリア
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
         Private 問題スライドIDField As Integer
@@ -70,7 +70,7 @@ Namespace DalrorioCloudService
         End Property
         
         <System.Runtime.Serialization.DataMemberAttribute()>  _
-        Public Property 問題() As ValraDex.DalrorioCloudService.問題
+        Public Property 問題() As 問題
             Get
                 Return Me.問題Field
             End Get
@@ -101,7 +101,7 @@ Namespace DalrorioCloudService
         End Property
         
         <System.Runtime.Serialization.DataMemberAttribute()>  _
-        Public Property 問題エリア() As ValraDex.DalrorioCloudService.問題エリア()
+        Public Property 問題エリア() As 問題エリア()
             Get
                 Return Me.問題エリアField
             End Get
@@ -351,7 +351,7 @@ Namespace DalrorioCloudService
         ''' Setting one leaves the other unchanged.
         ''' </summary>
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
-        Private 問題Field As ValraDex.DalrorioCloudService.問題
+        Private 問題Field As 問題
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
         Private 問題IDField As Integer
@@ -370,7 +370,7 @@ Namespace DalrorioCloudService
         ''' match this 設問.
         ''' </summary>
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
-        Private 設問判定Field() As ValraDex.DalrorioCloudService.設問判定
+        Private 設問判定Field() As 設問判定
         
         ''' <summary>
         ''' 設問判定結合 is a plain string sent as is. The setter does not check its content against the
@@ -380,7 +380,7 @@ Namespace DalrorioCloudService
         Private 設問判定結合Field As String
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
-        Private 設問設定Field() As ValraDex.DalrorioCloudService.設問設定
+        Private 設問設定Field() As 設問設定
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
         Private 評価スキルIDField As System.Nullable(Of Integer)
@@ -425,7 +425,7 @@ Namespace DalrorioCloudService
         End Property
         
         <System.Runtime.Serialization.DataMemberAttribute()>  _
-        Public Property 問題() As ValraDex.DalrorioCloudService.問題
+        Public Property 問題() As 問題
             Get
                 Return Me.問題Field
             End Get
@@ -491,7 +491,7 @@ Namespace DalrorioCloudService
         End Property
         
         <System.Runtime.Serialization.DataMemberAttribute()>  _
-        Public Property 設問判定() As ValraDex.DalrorioCloudService.設問判定()
+        Public Property 設問判定() As 設問判定()
             Get
                 Return Me.設問判定Field
             End Get
@@ -517,7 +517,7 @@ Namespace DalrorioCloudService
         End Property
         
         <System.Runtime.Serialization.DataMemberAttribute()>  _
-        Public Property 設問設定() As ValraDex.DalrorioCloudService.設問設定()
+        Public Property 設問設定() As 設問設定()
             Get
                 Return Me.設問設定Field
             End Get
@@ -594,7 +594,7 @@ Namespace DalrorioCloudService
         ''' default serializer cannot write that cycle.
         ''' </summary>
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
-        Private 設問Field As ValraDex.DalrorioCloudService.設問
+        Private 設問Field As 設問
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
         Private 設問IDField As Integer
@@ -607,7 +607,7 @@ Namespace DalrorioCloudService
         ''' cycle for the serializer when both are set.
         ''' </summary>
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
-        Private 設問基準Field() As ValraDex.DalrorioCloudService.設問基準
+        Private 設問基準Field() As 設問基準
         
         <Global.System.ComponentModel.BrowsableAttribute(false)>  _
         Public Property ExtensionData() As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
@@ -659,7 +659,7 @@ Namespace DalrorioCloudService
         End Property
         
         <System.Runtime.Serialization.DataMemberAttribute()>  _
-        Public Property 設問() As ValraDex.DalrorioCloudService.設問
+        Public Property 設問() As 設問
             Get
                 Return Me.設問Field
             End Get
@@ -698,7 +698,7 @@ Namespace DalrorioCloudService
         End Property
         
         <System.Runtime.Serialization.DataMemberAttribute()>  _
-        Public Property 設問基準() As ValraDex.DalrorioCloudService.設問基準()
+        Public Property 設問基準() As 設問基準()
             Get
                 Return Me.設問基準Field
             End Get
@@ -764,7 +764,7 @@ Namespace DalrorioCloudService
         ''' contains this object and the graph is sent.
         ''' </summary>
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
-        Private 設問判定Field As ValraDex.DalrorioCloudService.設問判定
+        Private 設問判定Field As 設問判定
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
         Private 設問判定IDField As Integer
@@ -896,7 +896,7 @@ Namespace DalrorioCloudService
         End Property
         
         <System.Runtime.Serialization.DataMemberAttribute()>  _
-        Public Property 設問判定() As ValraDex.DalrorioCloudService.設問判定
+        Public Property 設問判定() As 設問判定
             Get
                 Return Me.設問判定Field
             End Get

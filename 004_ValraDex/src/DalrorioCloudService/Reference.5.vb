@@ -558,7 +558,7 @@ Namespace DalrorioCloudService
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Runtime.Serialization.DataContractAttribute(Name:="アップデート", [Namespace]:="http://schemas.datacontract.org/2004/07/WCFServiceWebRole1"),  _
      System.SerializableAttribute()>  _
-    Public Class アップデート
+    Partial Public Class アップデート
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
         

@@ -1,0 +1,161 @@
+Imports System.IO
+Imports System.Threading.Tasks
+
+''' <summary>CATログ分析ツールが扱うログ（ローカルファイル AdminData\CATLog に保存する）</summary>
+Public Class CATログModel
+    Public Property 科目ID As String
+    Public Property コースc As Dictionary(Of Integer, String)
+    Public Property スクールc As Dictionary(Of String, String)
+    Public Property 集計単位1 As String
+    Public Property 集計単位2 As String
+    Public Property CATログc As psService.CATログ()
+    Public Property CATログc_フィルタ適用 As psService.CATログ()
+    Public Property 利用者c As Dictionary(Of Integer, String)
+    Public Property 開始日 As Date
+    Public Property 終了日 As Date
+    Public Property ダウンロード時刻 As Date
+End Class
+
+''' <summary>CAT可視化ツールが扱うログ（ローカルファイル AdminData\CATLog に保存する）</summary>
+Public Class CAT可視化ツールModel
+    Public Property 科目ID As String
+    Public Property コースc As Dictionary(Of Integer, String)
+    Public Property スクールc As Dictionary(Of String, String)
+    Public Property 集計単位1 As String
+    Public Property 集計単位2 As String
+    Public Property CATログc As psService.CATログ()
+    Public Property 開始日 As Date
+    Public Property 終了日 As Date
+    Public Property ダウンロード時刻 As Date
+End Class
+
+''' <summary>CATツール共通：ListView に列と行を入れる</summary>
+Friend Module CATツール共通
+    Friend Sub ListViewに表示(ByVal lv As ListView, ByVal 列() As String, ByVal 行 As IEnumerable(Of Object()))
+        lv.BeginUpdate()
+        lv.Items.Clear()
+        If lv.Columns.Count <> 列.Length Then
+            lv.Columns.Clear()
+            For Each c In 列
+                lv.Columns.Add(c, c, 80)
+            Next
+        End If
+        For Each r In 行
+            Dim item = New ListViewItem(CStr(If(r(0), "")))
+            For i = 1 To r.Length - 1
+                item.SubItems.Add(CStr(If(r(i), "")))
+            Next
+            lv.Items.Add(item)
+        Next
+        lv.EndUpdate()
+    End Sub
+
+    Friend Function ローカルファイル名(ByVal ツール名 As String, ByVal Invoker As CATManager.Invoker区分, ByVal 科目ID As String) As String
+        Return ツール名 & "." & Invoker.ToString & "." & 科目ID & ".xml"
+    End Function
+End Module
+
+Partial Public Class CATログ分析ツール
+
+    Public Property CATログModel As CATログModel
+    Public Property ログ表示方法 As CATManager.ログ表示方法区分
+    Public ReadOnly Property Invoker As CATManager.Invoker区分
+        Get
+            Return m_Invoker
+        End Get
+    End Property
+    Public ReadOnly Property ローカルファイル名 As String
+        Get
+            Return CATツール共通.ローカルファイル名("CATLogAnalysis", Invoker, CATログModel.科目ID)
+        End Get
+    End Property
+    ''' <summary>フィルタ適用などでログが変わり、ローカルファイルへの保存が済んでいない</summary>
+    Public Property ローカルファイルに保存が必要 As Boolean
+
+    Public Async Function ローカルファイルに保存() As Task
+        Dim path = ローカルファイルパス
+        Dim m = CATログModel
+        Await Task.Run(Sub() CommonCode.DataContractシリアル化(m, path))
+        ローカルファイルに保存が必要 = False
+    End Function
+
+    ''' <summary>コース選択から開いたときは、利用者のうち対象コースに属する人だけ</summary>
+    Private Function 対象利用者か(ByVal u As psService.利用者) As Boolean
+        Return CATログModel.コースc Is Nothing OrElse (u.コースID IsNot Nothing AndAlso CATログModel.コースc.ContainsKey(u.コースID.Value))
+    End Function
+
+    Private Async Sub CATログ分析ツール_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Icon = Dalrorio.DalrorioIcon
+        フィルタ条件を読み込み()
+        フィルタが有効かどうかを読み込み()
+        If ログ表示方法 = CATManager.ログ表示方法区分.最新のログを表示 Then
+            Await 最新のCATログに更新()
+        Else
+            Dim m = CommonCode.DataContract非シリアル化(Of CATログModel)(ローカルファイルパス)
+            m.コースc = CATログModel.コースc
+            CATログModel = m
+        End If
+        lvCATログ_バインド()
+    End Sub
+
+    Public Sub lvCATログ_バインド()
+        Dim logs = If(フィルタ適用 AndAlso CATログModel.CATログc_フィルタ適用 IsNot Nothing, CATログModel.CATログc_フィルタ適用, CATログModel.CATログc)
+        ListViewに表示(lvCATログ, {"CATログID", "科目ID", "Office区分", "スクールID", "利用者ID", "氏名", "学年", "試験開始時間", "試験実施時間_秒", "反応項目数", "正答数", "能力", "偏差値", "収束値", "試験終了区分", "対象外"},
+            If(logs, {}).Select(Function(x) New Object() {x.CATログID, x.科目ID, x.Office区分, x.スクールID, x.利用者ID, x.氏名, x.学年, x.試験開始時間?.ToLocalTime, x.試験実施時間_秒, x.反応項目数, x.正答数, x.能力, x.偏差値, x.収束値, x.試験終了区分, x.対象外}))
+    End Sub
+End Class
+
+Partial Public Class CAT可視化ツール
+    Public Property CAT可視化ツールModel As CAT可視化ツールModel
+    Public Property ログ表示方法 As CATManager.ログ表示方法区分
+
+    Public ReadOnly Property ローカルファイルパス As String
+        Get
+            Dim フォルダ = Dalrorio.GetPath(DalrorioPath.AdminData, "") + "\CATLog"
+            Dalrorio.GetDirectory(フォルダ)
+            Return フォルダ + "\" + CATツール共通.ローカルファイル名("CATVisualization", m_Invoker, CAT可視化ツールModel.科目ID)
+        End Get
+    End Property
+
+    ''' <summary>gpデータ区分で選ばれているラジオボタンの名前</summary>
+    Private ReadOnly Property データ区分 As String
+        Get
+            Return CommonCode.グループボックス選択項目取得(gpデータ区分)
+        End Get
+    End Property
+
+    Private ReadOnly Property ログc As psService.CATログ()
+        Get
+            Return If(CAT可視化ツールModel.CATログc, {})
+        End Get
+    End Property
+
+    Private Sub lvデータ_すべてのデータ_ビルド()
+        lvデータ.Columns.Clear()
+    End Sub
+    Private Sub lvデータ_すべてのデータ_バインド()
+        ListViewに表示(lvデータ, {"CATログID", "Office区分", "スクールID", "利用者ID", "氏名", "試験開始時間", "能力", "偏差値", "反応項目数", "正答数"},
+            ログc.Select(Function(x) New Object() {x.CATログID, x.Office区分, x.スクールID, x.利用者ID, x.氏名, x.試験開始時間?.ToLocalTime, x.能力, x.偏差値, x.反応項目数, x.正答数}))
+    End Sub
+
+    Private Sub lvデータ_利用者データ_ビルド()
+        lvデータ.Columns.Clear()
+    End Sub
+    ''' <summary>利用者ごと：試験回数、最初と最後の偏差値、成長（最後－最初）</summary>
+    Private Sub lvデータ_利用者データ_バインド()
+        ListViewに表示(lvデータ, {"利用者", "Office区分", "試験回数", "最初の偏差値", "最後の偏差値", "成長"},
+            ログc.GroupBy(Function(x) New With {Key x.利用者識別子文字列, Key x.Office区分}).Select(Function(g)
+                Dim o = g.OrderBy(Function(x) x.試験開始時間).ToArray
+                Return New Object() {g.Key.利用者識別子文字列, g.Key.Office区分, o.Length, o.First.偏差値, o.Last.偏差値, o.Last.偏差値 - o.First.偏差値}
+            End Function))
+    End Sub
+
+    Private Sub lvデータ_学部データ_ビルド()
+        lvデータ.Columns.Clear()
+    End Sub
+    ''' <summary>学部（アンケートの「学部」）ごと：件数と平均偏差値</summary>
+    Private Sub lvデータ_学部データ_バインド()
+        ListViewに表示(lvデータ, {"学部", "Office区分", "件数", "平均偏差値"},
+            ログc.GroupBy(Function(x) New With {Key .学部 = GetItemFromDictionary(x.アンケートDic, "学部", ""), Key x.Office区分}).Select(Function(g) New Object() {g.Key.学部, g.Key.Office区分, g.Count, 小数点以下文字列表現(g.Average(Function(x) If(x.偏差値, 0)), 2)}))
+    End Sub
+End Class
