@@ -214,7 +214,7 @@ Public Class CAL習熟度分析ツール
                 Try
                     m.CATログc = Await sr.RunFunc2Async(Of Integer, String(), psService.CATログ())(AddressOf psApp.Service.GetCATログByコースID_科目IDAsync, コースID, {m.科目ID_CAT}, "CATログをダウンロードしています")
                     Dim u = Await sr.RunFunc1Async(Of Integer, psService.利用者())(AddressOf psApp.Service.GetUsersByCourseIDAsync, コースID, "利用者をダウンロードしています")
-                    m.利用者_CALc = u.Select(Function(x) New 利用者_CAL With {.利用者ID = x.利用者ID, .利用者ログインID = x.ログインID, .利用者名 = x.利用者名}).ToArray
+                    m.利用者_CALc = u.Select(Function(x) New 利用者_CAL With {.利用者ID = x.利用者ID, .利用者ログインID = x.利用者ログインID, .利用者名 = x.利用者名}).ToArray
                     Exit Do
                 Catch ex As ServiceClientRunException
                 End Try

@@ -103,6 +103,25 @@ Partial Public Class CATログ分析ツール
         ListViewに表示(lvCATログ, {"CATログID", "科目ID", "Office区分", "スクールID", "利用者ID", "氏名", "学年", "試験開始時間", "試験実施時間_秒", "反応項目数", "正答数", "能力", "偏差値", "収束値", "試験終了区分", "対象外"},
             If(logs, {}).Select(Function(x) New Object() {x.CATログID, x.科目ID, x.Office区分, x.スクールID, x.利用者ID, x.氏名, x.学年, x.試験開始時間?.ToLocalTime, x.試験実施時間_秒, x.反応項目数, x.正答数, x.能力, x.偏差値, x.収束値, x.試験終了区分, x.対象外}))
     End Sub
+
+    Private Sub btnフィルタ_適用_Click(sender As Object, e As EventArgs) Handles btnフィルタ_適用.Click
+        フィルタを適用する()
+    End Sub
+
+    Private Sub rbフィルタ_CheckedChanged(sender As Object, e As EventArgs) Handles rbフィルタ_有効.CheckedChanged, rbフィルタ_無効.CheckedChanged
+        If Not DirectCast(sender, RadioButton).Checked OrElse CATログModel.CATログc Is Nothing Then Return
+        フィルタが有効かどうかを保存()
+        lvCATログ_バインド()
+    End Sub
+
+    Private Async Sub btn最新のCATログに更新_Click(sender As Object, e As EventArgs) Handles btn最新のCATログに更新.Click
+        Await 最新のCATログに更新()
+        lvCATログ_バインド()
+    End Sub
+
+    Private Async Sub menu上書き保存_Click(sender As Object, e As EventArgs) Handles menu上書き保存.Click
+        Await ローカルファイルに保存()
+    End Sub
 End Class
 
 Partial Public Class CAT可視化ツール
@@ -123,6 +142,53 @@ Partial Public Class CAT可視化ツール
             Return CommonCode.グループボックス選択項目取得(gpデータ区分)
         End Get
     End Property
+
+    ''' <summary>最新：期間を指定して起動元に応じたログをダウンロードしてローカルファイルに保存。前回：ローカルファイル。</summary>
+    Private Async Sub CAT可視化ツール_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Icon = Dalrorio.DalrorioIcon
+        Dim m = CAT可視化ツールModel
+        If ログ表示方法 = CATManager.ログ表示方法区分.前回のログを表示 Then
+            Dim saved = CommonCode.DataContract非シリアル化(Of CAT可視化ツールModel)(ローカルファイルパス)
+            saved.コースc = m.コースc
+            CAT可視化ツールModel = saved
+        Else
+            Dim d = New 期間指定
+            If d.ShowDialog <> DialogResult.OK Then Close() : Return
+            m.開始日 = d.開始日.Value : m.終了日 = d.終了日.Value
+            Dim 開始 = m.開始日, 終了 = m.終了日.AddDays(1)
+            Dim logs As New List(Of psService.CATログ)
+            Dim sr As New ServiceClientRun
+            Dim n = 0
+            Do
+                Try
+                    Dim c As psService.CATログ()
+                    Select Case m_Invoker
+                        Case CATManager.Invoker区分.研究開発_スクール
+                            c = Await sr.RunFunc6Async(Of String, String, Date, Date, Integer, Integer, psService.CATログ())(AddressOf psApp.Service.GetCATログForCAT可視化ツールByスクールIDAsync, m.科目ID, m.スクールc.First.Key, 開始, 終了, n, 100, "CATログをダウンロードしています")
+                        Case CATManager.Invoker区分.大学生協_全国, CATManager.Invoker区分.大学生協_事業連合, CATManager.Invoker区分.大学生協_会員生協
+                            c = Await sr.RunFunc8Async(Of String, String, String, String, Date, Date, Integer, Integer, psService.CATログ())(AddressOf psApp.Service.GetCATログForCAT可視化ツールBy集計単位Async, m.科目ID, m.スクールc.First.Key, If(m.集計単位1, ""), If(m.集計単位2, ""), 開始, 終了, n, 100, "CATログをダウンロードしています")
+                        Case Else
+                            c = Await sr.RunFunc6Async(Of String, Integer(), Date, Date, Integer, Integer, psService.CATログ())(AddressOf psApp.Service.GetCATログForCAT可視化ツールAsync, m.科目ID, If(m.コースc Is Nothing, Nothing, m.コースc.Keys.ToArray), 開始, 終了, n, 100, "CATログをダウンロードしています")
+                    End Select
+                    logs.AddRange(c)
+                    If c.Length < 100 Then Exit Do
+                    n += 100
+                Catch ex As ServiceClientRunException
+                End Try
+            Loop
+            m.CATログc = logs.ToArray
+            m.ダウンロード時刻 = DateTime.UtcNow
+            CommonCode.DataContractシリアル化(m, ローカルファイルパス)
+        End If
+        lvデータ_ビルド()
+        lvデータ_バインド()
+    End Sub
+
+    Private Sub rbデータ区分_CheckedChanged(sender As Object, e As EventArgs) Handles rbすべてのデータ.CheckedChanged, rb利用者データ.CheckedChanged, rb学部データ.CheckedChanged
+        If Not DirectCast(sender, RadioButton).Checked OrElse CAT可視化ツールModel.CATログc Is Nothing Then Return
+        lvデータ_ビルド()
+        lvデータ_バインド()
+    End Sub
 
     Private ReadOnly Property ログc As psService.CATログ()
         Get

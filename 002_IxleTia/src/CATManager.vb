@@ -46,6 +46,19 @@ Public Class CATManager
     ''' <summary>現在有効なCAT環境設定</summary>
     Public Shared Property CAT環境設定 As psService.CAT環境設定
 
+    ''' <summary>利用者のスクール（プレミアムシステムではコースも）のCAT環境設定をダウンロードする</summary>
+    Public Shared Function CAT環境設定をダウンロード() As psService.CAT環境設定
+        Dim コースID As Integer? = Nothing
+        If Dalrorio.利用者識別区分 = 利用者識別区分.PremiumSystem AndAlso psApp.コース IsNot Nothing Then コースID = psApp.コース.コースID
+        Dim sr As New ServiceClientRun
+        Do
+            Try
+                Return sr.RunFunc2(Of String, Integer?, psService.CAT環境設定)(AddressOf psApp.Service.GetCAT環境設定, Dalrorio.利用者識別子.スクールID, コースID, "")
+            Catch ex As ServiceClientRunException
+            End Try
+        Loop
+    End Function
+
     Public Property Office区分 As String
     Public Property ItemBank As ItemBank
     Public Property recordResponse As New RecordResponse
@@ -105,28 +118,16 @@ Public Class CATManager
     ''' 継続=False: CAT環境設定を取得し、最初のOffice区分から始める。継続=True: 次のOffice区分を始め、
     ''' 直前能力継承有効なら直前の能力値から開始する。
     ''' </summary>
-    Public Async Function 試験準備(ByVal 継続 As Boolean) As Task
+    Public Sub 試験準備(ByVal 継続 As Boolean)
         Dim 科目 = Dalrorio.科目
-        If Not 継続 OrElse CAT環境設定 Is Nothing Then
-            Dim utid = Dalrorio.利用者識別子
-            Dim コースID As Integer? = Nothing
-            If Dalrorio.利用者識別区分 = 利用者識別区分.PremiumSystem AndAlso psApp.コース IsNot Nothing Then コースID = psApp.コース.コースID
-            Dim sr As New ServiceClientRun
-            Do
-                Try
-                    CAT環境設定 = Await sr.RunFunc2Async(Of String, Integer?, psService.CAT環境設定)(AddressOf psApp.Service.GetCAT環境設定Async, utid.スクールID, コースID, "CAT環境設定")
-                    Exit Do
-                Catch ex As ServiceClientRunException
-                End Try
-            Loop
-        End If
+        If Not 継続 OrElse CAT環境設定 Is Nothing Then CAT環境設定 = CAT環境設定をダウンロード()
 
-        Dim items = If(科目.アイテムc, {}).Where(Function(x) x.除外 <> True AndAlso 科目.問題ALLc.FindBy問題ID(x.問題ID) IsNot Nothing).ToArray
+        Dim items = If(科目.アイテムc, {}).Where(Function(x) Not If(x.除外, False) AndAlso 科目.問題ALLc.FindBy問題ID(x.問題ID) IsNot Nothing).ToArray
         m_Office区分c = items.Select(Function(x) x.Office区分).Distinct.ToList
         If 継続 Then
             Office区分 = m_Office区分c(m_Office区分c.IndexOf(Office区分) + 1)
             m_直前CATログID = CATログ?.CATログID
-            If CAT環境設定.直前能力継承有効 <> True Then θ = 0
+            If Not If(CAT環境設定.直前能力継承有効, False) Then θ = 0
         Else
             Office区分 = m_Office区分c.FirstOrDefault
             m_直前CATログID = Nothing
@@ -139,7 +140,7 @@ Public Class CATManager
         m_開始能力 = θ
         m_試験開始時間 = DateTime.UtcNow
         Dalrorio.問題c.Clear()
-    End Function
+    End Sub
 
     ''' <summary>終了条件（項目数・収束値・出題できるアイテムなし）を満たしたか</summary>
     Public ReadOnly Property 終了条件を満たした As Boolean
@@ -200,15 +201,18 @@ Public Class CATManager
         収束値 = Math.Sqrt(Math.Max(二乗 / 分母 - θ * θ, 0))
     End Sub
 
-    ''' <summary>このOffice区分の試験結果をCATログとしてサーバーに送信する。</summary>
-    Public Async Function CATログを送信する(ByVal 終了区分 As 試験終了区分, ByVal 試験実施時間_秒 As Integer) As Task
+    ''' <summary>
+    ''' このOffice区分の試験結果をCATログとしてサーバーに送信する。試験の終わりに呼び、
+    ''' 次のOffice区分がある なら 画面遷移区分.試験継続（frm_CAT試験継続）へ進む。
+    ''' </summary>
+    Public Async Function CATログを送信する(ByVal 終了区分 As 試験終了区分) As Task
         Dim utid = Dalrorio.利用者識別子
         Dim log As New psService.CATログ With {
             .科目ID = Dalrorio.科目.科目ID, .Office区分 = Office区分, .Office区分c = String.Join(",", m_Office区分c),
             .利用者識別区分 = utid.利用者識別区分, .スクールID = utid.スクールID, .利用者ID = utid.利用者ID, .DalrorioUniqueKey = utid.DalrorioUniqueKey,
             .能力 = θ, .偏差値 = θ * 10 + 50, .収束値 = 収束値, .開始能力 = m_開始能力,
             .反応項目数 = recordResponse.items.Count, .正答数 = recordResponse.items.Where(Function(x) x.Value = 1).Count,
-            .試験開始時間 = m_試験開始時間, .試験終了時間 = DateTime.UtcNow, .試験実施時間_秒 = 試験実施時間_秒, .試験終了区分 = 終了区分.ToString,
+            .試験開始時間 = m_試験開始時間, .試験終了時間 = DateTime.UtcNow, .試験実施時間_秒 = CInt((DateTime.UtcNow - m_試験開始時間).TotalSeconds), .試験終了区分 = 終了区分.ToString,
             .直前CATログID = m_直前CATログID, .直前能力継承有効 = CAT環境設定.直前能力継承有効, .直前問題を出題しない = CAT環境設定.直前問題を出題しない,
             .終了方法_収束値 = CAT環境設定.終了方法_収束値, .終了方法_試験時間 = CAT環境設定.終了方法_試験時間, .終了方法_項目数 = CAT環境設定.終了方法_項目数,
             .試験時間_分 = CAT環境設定.試験時間_分, .項目数 = CAT環境設定.項目数,

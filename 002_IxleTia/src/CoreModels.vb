@@ -270,8 +270,8 @@ Public Module API
         Return If(f Is Nothing, "", f.Text)
     End Function
 
-    Public Function ウィンドウのハンドルを取得する() As IntPtr
-        Return If(Form.ActiveForm Is Nothing, IntPtr.Zero, Form.ActiveForm.Handle)
+    Public Function ウィンドウのハンドルを取得する() As Long
+        Return If(Form.ActiveForm Is Nothing, 0, Form.ActiveForm.Handle.ToInt64)
     End Function
 
     Public Sub ウィンドウの位置とサイズの変更(ByVal クラス名 As String, ByVal 位置 As Point, ByVal サイズ As Size)

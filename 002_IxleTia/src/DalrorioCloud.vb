@@ -621,7 +621,7 @@ Public Class DalrorioCloud
 
         Do
             Try
-                list.AddRange(Await sc.RunFunc3Async(AddressOf DalrorioCloud.Service.GetアップデートAsync, DalrorioCloudService.UpdateType.ProgramData, Nothing, Dalrorio.ProgramSyncTime, ""))
+                list.AddRange(Await sc.RunFunc3Async(AddressOf DalrorioCloud.Service.GetアップデートAsync, DalrorioCloudService.UpdateType.ProgramData, CStr(Nothing), Dalrorio.ProgramSyncTime, ""))
             Catch ex As ServiceClientRunException
                 Continue Do
             Catch ex As Exception

@@ -46,7 +46,7 @@ Public Class FilesIntoPackage
             ' Signing targets the source path, so Sign must run before CopyFromSourceToPackage
             ' for the package to receive signed files.
             If File.IsSign Then
-                デジタル署名(File.SourceFile, 1, 2)
+                デジタル署名_old(File.SourceFile, 1, 2)
             End If
         Next
 

@@ -2,7 +2,7 @@
 ' (like 学習分野, 設問判定, 問題スライド), the question lists of a subject and of a study run, and the run.
 
 ''' <summary>One question of a subject, found by 問題ID in the subject's question data.</summary>
-Public Class 問題
+Partial Public Class 問題
     Private ReadOnly m_Parent As 科目
     Private ReadOnly m_Keys() As Object
 
@@ -301,6 +301,8 @@ Public Class 問題
             設問数 = 1
             If NG理由 = "" Then 正解数 = 1 Else コメント.Add(NG理由)
         Else
+            ' XML checks read the saved file's parts (AdminData\XmlJudgment): save and unzip it first.
+            If 設問c.Cast(Of 設問).Any(Function(k) k.設問判定c.Cast(Of 設問判定).Any(Function(h) h.Xml判定かどうか)) Then Dalrorio.Xml判定_OpenFiles()
             For Each k As 設問 In 設問c
                 設問数 += 1
                 Dim 判定c = k.設問判定c.Cast(Of 設問判定)().ToList
@@ -838,6 +840,13 @@ Public Class 設問設定c
         DalrorioCloudQuestionData.設問設定.配列の指定要素を削除(Function(x) x.問題ID = m_Parent.問題ID AndAlso x.設問ID = m_Parent.設問ID AndAlso x.設問設定ID = 設問設定ID)
         Dalrorio.科目.DalrorioCloudQuestionDataシリアル化()
     End Sub
+    ''' <summary>Adds a setting under the next free ID (builders); Remove(keys) takes {問題ID, 設問ID, 設問設定ID}.</summary>
+    Public Overloads Function Add() As 設問設定
+        Return Add(If(Count = 0, 1, Me.Max(Function(x) x.設問設定ID) + 1))
+    End Function
+    Public Overloads Sub Remove(ByVal Keys() As Object)
+        Remove(CInt(Keys(2)))
+    End Sub
     Public Function FindBy設問設定ID(ByVal 設問設定ID As Integer) As 設問設定
         Return Me.FirstOrDefault(Function(x) x.設問設定ID = 設問設定ID)
     End Function
@@ -877,6 +886,13 @@ Public Class 設問基準c
     Public Sub 関連RemoveAll()
         DalrorioCloudQuestionData.設問基準.配列の指定要素を削除(AddressOf 親の条件)
         Clear()
+    End Sub
+    ''' <summary>Adds a criterion under the next free ID (builders); Remove(keys) takes {問題ID, 設問ID, 設問判定ID, 設問基準ID}.</summary>
+    Public Overloads Function Add() As 設問基準
+        Return Add(If(Count = 0, 1, Me.Max(Function(x) x.設問基準ID) + 1))
+    End Function
+    Public Overloads Sub Remove(ByVal Keys() As Object)
+        Remove(CInt(Keys(3)))
     End Sub
     Public Function FindBy設問基準ID(ByVal 設問基準ID As Integer) As 設問基準
         Return Me.FirstOrDefault(Function(x) x.設問基準ID = 設問基準ID)

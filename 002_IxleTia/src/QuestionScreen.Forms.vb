@@ -103,3 +103,24 @@ Public Class Suspender
         m_静止秒 = If(Moved, 0, m_静止秒 + 1)
     End Sub
 End Class
+
+''' <summary>The how-to-study dialog: a guide picture (picご利用の手引き) and "do not show again" (ck表示しない).</summary>
+Public Class ナレローへようこそ
+    Inherits Form
+
+    Public ReadOnly picご利用の手引き As New PictureBox With {.Dock = DockStyle.Fill, .SizeMode = PictureBoxSizeMode.Zoom}
+    Public ReadOnly ck表示しない As New CheckBox With {.Text = "次回から表示しない", .AutoSize = True, .Location = New Point(8, 10)}
+
+    Public Sub New(ByVal 表示しないを隠す As Boolean)
+        Text = "DALRORIO"
+        ClientSize = New Size(800, 600)
+        StartPosition = FormStartPosition.CenterScreen
+        Dim ok As New Button With {.Text = "OK", .DialogResult = DialogResult.OK, .Anchor = AnchorStyles.Top Or AnchorStyles.Right, .Location = New Point(712, 6)}
+        Dim 下 As New Panel With {.Dock = DockStyle.Bottom, .Height = 38}
+        下.Controls.AddRange({ck表示しない, ok})
+        Controls.Add(picご利用の手引き)
+        Controls.Add(下)
+        AcceptButton = ok
+        ck表示しない.Visible = Not 表示しないを隠す
+    End Sub
+End Class

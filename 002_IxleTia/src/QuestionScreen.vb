@@ -39,19 +39,21 @@ Partial Public Class frm_問題
 #Region "移動"
     ''' <summary>Shows the question at 出題順 (a related question's run goes back to where it came from).</summary>
     Private Sub 出題順へ移動(ByVal 出題順 As Integer)
-        If Dalrorio.問題c.現在の問題.関連問題かどうか Then
-            Dim 関連元 As Integer = Dalrorio.問題c.関連元の出題順
+        Dim 直前 As 問題 = Dalrorio.問題c.現在の問題
+        If 直前.関連問題かどうか Then
             Dalrorio.問題c.RemoveAll(Function(x) x.関連問題かどうか)
-            If 出題順 > 通常の問題数 Then 出題順 = 関連元
+            If 出題順 > 通常の問題数 Then 出題順 = Dalrorio.問題c.関連元の出題順
         End If
         Dalrorio.問題c.現在の出題順 = 出題順
+        Dalrorio.問題c.直前の問題 = 直前
         問題表示(問題の設定区分.更新した問題の設定)
     End Sub
 
     ''' <summary>
-    ''' Goes on after judging: to the next question, from the last one to the first skipped one in
-    ''' an exam (or ends the exam when none is left), otherwise round to the first question; in CAT the
-    ''' answer is recorded and the next item set (none: the exam ends).
+    ''' Goes on after judging: to the next question; from the last one back to the main menu in a
+    ''' judgment inspection, to the first skipped one in an exam (or ends the exam when none is left),
+    ''' otherwise round to the first question. In CAT the answer is recorded and the next item set
+    ''' (none: the exam ends).
     ''' </summary>
     Private Sub 次へ移動()
         If Dalrorio.学習.学習モード = 学習モード区分.CATモード Then
@@ -66,6 +68,8 @@ Partial Public Class frm_問題
         Dim 現在 As Integer = If(Dalrorio.問題c.現在の問題.関連問題かどうか, Dalrorio.問題c.関連元の出題順, Dalrorio.問題c.現在の出題順)
         If 現在 < 通常の問題数 Then
             出題順へ移動(現在 + 1)
+        ElseIf Dalrorio.学習.判定検査モード区分 <> 判定検査モード区分.無効 Then
+            メインメニューへ戻る(False)
         ElseIf 試験中 Then
             Dalrorio.問題c.更新した問題の設定()
             Dim 未解答 = Dalrorio.問題c.FirstOrDefault(Function(x) Not x.関連問題かどうか AndAlso x.問題状態 <> 問題状態区分.解答済)
@@ -83,7 +87,7 @@ Partial Public Class frm_問題
     ''' <summary>Judges the work on the question (a question whose time ran out counts as wrong) and acts on the result.</summary>
     Public Sub 次へ_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 次へ.Click, menu判定.Click
         Dim q As 問題 = Dalrorio.問題c.現在の問題
-        If q Is Nothing OrElse Dalrorio.問題c.問題準備中 Then Exit Sub
+        If q Is Nothing Then Exit Sub
         Try
             If q.問題タイムオーバー Then
                 q.正誤 = False
@@ -98,6 +102,10 @@ Partial Public Class frm_問題
                     End If
                 End If
                 q.判定()
+                Dim 検査 As 判定検査モード区分 = Dalrorio.学習.判定検査モード区分
+                If 検査 <> 判定検査モード区分.無効 AndAlso q.正誤 <> (検査 = 判定検査モード区分.正解検査) AndAlso Dalrorio.判定検査有効 Then
+                    Dalrorio.判定検査マネージャー.検査実行(判定検査結果(q))
+                End If
             End If
             判定後処理()
         Catch ex As Exception
@@ -131,15 +139,15 @@ Partial Public Class frm_問題
     End Sub
 
     Public Sub リセット_Click(ByVal sender As Object, ByVal e As EventArgs) Handles リセット.Click
-        If MsgBox("問題をリセットして最初からやり直しますか？", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
         Dalrorio.問題c.現在の出題順 = Dalrorio.問題c.現在の出題順
         問題表示(問題の設定区分.リセットした問題の設定)
     End Sub
 
     Public Sub 終了_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 終了.Click, menu終了.Click
-        Dim msg As String = If(試験中, "試験を中断して終了しますか？", "学習を終了してメインメニューへ戻りますか？")
-        If MsgBox(msg, MsgBoxStyle.Question Or MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
-        If 試験中 Then Dalrorio.学習.試験終了区分 = 試験終了区分.中断
+        If 試験中 Then
+            If MsgBox("試験を中断して終了しますか？", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
+            Dalrorio.学習.試験終了区分 = 試験終了区分.中断
+        End If
         メインメニューへ戻る(False)
     End Sub
 
@@ -160,16 +168,20 @@ Partial Public Class frm_問題
             エラーを記録する(ex, "")
         End Try
         If Not 試験中 Then
-            With Dalrorio.科目.LearningRecord
-                .最終学習日 = Now
-                .最終学習時間 = Dalrorio.学習.学習経過時間
-                .学習時間_秒 += Dalrorio.学習.学習経過時間
-                .問題数 = Dalrorio.問題ALLc.Count
-                Dim k = Dalrorio.問題ALLc.習熟度構成
-                .習熟度A = k.習熟度A
-                .習熟度B = k.習熟度B
-                .更新()
-            End With
+            Try
+                With Dalrorio.科目.LearningRecord
+                    .最終学習日 = Now
+                    .最終学習時間 = Dalrorio.学習.学習経過時間
+                    .学習時間_秒 += Dalrorio.学習.学習経過時間
+                    .問題数 = Dalrorio.問題ALLc.Count
+                    Dim k = Dalrorio.問題ALLc.習熟度構成
+                    .習熟度A = k.習熟度A
+                    .習熟度B = k.習熟度B
+                    .更新()
+                End With
+            Catch ex As Exception
+                エラーを記録する(ex, "")
+            End Try
         End If
         次の画面遷移区分 = 画面遷移区分.メインメニュー_問題より
         Close()
@@ -280,6 +292,45 @@ Partial Public Class frm_問題
 
     Private Sub menuコピー_Click(ByVal sender As Object, ByVal e As EventArgs) Handles menuコピー.Click
         Clipboard.SetText(If(問題文.SelectionLength > 0, 問題文.SelectedText, 問題文.Text))
+    End Sub
+#End Region
+
+#Region "判定機能拡張（一定間隔の判定）"
+    Private Sub menu判定機能拡張_Click(ByVal sender As Object, ByVal e As EventArgs) Handles menu判定機能拡張_有効.Click, menu判定機能拡張_正解で次の問題へ移動しない.Click, menu判定機能拡張_途中経過を表示.Click
+        Dalrorio.判定機能拡張_有効 = menu判定機能拡張_有効.Checked
+        Dalrorio.判定機能拡張_正解で次の問題へ移動しない = menu判定機能拡張_正解で次の問題へ移動しない.Checked
+        Dalrorio.判定機能拡張_途中経過を表示 = menu判定機能拡張_途中経過を表示.Checked
+        judgmentCounter = 1
+    End Sub
+
+    Private Sub menu判定機能拡張_判定間隔_Click(ByVal sender As Object, ByVal e As EventArgs) Handles menu判定機能拡張_判定間隔.Click
+        Dim s As String = InputBox("判定する間隔（秒）", menu判定機能拡張_判定間隔.Text, CStr(Dalrorio.判定機能拡張_判定間隔_秒))
+        If IsNumeric(s) AndAlso CInt(s) > 0 Then
+            Dalrorio.判定機能拡張_判定間隔_秒 = CInt(s)
+            judgmentInterval = CInt(s)
+            judgmentCounter = 1
+        End If
+    End Sub
+
+    Private Sub menu判定機能拡張_正解で次の問題へ移動するまでの時間_Click(ByVal sender As Object, ByVal e As EventArgs) Handles menu判定機能拡張_正解で次の問題へ移動するまでの時間.Click
+        Dim s As String = InputBox("正解で次の問題へ移動するまでの時間（秒）", menu判定機能拡張_正解で次の問題へ移動するまでの時間.Text, CStr(Dalrorio.判定機能拡張_正解で次の問題へ移動するまでの時間_秒))
+        If IsNumeric(s) AndAlso CInt(s) >= 0 Then Dalrorio.判定機能拡張_正解で次の問題へ移動するまでの時間_秒 = CInt(s)
+    End Sub
+
+    ''' <summary>Shows what each criterion of the question finds (kept in Desktop\JudgmentInspection.txt when 判定検査有効).</summary>
+    Private Sub menu判定検査_Click(ByVal sender As Object, ByVal e As EventArgs) Handles menu判定検査.Click, menu判定検査_利用者用.Click
+        Dim 結果 As String = 判定検査結果(Dalrorio.問題c.現在の問題)
+        If Dalrorio.判定検査有効 Then Dalrorio.判定検査マネージャー.検査実行(結果)
+        MsgBox(結果, MsgBoxStyle.Information, menu判定検査.Text)
+    End Sub
+
+    Private Function 判定検査結果(ByVal q As 問題) As String
+        Return q.科目ID & "." & q.問題ID & vbCrLf &
+            String.Join(vbCrLf, q.設問c.SelectMany(Function(k) k.設問判定c.Cast(Of 設問判定)).Select(Function(h) h.判定検査()))
+    End Function
+
+    Private Sub menuエリア測定を無効にする_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles menuエリア測定を無効にする.CheckedChanged
+        Dalrorio.エリア測定を無効にする = menuエリア測定を無効にする.Checked
     End Sub
 #End Region
 

@@ -138,12 +138,16 @@ Public Class Simulation基準
         Else
             App倍率 = Math.Min(画面情報.幅 / 1024, GetAppの高さ(タスクバー表示, False) / If(タスクバー表示, 583, 615))
         End If
-        If App倍率 <> 1.0R AndAlso MainPictureBox.SizeMode <> PictureBoxSizeMode.AutoSize Then
-            MainPictureBox.SizeMode = PictureBoxSizeMode.StretchImage
-            MainPictureBox.Size = App倍率変換_Size(MainPictureBox.Size)
-        End If
+        倍率に合わせる(MainPictureBox)
         Show()
         ステージ.Show()
+    End Sub
+
+    ''' <summary>At an App倍率 other than 1 the slide is drawn scaled from the top left, as the areas are hit-tested.</summary>
+    Friend Shared Sub 倍率に合わせる(ByVal MainPictureBox As PictureBox)
+        If App倍率 = 1.0R OrElse MainPictureBox.Image Is Nothing Then Exit Sub
+        MainPictureBox.SizeMode = PictureBoxSizeMode.StretchImage
+        MainPictureBox.Size = App倍率変換_Size(MainPictureBox.Image.Size)
     End Sub
 
     Public Sub App配置(ByRef frm_問題 As Form, ByVal タスクバー表示 As Boolean, ByVal 問題文を最大化 As Boolean) Implements IApp操作.App配置

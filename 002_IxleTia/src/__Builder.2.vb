@@ -12,7 +12,7 @@ Public Class 設問Builder
         Get
             ' Looks the question up again on every access, so edits to the collections show at
             ' once. m_Keys(0) is the 問題ID and m_Keys(1) is the 設問ID.
-            Return 問題c.FindBy問題ID(m_Keys(0)).設問c.FindBy設問ID(m_Keys(1))
+            Return Dalrorio.問題c.FindBy問題ID(m_Keys(0)).設問c.FindBy設問ID(m_Keys(1))
         End Get
     End Property
 
@@ -24,14 +24,14 @@ Public Class 設問Builder
         ' with 幅 1920 and Width 600, x = 1920 - 598 = 1322.
         Me.Location = New System.Drawing.Point(画面情報.幅 - (Me.Width - 10 + 8), 画面情報.高さ - (Me.Height - 13 + 10) - 画面情報.タスクバーの高さ)
 
-        lbl問題ID.Text = 問題c.現在の問題.問題ID
+        lbl問題ID.Text = Dalrorio.問題c.現在の問題.問題ID
 
         lbl設問ID.Text = 設問.設問ID
 
         ' i counts across all skills, so it always equals the index of the item just added. If no
         ' task matches, nothing is selected.
         Dim i As Integer
-        For Each 評価スキル1 As 評価スキル In 評価スキルc
+        For Each 評価スキル1 As 評価スキル In Dalrorio.評価スキルc
             For Each 評価タスク1 As 評価タスク In 評価スキル1.評価タスクc
                 cmb評価タスク.Items.Add(評価タスク1)
                 ' Both the skill ID and the task ID must match before the item is preselected.

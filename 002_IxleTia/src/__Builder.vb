@@ -19,7 +19,7 @@ Public Class 試験Builder
         frm.listリスト.Columns.Add("科目名", 240)
 
         '科目の追加---------------------------------------------------
-        For Each os As 科目 In 科目c
+        For Each os As 科目 In Dalrorio.科目c
             ' Only exam subjects are offered as targets; the source export offers the others.
             If os.科目マスター.試験 = True Then
                 Dim lvi As New ListViewItem(os.科目ID)
@@ -47,7 +47,7 @@ Public Class 試験Builder
         dt.Columns.Add("学習内容")
 
         For Each lvi As ListViewItem In frm.listリスト.SelectedItems
-            Dim os As 科目 = 科目c.FindBy科目ID(lvi.Text)
+            Dim os As 科目 = Dalrorio.科目c.FindBy科目ID(lvi.Text)
 
             '問題データのロード
             Dim InputDataFileName As String = Dalrorio.GetPath(DalrorioPath.QuestionData, "") & "\" & os.科目ID & ".QuestionData.xml"
@@ -98,7 +98,7 @@ Public Class 試験Builder
         frm.listリスト.Columns.Add("科目ID", 60)
         frm.listリスト.Columns.Add("科目名", 240)
 
-        For Each os As 科目 In 科目c
+        For Each os As 科目 In Dalrorio.科目c
             If os.科目マスター.試験 = False Then
                 Dim lvi As New ListViewItem(os.科目ID)
 
@@ -129,7 +129,7 @@ Public Class 試験Builder
         dt.Columns.Add("To科目ID")
 
         For Each lvi As ListViewItem In frm.listリスト.SelectedItems
-            Dim os As 科目 = 科目c.FindBy科目ID(lvi.Text)
+            Dim os As 科目 = Dalrorio.科目c.FindBy科目ID(lvi.Text)
 
             '問題データのロード
             Dim InputDataFileName As String = Dalrorio.GetPath(DalrorioPath.QuestionData, "") & "\" & os.科目ID & ".QuestionData.xml"

@@ -87,14 +87,14 @@ Public Class 随時処理
 
                 ' Office365 and later share one frame class. Older versions map to versioned class
                 ' names, and any other version does nothing.
-                If ClientPC.PowerPointVersion >= OfficeVersion.Office365 Then
+                If Dalrorio.ClientPC.PowerPointVersion >= OfficeVersion.Office365 Then
 
                     API.ウィンドウの位置とサイズの変更("PPTFrameClass", New Point(CInt(Me.X.Text), CInt(Me.Y.Text)), New Size(CInt(Me.W.Text), CInt(Me.H.Text)))
                     API.ウィンドウをアクティブにする("PPTFrameClass")
 
                 Else
 
-                    Select Case ClientPC.PowerPointVersion
+                    Select Case Dalrorio.ClientPC.PowerPointVersion
 
                         Case OfficeVersion.Office2007
 
@@ -132,7 +132,7 @@ Public Class 随時処理
                 ' unlike the other branches no window is activated.
                 Dim ProcessName As String = "ApplicationFrameHost"
 
-                For Each Process In Process.GetProcesses
+                For Each Process As Process In Diagnostics.Process.GetProcesses
 
                     ' Processes without a main window title are skipped, so windowless host
                     ' instances are never moved.

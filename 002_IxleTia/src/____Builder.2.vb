@@ -26,10 +26,8 @@ Public Class 設問判定Builder
 #Region "フォームロード"
     Private Sub frm_設問判定Builder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = Dalrorio.DalrorioIcon
-        With 画面情報
-            ' x = .幅 - Width + 2 and y = .高さ - Height + 3 - taskbar height.
-            Me.Location = New Point(.幅 - (Me.Width - 10 + 8), .高さ - (Me.Height - 13 + 10) - .タスクバーの高さ)
-        End With
+        ' x = 幅 - Width + 2 and y = 高さ - Height + 3 - taskbar height.
+        Me.Location = New Point(画面情報.幅 - (Me.Width - 10 + 8), 画面情報.高さ - (Me.Height - 13 + 10) - 画面情報.タスクバーの高さ)
 
         '↓コントロール描画
         Me.lbl問題ID.Text = CStr(Me.設問判定.問題ID)

@@ -22,7 +22,7 @@ Public Class 設問基準Builder
         Get
             ' m_Keys must hold four keys in this order: 問題ID, 設問ID, 設問判定ID, 設問基準ID. The whole
             ' chain is looked up again on every read of this property.
-            Return 問題c.FindBy問題ID(m_Keys(0)).設問c.FindBy設問ID(m_Keys(1)).設問判定c.FindBy設問判定ID(m_Keys(2)).設問基準c.FindBy設問基準ID(m_Keys(3))
+            Return Dalrorio.問題c.FindBy問題ID(m_Keys(0)).設問c.FindBy設問ID(m_Keys(1)).設問判定c.FindBy設問判定ID(m_Keys(2)).設問基準c.FindBy設問基準ID(m_Keys(3))
         End Get
     End Property
 
@@ -34,8 +34,8 @@ Public Class 設問基準Builder
         lbl設問基準ID.Text = 設問基準.設問基準ID
 
         Dim I As Integer
-        For Each Office基準 As String In App構造.Office構造.Office基準リスト
-            Dim o As Office基準 = App構造.Office構造.Office基準Factory(Office基準)
+        For Each Office基準 As String In Dalrorio.App構造.Office構造.Office基準リスト
+            Dim o As Office基準 = Dalrorio.App構造.Office構造.Office基準Factory(Office基準)
             cmbOffice基準.Items.Add(o)
             If o.Office基準ID = 設問基準.Office基準ID Then
                 cmbOffice基準.SelectedIndex = I

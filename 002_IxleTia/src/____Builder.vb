@@ -22,7 +22,7 @@ Public Class スライドBuilder
 
     Private ReadOnly Property 問題() As 問題
         Get
-            Return 問題c.FindBy問題ID(m_Keys(0))
+            Return Dalrorio.問題c.FindBy問題ID(m_Keys(0))
         End Get
     End Property
 

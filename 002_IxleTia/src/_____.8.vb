@@ -31,7 +31,7 @@ Public Class ウィンドウc
     End Sub
 
     '簡易プロパティ
-    Default Public Property Items(ByVal ID As Integer) As ウィンドウ
+    Default Public Property Item(ByVal ID As Integer) As ウィンドウ
         Get
             Return CType(List.Item(ID), ウィンドウ)
         End Get

@@ -74,12 +74,12 @@ Partial Public Class セットアップBuilder
     ''' Being Shared, this value is one for the whole process, not per form instance. It keeps its
     ''' value after the form closes and starts as False until something sets it.
     ''' </summary>
-    Shared Property _パッケージ一括ビルド As Boolean
+    Shared Property パッケージ一括ビルド As Boolean
 
     ''' <summary>
     ''' Also Shared and False until set. It outlives any single form instance, so a later run in the
     ''' same process sees whatever the previous run left here.
     ''' </summary>
-    Shared Property _パッケージ一括ビルド_プログラム圧縮済 As Boolean
+    Shared Property パッケージ一括ビルド_プログラム圧縮済 As Boolean
 
 End Class

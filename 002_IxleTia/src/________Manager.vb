@@ -69,11 +69,11 @@ Public Class 大学生協スタッフManager
                             ' at this level.
                             Return Nothing
                         Case "事業連合", "会員生協"
-                            Dim 事業連合リスト As String() = {初期選択肢}
+                            Dim リスト As String() = {初期選択肢}
                             CommonCode.配列の末尾に値を追加(
-                                事業連合リスト,
+                                リスト,
                                 Dalrorio.CATManager.大学生協リスト.Select(Function(x) x.事業連合).Distinct.ToArray)
-                            Return 事業連合リスト
+                            Return リスト
                         Case Else
                             Throw New Exception("大学生協スタッフ区分が不適切です")
                     End Select
@@ -102,11 +102,11 @@ Public Class 大学生協スタッフManager
                             If cmb事業連合.SelectedItem = 初期選択肢 Then
                                 Return Nothing
                             Else
-                                Dim 会員生協リスト As String() = {初期選択肢}
+                                Dim リスト As String() = {初期選択肢}
                                 CommonCode.配列の末尾に値を追加(
-                                    会員生協リスト,
+                                    リスト,
                                     Dalrorio.CATManager.大学生協リスト.Where(Function(x) x.事業連合 = cmb事業連合.SelectedItem).Select(Function(x) x.大学生協).ToArray)
-                                Return 会員生協リスト
+                                Return リスト
                             End If
                         Case Else
                             Throw New Exception("大学生協スタッフ区分が不適切です")
@@ -117,12 +117,12 @@ Public Class 大学生協スタッフManager
                         Case 初期選択肢, "事業連合"
                             Return Nothing
                         Case "会員生協"
-                            Dim 会員生協リスト As String() = {初期選択肢}
+                            Dim リスト As String() = {初期選択肢}
                             CommonCode.配列の末尾に値を追加(
-                                会員生協リスト,
+                                リスト,
                                 Dalrorio.CATManager.大学生協リスト.Where( _
                                     Function(x) x.事業連合 = ログインした事業連合).Select(Function(x) x.大学生協).ToArray)
-                            Return 会員生協リスト
+                            Return リスト
                         Case Else
                             Throw New Exception("大学生協スタッフ区分が不適切です")
                     End Select

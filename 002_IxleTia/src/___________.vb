@@ -27,7 +27,7 @@ Public Class 動画ファイルサイズ分析
 
     Private Sub lv科目_バインド()
         lv科目.Items.Clear()
-        For Each 科目 As 科目 In 科目c
+        For Each 科目 As 科目 In Dalrorio.科目c
             Dim 問題数 As Integer = 0
             Dim ファイル総計 As Double = 0
             For Each 動画ファイル As String In IO.Directory.GetFiles(GetPath(DalrorioPath.Demo), 科目.科目ID & ".*.mp4")

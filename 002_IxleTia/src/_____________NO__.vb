@@ -9,7 +9,7 @@ Public Class オンライン購入者用シリアルNO発行
     Private Sub cmb製品_バインド()
         Me.cmb製品.Items.Clear()
         Dim l As New List(Of KeyValuePair(Of String, String))
-        For Each x As 製品マスター In 製品マスターc
+        For Each x As 製品マスター In Dalrorio.製品マスターc
             ' Key holds the bare ID; the text shows the ID before the name, e.g. "3：name".
             l.Add(New KeyValuePair(Of String, String)(CStr(x.製品ID), CStr(x.製品ID) & "：" & x.製品名))
         Next

@@ -29,7 +29,7 @@ Public Class スタートアップスキルチェックアンケート
 
             ' Connectivity is checked first, so an offline student is not asked to fill in the
             ' form.
-            If Not インターネットに接続されているか Then
+            If Not CommonCode.インターネットに接続されているか Then
                 MsgBox("インターネットに接続されていないため送信できません")
                 Exit Sub
             End If

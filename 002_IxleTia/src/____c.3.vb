@@ -42,6 +42,7 @@ Public Class ステージ
             ' including having no current slide, leaves the PictureBox unchanged.
             If m_スライドc.Currentスライド.イメージ IsNot Nothing Then
                 m_MainPicutreBox.Image = m_スライドc.Currentスライド.イメージ
+                Simulation基準.倍率に合わせる(m_MainPicutreBox)
 
             End If
         Catch ex As Exception

@@ -84,6 +84,7 @@ Partial Public Class frm_スタートメニュー
         menuスタッフ専用.Visible = スタッフ専用
         SeparatorStaff.Visible = スタッフ専用
         menu研究開発.Visible = 研究開発有効
+        ライセンス認証メニューの設定()
 
         menuサウンドOFF.Checked = Dalrorio.PersonalSettings.SoundOFF
         menu完成例を表示しない.Checked = 完成例を表示しない
@@ -315,6 +316,14 @@ Partial Public Class frm_スタートメニュー
         既定のフォルダの場所を指定する = menu既定のフォルダの場所を指定する.Checked
     End Sub
 #End Region
+
+    ''' <summary>
+    ''' The licence staff tools (serial numbers) are for staff with administrator rights; the staff
+    ''' login dialog calls this again after changing the login type.
+    ''' </summary>
+    Public Sub ライセンス認証メニューの設定()
+        menuライセンス認証スタッフ.Visible = (Dalrorio.StaffLoginType = StaffLoginType.Administrator)
+    End Sub
 
 #Region " ツール "
     Private Sub btnコンテンツを追加_Click(sender As Object, e As EventArgs) Handles btnコンテンツを追加.Click, btnAddCntents.Click

@@ -401,7 +401,7 @@ Partial Public Class frm_スタートメニュー
         Dim i As CATManager.ログ表示方法区分 = CATManager.Getログ表示方法区分()
         ' Nothing opens when the log display setting is "do not show".
         If i = CATManager.ログ表示方法区分.表示しない Then Exit Sub
-        Dim frm = New CAL習熟度分析ツール(CATManager.Invoker区分.スタートメニュー_管理者, i, "50001", 科目c.科目ID_CAL, listコース, kvpScoolID)
+        Dim frm = New CAL習熟度分析ツール(CATManager.Invoker区分.スタートメニュー_管理者, i, "50001", Dalrorio.科目c.科目ID_CAL, listコース, kvpScoolID)
         frm.ShowDialog()
     End Sub
 

@@ -467,6 +467,45 @@ Partial Public Class frm_スタートメニュー
             Next
         Next
     End Sub
+    ''' <summary>
+    ''' The reverse of 一括ダウンロード: the chosen files of the subject in the container's local folder
+    ''' go up to the container. Unless アップデートしない, each is registered as an update of the
+    ''' subject's data, as the question upload registers its question data.
+    ''' </summary>
+    Private Async Sub 一括アップロード(ByVal SubjectID As String, ByVal containerType As DalrorioCloudContainerType, ByVal アップデートしない As Boolean)
+        Dim strコンテナ名 As String = DalrorioCloud.GetContainerName(containerType)
+        Dim strコンテンツパス As String = DalrorioCloud.GetLocalFolderByContainerType(containerType)
+        Dim 科目 As 科目 = Dalrorio.科目c.FindBy科目ID(SubjectID)
+        Dim ダイアログ As New リストSelecter
+        ダイアログ.Text = 科目.科目マスター.科目名 & "（" & containerType.ToString & "）"
+        ダイアログ.listリスト.MultiSelect = True
+        ダイアログ.lblMsg.Text = 科目.科目マスター.科目名 & vbCrLf & "アップロードするファイルを選択してください（複数選択可）"
+        ダイアログ.listリスト.Columns.Add("ファイル名", 0)
+        ダイアログ.listリスト.Columns.Add("ブロブ名", 300)
+        For Each ファイル In IO.Directory.GetFiles(strコンテンツパス, SubjectID & ".*", IO.SearchOption.AllDirectories)
+            Dim list As New ListViewItem(ファイル)
+            list.SubItems.Add(IO.Path.GetFileName(ファイル))
+            ダイアログ.listリスト.Items.Add(list)
+        Next
+        If ダイアログ.listリスト.Items.Count = 0 Then Exit Sub
+        ダイアログ.すべて選択()
+        If ダイアログ.ShowDialog() <> DialogResult.OK Then Exit Sub
+
+        Dim psアップデート情報入力 As New psアップデート情報入力
+        If Not アップデートしない AndAlso psアップデート情報入力.ShowDialog() <> DialogResult.OK Then Exit Sub
+
+        Dim wait As New WaitingForm
+        wait.Show()
+        Dim updates As New List(Of DalrorioCloudService.アップデート)
+        For Each item As ListViewItem In ダイアログ.listリスト.SelectedItems
+            wait.msg.Text = strコンテナ名 & "をアップロードしています：" & item.SubItems(1).Text
+            wait.Refresh()
+            DalrorioCloud.UploadFileToBlob(containerType, item.SubItems(1).Text, item.Text)
+            If Not アップデートしない Then updates.Add(psアップデート情報入力.Getアップデート(DalrorioCloudService.UpdateType.SubjectData, SubjectID, strコンテナ名, item.SubItems(1).Text))
+        Next
+        If updates.Count <> 0 Then Await DalrorioCloud.アップデート情報を登録(updates.ToArray)
+        wait.Close()
+    End Sub
     Private Sub menu科目_アップロード_正解_Click(sender As System.Object, e As System.EventArgs) Handles menu科目_アップロード_正解.Click
         If myListView.SelectedItems.Count = 0 Then
             MsgBox("アップロードする科目を選択してください")

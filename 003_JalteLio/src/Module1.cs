@@ -263,7 +263,7 @@ namespace JalteLio {
                     }
 
                 case Path.Dalrorio_exe: {
-                        return Application.StartupPath + "\\Dalrorio.exe";
+                        return System.IO.Path.Combine(Application.StartupPath, "Dalrorio.exe");
                     }
 
                 case Path.ValraDex_exe_Source: {
@@ -279,7 +279,7 @@ namespace JalteLio {
                     }
 
                 case Path.ValraDex_exe_Target: {
-                        return Application.StartupPath + "\\ValraDex.exe";
+                        return System.IO.Path.Combine(Application.StartupPath, "ValraDex.exe");
                     }
 
                 case Path.ValraDex_config_Target: {

@@ -1,5 +1,5 @@
 ' A plain stand-in for the Windows Installer COM library (msi.dll, "WindowsInstaller"): the types
-' and members CommonCode.MSIGet/MSIDelete name. There is no Windows Installer on this machine, so
+' and members CommonCode.MSIGet/MSIDelete/MSIUpdate name. There is no Windows Installer on this machine, so
 ' opening a database says so.
 Namespace WindowsInstaller
 
@@ -9,6 +9,7 @@ Namespace WindowsInstaller
     End Enum
 
     Public Enum MsiViewModify
+        msiViewModifyUpdate = 2
         msiViewModifyDelete = 6
     End Enum
 
@@ -33,6 +34,7 @@ Namespace WindowsInstaller
     Public MustInherit Class Record
         Public MustOverride ReadOnly Property FieldCount As Integer
         Public MustOverride ReadOnly Property Item(ByVal Field As Integer) As Object
+        Public MustOverride Property StringData(ByVal Field As Integer) As String
     End Class
 
 End Namespace

@@ -82,6 +82,19 @@ namespace JalteLio.Tests {
             Assert.Equal(valraDexArgs, Recorded("ValraDex.exe"));
         }
 
+        // The hand-on to the real updater: ValraDex.exe in the program folder installs the test package.
+        [Fact]
+        public void L2_Install_HandsOnToTheRealValraDex() {
+            var repo = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../.."));
+            var package = Path.Combine(repo, "tests/ValraDex.Tests/Package");
+            foreach (var f in Directory.GetFiles(Path.Combine(repo, "004_ValraDex/src/bin/Debug/net48")))
+                File.Copy(f, Path.Combine(T, Path.GetFileName(f)), true);
+            File.WriteAllText(Path.Combine(Hklm, "values.xml"), "<values><value name=\"Source\" type=\"string\">" + package + "/</value></values>");
+            Run("Install");
+            Assert.True(File.Exists(Path.Combine(T, "Subjects.ini")));
+            Assert.True(File.Exists(Path.Combine(T, "QuestionData/S03.QuestionData.xml")));
+        }
+
         [Fact]
         public void L3_Uninstall_RemovesProgramFilesDataFoldersAndKeys() {
             Recorder(Path.Combine(T, "ValraDex.exe"));

@@ -107,7 +107,7 @@ Namespace Access基準
     Public Class コントロールByID
         Inherits Office基準
 
-        Private Ctrl1 As Microsoft.Office.Core.CommandBarButton
+        Private WithEvents Ctrl1 As Microsoft.Office.Core.CommandBarButton
 
         Private m_結果 As Boolean = False
         Public Sub New(ByVal Office構造 As Office構造)
@@ -141,11 +141,21 @@ Namespace Access基準
             End Try
         End Function
 
+        Public Overrides Sub Setup(ByVal Argments As String)
+            Try
+                Ctrl1 = App.CommandBars.FindControl(Id:=CInt(CommonCode.GetArgments(Argments, m_ArgmentsPatternSetup)(0)))
+            Catch ex As Exception
+            End Try
+        End Sub
+        Public Overrides Sub Remove(ByVal Argments As String)
+            Ctrl1 = Nothing
+        End Sub
+
         ''' <summary>
         ''' CancelDefault is left unchanged, so the button still performs its own action after the
         ''' click is recorded.
         ''' </summary>
-        Private Sub EventCtrl1_Click(ByVal Ctrl As Microsoft.Office.Core.CommandBarButton, ByRef CancelDefault As Boolean)
+        Private Sub EventCtrl1_Click(ByVal Ctrl As Microsoft.Office.Core.CommandBarButton, ByRef CancelDefault As Boolean) Handles Ctrl1.Click
             m_結果 = True
         End Sub
 
@@ -162,7 +172,7 @@ Namespace Access基準
     Public Class コントロールByName
         Inherits Office基準
 
-        Private Ctrl1 As Microsoft.Office.Core.CommandBarButton
+        Private WithEvents Ctrl1 As Microsoft.Office.Core.CommandBarButton
 
         Private m_結果 As Boolean = False
         Public Sub New(ByVal Office構造 As Office構造)
@@ -192,7 +202,18 @@ Namespace Access基準
             End Try
         End Function
 
-        Private Sub EventCtrl1_Click(ByVal Ctrl As Microsoft.Office.Core.CommandBarButton, ByRef CancelDefault As Boolean)
+        Public Overrides Sub Setup(ByVal Argments As String)
+            Try
+                Dim p_Argments As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPatternSetup)
+                Ctrl1 = App.CommandBars(p_Argments(0)).Controls(p_Argments(1))
+            Catch ex As Exception
+            End Try
+        End Sub
+        Public Overrides Sub Remove(ByVal Argments As String)
+            Ctrl1 = Nothing
+        End Sub
+
+        Private Sub EventCtrl1_Click(ByVal Ctrl As Microsoft.Office.Core.CommandBarButton, ByRef CancelDefault As Boolean) Handles Ctrl1.Click
             m_結果 = True
         End Sub
 
