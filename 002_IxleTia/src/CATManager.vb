@@ -163,7 +163,7 @@ Public Class CATManager
         q.問題滞在時間 = 0
         q.不正解あり = False
         Dalrorio.問題c.Add(q)
-        Dalrorio.問題c.現在の出題順 = Dalrorio.問題c.Count - 1
+        Dalrorio.問題c.現在の出題順 = Dalrorio.問題c.Count
         Return True
     End Function
 

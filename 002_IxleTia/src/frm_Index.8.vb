@@ -452,7 +452,7 @@ Partial Public Class frm_Index
             新しい行.UseItemStyleForSubItems = False
             新しい行.StateImageIndex = If(P.ふせん, 1, 0)
             新しい行.SubItems(0).Name = "ふせん" 'myListView_MouseClickで使う
-            新しい行.SubItems.Add(CStr(P.出題順 + 1))
+            新しい行.SubItems.Add(CStr(P.出題順))
             Dim 習熟度 = 新しい行.SubItems.Add(P.習熟度)
             習熟度.ForeColor = P.習熟度カラー_ForeColor
             習熟度.BackColor = P.習熟度カラー_BackColor

@@ -85,6 +85,10 @@ Partial Public Class frm_スタートメニュー
         SeparatorStaff.Visible = スタッフ専用
         menu研究開発.Visible = 研究開発有効
         ライセンス認証メニューの設定()
+        ' As on the index screen, the study plan, point and ranking links belong to the premium system.
+        llbl学習計画.Visible = psApp.プレミアムシステム有効
+        llblポイントについて.Visible = psApp.プレミアムシステム有効
+        llblランキング.Visible = psApp.プレミアムシステム有効
 
         menuサウンドOFF.Checked = Dalrorio.PersonalSettings.SoundOFF
         menu完成例を表示しない.Checked = 完成例を表示しない
@@ -211,12 +215,6 @@ Partial Public Class frm_スタートメニュー
             MsgBox("科目を選択してください", MsgBoxStyle.Information)
             Exit Sub
         End If
-        ' The installers write each subject's end of use into Subjects.ini.
-        Dim k科目 As 科目 = Dalrorio.科目c.FindBy科目ID(myListView.SelectedItems(0).Text)
-        If k科目 IsNot Nothing AndAlso k科目.利用期限有効 AndAlso k科目.利用期限.HasValue AndAlso k科目.利用期限.Value.Date < Today Then
-            MsgBox("この科目は利用期限が過ぎているため利用できません", MsgBoxStyle.Information)
-            Exit Sub
-        End If
         m_MyDialogResult = DialogResult区分.OK
         Me.Close()
     End Sub
@@ -326,6 +324,63 @@ Partial Public Class frm_スタートメニュー
     End Sub
 
 #Region " ツール "
+    Private Sub menu学習内容を出力_Click(sender As Object, e As EventArgs) Handles menu学習内容を出力.Click
+        ' The installed subjects chosen in the list, one row per question with its subject.
+        Dim 科目IDs = myListView.SelectedItems.Cast(Of ListViewItem).Select(Function(x) x.Text).Where(Function(x) Dalrorio.科目c.FindBy科目ID(x) IsNot Nothing).ToArray
+        If 科目IDs.Length = 0 Then
+            MsgBox("科目を選択してください", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        frm_Index.学習内容をExcel形式出力(科目IDs, False, True)
+    End Sub
+
+    Private Sub llbl学習計画_Click(sender As Object, e As EventArgs) Handles llbl学習計画.Click
+        ' As on the index screen: a study plan needs a course.
+        If psApp.利用者.コースID Is Nothing Then
+            MsgBox(GetResourceString("r170127150220510", "IxleTia.LocalizeResourceString"))
+            Exit Sub
+        End If
+        Dim dlg As New ps学習計画
+        dlg.ShowDialog()
+    End Sub
+
+    Private Sub llblランキング_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles llblランキング.LinkClicked
+        ' As on the index screen, for the subject chosen in the list.
+        If psApp.利用者.コースID Is Nothing Then
+            MsgBox(GetResourceString("r161115173424597", "IxleTia.LocalizeResourceString"))
+            Exit Sub
+        End If
+        If myListView.SelectedItems.Count = 0 Then
+            MsgBox("科目を選択してください", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        Dim dlg As New psランキング(myListView.SelectedItems(0).Text)
+        dlg.ShowDialog()
+    End Sub
+
+    Private Sub llblポイントについて_Click(sender As Object, e As EventArgs) Handles llblポイントについて.Click
+        Dim m As String = GetResourceString("r161115174106249", "IxleTia.LocalizeResourceString") + vbCrLf
+        m += GetResourceString("r161115174129519", "IxleTia.LocalizeResourceString") + vbCrLf
+        m += GetResourceString("r161115174152927", "IxleTia.LocalizeResourceString")
+        MsgBox(m, MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>The culture StartUp sets from the staff key's CultureInfo at the next start (default: none).</summary>
+    Private Sub menuローカライズ_言語を指定する_Click(sender As Object, e As EventArgs) Handles menuローカライズ_言語を指定する.Click
+        Dim リスト = New リストSelecter
+        リスト.listリスト.MultiSelect = False
+        リスト.listリスト.Columns.Clear()
+        リスト.listリスト.Columns.Add("言語", 240, HorizontalAlignment.Left)
+        リスト.lblMsg.Text = "言語を選択してください"
+        For Each カルチャ In GetAllCultuers
+            リスト.listリスト.Items.Add(New ListViewItem(カルチャ.ToString) With {.Tag = カルチャ})
+        Next
+        If リスト.ShowDialog() <> DialogResult.OK OrElse リスト.listリスト.SelectedItems.Count = 0 Then Exit Sub
+        SetRegistry(サブキー区分.CurrentUser_Staff, "CultureInfo", GetCultureName(CType(リスト.listリスト.SelectedItems(0).Tag, カルチャ区分)))
+        m_MyDialogResult = DialogResult区分.ナレロー再起動
+        Me.Close()
+    End Sub
+
     Private Sub btnコンテンツを追加_Click(sender As Object, e As EventArgs) Handles btnコンテンツを追加.Click, btnAddCntents.Click
         Dim frm = New コンテンツ追加
         frm.ShowDialog()
@@ -389,6 +444,11 @@ Partial Public Class frm_スタートメニュー
 
     Private Sub menuインストール履歴_Click(sender As Object, e As EventArgs) Handles menuインストール履歴.Click
         MsgBox(String.Join(vbCrLf, Dalrorio.インストール履歴c.Select(Function(x) x.製品ID & "：" & x.製品名)), MsgBoxStyle.Information, menuインストール履歴.Text)
+    End Sub
+
+    Private Sub menu個人情報同意書_Click(sender As Object, e As EventArgs) Handles menu個人情報同意書.Click
+        Dim dlg As New Agreement_PrivacyPolicy(True)
+        dlg.ShowDialog()
     End Sub
 
     Private Sub menuエラーログ_Click(sender As Object, e As EventArgs) Handles menuエラーログ.Click

@@ -315,7 +315,7 @@ Partial Public Class ps運用ツール
 #Region "コース設定"
 
     Private Sub コース設定_ビルド()
-        lvコース設定_ビルド()
+        lvコース管理者a_ビルド()
         lvコースc_ビルド()
         lvコースc_データバインド()
         自動ロック_バインド()

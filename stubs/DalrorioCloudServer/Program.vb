@@ -19,7 +19,7 @@ Module Program
         Directory.CreateDirectory(args(0))
         Dim text As New TextMessageEncodingBindingElement(MessageVersion.Soap12WSAddressing10, System.Text.Encoding.UTF8)
         text.ReaderQuotas = Xml.XmlDictionaryReaderQuotas.Max
-        Dim http As New HttpTransportBindingElement With {.MaxReceivedMessageSize = Integer.MaxValue, .MaxBufferSize = Integer.MaxValue}
+        Dim http As New HttpTransportBindingElement With {.MaxReceivedMessageSize = Integer.MaxValue, .MaxBufferSize = Integer.MaxValue, .HostNameComparisonMode = HostNameComparisonMode.Exact}
         Dim host As New ServiceHost(GetType(CloudService), New Uri("http://127.0.0.1:18080/DalrorioCloudService"))
         host.AddServiceEndpoint(GetType(CloudService), New CustomBinding(text, http), "")
         host.Description.Behaviors.Add(New 障害を返す)

@@ -15,35 +15,40 @@ Public Class ResourceTests
         Return False
     End Function
 
-    ' Every form in the build is created (its designer applies its .resx there) and shown once.
-    ' A constructor may not fail at all; Show may fail only for reasons other than resources
-    ' (Load handlers that need the running program).
+    ' Whether the form's InitializeComponent makes a ComponentResourceManager (its designer reads a .resx).
+    Private Shared Function ReadsResx(t As Type) As Boolean
+        Dim m = t.GetMethod("InitializeComponent", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly, Nothing, Type.EmptyTypes, Nothing)
+        Dim il = m?.GetMethodBody()?.GetILAsByteArray()
+        If il Is Nothing Then Return False
+        For i = 0 To il.Length - 5
+            If il(i) <> &H73 Then Continue For ' newobj
+            Try
+                If t.Module.ResolveMethod(BitConverter.ToInt32(il, i + 1)).DeclaringType Is GetType(System.ComponentModel.ComponentResourceManager) Then Return True
+            Catch ex As ArgumentException
+            End Try
+        Next
+        Return False
+    End Function
+
+    ' Every form whose designer reads a .resx is created (the designer applies it there); creating it may fail
+    ' only for reasons other than resources (constructors that need the running program: the simulation forms
+    ' need a current question, SimulationTests builds them during one).
     <Fact>
     Public Sub EveryFormInTheBuildOpensWithItsResources()
         Dim failures As New List(Of String)
-        Dim shown = 0
-        For Each t In Program.GetTypes().Where(Function(x) GetType(Form).IsAssignableFrom(x) AndAlso Not x.IsAbstract AndAlso
+        Dim created = 0
+        For Each t In Program.GetTypes().Where(Function(x) GetType(Form).IsAssignableFrom(x) AndAlso Not x.IsAbstract AndAlso ReadsResx(x) AndAlso
                                                    x.GetConstructor(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing, Type.EmptyTypes, Nothing) IsNot Nothing)
-            Dim f As Form
             Try
-                f = CType(Activator.CreateInstance(t, True), Form)
-            Catch ex As Exception
-                failures.Add(t.Name & ": " & If(ex.InnerException, ex).ToString())
-                Continue For
-            End Try
-            Try
-                f.Show()
-                Application.DoEvents()
-                shown += 1
+                CType(Activator.CreateInstance(t, True), Form).Dispose()
+                created += 1
             Catch ex As Exception When IsResourceError(ex)
-                failures.Add(t.Name & ": " & ex.ToString())
+                failures.Add(t.FullName & ": " & If(ex.InnerException, ex).Message)
             Catch ex As Exception
-            Finally
-                f.Dispose()
             End Try
         Next
-        Assert.Empty(failures)
-        Assert.True(shown >= 35, "forms shown: " & shown)
+        Assert.True(failures.Count = 0, String.Join(vbLf, failures))
+        Assert.True(created >= 35, "forms created: " & created)
 
         ' The layout values come from the .resx: a button gets its text and size there.
         Using selecter = CType(Activator.CreateInstance(Program.GetType("IxleTia.リストSelecter"), True), Form)
@@ -53,19 +58,10 @@ Public Class ResourceTests
         End Using
     End Sub
 
-    ' GetResourceString reads IxleTia.LocalizeResourceString; with CommonCode.GetResourceString
-    ' not in the build yet, the same ResourceManager it builds is used.
+    ' GetResourceString reads IxleTia.LocalizeResourceString.
     <Fact>
     Public Sub MessagesReadThroughGetResourceStringHaveTheirText()
-        Dim commonCode = Program.GetType("IxleTia.CommonCode")
-        Dim getString = commonCode?.GetMethod("GetResourceString")
-        Dim read As Func(Of String, String)
-        If getString IsNot Nothing Then
-            read = Function(key) CStr(getString.Invoke(Nothing, New Object() {key, "IxleTia.LocalizeResourceString"}))
-        Else
-            Dim rm As New ResourceManager("IxleTia.LocalizeResourceString", Program)
-            read = Function(key) rm.GetString(key)
-        End If
+        Dim read As Func(Of String, String) = Function(key) IxleTia.CommonCode.GetResourceString(key)
         Assert.Equal("インターネットに接続されている必要があります。接続を確認してから、もう一度お試しください。", read("r161119094251350"))
         ' The study-mode combo is matched back by text, so each mode has its own text.
         Dim modes = {"r161116125850575", "r161116125915517", "r161116125939206", "r161116130014779", "r161116130036936"}.Select(read).ToArray()

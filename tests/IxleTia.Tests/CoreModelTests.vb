@@ -1,6 +1,9 @@
 Imports System.Data
 Imports IxleTia
 
+' The tests share the program's Shared state (current subject, forms on one UI thread): one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The rules of the core model (issue 10): installed subjects from Subjects.ini with the subject
 ''' master, question lookup by ID, mastery up and down, the learning record's columns.

@@ -30,7 +30,7 @@ Public Class PremiumServiceTests
         Assert.Null(Await sc.RunFunc2Async(Of String, String, Integer?)(AddressOf psApp.Service.GetUserIDByLoginIDAsync, id, "nobody"))
     End Function
 
-    ''' <summary>The fault ServiceClientBase.CatchFaultException answers by ending the program.</summary>
+    ''' <summary>The fault code that ServiceClientBase.CatchFaultException matches on (it then ends the program).</summary>
     <Fact>
     Public Sub 違うサービスアカウントはLoginException()
         Dim ex = Assert.Throws(Of FaultException)(Sub() psApp.Service.GetSchool("dalrorio", "wrong", "11001001"))

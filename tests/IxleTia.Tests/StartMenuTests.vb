@@ -67,15 +67,19 @@ Public Class StartMenuTests
     Public Sub StudyDoesNotStartWithoutQuestions()
         StartMenu().Close()
         Dalrorio.科目初期設定("S01")
-        ' The refusal's message box is closed as soon as it opens.
+        ' The refusal's message box (its caption is the message) is read and closed as soon as it opens.
+        Dim shown As String = Nothing
         Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name.Contains("MessageBox")).ToList.ForEach(Sub(f) f.Close())
+        AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name.Contains("MessageBox")).ToList.ForEach(Sub(f)
+                                                                                                                                     shown = f.Text
+                                                                                                                                     f.Close()
+                                                                                                                                 End Sub)
         t.Start()
         Using index As New frm_Index With {.問題より遷移 = True}
             index.Show()
             Handler(index, "btn学習開始_Click")
             Assert.Equal(DialogResult.None, index.DialogResult)
-            Assert.Equal(0, Dalrorio.問題c.Count)
+            Assert.Equal(CommonCode.GetResourceString("r161116132412428", "IxleTia.LocalizeResourceString"), shown)
         End Using
         t.Stop()
     End Sub

@@ -93,7 +93,7 @@ Public Class SimulationTests
             If f.ステージ.スライドc.Count = 0 Then failures.Add(id & ": no slides")
             f.Dispose()
         Next
-        Assert.Empty(failures)
+        Assert.True(failures.Count = 0, String.Join(vbLf, failures))
         Assert.Equal(277, built)
     End Sub
 

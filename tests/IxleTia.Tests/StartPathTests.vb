@@ -11,7 +11,7 @@ Public Class StartPathTests
     <Fact>
     Public Sub UserUploadは利用者を追加し更新しエラーをログに残す()
         Dim sc As New ServiceClientRun
-        Dim id = "12" & Format(sc.RunFunc(Of Integer)(AddressOf psApp.Service.GetMaxSchoolID) + 1, "000") & "001"
+        Dim id = "11" & Format(sc.RunFunc(Of Integer)(AddressOf psApp.Service.GetMaxSchoolID) + 1, "000") & "001"
         sc.RunFunc1(Of スクール, スクール)(AddressOf psApp.Service.AddSchool, New スクール With {.スクールID = id, .スクール名 = "アップロード校"})
         Dim csv = Path.GetTempFileName
         File.WriteAllLines(csv, {"スクールID,ログインID,利用者名,パスワード", id & ",u1,一郎,p1", id & ",u1,一郎改,p2", "nosuch,u9,九郎,p9"})
