@@ -10,8 +10,9 @@ namespace JalteLio.Tests {
     /// <summary>
     /// Runs JalteLio.exe copied into T (the program folder) under mono. HKLM (MONO_REGISTRY_PATH), HKCU and
     /// %APPDATA% (HOME) live in the test's own folder; S is the install source named by HKLM Source.
-    /// Dalrorio.exe and ValraDex.exe are a small recorder: after 1 s it writes its arguments to
-    /// &lt;its name&gt;.args in the working folder, so the file exists at exit only if JalteLio waited.
+    /// Dalrorio.exe, and ValraDex.exe where a test checks the arguments, are a small recorder: after 1 s it
+    /// writes its arguments to &lt;its name&gt;.args in the working folder, so the file exists at exit only if
+    /// JalteLio waited. The hand-on tests use the real ValraDex.exe.
     /// </summary>
     public class JalteLioTests : IDisposable {
         readonly string Root = Path.Combine(Path.GetTempPath(), "JalteLio.Tests." + Guid.NewGuid().ToString("N"));
@@ -39,6 +40,14 @@ namespace JalteLio.Tests {
         string Recorded(string name) {
             var f = Path.Combine(Root, name + ".args");
             return File.Exists(f) ? File.ReadAllText(f) : null;
+        }
+
+        // Copies the real updater's build output into the program folder; returns the repository root.
+        string RealValraDex() {
+            var repo = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../.."));
+            foreach (var f in Directory.GetFiles(Path.Combine(repo, "004_ValraDex/src/bin/Debug/net48")))
+                File.Copy(f, Path.Combine(T, Path.GetFileName(f)), true);
+            return repo;
         }
 
         static void Dc<T>(string path, T value) {
@@ -85,10 +94,7 @@ namespace JalteLio.Tests {
         // The hand-on to the real updater: ValraDex.exe in the program folder installs the test package.
         [Fact]
         public void L2_Install_HandsOnToTheRealValraDex() {
-            var repo = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../.."));
-            var package = Path.Combine(repo, "tests/ValraDex.Tests/Package");
-            foreach (var f in Directory.GetFiles(Path.Combine(repo, "004_ValraDex/src/bin/Debug/net48")))
-                File.Copy(f, Path.Combine(T, Path.GetFileName(f)), true);
+            var package = Path.Combine(RealValraDex(), "tests/ValraDex.Tests/Package");
             File.WriteAllText(Path.Combine(Hklm, "values.xml"), "<values><value name=\"Source\" type=\"string\">" + package + "/</value></values>");
             Run("Install");
             Assert.True(File.Exists(Path.Combine(T, "Subjects.ini")));
@@ -97,8 +103,9 @@ namespace JalteLio.Tests {
 
         [Fact]
         public void L3_Uninstall_RemovesProgramFilesDataFoldersAndKeys() {
-            Recorder(Path.Combine(T, "ValraDex.exe"));
-            foreach (var f in new[] { "Dalrorio.exe", "JalteLio.xml", "QuestionData/q.xml", "CommonData/c.xml", "LearningItems/l.xml", "SyncTime/x.xml" }) {
+            // The real updater runs first and removes what only it installs (ResourceCorrect, CompletionExample).
+            RealValraDex();
+            foreach (var f in new[] { "Dalrorio.exe", "JalteLio.xml", "QuestionData/q.xml", "CommonData/c.xml", "LearningItems/l.xml", "SyncTime/x.xml", "ResourceCorrect/r.xml", "CompletionExample/e.xml" }) {
                 Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(T, f)));
                 File.WriteAllText(Path.Combine(T, f), "");
             }
@@ -106,7 +113,6 @@ namespace JalteLio.Tests {
             var adminData = Path.Combine(Root, "home/.config/Dalrorio/Dalrorio12/DalrorioAdminData");
             Directory.CreateDirectory(adminData);
             Run("Uninstall");
-            Assert.Equal("Uninstall", Recorded("ValraDex.exe"));
             var left = Array.ConvertAll(Directory.GetFiles(T), Path.GetFileName);
             Array.Sort(left);
             Assert.Equal(new[] { "JalteLio.exe", "JalteLio.xml" }, left);
