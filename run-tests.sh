@@ -3,9 +3,9 @@
 # runs every test project under Mono and Xvfb, and prints the closing line "N passed, N failed".
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
-RUNNER=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
+RUNNER_DIR=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48
 RUN=.run
-mkdir -p $RUN
+rm -rf $RUN; mkdir -p $RUN
 if ! dotnet build Dalrorio.sln -clp:ErrorsOnly -nologo > $RUN/build.log 2>&1; then
     cat $RUN/build.log
     echo "build failed"
@@ -21,7 +21,9 @@ source ./services.sh
 passed=0; failed=0
 for dll in tests/*/bin/Debug/net48/*.Tests.dll; do
     name=$(basename "$dll" .dll)
-    xvfb-run -a mono "$RUNNER" "$dll" -noshadow > "$RUN/$name.log" 2>&1
+    # The program folder of the code under test is the runner's folder: a fresh copy per test project and run.
+    mkdir -p "$RUN/$name" && cp -r "$RUNNER_DIR" "$RUN/$name/runner"
+    xvfb-run -a mono "$RUN/$name/runner/xunit.console.exe" "$dll" -noshadow > "$RUN/$name.log" 2>&1
     cat "$RUN/$name.log" | grep -E "\[FAIL\]|Total:" 
     line=$(grep -E "Total: [0-9]+" "$RUN/$name.log" | tail -1)
     if [ -z "$line" ]; then tail -20 "$RUN/$name.log"; failed=$((failed+1)); continue; fi

@@ -14,6 +14,7 @@ Public Class StartMenuTests
 
     ''' <summary>S01 installed (category with the dummy S02), X01 an installed exam, H01 neither installed nor shown.</summary>
     Private Shared Sub LayOut()
+        Directory.CreateDirectory(Dalrorio.GetPath(DalrorioPath.QuestionData)) ' an installed program has it
         File.WriteAllText(Path.Combine(Folder, "Subjects.ini"), "<DataSetSubjects>" &
             "<科目tbl><科目ID>S01</科目ID></科目tbl><科目tbl><科目ID>X01</科目ID></科目tbl></DataSetSubjects>")
         File.WriteAllText(Path.Combine(Folder, "SetupSettings.ini"), "<DataSetSetupSettings>" &
@@ -23,6 +24,7 @@ Public Class StartMenuTests
             "<科目マスター><科目ID>H01</科目ID><科目名>Hidden</科目名></科目マスター>" &
             "<科目カテゴリ><科目カテゴリ区分>0</科目カテゴリ区分><科目ID>S01,S02</科目ID><WindowsOrOffice>true</WindowsOrOffice></科目カテゴリ>" &
             "</DataSetSetupSettings>")
+        Dalrorio.科目マスターc.バインド() ' bound once per program: earlier tests may have bound it already
         Dalrorio.SetRegistry(サブキー区分.CurrentUser_Dalrorio, "NotDisplayWellcomeDalrorio", True)
         Dalrorio.科目モード = 科目モード.すべて
     End Sub
