@@ -103,6 +103,10 @@ Partial Public Class ps運用ツール
         ck過去の試験結果を表示する.Checked = c IsNot Nothing AndAlso c.過去の試験結果を表示する.GetValueOrDefault
         ck試験直後に試験結果を表示しない.Checked = c IsNot Nothing AndAlso c.試験直後に試験結果を表示しない.GetValueOrDefault
         ck目標正答確率を指定する.Checked = c IsNot Nothing AndAlso c.目標正答確率指定有効.GetValueOrDefault
+        ck習熟度をダウンさせる.Checked = c IsNot Nothing AndAlso c.習熟度をダウンさせる.GetValueOrDefault
+        ck習熟度の連続アップを許可する.Checked = c IsNot Nothing AndAlso c.習熟度の連続アップを許可する.GetValueOrDefault
+        ckダミー.Checked = c IsNot Nothing AndAlso c.ダミー.GetValueOrDefault
+        txt登録日c.Text = If(c?.登録日 Is Nothing, "", GetResourceString("r161119155800615", "IxleTia.LocalizeResourceString") & "：" & c.登録日.Value.ToLocalTime)
         If c?.目標正答確率指定値 IsNot Nothing Then TrackBar目標正答確率指定値.Value = Math.Min(95, Math.Max(50, CInt(c.目標正答確率指定値)))
         自動ロック_バインド()
     End Sub

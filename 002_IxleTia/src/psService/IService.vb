@@ -71,14 +71,6 @@ Namespace psService
         <OperationContract> Function GetUsersByLoginIDEnc2Async(NID As String, NPWD As String, SchoolID As String, UserLoginID() As String) As Task(Of 利用者())
         <OperationContract> Sub AddUsers(NID As String, NPWD As String, Users() As 利用者)
         <OperationContract> Function AddUsersAsync(NID As String, NPWD As String, Users() As 利用者) As Task
-        <OperationContract> Sub DeleteUsers(NID As String, NPWD As String, UserID() As Integer)
-        <OperationContract> Function DeleteUsersAsync(NID As String, NPWD As String, UserID() As Integer) As Task
-        <OperationContract> Function Get利用者管理者登録ログ(NID As String, NPWD As String, スクールID As String, 開始日 As Date, 終了日 As Date) As 利用者管理者登録ログ()
-        <OperationContract> Function Get利用者管理者登録ログAsync(NID As String, NPWD As String, スクールID As String, 開始日 As Date, 終了日 As Date) As Task(Of 利用者管理者登録ログ())
-        <OperationContract> Function Get利用者管理者登録ログByスクールID(NID As String, NPWD As String, スクールID() As String, 開始日 As Date, 終了日 As Date) As 利用者管理者登録ログ()
-        <OperationContract> Function Get利用者管理者登録ログByスクールIDAsync(NID As String, NPWD As String, スクールID() As String, 開始日 As Date, 終了日 As Date) As Task(Of 利用者管理者登録ログ())
-        <OperationContract> Function AddRange利用者管理者登録ログ(NID As String, NPWD As String, 利用者管理者登録ログ() As 利用者管理者登録ログ) As 利用者管理者登録ログ()
-        <OperationContract> Function AddRange利用者管理者登録ログAsync(NID As String, NPWD As String, 利用者管理者登録ログ() As 利用者管理者登録ログ) As Task(Of 利用者管理者登録ログ())
         <OperationContract> Function Get利用者科目データ(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As 利用者科目データ()
         <OperationContract> Function Get利用者科目データAsync(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As Task(Of 利用者科目データ())
         <OperationContract> Function Get利用者科目データByコースID(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As 利用者科目データ()
@@ -165,14 +157,10 @@ Namespace psService
         <OperationContract> Function GetクリアByコース利用者ID_科目IDAsync(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As Task(Of クリア())
         <OperationContract> Function GetクリアByUsersID(NID As String, NPWD As String, UsersID() As Integer) As クリア()
         <OperationContract> Function GetクリアByUsersIDAsync(NID As String, NPWD As String, UsersID() As Integer) As Task(Of クリア())
-        <OperationContract> Sub Deleteクリア(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String)
-        <OperationContract> Function DeleteクリアAsync(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As Task
         <OperationContract> Function Getボーナス(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As ボーナス()
         <OperationContract> Function GetボーナスAsync(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As Task(Of ボーナス())
         <OperationContract> Function GetボーナスByコースID(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As ボーナス()
         <OperationContract> Function GetボーナスByコースIDAsync(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As Task(Of ボーナス())
-        <OperationContract> Sub Deleteボーナス(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String)
-        <OperationContract> Function DeleteボーナスAsync(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As Task
         <OperationContract> Function Get学習計画(NID As String, NPWD As String, 利用者ID As Integer) As 学習計画()
         <OperationContract> Function Get学習計画Async(NID As String, NPWD As String, 利用者ID As Integer) As Task(Of 学習計画())
         <OperationContract> Function Get学習計画ByコースID(NID As String, NPWD As String, コースID As Integer) As 学習計画()
@@ -289,16 +277,12 @@ Namespace psService
         <OperationContract> Function GetUserLoginInfoAsync(NID As String, NPWD As String, SchoolID As String, LoginID As String) As Task(Of UserLoginInfo)
         <OperationContract> Function GetAdministratorLoginInfo(NID As String, NPWD As String, SchoolID As String, LoginID As String) As AdministratorLoginInfo
         <OperationContract> Function GetAdministratorLoginInfoAsync(NID As String, NPWD As String, SchoolID As String, LoginID As String) As Task(Of AdministratorLoginInfo)
-        <OperationContract> Function GetOperatorToolData(NID As String, NPWD As String, SchoolID As Integer) As OperatorToolData
-        <OperationContract> Function GetOperatorToolDataAsync(NID As String, NPWD As String, SchoolID As Integer) As Task(Of OperatorToolData)
         <OperationContract> Sub DeleteSchools(NID As String, NPWD As String, SchoolID() As String)
         <OperationContract> Function DeleteSchoolsAsync(NID As String, NPWD As String, SchoolID() As String) As Task
         <OperationContract> Function GetYearsBySchoolID(NID As String, NPWD As String, SchoolID As String) As 年度()
         <OperationContract> Function GetYearsBySchoolIDAsync(NID As String, NPWD As String, SchoolID As String) As Task(Of 年度())
         <OperationContract> Function GetYearByYear(NID As String, NPWD As String, SchoolID As String, Year As Integer) As 年度
         <OperationContract> Function GetYearByYearAsync(NID As String, NPWD As String, SchoolID As String, Year As Integer) As Task(Of 年度)
-        <OperationContract> Sub UpdateYear(NID As String, NPWD As String, Year As 年度)
-        <OperationContract> Function UpdateYearAsync(NID As String, NPWD As String, Year As 年度) As Task
         <OperationContract> Function AddYear(NID As String, NPWD As String, Year As 年度) As 年度
         <OperationContract> Function AddYearAsync(NID As String, NPWD As String, Year As 年度) As Task(Of 年度)
         <OperationContract> Sub DeleteYears(NID As String, NPWD As String, YearID() As Integer)
@@ -309,8 +293,6 @@ Namespace psService
         <OperationContract> Function GetDepartmentsAsync(NID As String, NPWD As String, SchoolID As String) As Task(Of 学部())
         <OperationContract> Sub AddDepartment(NID As String, NPWD As String, Department As 学部)
         <OperationContract> Function AddDepartmentAsync(NID As String, NPWD As String, Department As 学部) As Task
-        <OperationContract> Function AddDepartmentReturn(NID As String, NPWD As String, Department As 学部) As 学部
-        <OperationContract> Function AddDepartmentReturnAsync(NID As String, NPWD As String, Department As 学部) As Task(Of 学部)
         <OperationContract> Sub DeleteDepartments(NID As String, NPWD As String, DepartmentID() As Integer)
         <OperationContract> Function DeleteDepartmentsAsync(NID As String, NPWD As String, DepartmentID() As Integer) As Task
         <OperationContract> Function GetSubject(NID As String, NPWD As String, SubjectID As String) As 科目
@@ -341,12 +323,8 @@ Namespace psService
         <OperationContract> Function GetCoursesAsync(NID As String, NPWD As String) As Task(Of コース())
         <OperationContract> Function GetCourseByCourseID(NID As String, NPWD As String, CourseID As Integer) As コース
         <OperationContract> Function GetCourseByCourseIDAsync(NID As String, NPWD As String, CourseID As Integer) As Task(Of コース)
-        <OperationContract> Sub UpdateCourse(NID As String, NPWD As String, Course As コース)
-        <OperationContract> Function UpdateCourseAsync(NID As String, NPWD As String, Course As コース) As Task
         <OperationContract> Sub AddCourse(NID As String, NPWD As String, Course As コース)
         <OperationContract> Function AddCourseAsync(NID As String, NPWD As String, Course As コース) As Task
-        <OperationContract> Sub DeleteCourses(NID As String, NPWD As String, CourseID() As Integer)
-        <OperationContract> Function DeleteCoursesAsync(NID As String, NPWD As String, CourseID() As Integer) As Task
         <OperationContract> Function GetMailMessages(NID As String, NPWD As String) As メールメッセージ()
         <OperationContract> Function GetMailMessagesAsync(NID As String, NPWD As String) As Task(Of メールメッセージ())
         <OperationContract> Function GetMailMessage(NID As String, NPWD As String, MailMessageID As String) As メールメッセージ
@@ -423,8 +401,6 @@ Namespace psService
         <OperationContract> Function AddAdministratorAsync(NID As String, NPWD As String, Administrator As 管理者) As Task
         <OperationContract> Sub AddAdministrators(NID As String, NPWD As String, Administrators() As 管理者)
         <OperationContract> Function AddAdministratorsAsync(NID As String, NPWD As String, Administrators() As 管理者) As Task
-        <OperationContract> Sub DeleteAdministrators(NID As String, NPWD As String, AdministratorID() As Integer)
-        <OperationContract> Function DeleteAdministratorsAsync(NID As String, NPWD As String, AdministratorID() As Integer) As Task
         <OperationContract> Sub AddCourseAdministrator(NID As String, NPWD As String, CourseAdministrator As コース管理者)
         <OperationContract> Function AddCourseAdministratorAsync(NID As String, NPWD As String, CourseAdministrator As コース管理者) As Task
         <OperationContract> Function GetUsersBySchoolID_RegistrationDate(NID As String, NPWD As String, SchoolID() As String, StartDate As Date, EndDate As Date) As 利用者()
@@ -435,8 +411,6 @@ Namespace psService
         <OperationContract> Function GetUsersByUserIDAsync(NID As String, NPWD As String, UserID() As Integer) As Task(Of 利用者())
         <OperationContract> Function GetUsersByCondition(NID As String, NPWD As String, SchoolID As String, Condition As UserCondition) As 利用者()
         <OperationContract> Function GetUsersByConditionAsync(NID As String, NPWD As String, SchoolID As String, Condition As UserCondition) As Task(Of 利用者())
-        <OperationContract> Function GetUsersByCondition2(NID As String, NPWD As String, SchoolID As String, Condition As UserCondition2) As 利用者()
-        <OperationContract> Function GetUsersByCondition2Async(NID As String, NPWD As String, SchoolID As String, Condition As UserCondition2) As Task(Of 利用者())
         <OperationContract> Function GetUsersByConditionIsNotBelongToTheCourse(NID As String, NPWD As String, SchoolID As String, CourseID As Integer, Condition As UserCondition) As 利用者()
         <OperationContract> Function GetUsersByConditionIsNotBelongToTheCourseAsync(NID As String, NPWD As String, SchoolID As String, CourseID As Integer, Condition As UserCondition) As Task(Of 利用者())
         <OperationContract> Function GetUsersByCourseIDc(NID As String, NPWD As String, CourseIDc() As Integer) As 利用者()
@@ -447,8 +421,6 @@ Namespace psService
         <OperationContract> Function GetUserIDAndLoginIDBySchoolIDAsync(NID As String, NPWD As String, SchoolID As String) As Task(Of System.Collections.Generic.Dictionary(Of Integer, String))
         <OperationContract> Function GetCountUsers(NID As String, NPWD As String, SchoolID As String, Condition As UserCondition) As Integer
         <OperationContract> Function GetCountUsersAsync(NID As String, NPWD As String, SchoolID As String, Condition As UserCondition) As Task(Of Integer)
-        <OperationContract> Function GetCountUsers2(NID As String, NPWD As String, SchoolID As String, Condition As UserCondition2) As Integer
-        <OperationContract> Function GetCountUsers2Async(NID As String, NPWD As String, SchoolID As String, Condition As UserCondition2) As Task(Of Integer)
         <OperationContract> Function GetCountUsersDyCourseIDc(NID As String, NPWD As String, CourseIDc() As Integer) As System.Collections.Generic.Dictionary(Of Integer, Integer)
         <OperationContract> Function GetCountUsersDyCourseIDcAsync(NID As String, NPWD As String, CourseIDc() As Integer) As Task(Of System.Collections.Generic.Dictionary(Of Integer, Integer))
         <OperationContract> Function GetCountUsersIsNotBelongToTheCourse(NID As String, NPWD As String, SchoolID As String, CourseID As Integer, Condition As UserCondition) As Integer
