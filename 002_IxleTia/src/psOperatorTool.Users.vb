@@ -254,6 +254,7 @@ Partial Public Class ps運用ツール
             ヘッダー_バインド()
             Return True
         Catch ex As Exception
+            Console.WriteLine("DEBUG " & ex.ToString)
             MsgBox(ex.Message, MsgBoxStyle.Information)
             Return False
         End Try

@@ -195,6 +195,7 @@ Partial Public Class ps運用ツール
                 管理者.管理者パスワード = If(psApp.スクール.管理者本人がパスワードを設定する, "", パスワード生成(8))
                 管理者.管理者メールアドレス1 = ""
                 管理者.管理者メールアドレス2 = ""
+                管理者.登録日 = Date.UtcNow
 
 
                 ' The fourth column holds hyphen-separated course IDs, e.g. "2001-2002" gives

@@ -12,6 +12,7 @@ Namespace psService
         Public Sub New(ByVal endpointConfigurationName As String)
             MyBase.New(endpointConfigurationName)
             Endpoint.Behaviors.Add(New TaskOperationBehavior)
+            Endpoint.Behaviors.Add(New NoSynchronizationContextBehavior)
         End Sub
 
         Public Function Addダイレクトリンクログ(ByVal NID As String, ByVal NPWD As String, ByVal ダイレクトリンクログ As ダイレクトリンクログ) As ダイレクトリンクログ Implements IxleTia.psService.IService.Addダイレクトリンクログ

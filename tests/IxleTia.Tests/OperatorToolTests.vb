@@ -1,0 +1,286 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports IxleTia
+Imports IxleTia.psService
+
+''' <summary>
+''' Issue 21: ps運用ツール, logged in as a new school's main operator, through its own handlers against
+''' the premium replacement (services.sh); each result is read back from the service.
+''' </summary>
+<Collection("ProductFolder")>
+Public Class OperatorToolTests
+
+    Private Shared ReadOnly sc As New ServiceClientRun
+    Shared Sub New()
+        System.Net.ServicePointManager.DefaultConnectionLimit = 50
+    End Sub
+
+    ''' <summary>A new school (subjects S01 and the exam X01) with the courses A組 and B組, as its main operator.</summary>
+    Private Shared Function School(Optional ByVal 設定 As Action(Of スクール) = Nothing) As スクール
+        File.WriteAllText(Path.Combine(Dalrorio.GetPath(DalrorioPath.ProductFolder), "SetupSettings.ini"), "<DataSetSetupSettings>" &
+            "<科目マスター><科目ID>S01</科目ID><科目名>Windows</科目名></科目マスター>" &
+            "<科目マスター><科目ID>X01</科目ID><科目名>Exam</科目名><試験>true</試験></科目マスター></DataSetSetupSettings>")
+        Dalrorio.科目マスターc.バインド()
+        Dim s As New スクール With {.スクールID = "11" & Format(sc.RunFunc(Of Integer)(AddressOf psApp.Service.GetMaxSchoolID) + 1, "000") & "001",
+            .スクール名 = "運用テスト校", .メイン運用者名 = "運用", .メイン運用者パスワード = "pw", .スクール科目 = "S01,X01",
+            .利用期限継続有効 = True, .利用者管理者登録履歴有効 = True, .利用者本人がパスワードを設定する = False}
+        設定?.Invoke(s)
+        sc.RunFunc1(Of スクール, スクール)(AddressOf psApp.Service.AddSchool, s)
+        For Each n In {"A組", "B組"}
+            sc.RunFunc1(Of コース, コース)(AddressOf psApp.Service.AddCourseReturn, New コース With {.スクールID = s.スクールID, .コース名 = n})
+        Next
+        psApp.スクール = s
+        psApp.ログイン区分 = ログイン区分.メイン運用者
+        Return s
+    End Function
+
+    Private Shared Function Tool() As ps運用ツール
+        Dim f As New ps運用ツール
+        f.Show()
+        Return f
+    End Function
+
+    ''' <summary>A control of a form (its WithEvents property).</summary>
+    Private Shared Function Field(Of T)(f As Form, name As String) As T
+        Return DirectCast(f.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), T)
+    End Function
+
+    Private Shared Function Run(f As ps運用ツール, name As String, ParamArray args() As Object) As Object
+        Return GetType(ps運用ツール).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, If(args.Length = 0, {Nothing, EventArgs.Empty}, args))
+    End Function
+
+    Private Shared Function Upload(f As ps運用ツール, ParamArray rows()() As String) As Boolean
+        Return Run(f, "利用者アップロード", rows.ToList, False)
+    End Function
+
+    ''' <summary>Selects the rows (by ID or by the second column); the list's tab is shown first, as a user sees it.</summary>
+    Private Shared Sub SelectItems(lv As ListView, ParamArray texts() As String)
+        Dim tab = lv.Parent
+        While tab IsNot Nothing AndAlso Not TypeOf tab Is TabPage
+            tab = tab.Parent
+        End While
+        If tab IsNot Nothing Then DirectCast(tab.Parent, TabControl).SelectedTab = tab
+        For Each item As ListViewItem In lv.Items
+            item.Selected = texts.Contains(item.Text) OrElse texts.Contains(item.SubItems(1).Text)
+        Next
+    End Sub
+
+    Private Shared Function Users(s As スクール) As 利用者()
+        Return sc.RunFunc1(Of String, 利用者())(AddressOf psApp.Service.GetUsersBySchoolID, s.スクールID).OrderBy(Function(x) x.利用者ログインID).ToArray
+    End Function
+
+    Private Shared Function Course(s As スクール, name As String) As コース
+        Return sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, s.スクールID).FirstOrDefault(Function(x) x.コース名 = name)
+    End Function
+
+    ''' <summary>
+    ''' Runs 処理 answering what it opens: a message box gets OK (its text is kept), ps選択 its item
+    ''' 選択 and OK, an input box the text 入力.
+    ''' </summary>
+    Private Shared Function Dialogs(処理 As Action, Optional 選択 As String = Nothing, Optional 入力 As String = Nothing) As List(Of String)
+        Dim shown As New List(Of String)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each d In Application.OpenForms.Cast(Of Form).ToList
+                                   If TypeOf d Is ps選択 Then
+                                       SelectItems(Field(Of ListView)(d, "lv選択"), 選択)
+                                       Field(Of Button)(d, "btnOK").PerformClick()
+                                   ElseIf d.GetType.Name.Contains("MessageBox") Then ' Mono's MessageBoxForm
+                                       shown.Add(d.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(d))
+                                       Dim buttons As Button() = d.GetType.GetField("buttons", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(d)
+                                       buttons.First(Function(b) b IsNot Nothing AndAlso b.Text = "OK").PerformClick()
+                                   ElseIf d.GetType Is GetType(Form) AndAlso d.Controls.OfType(Of TextBox).Any Then ' Mono's InputBox
+                                       d.Controls.OfType(Of TextBox).First.Text = 入力
+                                       d.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            処理()
+        Finally
+            t.Stop()
+        End Try
+        Return shown
+    End Function
+
+    <Fact>
+    Public Sub 利用者をCSVの行で登録しサービスから読み戻す()
+        Dim s = School()
+        Using f = Tool()
+            Dim a = Course(s, "A組")
+            Assert.True(Upload(f, {"u1", "一郎", CStr(a.コースID), "文学部"}, {"u2", "二郎"}, {"u1", "重複"}))
+            Dim u = Users(s)
+            Assert.Equal({"u1", "u2"}, u.Select(Function(x) x.利用者ログインID))
+            Assert.Equal({"一郎", "二郎"}, u.Select(Function(x) x.利用者名))
+            Assert.Equal(a.コースID, u(0).コースID)
+            Assert.Equal("文学部", u(0).学部名)
+            Assert.Equal(8, u(1).利用者パスワード.Length)
+            Assert.Equal(2, Field(Of ListView)(f, "lv利用者u").Items.Count)
+            Dim ログ = sc.RunFunc3(Of String, Date, Date, 利用者管理者登録ログ())(AddressOf psApp.Service.Get利用者管理者登録ログ, s.スクールID, Today.AddDays(-1), Today.AddDays(2))
+            Assert.Equal({"u1", "u2"}, ログ.Select(Function(x) x.利用者管理者ログインID).OrderBy(Function(x) x))
+            ' a course the school does not have stops the whole upload
+            Assert.Contains("コースIDが不適切です：999", Dialogs(Sub() Assert.False(Upload(f, {"u3", "三郎", "999"}))))
+            Assert.Equal(2, Users(s).Length)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 今年度の利用者登録可能数を超える登録は断られる()
+        School(Sub(x) x.年度開始日 = New Date(2000, 4, 1))
+        Using f = Tool()
+            Dim 年 = If(Today.Month >= 4, Today.Year, Today.Year - 1)
+            GetType(ps運用ツール).GetField("_年度c", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, {New 年度 With {.年 = 年, .利用者登録最大数 = 3, .利用者登録数 = 2}})
+            Dim shown = Dialogs(Sub() Assert.False(Upload(f, {"u1", "一郎"}, {"u2", "二郎"})))
+            Assert.Contains("利用者登録可能数を超えています（登録：2、可能数：1）", shown)
+            Assert.Empty(Users(psApp.スクール))
+            Assert.True(Upload(f, {"u1", "一郎"}))
+            Assert.Equal("利用者登録可能数：0", Field(Of Label)(f, "lbl利用者登録可能数").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 利用者を変更し使われているログインIDには変えない()
+        Dim s = School()
+        Using f = Tool()
+            Upload(f, {"u1", "一郎"}, {"u2", "二郎"})
+            SelectItems(Field(Of ListView)(f, "lv利用者u"), "u1")
+            Field(Of TextBox)(f, "txt利用者名u").Text = "一郎改"
+            Field(Of ComboBox)(f, "cmb利用者コース").SelectedValue = CType(Course(s, "B組").コースID, Integer?)
+            Run(f, "btn更新u_Click")
+            Assert.Equal("一郎改", Users(s)(0).利用者名)
+            Assert.Equal(Course(s, "B組").コースID, Users(s)(0).コースID)
+
+            Field(Of TextBox)(f, "txt利用者ログインIDu").Text = "u2"
+            Assert.Single(Dialogs(Sub() Run(f, "btn更新u_Click")))
+            Assert.Equal({"u1", "u2"}, Users(s).Select(Function(x) x.利用者ログインID))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 利用者をコースに登録し取り消す()
+        Dim s = School()
+        Using f = Tool()
+            Upload(f, {"u1", "一郎"})
+            SelectItems(Field(Of ListView)(f, "lv利用者u"), "u1")
+            Dialogs(Sub() Run(f, "menuコースを登録u_Click"), 選択:="B組")
+            Assert.Equal(Course(s, "B組").コースID, Users(s)(0).コースID)
+            SelectItems(Field(Of ListView)(f, "lvコースc"), "B組")
+            Assert.Equal({"u1"}, Field(Of ListView)(f, "lv利用者c").Items.Cast(Of ListViewItem).Select(Function(x) x.SubItems(1).Text))
+
+            SelectItems(Field(Of ListView)(f, "lv利用者u"), "u1")
+            Dialogs(Sub() Run(f, "menuコースを取消u_Click"))
+            Assert.Null(Users(s)(0).コースID)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 絞り込みとページ送り()
+        School()
+        Using f = Tool()
+            Upload(f, Enumerable.Range(1, 120).Select(Function(i) {"p" & Format(i, "000"), "名" & i}).ToArray)
+            Dim lv = Field(Of ListView)(f, "lv利用者u")
+            Assert.Equal(2, Field(Of ComboBox)(f, "cmbFilter").Items.Count)
+            Assert.Equal(100, lv.Items.Count)
+            Run(f, "btnFilterNext_Click")
+            Assert.Equal("p101", lv.Items(0).SubItems(1).Text)
+            Assert.Equal(20, lv.Items.Count)
+            Field(Of TextBox)(f, "txtFilterログインID").Text = "p11"
+            Run(f, "btnFilter_Click")
+            Assert.Equal(10, lv.Items.Count)
+            Assert.Equal("1 - 10 / 10", Field(Of ComboBox)(f, "cmbFilter").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 試験をロックし解除する()
+        Dim s = School()
+        Using f = Tool()
+            SelectItems(Field(Of ListView)(f, "lvコースc"), "A組")
+            Dim lv試験 = Field(Of ListView)(f, "lv試験")
+            Assert.Contains("試験を選択してください。", Dialogs(Sub() Run(f, "btn試験のロックと解除_Click")))
+            SelectItems(lv試験, "X01")
+            Run(f, "btn試験のロックと解除_Click")
+            Assert.True(Course(s, "A組").psTestUnlocksObject.IsUnlocked("X01", Date.UtcNow))
+            Assert.Equal("解除中", lv試験.Items(0).SubItems(2).Text)
+            Run(f, "btn試験のロックと解除_Click")
+            Assert.False(Course(s, "A組").psTestUnlocksObject.IsUnlocked("X01", Date.UtcNow))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 利用者を削除する()
+        Dim s = School()
+        Using f = Tool()
+            Upload(f, {"u1", "一郎"}, {"u2", "二郎"}, {"u3", "三郎"})
+            SelectItems(Field(Of ListView)(f, "lv利用者u"), "u2")
+            Dialogs(Sub() Run(f, "btn削除u_Click"))
+            Assert.Equal({"u1", "u3"}, Users(s).Select(Function(x) x.利用者ログインID))
+            Dialogs(Sub() Run(f, "menuすべて削除u_Click"))
+            Assert.Empty(Users(s))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 利用期限継続は登録日を一年進め継続のログを残す()
+        Dim s = School()
+        Using f = Tool()
+            Upload(f, {"u1", "一郎"})
+            Dim 登録日 = Users(s)(0).登録日.Value
+            SelectItems(Field(Of ListView)(f, "lv利用者u"), "u1")
+            s.利用期限継続有効 = False
+            Assert.Contains("このスクールでは利用期限継続を利用できません。", Dialogs(Sub() Run(f, "menu利用期限継続u_Click")))
+            s.利用期限継続有効 = True
+            Dialogs(Sub() Run(f, "menu利用期限継続u_Click"))
+            Assert.Equal(登録日.AddDays(365), Users(s)(0).登録日.Value)
+            Dim ログ = sc.RunFunc3(Of String, Date, Date, 利用者管理者登録ログ())(AddressOf psApp.Service.Get利用者管理者登録ログ, s.スクールID, Today.AddDays(-1), Today.AddDays(2))
+            Assert.Equal(登録日.AddDays(365), ログ.Single(Function(x) x.継続.GetValueOrDefault).継続後登録日.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub コースを登録し設定を更新して削除する()
+        Dim s = School()
+        Using f = Tool()
+            Dialogs(Sub() Run(f, "btn新規c_Click"), 入力:="C組")
+            Dim c = Course(s, "C組")
+            Assert.Equal("S01,X01", c.コース科目)
+            Upload(f, {"u1", "一郎", CStr(c.コースID)})
+            SelectItems(Field(Of ListView)(f, "lvコースc"), "C組")
+            Field(Of CheckBox)(f, "ck過去の試験結果を表示する").Checked = True
+            Run(f, "btn更新c_Click")
+            Assert.True(Course(s, "C組").過去の試験結果を表示する)
+
+            Dialogs(Sub() Run(f, "btn削除c_Click"))
+            Assert.Null(Course(s, "C組"))
+            Assert.Null(Users(s)(0).コースID)
+            Assert.Equal(2, Field(Of ListView)(f, "lvコースc").Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub スクール情報を更新しメイン運用者のパスワードをリセットする()
+        Dim s = School()
+        Using f = Tool()
+            Field(Of TextBox)(f, "txtスクール名").Text = "改名校"
+            Run(f, "btn更新s_Click")
+            Assert.Equal("改名校", sc.RunFunc1(Of String, スクール)(AddressOf psApp.Service.GetSchool, s.スクールID).スクール名)
+            Dialogs(Sub() Run(f, "btnメイン運用者パスワードリセット_Click"))
+            Assert.Equal("", sc.RunFunc1(Of String, スクール)(AddressOf psApp.Service.GetSchool, s.スクールID).メイン運用者パスワード)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 管理者を削除するとコースの担当も消える()
+        Dim s = School()
+        Dim admin = sc.RunFunc1(Of 管理者, 管理者)(AddressOf psApp.Service.AddAdministratorReturn, New 管理者 With {.スクールID = s.スクールID, .登録日 = Date.UtcNow, .管理者ログインID = "t1", .管理者名 = "先生", .管理者区分 = 0})
+        sc.RunFunc1(Of コース管理者, コース管理者)(AddressOf psApp.Service.AddCourseAdministratorReturn, New コース管理者 With {.管理者ID = admin.管理者ID, .コースID = Course(s, "A組").コースID})
+        Using f = Tool()
+            SelectItems(Field(Of ListView)(f, "lv管理者a"), CStr(admin.管理者ID))
+            Dialogs(Sub() Run(f, "btn削除a_Click"))
+            Assert.Null(sc.RunFunc1(Of Integer, 管理者)(AddressOf psApp.Service.GetAdministratorByAdminID, admin.管理者ID))
+            Assert.Empty(sc.RunFunc1(Of String, コース管理者())(AddressOf psApp.Service.GetCourseAdministratorsBySchoolID, s.スクールID))
+        End Using
+    End Sub
+
+End Class
