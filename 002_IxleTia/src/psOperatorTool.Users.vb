@@ -96,7 +96,7 @@ Partial Public Class ps運用ツール
         For Each u In If(_利用者c, {})
             Dim item As New ListViewItem(CStr(u.利用者ID))
             item.SubItems.AddRange({u.利用者ログインID, u.利用者名, u.学部名, psApp.コースc.FirstOrDefault(Function(x) u.コースID.Equals(x.コースID))?.コース名,
-                                    If(u.登録日.HasValue, CStr(u.登録日.Value.ToLocalTime), "")})
+                                    If(u.登録日.HasValue, CStr(u.登録日.Value.ToLocalTime), "")}.Select(Function(x) If(x, "")).ToArray)
             lv利用者u.Items.Add(item)
         Next
         利用者詳細_データバインド()
@@ -254,7 +254,6 @@ Partial Public Class ps運用ツール
             ヘッダー_バインド()
             Return True
         Catch ex As Exception
-            Console.WriteLine("DEBUG " & ex.ToString)
             MsgBox(ex.Message, MsgBoxStyle.Information)
             Return False
         End Try
