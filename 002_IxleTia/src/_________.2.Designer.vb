@@ -233,7 +233,7 @@ Partial Class アップデートと同期
         'cmbフィルタコンテナ名
         '
         Me.cmbフィルタコンテナ名.FormattingEnabled = True
-        Me.cmbフィルタコンテナ名.Items.AddRange(New Object() {"== コンテナ名 ==", "commondata", "demo", "guide", "instruction", "lerningitems", "programfiles", "resource", "simulation"})
+        Me.cmbフィルタコンテナ名.Items.AddRange(New Object() {"== コンテナ名 ==", "commondata", "demo", "guide", "instruction", "learningitems", "programfiles", "resource", "simulation"})
         Me.cmbフィルタコンテナ名.Location = New System.Drawing.Point(435, 61)
         Me.cmbフィルタコンテナ名.Name = "cmbフィルタコンテナ名"
         Me.cmbフィルタコンテナ名.Size = New System.Drawing.Size(110, 20)
