@@ -280,7 +280,7 @@ Partial Public Class CommonCode
     Public Shared Sub プログラムを実行(ByVal Path As String, Optional ByVal CmdArgs As String = "", Optional ByVal IsWaitForExit As Boolean = True)
 
         Dim proc As New System.Diagnostics.Process()
-        proc.StartInfo.FileName = Path
+        proc.StartInfo.FileName = Path.Replace("\"c, IO.Path.DirectorySeparatorChar) ' under Mono the started program finds the DLLs beside it
         If CmdArgs <> "" Then
             proc.StartInfo.Arguments = CmdArgs
         End If

@@ -521,6 +521,7 @@ Module UpdateSystemModule
         Get
             If m_Service Is Nothing OrElse m_Service.State <> ServiceModel.CommunicationState.Opened Then
                 m_Service = New DalrorioCloudService.DalrorioCloudServiceClient("BasicHttpBinding_IDalrorioCloudService")
+                m_Service.Endpoint.Behaviors.Add(New DalrorioCloudService.SynchronizationContextBehavior) ' under Mono no request waits on the WaitingForm thread's context
             End If
             Return m_Service
         End Get
@@ -709,7 +710,7 @@ Module UpdateSystemModule
         Try
             Dim psi As New Process()
 
-            psi.StartInfo.FileName = Path
+            psi.StartInfo.FileName = Path.Replace("\"c, IO.Path.DirectorySeparatorChar) ' under Mono the started program finds the DLLs beside it
 
             If CmdArgs <> "" Then
                 psi.StartInfo.Arguments = CmdArgs
