@@ -1,4 +1,4 @@
-Imports System.IO
+﻿Imports System.IO
 
 ''' <summary>
 ''' The question screen's moves through the run (next, previous, jump, related, reset, end), its
@@ -184,6 +184,17 @@ Partial Public Class frm_問題
             End Try
         End If
         次の画面遷移区分 = 画面遷移区分.メインメニュー_問題より
+        If Dalrorio.学習.学習モード = 学習モード区分.CATモード Then
+            CAT試験を終える()
+        Else
+            Close()
+        End If
+    End Sub
+
+    ''' <summary>A CAT exam sends its CAT log; a finished one goes on to the next Office区分 (frm_CAT試験継続) while one is left.</summary>
+    Private Async Sub CAT試験を終える()
+        Await Dalrorio.CATManager.CATログを送信する(Dalrorio.学習.試験終了区分)
+        If Dalrorio.学習.試験終了区分 <> 試験終了区分.中断 AndAlso Dalrorio.CATManager.次のOffice区分がある Then 次の画面遷移区分 = 画面遷移区分.試験継続
         Close()
     End Sub
 

@@ -215,14 +215,6 @@ Namespace psService
         <OperationContract> Function UpdateRange学習計画タスクテンプレートAsync(NID As String, NPWD As String, 学習計画タスクテンプレート() As 学習計画タスクテンプレート) As Task
         <OperationContract> Sub DeleteRange学習計画タスクテンプレート(NID As String, NPWD As String, 学習計画タスクテンプレートcID() As Integer)
         <OperationContract> Function DeleteRange学習計画タスクテンプレートAsync(NID As String, NPWD As String, 学習計画タスクテンプレートcID() As Integer) As Task
-        <OperationContract> Function GetCAT環境設定(NID As String, NPWD As String, スクールID As String, コースID As Integer?) As CAT環境設定
-        <OperationContract> Function GetCAT環境設定Async(NID As String, NPWD As String, スクールID As String, コースID As Integer?) As Task(Of CAT環境設定)
-        <OperationContract> Function GetCAT環境設定All(NID As String, NPWD As String) As CAT環境設定()
-        <OperationContract> Function GetCAT環境設定AllAsync(NID As String, NPWD As String) As Task(Of CAT環境設定())
-        <OperationContract> Sub UpdateCAT環境設定(NID As String, NPWD As String, CAT環境設定 As CAT環境設定)
-        <OperationContract> Function UpdateCAT環境設定Async(NID As String, NPWD As String, CAT環境設定 As CAT環境設定) As Task
-        <OperationContract> Function AddCAT環境設定(NID As String, NPWD As String, CAT環境設定 As CAT環境設定) As CAT環境設定
-        <OperationContract> Function AddCAT環境設定Async(NID As String, NPWD As String, CAT環境設定 As CAT環境設定) As Task(Of CAT環境設定)
         <OperationContract> Sub DeleteCAT環境設定(NID As String, NPWD As String, CAT環境設定 As CAT環境設定)
         <OperationContract> Function DeleteCAT環境設定Async(NID As String, NPWD As String, CAT環境設定 As CAT環境設定) As Task
         <OperationContract> Sub DeleteRangeCAT環境設定(NID As String, NPWD As String, CAT環境設定() As CAT環境設定)
@@ -253,38 +245,14 @@ Namespace psService
         <OperationContract> Function GetCATログForCATログ分析ByスクールID_削除Async(NID As String, NPWD As String, 科目ID As String, スクールID As String, Skip As Integer, Take As Integer) As Task(Of CATログ())
         <OperationContract> Function GetCATログForCATログ分析By集計単位_削除(NID As String, NPWD As String, 科目ID As String, スクールID As String, 集計単位1 As String, 集計単位2 As String, Skip As Integer, Take As Integer) As CATログ()
         <OperationContract> Function GetCATログForCATログ分析By集計単位_削除Async(NID As String, NPWD As String, 科目ID As String, スクールID As String, 集計単位1 As String, 集計単位2 As String, Skip As Integer, Take As Integer) As Task(Of CATログ())
-        <OperationContract> Function GetスクールForCATログ分析(NID As String, NPWD As String, 科目ID As String) As スクール()
-        <OperationContract> Function GetスクールForCATログ分析Async(NID As String, NPWD As String, 科目ID As String) As Task(Of スクール())
         <OperationContract> Function GetCATログForCAT可視化ツール_期間指定なし(NID As String, NPWD As String, 科目ID As String, コースID() As Integer, Skip As Integer, Take As Integer) As CATログ()
         <OperationContract> Function GetCATログForCAT可視化ツール_期間指定なしAsync(NID As String, NPWD As String, 科目ID As String, コースID() As Integer, Skip As Integer, Take As Integer) As Task(Of CATログ())
-        <OperationContract> Function GetCATログForCAT可視化ツール(NID As String, NPWD As String, 科目ID As String, コースID() As Integer, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As CATログ()
-        <OperationContract> Function GetCATログForCAT可視化ツールAsync(NID As String, NPWD As String, 科目ID As String, コースID() As Integer, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As Task(Of CATログ())
-        <OperationContract> Function GetCATログForCAT可視化ツールByスクールID(NID As String, NPWD As String, 科目ID As String, スクールID As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As CATログ()
-        <OperationContract> Function GetCATログForCAT可視化ツールByスクールIDAsync(NID As String, NPWD As String, 科目ID As String, スクールID As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As Task(Of CATログ())
-        <OperationContract> Function GetCATログForCAT可視化ツールBy集計単位(NID As String, NPWD As String, 科目ID As String, スクールID As String, 集計単位1 As String, 集計単位2 As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As CATログ()
-        <OperationContract> Function GetCATログForCAT可視化ツールBy集計単位Async(NID As String, NPWD As String, 科目ID As String, スクールID As String, 集計単位1 As String, 集計単位2 As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As Task(Of CATログ())
-        <OperationContract> Function GetCATログForサマリーByスクールID(NID As String, NPWD As String, 科目ID As String, スクールID As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As CATログ()
-        <OperationContract> Function GetCATログForサマリーByスクールIDAsync(NID As String, NPWD As String, 科目ID As String, スクールID As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As Task(Of CATログ())
-        <OperationContract> Function GetCATログForサマリーBy集計単位(NID As String, NPWD As String, 科目ID As String, スクールID As String, 集計単位1 As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As CATログ()
-        <OperationContract> Function GetCATログForサマリーBy集計単位Async(NID As String, NPWD As String, 科目ID As String, スクールID As String, 集計単位1 As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As Task(Of CATログ())
         <OperationContract> Function GetCATログ_ランク検証(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 得点 As Integer, 試験実施時間 As Integer) As CATログ()
         <OperationContract> Function GetCATログ_ランク検証Async(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 得点 As Integer, 試験実施時間 As Integer) As Task(Of CATログ())
         <OperationContract> Function GetCATログ_All_中断した試験を含む(NID As String, NPWD As String, 科目ID As String, Office区分 As String) As CATログ()
         <OperationContract> Function GetCATログ_All_中断した試験を含むAsync(NID As String, NPWD As String, 科目ID As String, Office区分 As String) As Task(Of CATログ())
-        <OperationContract> Function GetCATログ_All(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 上位割合 As Double?, 上位順位 As Integer?) As CATログ()
-        <OperationContract> Function GetCATログ_AllAsync(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 上位割合 As Double?, 上位順位 As Integer?) As Task(Of CATログ())
         <OperationContract> Function GetCATログ_全国大学生(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 上位割合 As Double?, 上位順位 As Integer?) As CATログ()
         <OperationContract> Function GetCATログ_全国大学生Async(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 上位割合 As Double?, 上位順位 As Integer?) As Task(Of CATログ())
-        <OperationContract> Function GetCATログ_全国大学生協(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 上位割合 As Double?, 上位順位 As Integer?) As CATログ()
-        <OperationContract> Function GetCATログ_全国大学生協Async(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 上位割合 As Double?, 上位順位 As Integer?) As Task(Of CATログ())
-        <OperationContract> Function GetCATログ_大学生協事業連合(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 集計単位1 As String, 上位割合 As Double?, 上位順位 As Integer?) As CATログ()
-        <OperationContract> Function GetCATログ_大学生協事業連合Async(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 集計単位1 As String, 上位割合 As Double?, 上位順位 As Integer?) As Task(Of CATログ())
-        <OperationContract> Function GetCATログ_大学生協会員生協(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 集計単位2 As String, 上位割合 As Double?, 上位順位 As Integer?) As CATログ()
-        <OperationContract> Function GetCATログ_大学生協会員生協Async(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 集計単位2 As String, 上位割合 As Double?, 上位順位 As Integer?) As Task(Of CATログ())
-        <OperationContract> Function GetCATログ_スクールID(NID As String, NPWD As String, 科目ID As String, Office区分 As String, スクールID As String, 上位割合 As Double?, 上位順位 As Integer?) As CATログ()
-        <OperationContract> Function GetCATログ_スクールIDAsync(NID As String, NPWD As String, 科目ID As String, Office区分 As String, スクールID As String, 上位割合 As Double?, 上位順位 As Integer?) As Task(Of CATログ())
-        <OperationContract> Function GetCATログ_コースID(NID As String, NPWD As String, 科目ID As String, Office区分 As String, コースID As Integer, 上位割合 As Double?, 上位順位 As Integer?) As CATログ()
-        <OperationContract> Function GetCATログ_コースIDAsync(NID As String, NPWD As String, 科目ID As String, Office区分 As String, コースID As Integer, 上位割合 As Double?, 上位順位 As Integer?) As Task(Of CATログ())
         <OperationContract> Function GetUserLoginInfo(NID As String, NPWD As String, SchoolID As String, LoginID As String) As UserLoginInfo
         <OperationContract> Function GetUserLoginInfoAsync(NID As String, NPWD As String, SchoolID As String, LoginID As String) As Task(Of UserLoginInfo)
         <OperationContract> Function GetAdministratorLoginInfo(NID As String, NPWD As String, SchoolID As String, LoginID As String) As AdministratorLoginInfo
@@ -472,48 +440,30 @@ Namespace psService
         <OperationContract> Function GetCATログByコース利用者ID_科目IDAsync(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As Task(Of CATログ())
         <OperationContract> Function GetCATログByスクールID期間指定(NID As String, NPWD As String, 科目ID As String, Office区分() As String, スクールID() As String, startDate As Date?, endDate As Date?) As CATログ()
         <OperationContract> Function GetCATログByスクールID期間指定Async(NID As String, NPWD As String, 科目ID As String, Office区分() As String, スクールID() As String, startDate As Date?, endDate As Date?) As Task(Of CATログ())
-        <OperationContract> Function AddCATログ(NID As String, NPWD As String, CATログ As CATログ) As CATログ
-        <OperationContract> Function AddCATログAsync(NID As String, NPWD As String, CATログ As CATログ) As Task(Of CATログ)
         <OperationContract> Sub UpdateCATログ(NID As String, NPWD As String, CATログ As CATログ)
         <OperationContract> Function UpdateCATログAsync(NID As String, NPWD As String, CATログ As CATログ) As Task
         <OperationContract> Sub UpdateRangeCATログ(NID As String, NPWD As String, CATログ() As CATログ)
         <OperationContract> Function UpdateRangeCATログAsync(NID As String, NPWD As String, CATログ() As CATログ) As Task
         <OperationContract> Sub DeleteCATログ(NID As String, NPWD As String, CATログID As Integer)
         <OperationContract> Function DeleteCATログAsync(NID As String, NPWD As String, CATログID As Integer) As Task
-        <OperationContract> Sub DeleteRangeCATログ(NID As String, NPWD As String, CATログIDc() As Integer)
-        <OperationContract> Function DeleteRangeCATログAsync(NID As String, NPWD As String, CATログIDc() As Integer) As Task
         <OperationContract> Sub DeletePermanentlyCATログ(NID As String, NPWD As String, CATログID As Integer)
         <OperationContract> Function DeletePermanentlyCATログAsync(NID As String, NPWD As String, CATログID As Integer) As Task
-        <OperationContract> Sub DeleteRangePermanentlyCATログ(NID As String, NPWD As String, CATログIDc() As Integer)
-        <OperationContract> Function DeleteRangePermanentlyCATログAsync(NID As String, NPWD As String, CATログIDc() As Integer) As Task
         <OperationContract> Sub DeleteCancelCATログ(NID As String, NPWD As String, CATログID As Integer)
         <OperationContract> Function DeleteCancelCATログAsync(NID As String, NPWD As String, CATログID As Integer) As Task
-        <OperationContract> Sub DeleteRangeCancelCATログ(NID As String, NPWD As String, CATログIDc() As Integer)
-        <OperationContract> Function DeleteRangeCancelCATログAsync(NID As String, NPWD As String, CATログIDc() As Integer) As Task
         <OperationContract> Function Get学習科目ログForCAL分析ツール(NID As String, NPWD As String, 科目ID() As String, 利用者ID() As Integer) As 学習科目ログ()
         <OperationContract> Function Get学習科目ログForCAL分析ツールAsync(NID As String, NPWD As String, 科目ID() As String, 利用者ID() As Integer) As Task(Of 学習科目ログ())
         <OperationContract> Function GetCATログForCAL分析ツール(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 利用者ID() As Integer) As CATログ()
         <OperationContract> Function GetCATログForCAL分析ツールAsync(NID As String, NPWD As String, 科目ID As String, Office区分 As String, 利用者ID() As Integer) As Task(Of CATログ())
         <OperationContract> Function GetCountCALログForCAL分析ツール(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As Integer
         <OperationContract> Function GetCountCALログForCAL分析ツールAsync(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As Task(Of Integer)
-        <OperationContract> Function GetCALログForCAL分析ツール(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As CALログForCAL分析ツール()
-        <OperationContract> Function GetCALログForCAL分析ツールAsync(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As Task(Of CALログForCAL分析ツール())
         <OperationContract> Function GetCALログForCAL分析ツール2(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As CALログForCAL分析ツール2()
         <OperationContract> Function GetCALログForCAL分析ツール2Async(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 開始日 As Date, 終了日 As Date, Skip As Integer, Take As Integer) As Task(Of CALログForCAL分析ツール2())
         <OperationContract> Function AddCALログ(NID As String, NPWD As String, CALログ As CALログ) As CALログ
         <OperationContract> Function AddCALログAsync(NID As String, NPWD As String, CALログ As CALログ) As Task(Of CALログ)
         <OperationContract> Function GetCALログBy利用者識別子(NID As String, NPWD As String, 科目ID As String, 利用者識別子 As 利用者識別子) As CALログ()
         <OperationContract> Function GetCALログBy利用者識別子Async(NID As String, NPWD As String, 科目ID As String, 利用者識別子 As 利用者識別子) As Task(Of CALログ())
-        <OperationContract> Function Get大学生協スタッフ(NID As String, NPWD As String, 事業連合 As String, 会員生協 As String) As 大学生協スタッフ()
-        <OperationContract> Function Get大学生協スタッフAsync(NID As String, NPWD As String, 事業連合 As String, 会員生協 As String) As Task(Of 大学生協スタッフ())
         <OperationContract> Function Get大学生協スタッフByログインID(NID As String, NPWD As String, ログインID As String) As 大学生協スタッフ
         <OperationContract> Function Get大学生協スタッフByログインIDAsync(NID As String, NPWD As String, ログインID As String) As Task(Of 大学生協スタッフ)
-        <OperationContract> Function Add大学生協スタッフ(NID As String, NPWD As String, 大学生協スタッフ As 大学生協スタッフ) As 大学生協スタッフ
-        <OperationContract> Function Add大学生協スタッフAsync(NID As String, NPWD As String, 大学生協スタッフ As 大学生協スタッフ) As Task(Of 大学生協スタッフ)
-        <OperationContract> Sub Update大学生協スタッフ(NID As String, NPWD As String, 大学生協スタッフ As 大学生協スタッフ)
-        <OperationContract> Function Update大学生協スタッフAsync(NID As String, NPWD As String, 大学生協スタッフ As 大学生協スタッフ) As Task
-        <OperationContract> Sub Delete大学生協スタッフ(NID As String, NPWD As String, 大学生協スタッフID As Integer)
-        <OperationContract> Function Delete大学生協スタッフAsync(NID As String, NPWD As String, 大学生協スタッフID As Integer) As Task
         <OperationContract> Function GetアンケートForCATログ分析(NID As String, NPWD As String, スクールID As String) As アンケート()
         <OperationContract> Function GetアンケートForCATログ分析Async(NID As String, NPWD As String, スクールID As String) As Task(Of アンケート())
         <OperationContract> Function GetRangeアンケートForCATログ分析(NID As String, NPWD As String, スクールID As String, 利用者識別子() As 利用者識別子) As アンケート()
