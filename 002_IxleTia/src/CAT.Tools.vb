@@ -1,4 +1,4 @@
-Imports System.IO
+﻿Imports System.IO
 Imports System.Threading.Tasks
 
 ''' <summary>CATログ分析ツールが扱うログ（ローカルファイル AdminData\CATLog に保存する）</summary>
@@ -88,6 +88,7 @@ Partial Public Class CATログ分析ツール
         Me.Icon = Dalrorio.DalrorioIcon
         フィルタ条件を読み込み()
         フィルタが有効かどうかを読み込み()
+        ツールを初期化()
         If ログ表示方法 = CATManager.ログ表示方法区分.最新のログを表示 Then
             Await 最新のCATログに更新()
         Else
@@ -99,9 +100,13 @@ Partial Public Class CATログ分析ツール
     End Sub
 
     Public Sub lvCATログ_バインド()
-        Dim logs = If(フィルタ適用 AndAlso CATログModel.CATログc_フィルタ適用 IsNot Nothing, CATログModel.CATログc_フィルタ適用, CATログModel.CATログc)
+        Dim logs = 表示中のログ
         ListViewに表示(lvCATログ, {"CATログID", "科目ID", "Office区分", "スクールID", "利用者ID", "氏名", "学年", "試験開始時間", "試験実施時間_秒", "反応項目数", "正答数", "能力", "偏差値", "収束値", "試験終了区分", "対象外"},
             If(logs, {}).Select(Function(x) New Object() {x.CATログID, x.科目ID, x.Office区分, x.スクールID, x.利用者ID, x.氏名, x.学年, x.試験開始時間?.ToLocalTime, x.試験実施時間_秒, x.反応項目数, x.正答数, x.能力, x.偏差値, x.収束値, x.試験終了区分, x.対象外}))
+        lbl件数.Text = "件数：" & lvCATログ.Items.Count
+        lblリストメッセージ.Visible = CATログModel.CATログc Is Nothing
+        lblダウンロード時刻.Text = "ダウンロード時刻：" & Format(CATログModel.ダウンロード時刻, "yy/MM/dd HH:mm:ss")
+        lblダウンロード期間.Text = "ダウンロード期間：" & Format(CATログModel.開始日, "yy/MM/dd") & "～" & Format(CATログModel.終了日, "yy/MM/dd")
     End Sub
 
     Private Sub btnフィルタ_適用_Click(sender As Object, e As EventArgs) Handles btnフィルタ_適用.Click
@@ -109,7 +114,9 @@ Partial Public Class CATログ分析ツール
     End Sub
 
     Private Sub rbフィルタ_CheckedChanged(sender As Object, e As EventArgs) Handles rbフィルタ_有効.CheckedChanged, rbフィルタ_無効.CheckedChanged
-        If Not DirectCast(sender, RadioButton).Checked OrElse CATログModel.CATログc Is Nothing Then Return
+        If Not DirectCast(sender, RadioButton).Checked Then Return
+        フィルタ条件の有効無効()
+        If CATログModel.CATログc Is Nothing Then Return
         フィルタが有効かどうかを保存()
         lvCATログ_バインド()
     End Sub
