@@ -189,6 +189,7 @@ Partial Public Class CAT可視化ツール
         End If
         lvデータ_ビルド()
         lvデータ_バインド()
+        グラフ描画()
     End Sub
 
     Private Sub rbデータ区分_CheckedChanged(sender As Object, e As EventArgs) Handles rbすべてのデータ.CheckedChanged, rb利用者データ.CheckedChanged, rb学部データ.CheckedChanged
