@@ -1,4 +1,4 @@
-Imports System.Threading.Tasks
+﻿Imports System.Threading.Tasks
 
 ''' <summary>
 ''' CAT試験（コンピュータ適応型テスト）の進行を管理する。
@@ -184,12 +184,19 @@ Public Class CATManager
 
     ''' <summary>標準正規分布を事前分布とするEAP推定（-4～4を0.1刻み、2パラメタロジスティックモデル）</summary>
     Private Sub 能力値を推定する()
+        Dim r = EAP推定(ItemBank.items, recordResponse, D)
+        θ = r(0)
+        収束値 = r(1)
+    End Sub
+
+    ''' <summary>解答記録から能力値と標準誤差（収束値）を推定する。戻り値は {能力値, 収束値}。</summary>
+    Public Shared Function EAP推定(ByVal items As IEnumerable(Of DalrorioCloudService.アイテム), ByVal responses As RecordResponse, ByVal D As Double) As Double()
         Dim 分子 As Double = 0, 分母 As Double = 0, 二乗 As Double = 0
         For k = -40 To 40
             Dim t = k / 10
             Dim w = Math.Exp(-t * t / 2)
-            For Each r In recordResponse.items
-                Dim item = ItemBank.items.First(Function(x) CStr(x.問題ID) = r.Key)
+            For Each r In responses.items
+                Dim item = items.First(Function(x) CStr(x.問題ID) = r.Key)
                 Dim p = 1 / (1 + Math.Exp(-D * item.識別力.Value * (t - item.難易度.Value)))
                 w *= If(r.Value = 1, p, 1 - p)
             Next
@@ -197,9 +204,9 @@ Public Class CATManager
             二乗 += t * t * w
             分母 += w
         Next
-        θ = 分子 / 分母
-        収束値 = Math.Sqrt(Math.Max(二乗 / 分母 - θ * θ, 0))
-    End Sub
+        Dim θ = 分子 / 分母
+        Return {θ, Math.Sqrt(Math.Max(二乗 / 分母 - θ * θ, 0))}
+    End Function
 
     ''' <summary>
     ''' このOffice区分の試験結果をCATログとしてサーバーに送信する。試験の終わりに呼び、
