@@ -119,9 +119,9 @@ Partial Public Class ps研究開発_アイテムバンク
         Dim q = 問題(x.問題ID)
         txt問題ID.Text = x.問題ID : txtOffice区分.Text = x.Office区分
         txt学習内容.Text = q?.学習内容 : txtアプリケーション区分.Text = If(q?.アプリケーション区分 Is Nothing, "", CType(q.アプリケーション区分.Value, アプリケーション区分).ToString)
-        txt識別力.Text = CStr(x.識別力) : txt識別力誤差.Text = CStr(x.識別力誤差)
-        txt難易度.Text = CStr(x.難易度) : txt難易度誤差.Text = CStr(x.難易度誤差)
-        txt平均学習時間.Text = CStr(x.平均学習時間_秒) : txt問題制限時間.Text = CStr(x.問題制限時間)
+        txt識別力.Text = $"{x.識別力}" : txt識別力誤差.Text = $"{x.識別力誤差}"
+        txt難易度.Text = $"{x.難易度}" : txt難易度誤差.Text = $"{x.難易度誤差}"
+        txt平均学習時間.Text = $"{x.平均学習時間_秒}" : txt問題制限時間.Text = $"{x.問題制限時間}"
         txt元アイテム.Text = If(x.参照元の科目ID Is Nothing, "", x.参照元の科目ID & ":" & x.参照元の問題ID)
         ck除外.Checked = If(x.除外, False)
     End Sub

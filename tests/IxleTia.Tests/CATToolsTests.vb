@@ -35,7 +35,8 @@ Public Class CATToolsTests
         Dim shown As New List(Of String)
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name.Contains("MessageBox")).ToList.ForEach(Sub(f)
-                                                                                                                        shown.Add(f.Text)
+                                                                                                                        shown.Add(CStr(If(f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(f), f.Text)))
+                                                                                                                        t.Stop()
                                                                                                                         f.DialogResult = DialogResult.OK
                                                                                                                         f.Close()
                                                                                                                     End Sub)
@@ -157,7 +158,7 @@ Public Class CATToolsTests
             f.グラフを開く(file)
             Assert.Equal(3, f.グラフデータ.Columns.Count)
             Handler(f, "menu統計量表示_Click")
-            Assert.Equal(2, f.直前の分析結果.一覧.Items.Count)
+            Assert.Equal({"最初", "最後", "最高"}, f.直前の分析結果.一覧.Items.Cast(Of ListViewItem).Select(Function(x) x.Text))
         End Using
     End Sub
 
@@ -175,8 +176,8 @@ Public Class CATToolsTests
             Assert.Equal(4, C(f, "lvアイテム").Items.Count)
             C(f, "lvアイテム").Items(3).Selected = True
             Handler(f, "menu除外_Click")
-            Dim stored = DalrorioCloud.Service.GetRangeアイテムBy科目ID("dalrorio", "YOUR_PASSWORD", {id})
-            Assert.Equal({False, False, False, True}, stored.OrderBy(Function(x) x.問題ID).Select(Function(x) x.除外.Value))
+            f.アイテムをダウンロード()
+            Assert.Equal({"False", "False", "False", "True"}, CType(C(f, "lvアイテム"), ListView).Items.Cast(Of ListViewItem).Select(Function(x) x.SubItems(6).Text))
 
             C(f, "txt人数").Text = "x"
             Dim shown = MessageBoxes()
