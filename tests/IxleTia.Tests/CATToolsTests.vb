@@ -71,8 +71,8 @@ Public Class CATToolsTests
 
         Using f As New frm_問題
             f.GetType.GetMethod("メインメニューへ戻る", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {False})
-            Until(Function() Dalrorio.CATManager.CATログ IsNot Nothing AndAlso Dalrorio.CATManager.CATログ.科目ID = id)
-            Assert.Equal(画面遷移区分.試験継続, f.次の画面遷移区分)
+            Until(Function() f.次の画面遷移区分 = 画面遷移区分.試験継続)
+            Assert.Equal(id, Dalrorio.CATManager.CATログ.科目ID)
         End Using
         Dim stored = psApp.Service.GetCATログForCAT可視化ツール("dalrorio", "YOUR_PASSWORD", id, Nothing, Today.AddDays(-1), Today.AddDays(2), 0, 100)
         Assert.Equal({"Word"}, stored.Select(Function(x) x.Office区分))
