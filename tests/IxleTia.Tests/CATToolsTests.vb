@@ -65,6 +65,7 @@ Public Class CATToolsTests
         Dalrorio.科目c.Add(k)
         Dalrorio.科目c.SetCurrent(id)
         CATManager.CAT環境設定 = New psService.CAT環境設定 With {.D = 1.0, .終了方法_項目数 = True, .項目数 = 1, .直前能力継承有効 = False}
+        Dalrorio.CATManager.Office区分 = Nothing ' 継続 starts after it: from the first Office区分
         Dalrorio.学習.試験開始(True).Wait()
         Dalrorio.CATManager.解答を記録する(True)
         Assert.False(Dalrorio.CATManager.次のアイテムを出題する())
