@@ -76,9 +76,12 @@ Partial Public Class PremiumService
         Save(all)
     End Sub
 
+    ' Same declaration and body as helper admin22's PremiumServer.Admin.vb (one copy goes at merge).
     Public Sub DeleteRangeCATログ(NID As String, NPWD As String, CATログIDc() As Integer) Implements IServiceCalled.DeleteRangeCATログ
         Login(NID, NPWD)
-        削除を設定(CATログIDc, True)
+        Dim all = Load(Of CATログ)()
+        all.Where(Function(x) CATログIDc.Contains(x.CATログID)).ToList.ForEach(Sub(x) x.削除 = True)
+        Save(all)
     End Sub
 
     Public Sub DeleteRangeCancelCATログ(NID As String, NPWD As String, CATログIDc() As Integer) Implements IServiceCalled.DeleteRangeCancelCATログ
