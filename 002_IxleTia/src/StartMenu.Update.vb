@@ -10,10 +10,6 @@ Partial Public Class frm_スタートメニュー
         Await DalrorioCloud.アップデートを実行(Dalrorio.Deployment, True)
     End Sub
 
-    Private Function 選択した科目ID() As String()
-        Return myListView.SelectedItems.Cast(Of ListViewItem).Select(Function(x) x.Text).ToArray
-    End Function
-
     ''' <summary>Subjects.ini changed: the installed subjects and the list are read again.</summary>
     Private Sub インストール科目を再表示()
         Dalrorio.科目c.バインド()
