@@ -86,6 +86,7 @@ Partial Public Class セットアップBuilder
         txt認証済科目.Text = s("ActivatedSubjectsID", "")
         ck利用者識別有効.Checked = b("EnableUserIdentification")
         cmb利用者識別区分.SelectedValue = s("UserIdentificationType", "")
+        cmbテンプレート_アップロード.SelectedIndex = cmbテンプレート_アップロード.Items.IndexOf(s("TemplateUpload", ""))
     End Sub
 
 End Class

@@ -269,7 +269,7 @@ Partial Public Class セットアップBuilder
 
     End Sub
 
-    Private Sub cmbテンプレート_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbテンプレート_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbテンプレート.SelectedIndexChanged
 
         テンプレート適用()
         ' The folder name includes the template value, so it is rebuilt after the template
@@ -278,7 +278,7 @@ Partial Public Class セットアップBuilder
 
     End Sub
 
-    Private Sub ckプレミアムシステム有効_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ckプレミアムシステム有効_CheckedChanged(sender As Object, e As EventArgs) Handles ckプレミアムシステム有効.CheckedChanged
 
         ckプレミアムシステムの無効化を禁ずる.Enabled = ckプレミアムシステム有効.Checked
         ckスクールIDを登録する.Enabled = ckプレミアムシステム有効.Checked
@@ -294,38 +294,38 @@ Partial Public Class セットアップBuilder
 
     End Sub
 
-    Private Sub ckスタートアップスキルチェック有効_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ckスタートアップスキルチェック有効_CheckedChanged(sender As Object, e As EventArgs) Handles ckスタートアップスキルチェック有効.CheckedChanged
 
         Me.cmbスタートアップスキルチェック科目.Enabled = Me.ckスタートアップスキルチェック有効.Checked
         Me.ckスタートアップスキルチェック大学生協専用.Enabled = Me.ckスタートアップスキルチェック有効.Checked
 
     End Sub
 
-    Private Sub ck認証済科目有効_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ck認証済科目有効_CheckedChanged(sender As Object, e As EventArgs) Handles ck認証済科目有効.CheckedChanged
 
         Me.txt認証済科目.Enabled = Me.ck認証済科目有効.Checked
 
     End Sub
 
-    Private Sub ck利用者識別有効_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ck利用者識別有効_CheckedChanged(sender As Object, e As EventArgs) Handles ck利用者識別有効.CheckedChanged
 
         Me.cmb利用者識別区分.Enabled = Me.ck利用者識別有効.Checked
 
     End Sub
 
-    Private Sub ckスクールIDを登録する_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ckスクールIDを登録する_CheckedChanged(sender As Object, e As EventArgs) Handles ckスクールIDを登録する.CheckedChanged
 
         Me.cmb登録するスクールID.Enabled = Me.ckスクールIDを登録する.Checked
 
     End Sub
 
-    Private Sub ck利用者自動登録有効_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ck利用者自動登録有効_CheckedChanged(sender As Object, e As EventArgs) Handles ck利用者自動登録有効.CheckedChanged
 
         Me.cmb利用者自動登録スクールID.Enabled = Me.ck利用者自動登録有効.Checked
 
     End Sub
 
-    Private Sub ck仮想デスクトップ有効_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ck仮想デスクトップ有効_CheckedChanged(sender As Object, e As EventArgs) Handles ck仮想デスクトップ有効.CheckedChanged
 
         ' Per-school ID registration is only editable while the virtual desktop option is on.
         ckスクールIDを個別に登録する.Enabled = ck仮想デスクトップ有効.Checked
