@@ -467,7 +467,7 @@ Public Class 科目マスターc
     Friend Shared Sub 列をプロパティに設定(ByVal r As DataRow, ByVal obj As Object)
         For Each c As DataColumn In r.Table.Columns
             Dim p = obj.GetType.GetProperty(c.ColumnName)
-            If p Is Nothing OrElse Not p.CanWrite OrElse IsDBNull(r(c)) Then Continue For
+            If p Is Nothing OrElse Not p.CanWrite OrElse p.PropertyType.IsArray OrElse IsDBNull(r(c)) Then Continue For
             Dim t = If(Nullable.GetUnderlyingType(p.PropertyType), p.PropertyType)
             Dim v As Object = r(c)
             If t.IsEnum Then
@@ -552,7 +552,6 @@ Public Class 科目カテゴリc
         For Each r As DataRow In t.Rows
             Dim k As New 科目カテゴリ
             k.科目ID = r("科目ID").ToString.Split(","c)
-            r.Table.Columns.Remove("科目ID")
             科目マスターc.列をプロパティに設定(r, k)
             Add(k)
         Next
@@ -592,7 +591,6 @@ Public Class 製品マスターc
             Dim k As New 製品マスター
             If t.Columns.Contains("科目ID") Then
                 k.科目ID = r("科目ID").ToString.Split(","c)
-                r.Table.Columns.Remove("科目ID")
             End If
             科目マスターc.列をプロパティに設定(r, k)
             Add(k)

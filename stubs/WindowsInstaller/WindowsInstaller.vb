@@ -13,7 +13,12 @@ Namespace WindowsInstaller
         msiViewModifyDelete = 6
     End Enum
 
+    ' Creating the installer object is refused, as creating the COM object is on a machine without it; the
+    ' callers then have no object to release (Marshal.ReleaseComObject refuses an object that is not COM).
     Public Class Installer
+        Public Sub New()
+            Throw New PlatformNotSupportedException("Windows Installer is not available here")
+        End Sub
         Public Function OpenDatabase(ByVal DatabasePath As String, ByVal OpenMode As Object) As Database
             Throw New PlatformNotSupportedException("Windows Installer is not available here: " & DatabasePath)
         End Function

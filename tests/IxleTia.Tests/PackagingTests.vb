@@ -1,0 +1,282 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports IxleTia
+
+''' <summary>
+''' Issue 27: the setup builder makes a package of this program folder that ValraDex (run as a process, HKLM in a
+''' folder of the test's own, written by DorteRio as the README does) installs; a service pack that ValraDex applies
+''' as ServicePack; an upload to the blob server registered as a DL file; the batch. The start menu's demo check and
+''' the MSI builder. The forms' own handlers run.
+''' </summary>
+<Collection("ProductFolder")>
+Public Class PackagingTests
+    Implements IDisposable
+
+    Private Shared ReadOnly Folder As String = Dalrorio.GetPath(DalrorioPath.ProductFolder)
+    Private Shared ReadOnly Root As String = Path.Combine(Path.GetDirectoryName(GetType(PackagingTests).Assembly.Location), "..", "..", "..", "..", "..")
+    Private Shared ReadOnly ValraDexBin As String = Path.Combine(Root, "004_ValraDex", "src", "bin", "Debug", "net48")
+    Private ReadOnly tmp As String = Path.Combine(Path.GetTempPath(), "PackagingTests" & Guid.NewGuid().ToString("N"))
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Directory.Exists(tmp) Then Directory.Delete(tmp, True)
+    End Sub
+
+    ''' <summary>Products 1 and 9 (K91, K92, no category); K91's question data, sync time, guide and correct answer; the updater beside the program.</summary>
+    Private Shared Sub LayOut(ByVal 同期時刻 As Date)
+        File.WriteAllText(Path.Combine(Folder, "SetupSettings.ini"), "<DataSetSetupSettings>" &
+            "<製品マスター><製品ID>1</製品ID><製品名>別の製品</製品名><科目ID>S01</科目ID></製品マスター>" &
+            "<製品マスター><製品ID>9</製品ID><製品名>パック9</製品名><科目ID>K91,K92</科目ID></製品マスター>" &
+            "<科目マスター><科目ID>S01</科目ID><科目名>Windows</科目名><WindowsVersion>-1</WindowsVersion><OfficeVersion>-1</OfficeVersion></科目マスター>" &
+            "<科目マスター><科目ID>K91</科目ID><科目名>Word</科目名><WindowsVersion>-1</WindowsVersion><OfficeVersion>-1</OfficeVersion></科目マスター>" &
+            "<科目マスター><科目ID>K92</科目ID><科目名>Excel</科目名><WindowsVersion>-1</WindowsVersion><OfficeVersion>-1</OfficeVersion></科目マスター></DataSetSetupSettings>")
+        GetType(Dalrorio).GetField("m_製品マスターc", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Nothing)
+        Dalrorio.科目マスターc.バインド()
+        For Each d In {"DalrorioProducts", "SetupBuilderTemplates", "Guide", "ResourceCorrect", "Demo"}
+            If Directory.Exists(Path.Combine(Folder, d)) Then Directory.Delete(Path.Combine(Folder, d), True)
+        Next
+        For Each d In {"QuestionData", "SyncTime", "Guide", "ResourceCorrect"}
+            Directory.CreateDirectory(Path.Combine(Folder, d))
+        Next
+        File.WriteAllText(Path.Combine(Folder, "QuestionData", "K91.QuestionData.xml"), "<QuestionData xmlns=""http://schemas.datacontract.org/2004/07/WCFServiceWebRole1""/>")
+        For Each name In {"Program", "K91"}
+            CommonCode.DataContractシリアル化(Of Date?)(同期時刻, Path.Combine(Folder, "SyncTime", name & ".SyncTime.xml"))
+        Next
+        File.WriteAllText(Path.Combine(Folder, "Guide", "K91.1.txt"), "guide")
+        File.WriteAllText(Path.Combine(Folder, "ResourceCorrect", "K91.1.txt"), "correct")
+        For Each f In {"ValraDex.exe", "ValraDex.exe.config"}
+            File.Copy(Path.Combine(ValraDexBin, f), Path.Combine(Folder, f), True)
+        Next
+    End Sub
+
+    Private Shared Function Member(Of T)(target As Object, name As String) As T
+        Return CType(target.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(target), T)
+    End Function
+
+    Private Shared Sub Handler(target As Object, name As String)
+        target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {Nothing, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>While it runs, each message box is answered OK (its text kept) and each other modal dialog handed to 応答.</summary>
+    Private Shared Function 応答しながら(ByVal 処理 As Action, Optional ByVal 応答 As Action(Of Form) = Nothing) As List(Of String)
+        Dim shown As New List(Of String)
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.Cast(Of Form).ToList
+                                   If f.GetType.Name.Contains("MessageBox") Then
+                                       shown.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                                       f.DialogResult = DialogResult.OK
+                                   ElseIf f.Modal AndAlso 応答 IsNot Nothing Then
+                                       応答(f)
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            処理()
+        Finally
+            t.Stop()
+        End Try
+        Return shown
+    End Function
+
+    ''' <summary>The builder with product 9 selected.</summary>
+    Private Shared Function Builder() As セットアップBuilder
+        Dim form As New セットアップBuilder
+        form.Show()
+        Member(Of ListView)(form, "lv製品").Items.Cast(Of ListViewItem).Single(Function(x) x.Text = "9").Selected = True
+        Return form
+    End Function
+
+    Private Shared Function パッケージ(form As セットアップBuilder) As String
+        Return Path.Combine(Folder, "DalrorioProducts", Member(Of TextBox)(form, "txtフォルダ名").Text)
+    End Function
+
+    ''' <summary>Runs a program of the build under Mono with HKLM in reg; 終了 tells when it has done its work (it may end with a message box).</summary>
+    Private Shared Sub Exec(exe As String, args As String, dir As String, reg As String, Optional 終了 As Func(Of Boolean) = Nothing)
+        Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & args) With {.UseShellExecute = False, .WorkingDirectory = dir}
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        psi.EnvironmentVariables("MONO_REGISTRY_PATH") = reg
+        Using p = Process.Start(psi)
+            For i = 1 To 120
+                If p.WaitForExit(500) OrElse (終了 IsNot Nothing AndAlso 終了()) Then Exit For
+            Next
+            If Not p.HasExited Then p.Kill()
+        End Using
+    End Sub
+
+    Private Sub SetRegistry(reg As String, value As String)
+        Dim bin = Path.Combine(Root, "001_DorteRio", "src", "bin", "Debug", "net48")
+        Exec(Path.Combine(bin, "DorteRio.exe"), "SetRegistry """ & value & """", bin, reg)
+    End Sub
+
+    ''' <summary>The updater's DLLs of the build beside the updater the package carries.</summary>
+    Private Shared Sub ValraDexを置く(pkg As String, dir As String)
+        Directory.CreateDirectory(dir)
+        If pkg <> dir Then File.Copy(Path.Combine(pkg, "ValraDex.exe"), Path.Combine(dir, "ValraDex.exe"), True)
+        For Each f In Directory.GetFiles(ValraDexBin, "*.dll")
+            File.Copy(f, Path.Combine(dir, Path.GetFileName(f)), True)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ビルドしたパッケージをValraDexがMediaInstallでインストールする()
+        LayOut(New Date(2024, 4, 1, 0, 0, 0, DateTimeKind.Utc))
+        Dim pkg As String
+        Using form = Builder()
+            Member(Of CheckBox)(form, "ck自動アップデート有効").Checked = True
+            Member(Of CheckBox)(form, "ck認証済科目有効").Checked = True
+            Member(Of TextBox)(form, "txt認証済科目").Text = "K91"
+            Dim shown = 応答しながら(Sub() Handler(form, "btnOK_Click"))
+            pkg = パッケージ(form)
+            Assert.StartsWith("パッケージをビルドしました", shown.Single)
+        End Using
+        ' Pre-activated subjects stay in InstallSettings.xml: no file lets them pass the activation.
+        Assert.False(File.Exists(Path.Combine(pkg, "ActivatedSubjects.ini")))
+        Assert.False(File.Exists(Path.Combine(pkg, "K91.ResourceCorrect.zip")))
+
+        Dim target = Path.Combine(tmp, "target")
+        Dim reg = Path.Combine(tmp, "reg")
+        ValraDexを置く(pkg, target)
+        SetRegistry(reg, "Source-" & pkg & "/")
+        Exec(Path.Combine(target, "ValraDex.exe"), "MediaInstall Install", target, reg)
+
+        ' The second product of the program's master is the one installed: the package lists it first.
+        Dim log As New DataSet
+        log.ReadXml(Path.Combine(target, "InstallLog.ini"))
+        Assert.Equal("9", log.Tables(0).Rows(0)("SeihinID"))
+        Assert.Contains("<科目ID>K92</科目ID>", File.ReadAllText(Path.Combine(target, "Subjects.ini")))
+        For Each f In {"QuestionData/K91.QuestionData.xml", "SyncTime/K91.SyncTime.xml", "Guide/K91.1.txt", "xunit.console.exe", "SetupSettings.ini"}
+            Assert.True(File.Exists(Path.Combine(target, f)), f)
+        Next
+        Assert.Equal("AutoUpdate", File.ReadAllText(Path.Combine(target, "AutoUpdate.ini")).Trim)
+    End Sub
+
+    <Fact>
+    Public Sub サービスパックをValraDexがServicePackとして適用する()
+        Dim 新 = New Date(2024, 6, 1, 0, 0, 0, DateTimeKind.Utc)
+        LayOut(新)
+        File.WriteAllText(Path.Combine(Folder, "Guide", "K91.2.txt"), "new guide")
+        Dim sp As String
+        Using form = Builder()
+            Dim shown = 応答しながら(Sub() Handler(form, "menuサービスパックをビルド_Click"))
+            Assert.Equal({"サービスパックをビルドしました"}, shown)
+            sp = Directory.GetDirectories(Path.Combine(Folder, "DalrorioProducts"), "ServicePack_*").Single
+        End Using
+        Assert.Contains("<Value>ServicePack</Value>", File.ReadAllText(Path.Combine(sp, "InstallSettings.xml")))
+        Assert.True(File.Exists(Path.Combine(sp, "UpdateList.xml")))
+
+        ' Installed before: K91 with an older sync time, K92 not installed.
+        Dim target = Path.Combine(tmp, "target")
+        Directory.CreateDirectory(Path.Combine(target, "SyncTime"))
+        File.WriteAllText(Path.Combine(target, "Subjects.ini"), "<DataSetSubjects><科目tbl><科目ID>K91</科目ID></科目tbl></DataSetSubjects>")
+        CommonCode.DataContractシリアル化(Of Date?)(新.AddMonths(-2), Path.Combine(target, "SyncTime", "K91.SyncTime.xml"))
+        Dim reg = Path.Combine(tmp, "reg")
+        ValraDexを置く(sp, sp)
+        SetRegistry(reg, "Target-" & target)
+        ' Run as a service pack is: no arguments, from its folder; it ends with a message box once InstallLog.ini is written.
+        Exec(Path.Combine(sp, "ValraDex.exe"), "", sp, reg, Function() File.Exists(Path.Combine(target, "InstallLog.ini")))
+
+        Assert.True(File.Exists(Path.Combine(target, "Guide", "K91.2.txt")))
+        Assert.Equal(新, CommonCode.DataContract非シリアル化(Of Date?)(Path.Combine(target, "SyncTime", "K91.SyncTime.xml")).Value)
+        Assert.DoesNotContain("K92", File.ReadAllText(Path.Combine(target, "Subjects.ini")))
+    End Sub
+
+    <Fact>
+    Public Sub 圧縮したパッケージがブロブに上がりDLファイルになる()
+        LayOut(Date.UtcNow)
+        Dim container = "pack27" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dalrorio.SetRegistry(サブキー区分.CurrentUser_Staff, "セットアップビルダアップロード先", container)
+        Using form = Builder()
+            Member(Of CheckBox)(form, "ckパッケージを圧縮する").Checked = True
+            応答しながら(Sub() Handler(form, "btnOK_Click"))
+            Member(Of ComboBox)(form, "cmbテンプレート_アップロード").SelectedItem = container
+            Dim blob = Path.GetFileName(パッケージ(form)) & ".zip"
+
+            Assert.Equal({"パッケージをアップロードしてください：" & blob}, 応答しながら(Sub() Handler(form, "llblDLFiles_Click")))
+            Assert.Equal({"パッケージをアップロードしました"}, 応答しながら(Sub() Handler(form, "menuパッケージをアップロード_Click")))
+            Assert.True(DalrorioCloud.BlobExists(container, blob))
+            Assert.Equal(DalrorioCloud.DalrorioStorageUrl & container & "/" & blob, Member(Of LinkLabel)(form, "llblAddress").Text)
+
+            応答しながら(Sub() Handler(form, "llblDLFiles_Click"))
+            Assert.Contains(DalrorioCloud.Service.GetDLファイル("dalrorio", "YOUR_PASSWORD"), Function(x) x.DLファイル名 = blob AndAlso x.製品ID = 9)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 製品を選ばずにビルドするとパッケージを作らない()
+        LayOut(Date.UtcNow)
+        Using form As New セットアップBuilder
+            form.Show()
+            Assert.Equal({"製品を選択してください"}, 応答しながら(Sub() Handler(form, "btnOK_Click")))
+        End Using
+        Assert.False(Directory.Exists(Path.Combine(Folder, "DalrorioProducts")) AndAlso Directory.GetDirectories(Path.Combine(Folder, "DalrorioProducts"), "MediaInstall*").Any)
+    End Sub
+
+    ''' <summary>The template names the product; the batch builds and compresses its package, signing once, and ends the batch mode.</summary>
+    <Fact>
+    Public Sub 一括処理はチェックしたテンプレートのパッケージをビルドして圧縮する()
+        LayOut(Date.UtcNow)
+        Directory.CreateDirectory(Path.Combine(Folder, "SetupBuilderTemplates"))
+        CommonCode.DataContractシリアル化(New Dictionary(Of String, String) From {{"InstallWithProduct", "True"}, {"InstallWithProductID", "9"}},
+                                           Path.Combine(Folder, "SetupBuilderTemplates", "pk27batch"))
+        Dim shown As List(Of String)
+        Using form As New セットアップBuilder
+            form.Show()
+            shown = 応答しながら(Sub() Handler(form, "menuパッケージ一括処理_ビルド_Click"),
+                           Sub(f)
+                               Dim lv = Member(Of ListView)(f, "lvパッケージ一括処理")
+                               For Each item As ListViewItem In lv.Items
+                                   item.Checked = True
+                               Next
+                               Member(Of Button)(f, "OK").PerformClick()
+                           End Sub)
+        End Using
+        Assert.Equal({"一括処理が終了しました"}, shown)
+        Dim pkg = Directory.GetDirectories(Path.Combine(Folder, "DalrorioProducts"), "MediaInstall_*_9_pk27batch").Single
+        Assert.True(File.Exists(pkg & ".zip"))
+        Assert.False(セットアップBuilder.パッケージ一括ビルド)
+    End Sub
+
+    <Fact>
+    Public Sub デモがあるかチェックはデモのない問題を挙げる()
+        LayOut(Date.UtcNow)
+        File.WriteAllText(Path.Combine(Folder, "QuestionData", "K91.QuestionData.xml"),
+            "<QuestionData xmlns=""http://schemas.datacontract.org/2004/07/WCFServiceWebRole1""><問題>" &
+            "<問題><問題ID>1</問題ID><学習内容>文字入力</学習内容><科目ID>K91</科目ID></問題>" &
+            "<問題><問題ID>2</問題ID><学習内容>表の作成</学習内容><科目ID>K91</科目ID></問題></問題></QuestionData>")
+        Directory.CreateDirectory(Path.Combine(Folder, "Demo"))
+        File.WriteAllText(Path.Combine(Folder, "Demo", "K91.1.mp4"), "")
+        File.WriteAllText(Path.Combine(Folder, "Subjects.ini"), "<DataSetSubjects><科目tbl><科目ID>K91</科目ID></科目tbl></DataSetSubjects>")
+        Dalrorio.科目c.バインド()
+        Dalrorio.SetRegistry(サブキー区分.CurrentUser_Dalrorio, "NotDisplayWellcomeDalrorio", True)
+        Dim text As String = Nothing
+        Using form As New frm_スタートメニュー(False)
+            form.Show()
+            Dim list = Member(Of ListView)(form, "myListView")
+            list.SelectedItems.Clear()
+            list.Items.Add("K91", "K91", 0).Selected = True
+            応答しながら(Sub() Handler(form, "menuデモがあるかチェック_Click"),
+                    Sub(f)
+                        If Not TypeOf f Is テキストDisplay Then Exit Sub
+                        text = Member(Of TextBox)(f, "txtテキスト").Text
+                        f.Close()
+                    End Sub)
+        End Using
+        Assert.Equal("K91" & vbTab & "2" & vbTab & "表の作成", text)
+    End Sub
+
+    ''' <summary>Windows Installer is a stand-in here: opening the MSI is refused, and the builder shows why.</summary>
+    <Fact>
+    Public Sub MSIビルダはWindowsInstallerの拒否を示す()
+        Dim msi = Path.Combine(Folder, "pk27.msi")
+        File.WriteAllText(msi, "")
+        Using form As New MSIBuilder
+            form.Show()
+            Member(Of TextBox)(form, "txtMSI").Text = msi
+            Member(Of TextBox)(form, "txtGet").Text = "Property?WHERE Property='ProductName'"
+            Dim shown = 応答しながら(Sub() Handler(form, "btnGet_Click"))
+            Assert.Equal({"Windows Installer is not available here"}, shown)
+        End Using
+    End Sub
+
+End Class
