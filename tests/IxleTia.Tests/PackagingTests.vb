@@ -17,8 +17,12 @@ Public Class PackagingTests
     Private Shared ReadOnly ValraDexBin As String = Path.Combine(Root, "004_ValraDex", "src", "bin", "Debug", "net48")
     Private ReadOnly tmp As String = Path.Combine(Path.GetTempPath(), "PackagingTests" & Guid.NewGuid().ToString("N"))
 
+    ''' <summary>The masters are read once per program: the next test reads its own again.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         If Directory.Exists(tmp) Then Directory.Delete(tmp, True)
+        For Each f In {"m_製品マスターc", "m_科目カテゴリc"}
+            GetType(Dalrorio).GetField(f, BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Nothing)
+        Next
     End Sub
 
     ''' <summary>Products 1 and 9 (K91, K92, no category); K91's question data, sync time, guide and correct answer; the updater beside the program.</summary>
