@@ -93,15 +93,16 @@ End Class
 Partial Public Class シリアルNO検索
 
     ''' <summary>
-    ''' Downloads the serials of the first condition given (serial NO, management NO range, note, customer), narrows them
-    ''' by the note and the customer, and attaches each serial's activations (m_Ninsyous).
+    ''' Downloads the serials of the first condition given (serial NO without the Formatter's hyphens, management NO
+    ''' range, note, customer), narrows them by the note and the customer, and attaches each serial's activations
+    ''' (m_Ninsyous).
     ''' </summary>
     Private Sub ダウンロード()
         Dim scr As New ServiceClientRun
         Const msg As String = "シリアルNOをダウンロードしています"
         Dim serials As DalrorioCloudService.シリアル()
         If txtシリアルNO.Text <> "" Then
-            Dim s = scr.RunFunc1(Of String, DalrorioCloudService.シリアル)(AddressOf DalrorioCloud.Service.GetシリアルByシリアルNO, txtシリアルNO.Text, msg)
+            Dim s = scr.RunFunc1(Of String, DalrorioCloudService.シリアル)(AddressOf DalrorioCloud.Service.GetシリアルByシリアルNO, 指定した文字を除去(txtシリアルNO.Text, {"-"}), msg)
             serials = If(s Is Nothing, New DalrorioCloudService.シリアル() {}, {s})
         ElseIf txtシリアル管理NOfrom.Text <> "" Then
             Dim from As Integer = CInt(txtシリアル管理NOfrom.Text)
