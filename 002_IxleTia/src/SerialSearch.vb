@@ -58,8 +58,8 @@ Partial Public Class シリアルNO検索
         cmb製品ID.SelectedValue = s.製品ID.GetValueOrDefault(-1)
         txt製品.Text = s.製品名
         txt販売先.Text = s.販売先名
-        txtライセンス数.Text = CStr(s.ライセンス数)
-        txt販売価格.Text = CStr(s.販売価格)
+        txtライセンス数.Text = s.ライセンス数.ToString
+        txt販売価格.Text = s.販売価格.ToString
         txt備考.Text = s.備考
         txtProductID.Text = s.ProductID
         ckクラウド.Checked = s.クラウド.GetValueOrDefault
@@ -70,8 +70,9 @@ Partial Public Class シリアルNO検索
         lv認証.Items.Clear()
         For Each n In s.認証c
             Dim lvi As New ListViewItem(CStr(n.シリアル管理NO))
+            ' A Nothing becomes "": Mono's AddRange would leave it out and move the later values.
             lvi.SubItems.AddRange({CStr(n.認証ID), 日付(n.認証日), n.認証方法, n.認証理由, n.PC名, n.IdentifyingNumber, n.Name, n.Vendor, n.Version,
-                CStr(n.認証取消.GetValueOrDefault), CStr(n.ユーザーによる認証取消有効.GetValueOrDefault)})
+                CStr(n.認証取消.GetValueOrDefault), CStr(n.ユーザーによる認証取消有効.GetValueOrDefault)}.Select(Function(x) If(x, "")).ToArray)
             lvi.Tag = n
             lv認証.Items.Add(lvi)
         Next

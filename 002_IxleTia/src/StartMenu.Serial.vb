@@ -214,7 +214,7 @@ Public Class シリアルNO発行
             "シリアルNOを発行しています")
         If c Is Nothing Then Exit Sub
         For Each s In c
-            lvシリアル.Items.Add(New ListViewItem({s.管理NO, s.シリアルNO_表示用, s.製品名, s.販売先名, CStr(s.ライセンス数)}))
+            lvシリアル.Items.Add(New ListViewItem({s.管理NO, s.シリアルNO_表示用, s.製品名, s.販売先名, s.ライセンス数.ToString}.Select(Function(x) If(x, "")).ToArray))
         Next
     End Sub
 End Class

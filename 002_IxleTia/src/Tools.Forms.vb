@@ -131,8 +131,9 @@ Partial Public Class シリアルNO検索
         lvシリアル.Items.Clear()
         For Each s In m_Serials
             Dim lvi As New ListViewItem(s.管理NO)
+            ' Mono's AddRange leaves out a Nothing, which would move the later values under the wrong columns.
             lvi.SubItems.AddRange({s.シリアルNO_表示用, s.製品ID.ToString, s.製品名, s.販売先ID.ToString, s.販売先名, s.ライセンス数.ToString,
-                s.販売価格.ToString, s.備考, s.ProductID, s.クラウド.ToString, If(s.発行日.HasValue, s.発行日.Value.ToString("yyyy/MM/dd"), ""),
+                s.販売価格.ToString, If(s.備考, ""), If(s.ProductID, ""), s.クラウド.ToString, If(s.発行日.HasValue, s.発行日.Value.ToString("yyyy/MM/dd"), ""),
                 s.使用不可.ToString, CStr(s.ライセンス数.GetValueOrDefault - s.認証c.Count(Function(x) Not x.認証取消.GetValueOrDefault)),
                 s.利用期限有効.ToString, If(s.利用期限.HasValue, s.利用期限.Value.ToString("yyyy/MM/dd"), "")})
             lvi.Tag = s
