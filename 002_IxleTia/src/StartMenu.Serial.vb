@@ -17,9 +17,9 @@ Partial Public Class frm_スタートメニュー
     End Sub
 
     Private Sub menuシリアルNO検索_大量出力_Click(sender As Object, e As EventArgs) Handles menuシリアルNO検索_大量出力.Click
-        Dim from = InputBox("出力するシリアル管理NO（から）を入力してください", "大量出力")
+        Dim from = InputBox("シリアル管理NO（から）を入力してください", "大量出力")
         If from = "" Then Exit Sub
-        Dim [to] = InputBox("出力するシリアル管理NO（まで）を入力してください", "大量出力", from)
+        Dim [to] = InputBox("シリアル管理NO（まで）を入力してください", "大量出力", from)
         If [to] = "" Then Exit Sub
         Using frm As New シリアルNO検索
             frm.大量出力(from, [to])
@@ -33,7 +33,15 @@ Partial Public Class frm_スタートメニュー
         MsgBox(ofd.FileName & vbCrLf & "をアップロードしました")
     End Sub
 
+    ''' <summary>False, with a message, while no data has been uploaded.</summary>
+    Private Function 差し込み印刷データがある() As Boolean
+        If DalrorioCloud.BlobExists(差し込み印刷コンテナ, 差し込み印刷データ) Then Return True
+        MsgBox("差し込み印刷のデータがアップロードされていません", MsgBoxStyle.Exclamation)
+        Return False
+    End Function
+
     Private Sub menuシリアルNO差し込み印刷_ダウンロード_Click(sender As Object, e As EventArgs) Handles menuシリアルNO差し込み印刷_ダウンロード.Click
+        If Not 差し込み印刷データがある() Then Exit Sub
         Dim dest = CSV出力先を取得(Path.GetFileNameWithoutExtension(差し込み印刷データ))
         If dest = "" Then Exit Sub
         DalrorioCloud.GetBlob(差し込み印刷コンテナ, 差し込み印刷データ).DownloadToFile(dest)
@@ -45,6 +53,7 @@ Partial Public Class frm_スタートメニュー
     ''' (its name and the merge field), the merged document one copy per row, left open for printing.
     ''' </summary>
     Private Sub menuシリアルNO差し込み印刷_差し込み印刷_Click(sender As Object, e As EventArgs) Handles menuシリアルNO差し込み印刷_差し込み印刷.Click
+        If Not 差し込み印刷データがある() Then Exit Sub
         Dim data = Path.Combine(Path.GetTempPath, 差し込み印刷データ)
         DalrorioCloud.GetBlob(差し込み印刷コンテナ, 差し込み印刷データ).DownloadToFile(data)
         Dim app As New Word.Application
