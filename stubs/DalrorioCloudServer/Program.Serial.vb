@@ -1,6 +1,7 @@
 ' The cloud-service replacement (see Program.vb): the serial-number and activation operations the staff serial tools
-' (シリアルNO検索, シリアルNO発行, the online-buyer mail) call. They are a licence server's: each checks the account,
-' then refuses with the LicenceRefused fault, as the licence operations of Program.vb do.
+' (シリアルNO検索, シリアルNO発行, the online-buyer mail) call and Program.vb and Program.Licence.vb lack (Add認証, for the
+' emergency activation, is there). They are a licence server's: each checks the account, then refuses with the
+' LicenceRefused fault, as the licence operations of Program.vb do.
 Imports System.ServiceModel
 Imports DalrorioCloudServer.DalrorioCloudService
 
@@ -26,9 +27,6 @@ Partial Public Class CloudService
     <OperationContract> Public Sub DeleteRangeシリアル(NID As String, NPWD As String, シリアル As シリアル())
         Throw ライセンス拒否(NID, NPWD)
     End Sub
-    <OperationContract> Public Function Add認証(NID As String, NPWD As String, 認証 As 認証) As 認証
-        Throw ライセンス拒否(NID, NPWD)
-    End Function
     <OperationContract> Public Sub DeleteRange認証(NID As String, NPWD As String, 認証 As 認証())
         Throw ライセンス拒否(NID, NPWD)
     End Sub
