@@ -13,7 +13,7 @@ Partial Public Class シリアルNO検索
         Formatter = New SerialNOFormatter
         m_Serials = {}
         m_Ninsyous = {}
-        m_Customers = scr.RunFunc(Of 販売先())(AddressOf DalrorioCloud.Service.Get販売先All, "販売先を取得しています")
+        m_Customers = 再試行(Function() scr.RunFunc(Of 販売先())(AddressOf DalrorioCloud.Service.Get販売先All, "販売先を取得しています"))
         If m_Customers Is Nothing Then m_Customers = {}
         cmb販売先_バインド()
         cmb製品ID_バインド()
@@ -113,7 +113,7 @@ Partial Public Class シリアルNO検索
         s.使用不可 = ck使用不可.Checked
         s.利用期限有効 = ck利用期限有効.Checked
         s.利用期限 = If(txt利用期限.Text = "", CType(Nothing, Date?), CDate(txt利用期限.Text))
-        scr.RunSub1(Of シリアル)(AddressOf DalrorioCloud.Service.Updateシリアル, s, "シリアルを更新しています")
+        再試行(Sub() scr.RunSub1(Of シリアル)(AddressOf DalrorioCloud.Service.Updateシリアル, s, "シリアルを更新しています"))
         再検索()
     End Sub
 
@@ -124,7 +124,7 @@ Partial Public Class シリアルNO検索
         n.PC名 = txtPC名.Text
         n.認証取消 = ck認証取消.Checked
         n.ユーザーによる認証取消有効 = ckユーザーによる認証取消有効.Checked
-        scr.RunSub1(Of 認証)(AddressOf DalrorioCloud.Service.Update認証, n, "認証を更新しています")
+        再試行(Sub() scr.RunSub1(Of 認証)(AddressOf DalrorioCloud.Service.Update認証, n, "認証を更新しています"))
         再検索()
     End Sub
 
@@ -137,21 +137,21 @@ Partial Public Class シリアルNO検索
         Dim s = DirectCast(lvシリアル.SelectedItems(0).Tag, シリアル)
         Dim n As New 認証 With {.シリアル管理NO = s.シリアル管理NO, .PC名 = UCase(txtEmergencyPC名.Text), .認証日 = Now,
             .認証方法 = "緊急ライセンス認証", .認証理由 = "申請コード：" & txtEmergency申請コード.Text, .認証取消 = False, .ユーザーによる認証取消有効 = False}
-        If scr.RunFunc1(Of 認証, 認証)(AddressOf DalrorioCloud.Service.Add認証, n, "緊急ライセンス認証を登録しています") Is Nothing Then Exit Sub
+        If 再試行(Function() scr.RunFunc1(Of 認証, 認証)(AddressOf DalrorioCloud.Service.Add認証, n, "緊急ライセンス認証を登録しています")) Is Nothing Then Exit Sub
         再検索()
     End Sub
 
     Private Sub menuシリアル削除_Click(sender As Object, e As EventArgs) Handles menuシリアル削除.Click
         Dim c = 選択されたシリアル()
         If c.Length = 0 OrElse MsgBox("選択したシリアルを削除しますか？", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
-        scr.RunSub1(Of シリアル())(AddressOf DalrorioCloud.Service.DeleteRangeシリアル, c, "シリアルを削除しています")
+        再試行(Sub() scr.RunSub1(Of シリアル())(AddressOf DalrorioCloud.Service.DeleteRangeシリアル, c, "シリアルを削除しています"))
         再検索()
     End Sub
 
     Private Sub menu認証削除_Click(sender As Object, e As EventArgs) Handles menu認証削除.Click
         Dim c = 選択された認証()
         If c.Length = 0 OrElse MsgBox("選択した認証を削除しますか？", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
-        scr.RunSub1(Of 認証())(AddressOf DalrorioCloud.Service.DeleteRange認証, c, "認証を削除しています")
+        再試行(Sub() scr.RunSub1(Of 認証())(AddressOf DalrorioCloud.Service.DeleteRange認証, c, "認証を削除しています"))
         再検索()
     End Sub
 
@@ -162,7 +162,7 @@ Partial Public Class シリアルNO検索
         For Each s In c
             変更(s)
         Next
-        scr.RunSub1(Of シリアル())(AddressOf DalrorioCloud.Service.UpdateRangeシリアル, c, "シリアルを更新しています")
+        再試行(Sub() scr.RunSub1(Of シリアル())(AddressOf DalrorioCloud.Service.UpdateRangeシリアル, c, "シリアルを更新しています"))
         再検索()
     End Sub
 
@@ -237,3 +237,26 @@ Partial Public Class シリアルNO検索
     End Sub
 
 End Class
+
+''' <summary>
+''' The callers' loop around ServiceClientRun, as the program has it: ServiceClientRunException asks for another attempt
+''' (after a timeout or a lost connection: the first silently, later when the user chooses OK); any other exception goes on.
+''' </summary>
+Friend Module シリアルツール
+    Friend Function 再試行(Of T)(ByVal 呼び出し As Func(Of T)) As T
+        While True
+            Try
+                Return 呼び出し()
+            Catch ex As ServiceClientRunException
+            End Try
+        End While
+        Return Nothing
+    End Function
+
+    Friend Sub 再試行(ByVal 呼び出し As Action)
+        再試行(Function()
+                呼び出し()
+                Return True
+            End Function)
+    End Sub
+End Module

@@ -205,7 +205,7 @@ Public Class シリアルNO発行
         cmb製品.DataSource = Dalrorio.製品マスターc.Select(Function(x) New KeyValuePair(Of Integer, String)(x.製品ID, x.製品ID & "：" & x.製品名)).ToList
         cmb製品.DisplayMember = "Value"
         cmb製品.ValueMember = "Key"
-        Dim 販売先c = scr.RunFunc(Of 販売先())(AddressOf DalrorioCloud.Service.Get販売先All, "販売先を取得しています")
+        Dim 販売先c = 再試行(Function() scr.RunFunc(Of 販売先())(AddressOf DalrorioCloud.Service.Get販売先All, "販売先を取得しています"))
         cmb販売先.DataSource = If(販売先c, {}).Select(Function(x) New KeyValuePair(Of Integer, String)(x.販売先ID, x.販売先ID & "：" & x.販売先名)).ToList
         cmb販売先.DisplayMember = "Value"
         cmb販売先.ValueMember = "Key"
@@ -216,11 +216,11 @@ Public Class シリアルNO発行
         Dim ライセンス数 = CInt(txtライセンス数.Text), 販売価格 = CInt(txt販売価格.Text), 備考 = txt備考.Text, クラウド = ckクラウド.Checked
         Dim ProductID = txtProductID.Text
         ' The serial number has ten characters (シリアル.シリアルNO_表示用 shows them as XXXXX-XXXXX).
-        Dim c = scr.RunFunc(Of シリアル())(
+        Dim c = 再試行(Function() scr.RunFunc(Of シリアル())(
             Function(NID, NPWD) If(ProductID = "",
                 DalrorioCloud.Service.Publishシリアル(NID, NPWD, 発行数, 10, 製品ID, ライセンス数, 販売先ID, 販売価格, 備考, クラウド),
                 DalrorioCloud.Service.PublishシリアルWithProductID(NID, NPWD, 発行数, 10, 製品ID, ライセンス数, 販売先ID, 販売価格, 備考, クラウド, ProductID)),
-            "シリアルNOを発行しています")
+            "シリアルNOを発行しています"))
         If c Is Nothing Then Exit Sub
         For Each s In c
             lvシリアル.Items.Add(New ListViewItem({s.管理NO, s.シリアルNO_表示用, s.製品名, s.販売先名, s.ライセンス数.ToString}.Select(Function(x) If(x, "")).ToArray))
@@ -299,11 +299,11 @@ Public Class オンライン購入者へメール送信
         If f.ShowDialog() <> DialogResult.OK Then Exit Sub
         Dim 製品ID = CInt(f.cmb製品.SelectedValue), 備考 = f.txtMemo.Text
         ' One serial of one licence; an online buyer has no customer entry (販売先ID 0) and no price here.
-        Dim c = scr.RunFunc(Of シリアル())(Function(NID, NPWD) DalrorioCloud.Service.Publishシリアル(NID, NPWD, 1, 10, 製品ID, 1, 0, 0, 備考, False), "シリアルNOを発行しています")
+        Dim c = 再試行(Function() scr.RunFunc(Of シリアル())(Function(NID, NPWD) DalrorioCloud.Service.Publishシリアル(NID, NPWD, 1, 10, 製品ID, 1, 0, 0, 備考, False), "シリアルNOを発行しています"))
         If c Is Nothing OrElse c.Length = 0 Then Exit Sub
         Dim body = mail.Body.Replace("[シリアルNO]", c(0).シリアルNO_表示用).Replace("[製品名]", Dalrorio.製品マスターc.FindBy製品ID(製品ID)?.製品名)
         Dim info As New psService.InfomationOfMail With {.To_ = {txt宛先.Text}, .Cc = {}, .Bcc = {}, .Subject = mail.Subject, .Body = body, .Memo = 備考}
-        scr.RunSub4(Of psService.InfomationOfMail, Boolean, Boolean, String)(AddressOf psApp.Service.SendMailWithDotNet, info, True, True, "", "メールを送信しています")
+        再試行(Sub() scr.RunSub4(Of psService.InfomationOfMail, Boolean, Boolean, String)(AddressOf psApp.Service.SendMailWithDotNet, info, True, True, "", "メールを送信しています"))
         MsgBox(txt宛先.Text & vbCrLf & "にメールを送信しました")
     End Sub
 End Class

@@ -102,23 +102,23 @@ Partial Public Class シリアルNO検索
         Const msg As String = "シリアルNOをダウンロードしています"
         Dim serials As DalrorioCloudService.シリアル()
         If txtシリアルNO.Text <> "" Then
-            Dim s = scr.RunFunc1(Of String, DalrorioCloudService.シリアル)(AddressOf DalrorioCloud.Service.GetシリアルByシリアルNO, 指定した文字を除去(txtシリアルNO.Text, {"-"}), msg)
+            Dim s = 再試行(Function() scr.RunFunc1(Of String, DalrorioCloudService.シリアル)(AddressOf DalrorioCloud.Service.GetシリアルByシリアルNO, 指定した文字を除去(txtシリアルNO.Text, {"-"}), msg))
             serials = If(s Is Nothing, New DalrorioCloudService.シリアル() {}, {s})
         ElseIf txtシリアル管理NOfrom.Text <> "" Then
             Dim from As Integer = CInt(txtシリアル管理NOfrom.Text)
             Dim [to] As Integer = If(txtシリアル管理NOto.Text = "", from, CInt(txtシリアル管理NOto.Text))
-            serials = scr.RunFunc2(Of Integer, Integer, DalrorioCloudService.シリアル())(AddressOf DalrorioCloud.Service.GetRangeシリアルByシリアル管理NO, from, [to], msg)
+            serials = 再試行(Function() scr.RunFunc2(Of Integer, Integer, DalrorioCloudService.シリアル())(AddressOf DalrorioCloud.Service.GetRangeシリアルByシリアル管理NO, from, [to], msg))
         ElseIf txt検索条件_備考.Text <> "" Then
-            serials = scr.RunFunc1(Of String, DalrorioCloudService.シリアル())(AddressOf DalrorioCloud.Service.GetシリアルBy備考, txt検索条件_備考.Text, msg)
+            serials = 再試行(Function() scr.RunFunc1(Of String, DalrorioCloudService.シリアル())(AddressOf DalrorioCloud.Service.GetシリアルBy備考, txt検索条件_備考.Text, msg))
         Else
-            serials = scr.RunFunc1(Of Integer, DalrorioCloudService.シリアル())(AddressOf DalrorioCloud.Service.GetシリアルBy販売先ID, CInt(cmb販売先.SelectedValue), msg)
+            serials = 再試行(Function() scr.RunFunc1(Of Integer, DalrorioCloudService.シリアル())(AddressOf DalrorioCloud.Service.GetシリアルBy販売先ID, CInt(cmb販売先.SelectedValue), msg))
         End If
         If serials Is Nothing Then serials = {}
         If txt検索条件_備考.Text <> "" Then serials = serials.Where(Function(x) x.備考 IsNot Nothing AndAlso x.備考.Contains(txt検索条件_備考.Text)).ToArray
         If cmb販売先.SelectedIndex > 0 Then serials = serials.Where(Function(x) x.販売先ID = CInt(cmb販売先.SelectedValue)).ToArray
 
         m_Ninsyous = If(serials.Length = 0, New DalrorioCloudService.認証() {},
-            scr.RunFunc1(Of String(), DalrorioCloudService.認証())(AddressOf DalrorioCloud.Service.GetRange認証ByシリアルNO, serials.Select(Function(x) x.シリアルNO).ToArray, msg))
+            再試行(Function() scr.RunFunc1(Of String(), DalrorioCloudService.認証())(AddressOf DalrorioCloud.Service.GetRange認証ByシリアルNO, serials.Select(Function(x) x.シリアルNO).ToArray, msg)))
         If m_Ninsyous Is Nothing Then m_Ninsyous = {}
         For Each s In serials
             s.認証c = m_Ninsyous.Where(Function(x) x.シリアル管理NO = s.シリアル管理NO).ToArray
