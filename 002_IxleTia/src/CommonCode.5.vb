@@ -417,6 +417,8 @@ Partial Public Class CommonCode
             If EndTime > 秒 Then
                 Exit Do
             End If
+            ' Lets the form just shown paint while it waits (under Mono a window is mapped and painted only from the message loop).
+            System.Windows.Forms.Application.DoEvents()
         Loop
         Exit Sub
     End Sub

@@ -116,7 +116,8 @@ Public Class ナレローへようこそ
         ClientSize = New Size(800, 600)
         StartPosition = FormStartPosition.CenterScreen
         Dim ok As New Button With {.Text = "OK", .DialogResult = DialogResult.OK, .Anchor = AnchorStyles.Top Or AnchorStyles.Right, .Location = New Point(712, 6)}
-        Dim 下 As New Panel With {.Dock = DockStyle.Bottom, .Height = 38}
+        ' As wide as the form from the start: the Right anchor keeps the button's distance to the panel's right edge.
+        Dim 下 As New Panel With {.Dock = DockStyle.Bottom, .Height = 38, .Width = ClientSize.Width}
         下.Controls.AddRange({ck表示しない, ok})
         Controls.Add(picご利用の手引き)
         Controls.Add(下)

@@ -549,11 +549,11 @@ Public Class 科目カテゴリc
     Public Sub New()
         Dim t = 科目マスターc.SetupSettingsTable("科目カテゴリ")
         If t Is Nothing Then Exit Sub
-        For Each r As DataRow In t.Rows
-            Dim k As New 科目カテゴリ
-            k.科目ID = r("科目ID").ToString.Split(","c)
-            r.Table.Columns.Remove("科目ID")
-            科目マスターc.列をプロパティに設定(r, k)
+        Dim 科目ID = t.Rows.Cast(Of DataRow).Select(Function(r) r("科目ID").ToString.Split(","c)).ToList
+        t.Columns.Remove("科目ID")
+        For i = 0 To t.Rows.Count - 1
+            Dim k As New 科目カテゴリ With {.科目ID = 科目ID(i)}
+            科目マスターc.列をプロパティに設定(t.Rows(i), k)
             Add(k)
         Next
     End Sub

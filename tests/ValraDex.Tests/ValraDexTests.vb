@@ -99,16 +99,17 @@ Public Class ValraDexTests
         ' Shift_JIS and UTF-8 entry names; the Windows 7 variant of the category, the subject outside it
         For Each f In {"読んでください.txt", "CommonData\共通.txt", "LearningItems\学習項目.txt", "Guide\S01\ガイド.txt",
                        "Simulation\S03\シミュレーション.txt", "QuestionData\S01.QuestionData.xml", "QuestionData\S03.QuestionData.xml",
-                       "SyncTime\Program.SyncTime.xml", "SyncTime\S01.SyncTime.xml", "RegisterSchoolID.ini"}
+                       "SyncTime\Program.SyncTime.xml", "SyncTime\S01.SyncTime.xml", "RegisterSchoolID.ini",
+                       "CommonData\正解.wav", "Resource\S06.1.accdb", "Simulation\S01.1.0.bmp"}
             Assert.True(File.Exists(T(f)), f)
         Next
         Assert.False(Directory.Exists(T("Guide\S02")))
-        Assert.Equal({"S01", "S03"}, Subjects().Rows.Cast(Of DataRow).Select(Function(r) CStr(r("科目ID"))))
+        Assert.Equal({"S01", "S03", "S04", "S05", "S06"}, Subjects().Rows.Cast(Of DataRow).Select(Function(r) CStr(r("科目ID"))))
 
         Dim log As New Global.ValraDex.DataSetInstallLog
         log.ReadXml(T("InstallLog.ini"), XmlReadMode.IgnoreSchema)
         Assert.Equal(1, log.Tables(0).Rows(0)("SeihinID"))
-        Assert.Equal("S01,S02,S03", log.Tables(0).Rows(0)("SubjectString"))
+        Assert.Equal("S01,S02,S03,S04,S05,S06", log.Tables(0).Rows(0)("SubjectString"))
 
         Assert.Equal(target & "\Dalrorio.exe %1", Reg("SOFTWARE\Classes\narerodirectlink\shell\open\command", ""))
         Assert.Equal("True", Reg(Key, "psプレミアムシステム有効_初期値"))
@@ -162,7 +163,7 @@ Public Class ValraDexTests
         Assert.False(File.Exists(T("Guide\S01_old.txt")))
         Assert.False(File.Exists(T("Simulation\S03\シミュレーション.txt")))
         Assert.False(Directory.Exists(T("Guide\S02")))
-        Assert.Equal(2, Subjects().Rows.Count)
+        Assert.Equal(5, Subjects().Rows.Count)
         Assert.Equal("2024.5.1", Left(Subjects().Rows.Find("S01")("Version"), 8))
         Assert.Equal(target & "\Dalrorio.exe %1", Reg("SOFTWARE\Classes\narerodirectlink\shell\open\command", ""))
     End Sub
