@@ -23,7 +23,8 @@ Public Class スライド
                     ' stays Nothing, and the file is checked again on the next read. Once
                     ' loaded, the Bitmap is cached, and any load error returns Nothing.
                     If Dir(イメージのパス) <> "" Then
-                        m_イメージ = New Bitmap(イメージのパス)
+                        ' Read through File (GDI+ itself takes no backslash path under Mono).
+                        m_イメージ = New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(イメージのパス)))
                     End If
                 End If
                 Return m_イメージ

@@ -1,0 +1,203 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports IxleTia
+
+''' <summary>
+''' Issue 16: the install package's questions (tests/ValraDex.Tests/Package) studied as a learner does:
+''' the index screen's 学習開始, then frm_問題 with its own handlers. M4: 次へ judges the Office stand-in's
+''' document (right after a change through its object model, wrong untouched), mastery moves, the next
+''' question opens its exercise file. M5: the run's moves, the detached panel, the keys, timed judging,
+''' the review run. M6: the simulation's slides and areas. Needs the cloud-service replacement (binding).
+''' </summary>
+<Collection("ProductFolder")>
+Public Class QuestionPracticeTests
+
+    Private Shared ReadOnly Folder As String = Dalrorio.GetPath(DalrorioPath.ProductFolder)
+
+    ''' <summary>The repository (stubs/Office goes on PATH for Access, as the README says).</summary>
+    Private Shared Function Repo() As String
+        Dim d = New DirectoryInfo(AppContext.BaseDirectory)
+        Do Until Directory.Exists(Path.Combine(d.FullName, "stubs", "Office"))
+            d = d.Parent
+        Loop
+        Return d.FullName
+    End Function
+
+    ''' <summary>Installs the package's subject here as ValraDex lays it out, binds it and starts study from the index screen.</summary>
+    Private Shared Function 問題画面(科目ID As String) As frm_問題
+        Dim pkg = Path.Combine(Repo(), "tests", "ValraDex.Tests", "Package")
+        Environment.SetEnvironmentVariable("PATH", Path.Combine(Repo(), "stubs", "Office") & ":" & Environment.GetEnvironmentVariable("PATH"))
+        File.Copy(Path.Combine(pkg, "SetupSettings.ini"), Path.Combine(Folder, "SetupSettings.ini"), True)
+        File.WriteAllText(Path.Combine(Folder, "Subjects.ini"), "<DataSetSubjects><科目tbl><科目ID>" & 科目ID & "</科目ID></科目tbl></DataSetSubjects>")
+        Directory.CreateDirectory(Dalrorio.GetPath(DalrorioPath.QuestionData)) ' an installed program has it
+        File.Copy(Path.Combine(pkg, 科目ID & ".QuestionData.xml"), Dalrorio.GetPath(DalrorioPath.QuestionData) & "\" & 科目ID & ".QuestionData.xml", True)
+        CommonCode.Zipファイル展開(Path.Combine(pkg, "CommonData.zip"), Dalrorio.GetPath(DalrorioPath.CommonData), True) ' the feedback sounds
+        For Each z In {"Resource", "Simulation"}
+            If File.Exists(Path.Combine(pkg, 科目ID & "." & z & ".zip")) Then CommonCode.Zipファイル展開ByUTF8(Path.Combine(pkg, 科目ID & "." & z & ".zip"), Folder & "\" & z, True)
+        Next
+        Dalrorio.科目マスターc.バインド()
+        Dalrorio.科目バインド(科目ID)
+        Dalrorio.科目初期設定(科目ID)
+        Dim dir = Path.Combine(Path.GetTempPath(), "qp" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(dir)
+        Dalrorio.科目.習熟度c.データバインド(dir, 科目ID & ".MasterLevel.xml")
+        Dalrorio.科目.ふせんc.データバインド(dir, 科目ID & ".Flag.xml")
+        Dalrorio.科目.コメントc.データバインド(dir, 科目ID & ".Comment.xml")
+        Dalrorio.科目.LearningRecord.データバインド(dir, "LearningRecord.xml")
+        Dalrorio.SetRegistry(サブキー区分.CurrentUser_Dalrorio, "NotDisplayHowToLearn", True)
+        Dalrorio.SetRegistry(サブキー区分.CurrentUser_Dalrorio, "ButtonFloating", False)
+        Using index As New frm_Index
+            index.Show()
+            Handler(index, "btn学習開始_Click")
+            Assert.Equal(DialogResult.OK, index.DialogResult)
+        End Using
+        Dim f As New frm_問題
+        f.Show()
+        Return f
+    End Function
+
+    Private Shared Sub Handler(target As Object, name As String, Optional e As EventArgs = Nothing)
+        target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, {Nothing, If(e, EventArgs.Empty)})
+    End Sub
+
+    Private Shared Function Member(target As Object, name As String) As Object
+        Return target.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
+    End Function
+
+    Private Shared Function Field(target As Object, name As String) As Object
+        Return target.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
+    End Function
+
+    Private Shared Function 既定のフォルダ(ファイル As String) As String
+        Return Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") & "\" & ファイル
+    End Function
+
+    Private Shared Sub 閉じる(f As frm_問題)
+        Try
+            Dalrorio.App構造.App操作.終了()
+        Finally
+            f.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Question 1 answered through the stand-in's object model: 次へ judges it right, the mastery
+    ''' rises and question 2 opens with its exercise file. Back on question 1 (a fresh copy), 次へ
+    ''' judges the untouched file wrong and the mastery falls back.
+    ''' </summary>
+    <Theory>
+    <InlineData("S04")>
+    <InlineData("S03")>
+    <InlineData("S05")>
+    <InlineData("S06")>
+    Public Sub PackageQuestionIsJudgedFromTheStandInThroughNext(科目ID As String)
+        Dim f = 問題画面(科目ID)
+        Try
+            Dim q = Dalrorio.問題c.現在の問題
+            Assert.True(File.Exists(既定のフォルダ(q.ファイル名)))
+            Dim App As Object = Dalrorio.App構造.Office構造.App
+            Select Case q.アプリケーション区分
+                Case アプリケーション区分.Word : App.ActiveDocument.Content.Text = "ナレローで学ぶ"
+                Case アプリケーション区分.Excel : App.Worksheets(1).Range("A1").Formula = "=SUM(B1:B2)"
+                Case アプリケーション区分.PowerPoint : App.ActivePresentation.Slides.Add(1, 1)
+                Case アプリケーション区分.Access
+                    Dim db = App.CurrentDb, t = db.CreateTableDef("会員")
+                    t.Fields.Append(t.CreateField("氏名", 10))
+                    db.TableDefs.Append(t)
+            End Select
+            f.次へ_Click(Nothing, EventArgs.Empty)
+            Assert.True(q.正誤)
+            Assert.Equal("B", q.習熟度)
+            Assert.Equal(2, Dalrorio.問題c.現在の出題順)
+            Assert.True(File.Exists(既定のフォルダ(Dalrorio.問題c.現在の問題.ファイル名)))
+
+            f.前_Click(Nothing, EventArgs.Empty)
+            f.次へ_Click(Nothing, EventArgs.Empty)
+            Assert.False(q.正誤)
+            Assert.Equal(判定後処理区分.不正解_ダウン, q.判定後処理区分)
+            Assert.Equal("C", q.習熟度)
+            Assert.Same(q, Dalrorio.問題c.現在の問題)
+        Finally
+            閉じる(f)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Excel question 2 through the screen's own controls: 次 and the detached panel's buttons move,
+    ''' its sheet (its setting made the 提出 folder) is judged by the Ctrl+Alt shortcut and, with timed
+    ''' judging on, by the timer; 終了's review menu leaves for a review run of the question answered wrong.
+    ''' </summary>
+    <Fact>
+    Public Sub MovingThroughTheRunWithPanelKeysTimerAndReview()
+        Dim f = 問題画面("S03")
+        Try
+            f.次_Click(Nothing, EventArgs.Empty)
+            Dim q = Dalrorio.問題c.現在の問題
+            Assert.Equal(2, q.問題ID)
+            Assert.True(Directory.Exists(既定のフォルダ("提出")))
+
+            Handler(f, "menu操作ボタンを切り離す_Click")
+            Dim panel As Form = Field(f, "切り離しボタン")
+            Assert.False(Member(f, "ボタンパネル").Visible)
+            Handler(panel, "前_Click")
+            Assert.Equal(1, Dalrorio.問題c.現在の出題順)
+            Handler(panel, "次_Click")
+
+            Dalrorio.ショートカットキー有効 = True
+            Handler(f, "frm_問題_KeyDown", New KeyEventArgs(Keys.Control Or Keys.Alt Or CType(Dalrorio.ショートカットキー_判定, Keys)))
+            Assert.False(q.正誤)
+            Assert.Equal("シートの名前" & vbCrLf & "保存先のフォルダ", q.判定コメント)
+
+            Dim App As Object = Dalrorio.App構造.Office構造.App
+            App.Worksheets(1).Name = "売上"
+            App.ActiveWorkbook.Path = 既定のフォルダ("提出")
+            Member(f, "menu判定機能拡張_有効").Checked = True
+            Handler(f, "menu判定機能拡張_Click")
+            f.judgmentInterval = 1
+            Handler(f, "Timer1_Tick")
+            Assert.True(q.正誤)
+            Assert.Equal(1, Dalrorio.問題c.現在の出題順)
+
+            Handler(f, "menu復習_Click")
+            Assert.Equal(画面遷移区分.問題, f.次の画面遷移区分)
+            Assert.Equal(学習モード区分.復習モード, Dalrorio.学習.学習モード)
+            Assert.Equal({q}, Dalrorio.問題c.ToArray)
+            Dim kept As New LearningRecord(Dalrorio.科目)
+            kept.データバインド(Dalrorio.科目.LearningRecord.LearningRecordデータ.XMLDirectoryName, "LearningRecord.xml")
+            Assert.Equal(2, kept.問題数)
+        Finally
+            Dalrorio.ショートカットキー有効 = False
+            Dalrorio.判定機能拡張_有効 = False
+            閉じる(f)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' M6, the Windows subject's simulation: its first slide shows the package's picture; 次へ before the
+    ''' steps names the one missing and sets the simulation again; presses on the areas move through the
+    ''' slides and 次へ judges it right.
+    ''' </summary>
+    <Fact>
+    Public Sub SimulationSlidesMoveOnTheirAreasAndAreJudged()
+        Dim f = 問題画面("S02")
+        Try
+            Dim q = Dalrorio.問題c.現在の問題
+            f.次へ_Click(Nothing, EventArgs.Empty)
+            Assert.Equal("Windows10の終了", q.判定コメント)
+            Dim sim = Dalrorio.App構造.Simulation構造.Simulation基準
+            Dim pic As PictureBox = sim.Controls.Find("MainPictureBox", True).Single()
+            Assert.NotNull(pic.Image)
+            For Each p In {New Drawing.Point(20, 590), New Drawing.Point(20, 540), New Drawing.Point(100, 480)}
+                Dim e As New MouseEventArgs(MouseButtons.Left, 1, CInt(p.X * Dalrorio.App倍率), CInt(p.Y * Dalrorio.App倍率), 0)
+                GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pic, {e})
+            Next
+            Assert.Equal(3, sim.ステージ.スライドc.Currentスライド.スライドID)
+            f.次へ_Click(Nothing, EventArgs.Empty)
+            Assert.True(q.正誤)
+        Finally
+            閉じる(f)
+        End Try
+    End Sub
+
+End Class
