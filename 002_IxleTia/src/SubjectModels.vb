@@ -467,7 +467,7 @@ Public Class 科目マスターc
     Friend Shared Sub 列をプロパティに設定(ByVal r As DataRow, ByVal obj As Object)
         For Each c As DataColumn In r.Table.Columns
             Dim p = obj.GetType.GetProperty(c.ColumnName)
-            If p Is Nothing OrElse Not p.CanWrite OrElse p.PropertyType.IsArray OrElse IsDBNull(r(c)) Then Continue For
+            If p Is Nothing OrElse Not p.CanWrite OrElse IsDBNull(r(c)) Then Continue For
             Dim t = If(Nullable.GetUnderlyingType(p.PropertyType), p.PropertyType)
             Dim v As Object = r(c)
             If t.IsEnum Then
@@ -549,10 +549,11 @@ Public Class 科目カテゴリc
     Public Sub New()
         Dim t = 科目マスターc.SetupSettingsTable("科目カテゴリ")
         If t Is Nothing Then Exit Sub
-        For Each r As DataRow In t.Rows
-            Dim k As New 科目カテゴリ
-            k.科目ID = r("科目ID").ToString.Split(","c)
-            科目マスターc.列をプロパティに設定(r, k)
+        Dim 科目ID = t.Rows.Cast(Of DataRow).Select(Function(r) r("科目ID").ToString.Split(","c)).ToList
+        t.Columns.Remove("科目ID")
+        For i = 0 To t.Rows.Count - 1
+            Dim k As New 科目カテゴリ With {.科目ID = 科目ID(i)}
+            科目マスターc.列をプロパティに設定(t.Rows(i), k)
             Add(k)
         Next
     End Sub
@@ -587,12 +588,11 @@ Public Class 製品マスターc
     Public Sub New()
         Dim t = 科目マスターc.SetupSettingsTable("製品マスター")
         If t Is Nothing Then Exit Sub
-        For Each r As DataRow In t.Rows
-            Dim k As New 製品マスター
-            If t.Columns.Contains("科目ID") Then
-                k.科目ID = r("科目ID").ToString.Split(","c)
-            End If
-            科目マスターc.列をプロパティに設定(r, k)
+        Dim 科目ID = t.Rows.Cast(Of DataRow).Select(Function(r) If(t.Columns.Contains("科目ID"), r("科目ID").ToString.Split(","c), {})).ToList
+        If t.Columns.Contains("科目ID") Then t.Columns.Remove("科目ID")
+        For i = 0 To t.Rows.Count - 1
+            Dim k As New 製品マスター With {.科目ID = 科目ID(i)}
+            科目マスターc.列をプロパティに設定(t.Rows(i), k)
             Add(k)
         Next
     End Sub
