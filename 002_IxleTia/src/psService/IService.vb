@@ -173,36 +173,20 @@ Namespace psService
         <OperationContract> Function GetボーナスByコースIDAsync(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As Task(Of ボーナス())
         <OperationContract> Sub Deleteボーナス(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String)
         <OperationContract> Function DeleteボーナスAsync(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As Task
-        <OperationContract> Function Get学習計画(NID As String, NPWD As String, 利用者ID As Integer) As 学習計画()
-        <OperationContract> Function Get学習計画Async(NID As String, NPWD As String, 利用者ID As Integer) As Task(Of 学習計画())
         <OperationContract> Function Get学習計画ByコースID(NID As String, NPWD As String, コースID As Integer) As 学習計画()
         <OperationContract> Function Get学習計画ByコースIDAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of 学習計画())
-        <OperationContract> Sub Update学習計画(NID As String, NPWD As String, 学習計画 As 学習計画)
-        <OperationContract> Function Update学習計画Async(NID As String, NPWD As String, 学習計画 As 学習計画) As Task
-        <OperationContract> Sub DeleteRange学習計画(NID As String, NPWD As String, 学習計画cID() As Integer)
-        <OperationContract> Function DeleteRange学習計画Async(NID As String, NPWD As String, 学習計画cID() As Integer) As Task
-        <OperationContract> Function GetRange学習計画タスク(NID As String, NPWD As String, 学習計画cID() As Integer) As 学習計画タスク()
-        <OperationContract> Function GetRange学習計画タスクAsync(NID As String, NPWD As String, 学習計画cID() As Integer) As Task(Of 学習計画タスク())
         <OperationContract> Function GetRange学習計画タスクBy科目ID(NID As String, NPWD As String, 学習計画cID() As Integer, 科目ID() As String) As 学習計画タスク()
         <OperationContract> Function GetRange学習計画タスクBy科目IDAsync(NID As String, NPWD As String, 学習計画cID() As Integer, 科目ID() As String) As Task(Of 学習計画タスク())
         <OperationContract> Function Add学習計画タスク(NID As String, NPWD As String, 学習計画タスク As 学習計画タスク) As 学習計画タスク
         <OperationContract> Function Add学習計画タスクAsync(NID As String, NPWD As String, 学習計画タスク As 学習計画タスク) As Task(Of 学習計画タスク)
         <OperationContract> Sub Update学習計画タスク(NID As String, NPWD As String, 学習計画タスク As 学習計画タスク)
         <OperationContract> Function Update学習計画タスクAsync(NID As String, NPWD As String, 学習計画タスク As 学習計画タスク) As Task
-        <OperationContract> Sub UpdateRange学習計画タスク(NID As String, NPWD As String, 学習計画タスク() As 学習計画タスク)
-        <OperationContract> Function UpdateRange学習計画タスクAsync(NID As String, NPWD As String, 学習計画タスク() As 学習計画タスク) As Task
-        <OperationContract> Sub DeleteRange学習計画タスク(NID As String, NPWD As String, 学習計画タスクcID() As Integer)
-        <OperationContract> Function DeleteRange学習計画タスクAsync(NID As String, NPWD As String, 学習計画タスクcID() As Integer) As Task
-        <OperationContract> Function Get学習計画テンプレート(NID As String, NPWD As String, コースID As Integer) As 学習計画テンプレート()
-        <OperationContract> Function Get学習計画テンプレートAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of 学習計画テンプレート())
         <OperationContract> Function Add学習計画テンプレート(NID As String, NPWD As String, 学習計画テンプレート As 学習計画テンプレート) As 学習計画テンプレート
         <OperationContract> Function Add学習計画テンプレートAsync(NID As String, NPWD As String, 学習計画テンプレート As 学習計画テンプレート) As Task(Of 学習計画テンプレート)
         <OperationContract> Sub Update学習計画テンプレート(NID As String, NPWD As String, 学習計画テンプレート As 学習計画テンプレート)
         <OperationContract> Function Update学習計画テンプレートAsync(NID As String, NPWD As String, 学習計画テンプレート As 学習計画テンプレート) As Task
         <OperationContract> Sub DeleteRange学習計画テンプレート(NID As String, NPWD As String, 学習計画テンプレートcID() As Integer)
         <OperationContract> Function DeleteRange学習計画テンプレートAsync(NID As String, NPWD As String, 学習計画テンプレートcID() As Integer) As Task
-        <OperationContract> Function GetRange学習計画タスクテンプレート(NID As String, NPWD As String, 学習計画テンプレートcID() As Integer) As 学習計画タスクテンプレート()
-        <OperationContract> Function GetRange学習計画タスクテンプレートAsync(NID As String, NPWD As String, 学習計画テンプレートcID() As Integer) As Task(Of 学習計画タスクテンプレート())
         <OperationContract> Function GetRange学習計画タスクテンプレートBy科目ID(NID As String, NPWD As String, 学習計画テンプレートcID() As Integer, 科目ID() As String) As 学習計画タスクテンプレート()
         <OperationContract> Function GetRange学習計画タスクテンプレートBy科目IDAsync(NID As String, NPWD As String, 学習計画テンプレートcID() As Integer, 科目ID() As String) As Task(Of 学習計画タスクテンプレート())
         <OperationContract> Function Add学習計画タスクテンプレート(NID As String, NPWD As String, 学習計画タスクテンプレート As 学習計画タスクテンプレート) As 学習計画タスクテンプレート
@@ -335,8 +319,6 @@ Namespace psService
         <OperationContract> Function AddCourseMailMessageAsync(NID As String, NPWD As String, CourseMailMessage As コースメールメッセージ) As Task
         <OperationContract> Sub DeleteCourseMailMessages(NID As String, NPWD As String, CourseMailMessageID() As Integer)
         <OperationContract> Function DeleteCourseMailMessagesAsync(NID As String, NPWD As String, CourseMailMessageID() As Integer) As Task
-        <OperationContract> Function Getスケジュール(NID As String, NPWD As String, コースID As Integer) As スケジュール()
-        <OperationContract> Function GetスケジュールAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of スケジュール())
         <OperationContract> Function Addスケジュール(NID As String, NPWD As String, スケジュール As スケジュール) As スケジュール
         <OperationContract> Function AddスケジュールAsync(NID As String, NPWD As String, スケジュール As スケジュール) As Task(Of スケジュール)
         <OperationContract> Sub Updateスケジュール(NID As String, NPWD As String, スケジュール As スケジュール)
