@@ -278,6 +278,7 @@ Module StartUp
                             MsgBox(CommonCode.GetResourceString("r161119094251350", "IxleTia.LocalizeResourceString"))
                             Return
                         End If
+                        If Not psApp.PC時刻が許容誤差範囲内か() Then Return
 
                         ' Login returns string codes. An unrecognised code leaves the screen at
                         ' login, so login repeats.
