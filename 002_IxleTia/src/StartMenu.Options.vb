@@ -195,7 +195,7 @@ Partial Public Class frm_スタートメニュー
     ''' <summary>The class names of the program's forms (those the form list does not leave out) into ClassName.txt.</summary>
     Private Sub menuローカライズ_クラス名を出力する_Click(sender As Object, e As EventArgs) Handles menuローカライズ_クラス名を出力する.Click
         ローカライズ一覧を出力(GetType(frm_スタートメニュー).Assembly.GetTypes.Where(Function(t) GetType(Form).IsAssignableFrom(t) AndAlso Not 例外フォームリスト.Contains(t.Name)).
-                            Select(Function(t) t.Name).OrderBy(Function(x) x).ToArray, "ClassName.txt")
+                            Select(Function(t) t.Name).Distinct.OrderBy(Function(x) x).ToArray, "ClassName.txt")
     End Sub
 
     Private Sub ローカライズ一覧を出力(ByVal 一覧() As String, ByVal ファイル名 As String)

@@ -1,0 +1,191 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports IxleTia
+
+''' <summary>
+''' Issue 28: the start menu's options, help and developer utilities through the form's own handlers, each setting
+''' read back by the code that uses it; the clock check asks the premium-service replacement (services.sh).
+''' </summary>
+<Collection("ProductFolder")>
+Public Class StartMenuOptionsTests
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+    Private Shared ReadOnly Temp As String = Path.Combine(Path.GetTempPath, "StartMenuOptionsTests")
+
+    Public Sub New()
+        Directory.CreateDirectory(Temp)
+    End Sub
+
+    Private Shared Function Member(target As Object, name As String) As Object
+        Dim p = target.GetType.GetProperty(name, Flags)
+        Return If(p IsNot Nothing, p.GetValue(target), target.GetType.GetField(name, Flags).GetValue(target))
+    End Function
+
+    Private Shared Sub Handler(target As Object, name As String)
+        target.GetType.GetMethod(name, Flags).Invoke(target, {Nothing, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Runs the handler while a timer answers what opens: a message box is read ("caption|text") and its first button clicked; any other new window gets the next answer.</summary>
+    Private Shared Function Answering(handler As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
+        Dim messages As New List(Of String)
+        Dim pending As New Queue(Of Action(Of Form))(answers)
+        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.Cast(Of Form).ToArray
+                                   If seen.Contains(f) OrElse Not f.Visible OrElse TypeOf f Is WaitingForm Then Continue For
+                                   seen.Add(f)
+                                   If f.GetType.Name = "MessageBoxForm" Then
+                                       messages.Add(f.Text & "|" & CStr(Member(f, "msgbox_text")))
+                                       CType(Member(f, "buttons"), Button())(0).PerformClick()
+                                   ElseIf pending.Count > 0 Then
+                                       pending.Dequeue()(f)
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            handler()
+        Finally
+            t.Stop()
+        End Try
+        Return messages
+    End Function
+
+    ''' <summary>A file dialog (Mono's) given the path and accepted.</summary>
+    Private Shared Function FileName(file As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim d = Member(f, "owner")
+                   CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(d), ComboBox).Text = file
+                   CType(GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(d), Button).PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>A folder dialog (Mono's) given the folder and accepted.</summary>
+    Private Shared Function Folder(path As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim d = Member(f, "owner")
+                   GetType(FolderBrowserDialog).GetField("selectedPath", Flags).SetValue(d, path)
+                   CType(GetType(FolderBrowserDialog).GetField("okButton", Flags).GetValue(d), Button).PerformClick()
+               End Sub
+    End Function
+
+    Private Shared Function Input(text As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim all = CommonCode.GetAllControls(f)
+                   all.OfType(Of TextBox).First.Text = text
+                   all.OfType(Of Button).First(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub TheShortcutKeysFormSetsTheKeysTheQuestionScreenRegisters()
+        Using m As New frm_スタートメニュー(False)
+            Answering(Sub() Handler(m, "menuショートカットキーの設定_Click"),
+                      Sub(f)
+                          CType(Member(f, "ck有効"), CheckBox).Checked = True
+                          CType(Member(f, "cmb判定"), ComboBox).SelectedItem = Keys.J
+                          CType(Member(f, "btnOK"), Button).PerformClick()
+                      End Sub)
+        End Using
+        Assert.True(Dalrorio.ショートカットキー有効)
+        Assert.Equal(Asc("J"), Dalrorio.ショートカットキー_判定)
+        Dalrorio.ショートカットキー有効 = False
+    End Sub
+
+    <Fact>
+    Public Sub TheClockToleranceIsKeptOnTheServiceAndCheckedAtTheStart()
+        Using m As New frm_スタートメニュー(False)
+            Assert.EndsWith("|数値を入力してください", Answering(Sub() Handler(m, "menuPC時刻許容誤差範囲_Click"), Input("五分")).Single)
+            Answering(Sub() Handler(m, "menuPC時刻許容誤差範囲_Click"), Input("5"))
+            Assert.Equal(5, psApp.PC時刻許容誤差範囲)
+            ' the check asks the service for its clock: this PC's is the same
+            Assert.True(psApp.PC時刻が許容誤差範囲内か())
+            Assert.Contains("差（サーバー－PC）：00:00:0", Answering(Sub() Handler(m, "menuAzure時刻検証_Click")).Single)
+            psApp.PC時刻許容誤差範囲 = 0
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheWcfConnectionKindChoosesTheEndpoint()
+        Dim choose = Function(kind As String) As Action(Of Form)
+                         Return Sub(f)
+                                    CType(f, リストSelecter).listリスト.Items.Cast(Of ListViewItem).First(Function(x) x.Text = kind).Selected = True
+                                    CType(f, リストSelecter).OK_Button_Click(Nothing, EventArgs.Empty)
+                                End Sub
+                     End Function
+        Try
+            Using m As New frm_スタートメニュー(False)
+                Answering(Sub() Handler(m, "menuWCF接続区分設定_Click"), choose("local"))
+                Assert.Equal(frm_スタートメニュー.DialogResult区分.ナレロー再起動, Member(m, "m_MyDialogResult"))
+            End Using
+            Assert.Equal(WCF接続区分.local, Dalrorio.WCF接続区分) ' psApp.Service's endpoint: psService_local
+            Using m As New frm_スタートメニュー(False)
+                Answering(Sub() Handler(m, "menuWCF接続区分設定_Click"), choose("指定しない"))
+            End Using
+            Assert.Equal(WCF接続区分.https, Dalrorio.WCF接続区分)
+        Finally
+            Dalrorio.WCF接続区分を指定する = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AFileIsEncryptedFoundEncryptedAndDecryptedBack()
+        Dim file = Path.Combine(Temp, "plain.txt")
+        IO.File.WriteAllText(file, "暗号化のテスト")
+        Using m As New frm_スタートメニュー(False)
+            Answering(Sub() Handler(m, "menu暗号化_Click"), FileName(file))
+            Assert.DoesNotContain("暗号化のテスト", IO.File.ReadAllText(file))
+            Assert.EndsWith("は暗号化されています", Answering(Sub() Handler(m, "menu暗号化されているか_Click"), FileName(file)).Single)
+            Answering(Sub() Handler(m, "menu復号化_Click"), FileName(file))
+            Assert.Equal("暗号化のテスト", IO.File.ReadAllText(file))
+            Assert.EndsWith("は暗号化されていません", Answering(Sub() Handler(m, "menu暗号化されているか_Click"), FileName(file)).Single)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheVirtualDesktopFileIsMadeAndShown()
+        Dim file = Path.Combine(Dalrorio.GetPath(DalrorioPath.ProductFolder), "VirtualDesktopEnabled.ini")
+        IO.File.Delete(file)
+        Try
+            Using m As New frm_スタートメニュー(False)
+                Assert.EndsWith("|仮想デスクトップ構成ファイルがありません", Answering(Sub() Handler(m, "menu仮想デスクトップ構成ファイル表示_Click")).Single)
+                Answering(Sub() Handler(m, "menu仮想デスクトップ構成ファイル作成_Click")) ' Yes: school IDs one by one
+                Assert.True(Dalrorio.仮想デスクトップ有効)
+                Assert.True(Dalrorio.スクールIDを個別に登録する)
+                Assert.EndsWith("スクールIDを個別に登録する：True", Answering(Sub() Handler(m, "menu仮想デスクトップ構成ファイル表示_Click")).Single)
+            End Using
+        Finally
+            IO.File.Delete(file)
+            Dalrorio.VirtualDesktopConfigクリア()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheGuideShowsTheMenuAndStudyGuides()
+        Dim shown As New List(Of String)
+        Using m As New frm_スタートメニュー(False)
+            Dim close = Sub(f As Form)
+                            shown.Add(f.Text & If(CType(Member(f, "ck表示しない"), CheckBox).Visible, "+", ""))
+                            f.Close()
+                        End Sub
+            Answering(Sub() Handler(m, "menuご利用の手引き_Click"), close, close)
+        End Using
+        Assert.Equal({"ご利用の手引き（学習メニュー）", "ご利用の手引き（学習画面）"}, shown)
+    End Sub
+
+    <Fact>
+    Public Sub TheLocalisationHelpersCopyABindingCodeAndWriteTheClassNames()
+        Using m As New frm_スタートメニュー(False)
+            Answering(Sub() Handler(m, "menuローカライズ_リソースバインドコードをコピー_Click"))
+            Assert.Matches("^GetResourceString\(""r\d{15}"", ""IxleTia.LocalizeResourceString""\)$", Clipboard.GetText)
+            Dim file = Path.Combine(Temp, "ClassName.txt")
+            IO.File.Delete(file)
+            Answering(Sub() Handler(m, "menuローカライズ_クラス名を出力する_Click"), Folder(Temp))
+            Dim names = IO.File.ReadAllLines(file)
+            Assert.Contains("frm_スタートメニュー", names)
+            Assert.DoesNotContain("Hirakegoma", names) ' in the form list's exceptions
+        End Using
+    End Sub
+
+End Class
