@@ -91,6 +91,7 @@ Public Class StartMenuOptionsTests
         Assert.True(Dalrorio.ショートカットキー有効)
         Assert.Equal(Asc("J"), Dalrorio.ショートカットキー_判定)
         Dalrorio.ショートカットキー有効 = False
+        Dalrorio.ショートカットキー_判定 = Asc("H") ' the default, for the question screen's tests
     End Sub
 
     <Fact>
