@@ -921,6 +921,15 @@ Public Class 問題エリアc
     Public Function FindBy問題エリアID(ByVal 問題エリアID As String) As 問題エリア
         Return Me.FirstOrDefault(Function(x) x.問題エリアID = 問題エリアID)
     End Function
+    ''' <summary>Adds an area (no rectangle yet) and saves, as 問題スライドc.Add does.</summary>
+    Public Overloads Function Add(ByVal 問題エリアID As String) As 問題エリア
+        DalrorioCloudQuestionData.問題エリア.配列の末尾に値を追加(New DalrorioCloudService.問題エリア With {
+            .科目ID = Dalrorio.科目.科目ID, .問題ID = m_Parent.問題ID, .問題スライドID = m_Parent.問題スライドID, .問題エリアID = 問題エリアID, .エリア = ""})
+        Dalrorio.科目.DalrorioCloudQuestionDataシリアル化()
+        Dim k As New 問題エリア({m_Parent.問題ID, m_Parent.問題スライドID, 問題エリアID})
+        MyBase.Add(k)
+        Return k
+    End Function
 End Class
 
 ''' <summary>The assessment skills of a subject.</summary>

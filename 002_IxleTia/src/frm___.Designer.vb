@@ -175,6 +175,7 @@ Partial Class frm_問題
         Me.終了.BackColor = System.Drawing.Color.White
         resources.ApplyResources(Me.終了, "終了")
         Me.終了.Name = "終了"
+        Me.終了.ContextMenuStrip = Me.context終了
         Me.終了.TabStop = False
         Me.ToolTip1.SetToolTip(Me.終了, resources.GetString("終了.ToolTip"))
         Me.終了.UseVisualStyleBackColor = True
@@ -219,6 +220,7 @@ Partial Class frm_問題
         Me.解説.BackColor = System.Drawing.Color.White
         resources.ApplyResources(Me.解説, "解説")
         Me.解説.Name = "解説"
+        Me.解説.ContextMenuStrip = Me.context解説
         Me.解説.TabStop = False
         Me.ToolTip1.SetToolTip(Me.解説, resources.GetString("解説.ToolTip"))
         Me.解説.UseVisualStyleBackColor = True
