@@ -328,6 +328,12 @@ Partial Public Class frm_問題
     ''' </summary>
     Private Sub menuシミュレーションビルダエリア測定_Click(ByVal sender As Object, ByVal e As EventArgs) Handles menuシミュレーションビルダエリア測定.Click
         If Not シミュレーションの問題() Then Exit Sub
+        ' The builder marks the slide shown; slides added after the simulation set it learn it here.
+        対象問題.問題スライドc.SetCurrent問題スライド(Dalrorio.App構造.Simulation構造.Simulation基準.ステージ.スライドc.Currentスライド.スライドID)
+        If 対象問題.問題スライドc.Current問題スライド Is Nothing Then
+            MsgBox("この問題にはスライドがありません（シミュレーションビルダ追加で追加します）")
+            Exit Sub
+        End If
         Dim f As New スライドBuilder(対象問題.問題ID)
         f.Owner = Me
         f.Show()
