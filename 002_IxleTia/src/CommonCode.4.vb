@@ -521,7 +521,7 @@ Partial Public Class CommonCode
     Public Shared Function パスワード生成(桁数 As Integer) As String
         Return GeneratePassword(桁数)
     End Function
-    Public Shared ReadOnly パスワードで使用する文字 As String
+    Public Shared ReadOnly パスワードで使用する文字 As String = "ABCDEFGHJKLMNPQRSTUVWXYZabcdefghijkmnpqrstuvwxyz23456789"
 
     Public Shared Function GeneratePassword(ByVal length As Integer) As String
         Dim sb As New System.Text.StringBuilder(length)

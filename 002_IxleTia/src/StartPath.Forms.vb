@@ -27,7 +27,8 @@ Public Class スタートアップスキルチェックへようこそ
 End Class
 
 ''' <summary>
-''' PSスタッフが任意のスクールにパスワードなしでログインする。ログインID なし／administrator＝メイン運用者、
+''' PSスタッフ（Dalrorio.Staffs のスタッフID とパスワードで確かめる。スタッフログイン と同じ）が任意のスクールに
+''' 利用者のパスワードなしでログインする。ログインID なし／administrator＝メイン運用者、
 ''' ほかは管理者、利用者の順に探す。契約期間・利用禁止の確認は通常のログインと同じ。
 ''' スタンドアロン＝SimpleLogin、大学生協＝Lanvitro（利用者識別区分を Lanvitro にする）。
 ''' </summary>
@@ -44,19 +45,23 @@ Public Class psスタッフログイン
     End Enum
 
     Private m_結果 As DialogResult区分 = DialogResult区分.Cancel
-    Friend WithEvents txtスクールID As New TextBox With {.Location = New Point(100, 16), .Width = 200}
-    Friend WithEvents txtログインID As New TextBox With {.Location = New Point(100, 48), .Width = 200}
-    Friend WithEvents btnOK As New Button With {.Text = "ログイン", .Location = New Point(12, 84)}
-    Friend WithEvents btnSimpleLogin As New Button With {.Text = "スタンドアロン", .Location = New Point(93, 84), .Width = 90}
-    Friend WithEvents btnLanvitro As New Button With {.Text = "大学生協", .Location = New Point(189, 84)}
-    Friend WithEvents btnキャンセル As New Button With {.Text = "キャンセル", .DialogResult = DialogResult.Cancel, .Location = New Point(270, 84)}
+    Friend WithEvents txtスタッフID As New TextBox With {.Location = New Point(100, 16), .Width = 200}
+    Friend WithEvents txtスタッフパスワード As New TextBox With {.Location = New Point(100, 48), .Width = 200, .UseSystemPasswordChar = True}
+    Friend WithEvents txtスクールID As New TextBox With {.Location = New Point(100, 80), .Width = 200}
+    Friend WithEvents txtログインID As New TextBox With {.Location = New Point(100, 112), .Width = 200}
+    Friend WithEvents btnOK As New Button With {.Text = "ログイン", .Location = New Point(12, 148)}
+    Friend WithEvents btnSimpleLogin As New Button With {.Text = "スタンドアロン", .Location = New Point(93, 148), .Width = 90}
+    Friend WithEvents btnLanvitro As New Button With {.Text = "大学生協", .Location = New Point(189, 148)}
+    Friend WithEvents btnキャンセル As New Button With {.Text = "キャンセル", .DialogResult = DialogResult.Cancel, .Location = New Point(270, 148)}
 
     Public Sub New()
         Text = "スタッフログイン"
-        Controls.AddRange({New Label With {.Text = "スクールID", .Location = New Point(12, 19), .AutoSize = True},
-                           New Label With {.Text = "ログインID", .Location = New Point(12, 51), .AutoSize = True},
-                           txtスクールID, txtログインID, btnOK, btnSimpleLogin, btnLanvitro, btnキャンセル})
-        ClientSize = New Size(357, 120)
+        Controls.AddRange({New Label With {.Text = "スタッフID", .Location = New Point(12, 19), .AutoSize = True},
+                           New Label With {.Text = "パスワード", .Location = New Point(12, 51), .AutoSize = True},
+                           New Label With {.Text = "スクールID", .Location = New Point(12, 83), .AutoSize = True},
+                           New Label With {.Text = "ログインID", .Location = New Point(12, 115), .AutoSize = True},
+                           txtスタッフID, txtスタッフパスワード, txtスクールID, txtログインID, btnOK, btnSimpleLogin, btnLanvitro, btnキャンセル})
+        ClientSize = New Size(357, 184)
         FormBorderStyle = FormBorderStyle.FixedDialog
         MaximizeBox = False : MinimizeBox = False
         StartPosition = FormStartPosition.CenterScreen
@@ -81,17 +86,31 @@ Public Class psスタッフログイン
         Dalrorio.スタッフログイン利用者識別区分 = 利用者識別区分.Lanvitro
     End Sub
 
+    ''' <summary>The staff member as スタッフログイン checks one: ID in Dalrorio.Staffs, then its password.</summary>
+    Private Function スタッフ確認() As Boolean
+        If txtスタッフID.Text = "" Then MsgBox("ログインIDを入力してください") : Return False
+        If txtスタッフパスワード.Text = "" Then MsgBox("パスワードを入力してください") : Return False
+        Dim A As Staff = Dalrorio.Staffs.Where(Function(x) x.StaffID = txtスタッフID.Text).FirstOrDefault
+        If A Is Nothing Then MsgBox("このスタッフは存在しません") : Return False
+        If A.StaffPassword <> txtスタッフパスワード.Text Then MsgBox("パスワードが不適切です") : Return False
+        Dalrorio.StaffLoginType = If(A.Administrator, StaffLoginType.Administrator, StaffLoginType.Staff)
+        Return True
+    End Function
+
     Private Sub btnSimpleLogin_Click(sender As Object, e As EventArgs) Handles btnSimpleLogin.Click
+        If Not スタッフ確認() Then Exit Sub
         スタンドアロン(False)
         終了(DialogResult区分.SimpleLogin)
     End Sub
 
     Private Sub btnLanvitro_Click(sender As Object, e As EventArgs) Handles btnLanvitro.Click
+        If Not スタッフ確認() Then Exit Sub
         スタンドアロン(True)
         終了(DialogResult区分.Lanvitro)
     End Sub
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        If Not スタッフ確認() Then Exit Sub
         Dim スクールID = txtスクールID.Text.Trim
         Dim ログインID = txtログインID.Text.Trim
         Dim メイン運用者 = ログインID = "" OrElse ログインID = "administrator"

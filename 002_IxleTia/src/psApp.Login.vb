@@ -101,6 +101,7 @@ Partial Public Class psApp
 
         If 保存パスワード = "" AndAlso New psパスワード設定().ShowDialog <> DialogResult.OK Then Return "False"
         プレミアムシステム有効 = True
+        アクセスログイン(ログインID)
 
         Select Case ログイン区分
             Case ログイン区分.利用者
@@ -111,6 +112,25 @@ Partial Public Class psApp
         End Select
         Return "True"
     End Function
+
+    ''' <summary>
+    ''' Opens the session on the server that StartUp's アクセスログアウト ends when the program closes (the
+    ''' server keeps a login log of it).
+    ''' </summary>
+    Private Shared Sub アクセスログイン(ByVal ログインID As String)
+        Dim a As New psService.アクセス With {.スクールID = スクール.スクールID, .ログインID = ログインID, .ログイン区分 = ログイン区分.ToString,
+            .ProgramVersion = Dalrorio.ProgramVersion,
+            .ログイン名 = If(ログイン区分 = ログイン区分.利用者, 利用者?.利用者名, If(ログイン区分 = ログイン区分.管理者, 管理者?.管理者名, スクール.メイン運用者名))}
+        Dim sc As New ServiceClientRun
+        Do
+            Try
+                アクセス = sc.RunFunc1(Of psService.アクセス, psService.アクセス)(AddressOf Service.アクセスログイン, a, "")
+            Catch ex As ServiceClientRunException
+                Continue Do
+            End Try
+            Exit Do
+        Loop
+    End Sub
 
 End Class
 

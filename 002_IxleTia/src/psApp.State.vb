@@ -7,8 +7,18 @@ Partial Public Class psApp
     Public Shared Property コース As psService.コース
     Public Shared Property コースc As psService.コース()
     Public Shared Property コース管理者c As psService.コース管理者() = {}
-    ''' <summary>Set by the start menu's スタッフログイン item; the next start goes to staff login.</summary>
+    ''' <summary>
+    ''' Set by the start menu's スタッフログイン item; the next start (the menu restarts the program) goes to
+    ''' staff login. Kept in the staff registry key, so it is never on for a PC without the staff switch.
+    ''' </summary>
     Public Shared Property スタッフログイン As Boolean
+        Get
+            Return Dalrorio.スタッフ専用 AndAlso CBool(GetRegistry(サブキー区分.CurrentUser_Staff, "psStaffLogin", False))
+        End Get
+        Set(ByVal value As Boolean)
+            SetRegistry(サブキー区分.CurrentUser_Staff, "psStaffLogin", value AndAlso Dalrorio.スタッフ専用)
+        End Set
+    End Property
     Public Shared Property 管理者が利用者としてログイン As Boolean
     ''' <summary>The roster CSV (HKCU 管理者名簿パス) read by ps運用ツール.</summary>
     Public Shared Property 管理者名簿 As List(Of String())

@@ -11,16 +11,10 @@ Namespace psService
         <OperationContract> Function GetグループBy管理者IDAsync(NID As String, NPWD As String, 管理者ID As Integer) As Task(Of グループ())
         <OperationContract> Sub Updateグループ(NID As String, NPWD As String, グループ As グループ)
         <OperationContract> Function UpdateグループAsync(NID As String, NPWD As String, グループ As グループ) As Task
-        <OperationContract> Function Addグループ(NID As String, NPWD As String, グループ As グループ) As グループ
-        <OperationContract> Function AddグループAsync(NID As String, NPWD As String, グループ As グループ) As Task(Of グループ)
         <OperationContract> Sub Deleteグループ(NID As String, NPWD As String, グループID() As Integer)
         <OperationContract> Function DeleteグループAsync(NID As String, NPWD As String, グループID() As Integer) As Task
         <OperationContract> Function GetグループスクールAll(NID As String, NPWD As String) As グループスクール()
         <OperationContract> Function GetグループスクールAllAsync(NID As String, NPWD As String) As Task(Of グループスクール())
-        <OperationContract> Function Getグループスクール(NID As String, NPWD As String, グループID As Integer) As グループスクール()
-        <OperationContract> Function GetグループスクールAsync(NID As String, NPWD As String, グループID As Integer) As Task(Of グループスクール())
-        <OperationContract> Function Getグループコース(NID As String, NPWD As String, グループID As Integer) As グループコース()
-        <OperationContract> Function GetグループコースAsync(NID As String, NPWD As String, グループID As Integer) As Task(Of グループコース())
         <OperationContract> Function Getグループポイントサマリー(NID As String, NPWD As String, グループID As Integer) As グループポイントサマリー()
         <OperationContract> Function GetグループポイントサマリーAsync(NID As String, NPWD As String, グループID As Integer) As Task(Of グループポイントサマリー())
         <OperationContract> Function Get講座(NID As String, NPWD As String, スクールID As String) As 講座()
@@ -93,12 +87,6 @@ Namespace psService
         <OperationContract> Function Set利用者科目データ_問題数Async(NID As String, NPWD As String, 利用者ID As Integer, 科目ID_問題数c As System.Collections.Generic.Dictionary(Of String, Integer)) As Task
         <OperationContract> Function Get学習時間データ(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 学習開始時刻From As Date?, 学習開始時刻To As Date?) As 学習時間データ()
         <OperationContract> Function Get学習時間データAsync(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 学習開始時刻From As Date?, 学習開始時刻To As Date?) As Task(Of 学習時間データ())
-        <OperationContract> Function Get最新の学習ログID(NID As String, NPWD As String, 基準日 As Date) As Integer()
-        <OperationContract> Function Get最新の学習ログIDAsync(NID As String, NPWD As String, 基準日 As Date) As Task(Of Integer())
-        <OperationContract> Function Get学習ログポイントサマリー(NID As String, NPWD As String, 学習科目ログID() As Integer) As 学習ログポイントサマリー()
-        <OperationContract> Function Get学習ログポイントサマリーAsync(NID As String, NPWD As String, 学習科目ログID() As Integer) As Task(Of 学習ログポイントサマリー())
-        <OperationContract> Sub 学習ログポイントサマリー_クリア不一致を修正(NID As String, NPWD As String, 学習ログポイントサマリーc() As 学習ログポイントサマリー)
-        <OperationContract> Function 学習ログポイントサマリー_クリア不一致を修正Async(NID As String, NPWD As String, 学習ログポイントサマリーc() As 学習ログポイントサマリー) As Task
         <OperationContract> Function Get学習科目ログByコースID(NID As String, NPWD As String, コースID As Integer) As 学習科目ログ()
         <OperationContract> Function Get学習科目ログByコースIDAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of 学習科目ログ())
         <OperationContract> Function Get学習科目ログByコースID_科目ID(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As 学習科目ログ()
@@ -131,8 +119,6 @@ Namespace psService
         <OperationContract> Function Get学習問題ログ_解説数0判定数1Async(NID As String, NPWD As String, 科目ID() As String, スクールID() As String) As Task(Of 学習問題ログ())
         <OperationContract> Function Get学習問題ログ_解説数0誤答数0(NID As String, NPWD As String, 科目ID() As String, スクールID() As String) As 学習問題ログ()
         <OperationContract> Function Get学習問題ログ_解説数0誤答数0Async(NID As String, NPWD As String, 科目ID() As String, スクールID() As String) As Task(Of 学習問題ログ())
-        <OperationContract> Function Get学習問題ログ_科目ID_スクールID(NID As String, NPWD As String, 科目ID() As String, スクールID() As String) As 学習問題ログ()
-        <OperationContract> Function Get学習問題ログ_科目ID_スクールIDAsync(NID As String, NPWD As String, 科目ID() As String, スクールID() As String) As Task(Of 学習問題ログ())
         <OperationContract> Function Get習熟度データByUsersID(NID As String, NPWD As String, UsersID() As Integer) As 習熟度データ()
         <OperationContract> Function Get習熟度データByUsersIDAsync(NID As String, NPWD As String, UsersID() As Integer) As Task(Of 習熟度データ())
         <OperationContract> Function Get習熟度(NID As String, NPWD As String, 利用者ID As Integer, 科目ID As String) As 習熟度()
@@ -143,10 +129,6 @@ Namespace psService
         <OperationContract> Function GetRange習熟度ByコースIDAsync(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As Task(Of 習熟度())
         <OperationContract> Function GetRange習熟度Byコース利用者ID_科目ID(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As 習熟度()
         <OperationContract> Function GetRange習熟度Byコース利用者ID_科目IDAsync(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As Task(Of 習熟度())
-        <OperationContract> Function ポイントサマリー修正(NID As String, NPWD As String, 利用者ID As Integer, 科目ID As String) As ポイントサマリー
-        <OperationContract> Function ポイントサマリー修正Async(NID As String, NPWD As String, 利用者ID As Integer, 科目ID As String) As Task(Of ポイントサマリー)
-        <OperationContract> Function Getポイントサマリーチェック(NID As String, NPWD As String) As ポイントサマリーチェック()
-        <OperationContract> Function GetポイントサマリーチェックAsync(NID As String, NPWD As String) As Task(Of ポイントサマリーチェック())
         <OperationContract> Function Getポイントサマリー(NID As String, NPWD As String, 利用者 As 利用者, 科目ID As String) As ポイントサマリー()
         <OperationContract> Function GetポイントサマリーAsync(NID As String, NPWD As String, 利用者 As 利用者, 科目ID As String) As Task(Of ポイントサマリー())
         <OperationContract> Function GetRangeポイントサマリー(NID As String, NPWD As String, 利用者 As 利用者, 科目ID() As String) As ポイントサマリー()
@@ -291,28 +273,12 @@ Namespace psService
         <OperationContract> Function GetAdministratorLoginInfoAsync(NID As String, NPWD As String, SchoolID As String, LoginID As String) As Task(Of AdministratorLoginInfo)
         <OperationContract> Function GetOperatorToolData(NID As String, NPWD As String, SchoolID As Integer) As OperatorToolData
         <OperationContract> Function GetOperatorToolDataAsync(NID As String, NPWD As String, SchoolID As Integer) As Task(Of OperatorToolData)
-        <OperationContract> Sub DeleteSchools(NID As String, NPWD As String, SchoolID() As String)
-        <OperationContract> Function DeleteSchoolsAsync(NID As String, NPWD As String, SchoolID() As String) As Task
-        <OperationContract> Function GetYearsBySchoolID(NID As String, NPWD As String, SchoolID As String) As 年度()
-        <OperationContract> Function GetYearsBySchoolIDAsync(NID As String, NPWD As String, SchoolID As String) As Task(Of 年度())
         <OperationContract> Function GetYearByYear(NID As String, NPWD As String, SchoolID As String, Year As Integer) As 年度
         <OperationContract> Function GetYearByYearAsync(NID As String, NPWD As String, SchoolID As String, Year As Integer) As Task(Of 年度)
-        <OperationContract> Sub UpdateYear(NID As String, NPWD As String, Year As 年度)
-        <OperationContract> Function UpdateYearAsync(NID As String, NPWD As String, Year As 年度) As Task
-        <OperationContract> Function AddYear(NID As String, NPWD As String, Year As 年度) As 年度
-        <OperationContract> Function AddYearAsync(NID As String, NPWD As String, Year As 年度) As Task(Of 年度)
-        <OperationContract> Sub DeleteYears(NID As String, NPWD As String, YearID() As Integer)
-        <OperationContract> Function DeleteYearsAsync(NID As String, NPWD As String, YearID() As Integer) As Task
         <OperationContract> Function GetDepartmentsAll(NID As String, NPWD As String) As 学部()
         <OperationContract> Function GetDepartmentsAllAsync(NID As String, NPWD As String) As Task(Of 学部())
-        <OperationContract> Function GetDepartments(NID As String, NPWD As String, SchoolID As String) As 学部()
-        <OperationContract> Function GetDepartmentsAsync(NID As String, NPWD As String, SchoolID As String) As Task(Of 学部())
         <OperationContract> Sub AddDepartment(NID As String, NPWD As String, Department As 学部)
         <OperationContract> Function AddDepartmentAsync(NID As String, NPWD As String, Department As 学部) As Task
-        <OperationContract> Function AddDepartmentReturn(NID As String, NPWD As String, Department As 学部) As 学部
-        <OperationContract> Function AddDepartmentReturnAsync(NID As String, NPWD As String, Department As 学部) As Task(Of 学部)
-        <OperationContract> Sub DeleteDepartments(NID As String, NPWD As String, DepartmentID() As Integer)
-        <OperationContract> Function DeleteDepartmentsAsync(NID As String, NPWD As String, DepartmentID() As Integer) As Task
         <OperationContract> Function GetSubject(NID As String, NPWD As String, SubjectID As String) As 科目
         <OperationContract> Function GetSubjectAsync(NID As String, NPWD As String, SubjectID As String) As Task(Of 科目)
         <OperationContract> Sub UpdateSubject(NID As String, NPWD As String, Subject As 科目)
@@ -347,16 +313,8 @@ Namespace psService
         <OperationContract> Function AddCourseAsync(NID As String, NPWD As String, Course As コース) As Task
         <OperationContract> Sub DeleteCourses(NID As String, NPWD As String, CourseID() As Integer)
         <OperationContract> Function DeleteCoursesAsync(NID As String, NPWD As String, CourseID() As Integer) As Task
-        <OperationContract> Function GetMailMessages(NID As String, NPWD As String) As メールメッセージ()
-        <OperationContract> Function GetMailMessagesAsync(NID As String, NPWD As String) As Task(Of メールメッセージ())
         <OperationContract> Function GetMailMessage(NID As String, NPWD As String, MailMessageID As String) As メールメッセージ
         <OperationContract> Function GetMailMessageAsync(NID As String, NPWD As String, MailMessageID As String) As Task(Of メールメッセージ)
-        <OperationContract> Sub UpdateMailMessage(NID As String, NPWD As String, MailMessage As メールメッセージ)
-        <OperationContract> Function UpdateMailMessageAsync(NID As String, NPWD As String, MailMessage As メールメッセージ) As Task
-        <OperationContract> Sub AddMailMessage(NID As String, NPWD As String, MailMessage As メールメッセージ)
-        <OperationContract> Function AddMailMessageAsync(NID As String, NPWD As String, MailMessage As メールメッセージ) As Task
-        <OperationContract> Sub DeleteMailMessages(NID As String, NPWD As String, MailMessageID() As String)
-        <OperationContract> Function DeleteMailMessagesAsync(NID As String, NPWD As String, MailMessageID() As String) As Task
         <OperationContract> Function GetCourseMailMessages(NID As String, NPWD As String, CourseID As Integer) As コースメールメッセージ()
         <OperationContract> Function GetCourseMailMessagesAsync(NID As String, NPWD As String, CourseID As Integer) As Task(Of コースメールメッセージ())
         <OperationContract> Function GetCourseMailMessage(NID As String, NPWD As String, CourseMailMessageID As Integer) As コースメールメッセージ
@@ -441,8 +399,6 @@ Namespace psService
         <OperationContract> Function GetUsersByConditionIsNotBelongToTheCourseAsync(NID As String, NPWD As String, SchoolID As String, CourseID As Integer, Condition As UserCondition) As Task(Of 利用者())
         <OperationContract> Function GetUsersByCourseIDc(NID As String, NPWD As String, CourseIDc() As Integer) As 利用者()
         <OperationContract> Function GetUsersByCourseIDcAsync(NID As String, NPWD As String, CourseIDc() As Integer) As Task(Of 利用者())
-        <OperationContract> Function GetUsersBySchoolsID(NID As String, NPWD As String, SchoolsID() As String) As 利用者()
-        <OperationContract> Function GetUsersBySchoolsIDAsync(NID As String, NPWD As String, SchoolsID() As String) As Task(Of 利用者())
         <OperationContract> Function GetUserIDAndLoginIDBySchoolID(NID As String, NPWD As String, SchoolID As String) As System.Collections.Generic.Dictionary(Of Integer, String)
         <OperationContract> Function GetUserIDAndLoginIDBySchoolIDAsync(NID As String, NPWD As String, SchoolID As String) As Task(Of System.Collections.Generic.Dictionary(Of Integer, String))
         <OperationContract> Function GetCountUsers(NID As String, NPWD As String, SchoolID As String, Condition As UserCondition) As Integer
@@ -532,10 +488,6 @@ Namespace psService
         <OperationContract> Function UpdateアンケートAsync(NID As String, NPWD As String, アンケート As アンケート) As Task
         <OperationContract> Sub Deleteアンケート(NID As String, NPWD As String, アンケート As アンケート)
         <OperationContract> Function DeleteアンケートAsync(NID As String, NPWD As String, アンケート As アンケート) As Task
-        <OperationContract> Function Get個人情報同意(NID As String, NPWD As String, 利用者識別子 As 利用者識別子) As 個人情報同意
-        <OperationContract> Function Get個人情報同意Async(NID As String, NPWD As String, 利用者識別子 As 利用者識別子) As Task(Of 個人情報同意)
-        <OperationContract> Function Add個人情報同意(NID As String, NPWD As String, 個人情報同意 As 個人情報同意) As 個人情報同意
-        <OperationContract> Function Add個人情報同意Async(NID As String, NPWD As String, 個人情報同意 As 個人情報同意) As Task(Of 個人情報同意)
         <OperationContract> Sub Update個人情報同意(NID As String, NPWD As String, 個人情報同意 As 個人情報同意)
         <OperationContract> Function Update個人情報同意Async(NID As String, NPWD As String, 個人情報同意 As 個人情報同意) As Task
         <OperationContract> Sub Delete個人情報同意(NID As String, NPWD As String, 個人情報同意 As 個人情報同意)
@@ -544,18 +496,12 @@ Namespace psService
         <OperationContract> Function SendRegularMailSupportAsync(NID As String, NPWD As String) As Task
         <OperationContract> Function GetRegularMailSupport(NID As String, NPWD As String, UnivarsalTime As Date, CourseID() As Integer) As RegularMailSupportData
         <OperationContract> Function GetRegularMailSupportAsync(NID As String, NPWD As String, UnivarsalTime As Date, CourseID() As Integer) As Task(Of RegularMailSupportData)
-        <OperationContract> Function CheckRegularMailSupport(NID As String, NPWD As String, UniversalTime As Date, CourseID As Integer) As String
-        <OperationContract> Function CheckRegularMailSupportAsync(NID As String, NPWD As String, UniversalTime As Date, CourseID As Integer) As Task(Of String)
         <OperationContract> Function Getスキルチェックアンケート(NID As String, NPWD As String) As スキルチェックアンケート()
         <OperationContract> Function GetスキルチェックアンケートAsync(NID As String, NPWD As String) As Task(Of スキルチェックアンケート())
         <OperationContract> Sub Deleteスキルチェックアンケート(NID As String, NPWD As String, スキルチェックアンケートID() As Integer)
         <OperationContract> Function DeleteスキルチェックアンケートAsync(NID As String, NPWD As String, スキルチェックアンケートID() As Integer) As Task
-        <OperationContract> Function Getアクセス(NID As String, NPWD As String, SchoolID As String) As アクセス()
-        <OperationContract> Function GetアクセスAsync(NID As String, NPWD As String, SchoolID As String) As Task(Of アクセス())
         <OperationContract> Function GetアクセスByStatus(NID As String, NPWD As String, SchoolID As String, Status() As String) As アクセス()
         <OperationContract> Function GetアクセスByStatusAsync(NID As String, NPWD As String, SchoolID As String, Status() As String) As Task(Of アクセス())
-        <OperationContract> Function GetアクセスAllByStatus(NID As String, NPWD As String, Status() As String) As アクセス()
-        <OperationContract> Function GetアクセスAllByStatusAsync(NID As String, NPWD As String, Status() As String) As Task(Of アクセス())
         <OperationContract> Function GetアクセスByStatusSkipTake(NID As String, NPWD As String, SchoolID As String, Status() As String, Skip As Integer, Take As Integer) As アクセス()
         <OperationContract> Function GetアクセスByStatusSkipTakeAsync(NID As String, NPWD As String, SchoolID As String, Status() As String, Skip As Integer, Take As Integer) As Task(Of アクセス())
         <OperationContract> Function GetアクセスAllByStatusSkipTake(NID As String, NPWD As String, Status() As String, Skip As Integer, Take As Integer) As アクセス()
@@ -576,18 +522,10 @@ Namespace psService
         <OperationContract> Function GetアクセスByStatusCount期間指定Async(NID As String, NPWD As String, SchoolsID() As String, Status() As String, startDate As Date?, endDate As Date?) As Task(Of Integer)
         <OperationContract> Function GetアクセスAllByStatusCount期間指定(NID As String, NPWD As String, Status() As String, startDate As Date?, endDate As Date?) As Integer
         <OperationContract> Function GetアクセスAllByStatusCount期間指定Async(NID As String, NPWD As String, Status() As String, startDate As Date?, endDate As Date?) As Task(Of Integer)
-        <OperationContract> Function アクセスログイン(NID As String, NPWD As String, Access As アクセス) As アクセス
-        <OperationContract> Function アクセスログインAsync(NID As String, NPWD As String, Access As アクセス) As Task(Of アクセス)
-        <OperationContract> Sub Deleteアクセス(NID As String, NPWD As String, AccessID() As Integer)
-        <OperationContract> Function DeleteアクセスAsync(NID As String, NPWD As String, AccessID() As Integer) As Task
         <OperationContract> Sub DeleteアクセスBySchoolID(NID As String, NPWD As String, SchoolID As String)
         <OperationContract> Function DeleteアクセスBySchoolIDAsync(NID As String, NPWD As String, SchoolID As String) As Task
-        <OperationContract> Sub Cleanupアクセス(NID As String, NPWD As String, AccessID() As Integer)
-        <OperationContract> Function CleanupアクセスAsync(NID As String, NPWD As String, AccessID() As Integer) As Task
         <OperationContract> Function AutoCleanupアクセス(NID As String, NPWD As String, IntervalHours As Integer) As String
         <OperationContract> Function AutoCleanupアクセスAsync(NID As String, NPWD As String, IntervalHours As Integer) As Task(Of String)
-        <OperationContract> Function GetグループAll(NID As String, NPWD As String) As グループ()
-        <OperationContract> Function GetグループAllAsync(NID As String, NPWD As String) As Task(Of グループ())
         <OperationContract> Function Getグループ(NID As String, NPWD As String, スクールID As String) As グループ()
         <OperationContract> Function GetグループAsync(NID As String, NPWD As String, スクールID As String) As Task(Of グループ())
         <OperationContract> Function GetグループBy管理者ID(NID As String, NPWD As String, 管理者ID As Integer) As グループ()
