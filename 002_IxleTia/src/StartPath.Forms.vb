@@ -159,7 +159,7 @@ Public Class psスタッフログイン
             MsgBox("ログインIDが見つかりません") : Exit Sub
         End If
         Dalrorio.スタッフログイン利用者識別区分有効 = False
-        psApp.プレミアムシステム有効 = True
+        psApp.プレミアムシステム有効 = psApp.ログイン区分 = ログイン区分.利用者
 
         Select Case psApp.ログイン区分
             Case ログイン区分.利用者

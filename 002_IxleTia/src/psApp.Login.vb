@@ -100,7 +100,9 @@ Partial Public Class psApp
         End If
 
         If 保存パスワード = "" AndAlso New psパスワード設定().ShowDialog <> DialogResult.OK Then Return "False"
-        プレミアムシステム有効 = True
+        ' The premium system (learning sync, consent, study plan) is the learner's; administrators and the
+        ' main operator work with it off, as StartUp sets it when an administrator returns from a user login.
+        プレミアムシステム有効 = ログイン区分 = ログイン区分.利用者
         アクセスログイン(ログインID)
 
         Select Case ログイン区分
