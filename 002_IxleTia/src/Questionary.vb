@@ -10,6 +10,9 @@ Public Class Questionary
     Friend WithEvents btnすべてクリア As New Button With {.Text = "すべてクリア", .Size = New Size(100, 28), .Location = New Point(12, 3)}
     Private ReadOnly m_入力 As New Dictionary(Of String, Control)
 
+    ''' <summary>Answers to show (the start menu's アンケート shows the answers given, read only).</summary>
+    Public Property 回答 As Dictionary(Of String, String)
+
     Protected Shared ReadOnly 学年c As String() = {"1年（入学前）", "1年（入学後）", "2年", "3年", "4年", "その他", "わからない", "答えたくない"}
 
     ''' <summary>アンケート区分（QuestionaryManager.Getアンケート区分 の値）</summary>
@@ -52,6 +55,7 @@ Public Class Questionary
                 cmb.Items.AddRange(q.Value)
                 c = cmb
             End If
+            If 回答 IsNot Nothing AndAlso 回答.ContainsKey(q.Key) Then c.Text = 回答(q.Key)
             c.Location = New Point(130, y)
             c.Width = 300
             Controls.Add(c)

@@ -256,6 +256,87 @@ Partial Public Class PremiumService
     End Sub
 #End Region
 
+#Region "ログ・メール送信ログ・PS利用権"
+    ''' <summary>This server has no background role; its diagnostic log is whatever WorkerLogData.xml holds.</summary>
+    Public Function GetWorkerLogs(NID As String, NPWD As String) As WorkerLogData() Implements IServiceCalled.GetWorkerLogs
+        Login(NID, NPWD)
+        Return Load(Of WorkerLogData)().ToArray
+    End Function
+
+    ''' <summary>The judgements of the school's users.</summary>
+    Public Function Get判定ログ(NID As String, NPWD As String, スクールID As String) As 判定ログ() Implements IServiceCalled.Get判定ログ
+        Login(NID, NPWD)
+        Dim users = Load(Of 利用者)().Where(Function(x) x.スクールID = スクールID).Select(Function(x) x.利用者ID).ToList
+        Return Load(Of 判定ログ)().Where(Function(x) users.Contains(x.利用者ID)).ToArray
+    End Function
+
+    Public Sub DeleteLoginLogs(NID As String, NPWD As String, RowKeys() As String) Implements IServiceCalled.DeleteLoginLogs
+        Login(NID, NPWD)
+        Remove(Of LoginLogData)(RowKeys, Function(x) x.RowKey)
+    End Sub
+
+    ''' <summary>The mail SendMailWithDotNet kept (InfomationOfMail.xml).</summary>
+    Public Function GetInfomationOfMails(NID As String, NPWD As String) As InfomationOfMail() Implements IServiceCalled.GetInfomationOfMails
+        Login(NID, NPWD)
+        Return Load(Of InfomationOfMail)().ToArray
+    End Function
+
+    Public Function GetPS利用権BySchoolID(NID As String, NPWD As String, SchoolID As String) As PS利用権() Implements IServiceCalled.GetPS利用権BySchoolID
+        Login(NID, NPWD)
+        Return Load(Of PS利用権)().Where(Function(x) x.スクールID = SchoolID).ToArray
+    End Function
+
+    Public Function AddPS利用権(NID As String, NPWD As String, PS利用権 As PS利用権) As PS利用権 Implements IServiceCalled.AddPS利用権
+        Login(NID, NPWD)
+        Return Add({PS利用権}, Function(x) x.PS利用権ID, Sub(x, n) x.PS利用権ID = n)(0)
+    End Function
+
+    Public Sub UpdatePS利用権(NID As String, NPWD As String, PS利用権 As PS利用権) Implements IServiceCalled.UpdatePS利用権
+        Login(NID, NPWD)
+        Replace({PS利用権}, Function(x) CStr(x.PS利用権ID))
+    End Sub
+
+    Public Sub DeletePS利用権(NID As String, NPWD As String, PS利用権ID() As Integer) Implements IServiceCalled.DeletePS利用権
+        Login(NID, NPWD)
+        Remove(Of PS利用権)(PS利用権ID.Select(Function(x) CStr(x)), Function(x) CStr(x.PS利用権ID))
+    End Sub
+
+    ''' <summary>The uses of the grants.</summary>
+    Public Function GetPS利用済(NID As String, NPWD As String, PS利用権ID() As Integer) As PS利用済() Implements IServiceCalled.GetPS利用済
+        Login(NID, NPWD)
+        Return Load(Of PS利用済)().Where(Function(x) x.PS利用権ID.HasValue AndAlso PS利用権ID.Contains(x.PS利用権ID.Value)).ToArray
+    End Function
+#End Region
+
+#Region "学習時間・大学生協スタッフ・アンケート"
+    ''' <summary>Per learning log of the subject in the schools (and period): its start, time and clears.</summary>
+    Public Function Get学習時間データ(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 学習開始時刻From As Date?, 学習開始時刻To As Date?) As 学習時間データ() Implements IServiceCalled.Get学習時間データ
+        Login(NID, NPWD)
+        Dim users = Load(Of 利用者)().Where(Function(x) スクールID.Contains(x.スクールID)).ToDictionary(Function(x) x.利用者ID, Function(x) x.スクールID)
+        Return Load(Of 学習科目ログ)().Where(Function(x) x.科目ID = 科目ID AndAlso x.利用者ID.HasValue AndAlso users.ContainsKey(x.利用者ID.Value) AndAlso x.学習開始時刻.HasValue AndAlso
+            (Not 学習開始時刻From.HasValue OrElse x.学習開始時刻.Value >= 学習開始時刻From.Value) AndAlso (Not 学習開始時刻To.HasValue OrElse x.学習開始時刻.Value < 学習開始時刻To.Value)).
+            Select(Function(x) New 学習時間データ With {.スクールID = users(x.利用者ID.Value), .利用者ID = x.利用者ID.Value, .科目ID = x.科目ID, .学習開始時刻 = x.学習開始時刻.Value,
+                .学習時間_累計_秒 = x.学習時間_秒.GetValueOrDefault, .クリア = x.クリア.GetValueOrDefault}).ToArray
+    End Function
+
+    Public Function Get大学生協スタッフByログインID(NID As String, NPWD As String, ログインID As String) As 大学生協スタッフ Implements IServiceCalled.Get大学生協スタッフByログインID
+        Login(NID, NPWD)
+        Return Load(Of 大学生協スタッフ)().FirstOrDefault(Function(x) x.ログインID = ログインID)
+    End Function
+
+    ''' <summary>The identified user's newest answer of the survey kind; Nothing when none.</summary>
+    Public Function Getアンケート(NID As String, NPWD As String, アンケート区分 As String, 利用者識別子 As 利用者識別子) As アンケート Implements IServiceCalled.Getアンケート
+        Login(NID, NPWD)
+        Return Load(Of アンケート)().Where(Function(x) x.アンケート区分 = アンケート区分 AndAlso x.利用者識別区分 = 利用者識別子.利用者識別区分 AndAlso x.スクールID = 利用者識別子.スクールID AndAlso
+            Nullable.Equals(x.利用者ID, 利用者識別子.利用者ID) AndAlso x.DalrorioUniqueKey = 利用者識別子.DalrorioUniqueKey).OrderByDescending(Function(x) x.アンケートID).FirstOrDefault
+    End Function
+
+    Public Function Addアンケート(NID As String, NPWD As String, アンケート As アンケート) As アンケート Implements IServiceCalled.Addアンケート
+        Login(NID, NPWD)
+        Return Add({アンケート}, Function(x) x.アンケートID, Sub(x, n) x.アンケートID = n)(0)
+    End Function
+#End Region
+
 End Class
 
 ' <Task forms>
@@ -362,6 +443,48 @@ Partial Public Class PremiumService
     End Function
     Public Function GetグループAllAsync(NID As String, NPWD As String) As Task(Of グループ()) Implements IServiceCalled.GetグループAllAsync
         Return Task.FromResult(GetグループAll(NID, NPWD))
+    End Function
+    Public Function Get学習時間データAsync(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 学習開始時刻From As Date?, 学習開始時刻To As Date?) As Task(Of 学習時間データ()) Implements IServiceCalled.Get学習時間データAsync
+        Return Task.FromResult(Get学習時間データ(NID, NPWD, 科目ID, スクールID, 学習開始時刻From, 学習開始時刻To))
+    End Function
+    Public Function Get大学生協スタッフByログインIDAsync(NID As String, NPWD As String, ログインID As String) As Task(Of 大学生協スタッフ) Implements IServiceCalled.Get大学生協スタッフByログインIDAsync
+        Return Task.FromResult(Get大学生協スタッフByログインID(NID, NPWD, ログインID))
+    End Function
+    Public Function GetアンケートAsync(NID As String, NPWD As String, アンケート区分 As String, 利用者識別子 As 利用者識別子) As Task(Of アンケート) Implements IServiceCalled.GetアンケートAsync
+        Return Task.FromResult(Getアンケート(NID, NPWD, アンケート区分, 利用者識別子))
+    End Function
+    Public Function AddアンケートAsync(NID As String, NPWD As String, アンケート As アンケート) As Task(Of アンケート) Implements IServiceCalled.AddアンケートAsync
+        Return Task.FromResult(Addアンケート(NID, NPWD, アンケート))
+    End Function
+    Public Function GetWorkerLogsAsync(NID As String, NPWD As String) As Task(Of WorkerLogData()) Implements IServiceCalled.GetWorkerLogsAsync
+        Return Task.FromResult(GetWorkerLogs(NID, NPWD))
+    End Function
+    Public Function Get判定ログAsync(NID As String, NPWD As String, スクールID As String) As Task(Of 判定ログ()) Implements IServiceCalled.Get判定ログAsync
+        Return Task.FromResult(Get判定ログ(NID, NPWD, スクールID))
+    End Function
+    Public Function DeleteLoginLogsAsync(NID As String, NPWD As String, RowKeys() As String) As Task Implements IServiceCalled.DeleteLoginLogsAsync
+        DeleteLoginLogs(NID, NPWD, RowKeys)
+        Return Task.FromResult(0)
+    End Function
+    Public Function GetInfomationOfMailsAsync(NID As String, NPWD As String) As Task(Of InfomationOfMail()) Implements IServiceCalled.GetInfomationOfMailsAsync
+        Return Task.FromResult(GetInfomationOfMails(NID, NPWD))
+    End Function
+    Public Function GetPS利用権BySchoolIDAsync(NID As String, NPWD As String, SchoolID As String) As Task(Of PS利用権()) Implements IServiceCalled.GetPS利用権BySchoolIDAsync
+        Return Task.FromResult(GetPS利用権BySchoolID(NID, NPWD, SchoolID))
+    End Function
+    Public Function AddPS利用権Async(NID As String, NPWD As String, PS利用権 As PS利用権) As Task(Of PS利用権) Implements IServiceCalled.AddPS利用権Async
+        Return Task.FromResult(AddPS利用権(NID, NPWD, PS利用権))
+    End Function
+    Public Function UpdatePS利用権Async(NID As String, NPWD As String, PS利用権 As PS利用権) As Task Implements IServiceCalled.UpdatePS利用権Async
+        UpdatePS利用権(NID, NPWD, PS利用権)
+        Return Task.FromResult(0)
+    End Function
+    Public Function DeletePS利用権Async(NID As String, NPWD As String, PS利用権ID() As Integer) As Task Implements IServiceCalled.DeletePS利用権Async
+        DeletePS利用権(NID, NPWD, PS利用権ID)
+        Return Task.FromResult(0)
+    End Function
+    Public Function GetPS利用済Async(NID As String, NPWD As String, PS利用権ID() As Integer) As Task(Of PS利用済()) Implements IServiceCalled.GetPS利用済Async
+        Return Task.FromResult(GetPS利用済(NID, NPWD, PS利用権ID))
     End Function
 End Class
 ' </Task forms>

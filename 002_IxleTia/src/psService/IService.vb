@@ -85,8 +85,6 @@ Namespace psService
         <OperationContract> Function Set利用者科目データAsync(NID As String, NPWD As String, 利用者科目データ As 利用者科目データ) As Task
         <OperationContract> Sub Set利用者科目データ_問題数(NID As String, NPWD As String, 利用者ID As Integer, 科目ID_問題数c As System.Collections.Generic.Dictionary(Of String, Integer))
         <OperationContract> Function Set利用者科目データ_問題数Async(NID As String, NPWD As String, 利用者ID As Integer, 科目ID_問題数c As System.Collections.Generic.Dictionary(Of String, Integer)) As Task
-        <OperationContract> Function Get学習時間データ(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 学習開始時刻From As Date?, 学習開始時刻To As Date?) As 学習時間データ()
-        <OperationContract> Function Get学習時間データAsync(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 学習開始時刻From As Date?, 学習開始時刻To As Date?) As Task(Of 学習時間データ())
         <OperationContract> Function Get学習科目ログByコースID(NID As String, NPWD As String, コースID As Integer) As 学習科目ログ()
         <OperationContract> Function Get学習科目ログByコースIDAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of 学習科目ログ())
         <OperationContract> Function Get学習科目ログByコースID_科目ID(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As 学習科目ログ()
@@ -462,8 +460,6 @@ Namespace psService
         <OperationContract> Function GetCALログBy利用者識別子Async(NID As String, NPWD As String, 科目ID As String, 利用者識別子 As 利用者識別子) As Task(Of CALログ())
         <OperationContract> Function Get大学生協スタッフ(NID As String, NPWD As String, 事業連合 As String, 会員生協 As String) As 大学生協スタッフ()
         <OperationContract> Function Get大学生協スタッフAsync(NID As String, NPWD As String, 事業連合 As String, 会員生協 As String) As Task(Of 大学生協スタッフ())
-        <OperationContract> Function Get大学生協スタッフByログインID(NID As String, NPWD As String, ログインID As String) As 大学生協スタッフ
-        <OperationContract> Function Get大学生協スタッフByログインIDAsync(NID As String, NPWD As String, ログインID As String) As Task(Of 大学生協スタッフ)
         <OperationContract> Function Add大学生協スタッフ(NID As String, NPWD As String, 大学生協スタッフ As 大学生協スタッフ) As 大学生協スタッフ
         <OperationContract> Function Add大学生協スタッフAsync(NID As String, NPWD As String, 大学生協スタッフ As 大学生協スタッフ) As Task(Of 大学生協スタッフ)
         <OperationContract> Sub Update大学生協スタッフ(NID As String, NPWD As String, 大学生協スタッフ As 大学生協スタッフ)
@@ -474,16 +470,12 @@ Namespace psService
         <OperationContract> Function GetアンケートForCATログ分析Async(NID As String, NPWD As String, スクールID As String) As Task(Of アンケート())
         <OperationContract> Function GetRangeアンケートForCATログ分析(NID As String, NPWD As String, スクールID As String, 利用者識別子() As 利用者識別子) As アンケート()
         <OperationContract> Function GetRangeアンケートForCATログ分析Async(NID As String, NPWD As String, スクールID As String, 利用者識別子() As 利用者識別子) As Task(Of アンケート())
-        <OperationContract> Function Getアンケート(NID As String, NPWD As String, アンケート区分 As String, 利用者識別子 As 利用者識別子) As アンケート
-        <OperationContract> Function GetアンケートAsync(NID As String, NPWD As String, アンケート区分 As String, 利用者識別子 As 利用者識別子) As Task(Of アンケート)
         <OperationContract> Function GetRangeアンケート(NID As String, NPWD As String, アンケート区分 As String, 利用者識別子() As 利用者識別子) As アンケート()
         <OperationContract> Function GetRangeアンケートAsync(NID As String, NPWD As String, アンケート区分 As String, 利用者識別子() As 利用者識別子) As Task(Of アンケート())
         <OperationContract> Function Getアンケート_Last(NID As String, NPWD As String, 利用者識別子 As 利用者識別子) As アンケート
         <OperationContract> Function Getアンケート_LastAsync(NID As String, NPWD As String, 利用者識別子 As 利用者識別子) As Task(Of アンケート)
         <OperationContract> Function GetRangeアンケート_Last(NID As String, NPWD As String, 利用者識別子() As 利用者識別子) As アンケート()
         <OperationContract> Function GetRangeアンケート_LastAsync(NID As String, NPWD As String, 利用者識別子() As 利用者識別子) As Task(Of アンケート())
-        <OperationContract> Function Addアンケート(NID As String, NPWD As String, アンケート As アンケート) As アンケート
-        <OperationContract> Function AddアンケートAsync(NID As String, NPWD As String, アンケート As アンケート) As Task(Of アンケート)
         <OperationContract> Sub Updateアンケート(NID As String, NPWD As String, アンケート As アンケート)
         <OperationContract> Function UpdateアンケートAsync(NID As String, NPWD As String, アンケート As アンケート) As Task
         <OperationContract> Sub Deleteアンケート(NID As String, NPWD As String, アンケート As アンケート)

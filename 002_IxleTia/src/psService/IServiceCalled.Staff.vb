@@ -66,6 +66,34 @@ Namespace psService
         <OperationContract> Function CleanupアクセスAsync(NID As String, NPWD As String, AccessID() As Integer) As Task
         <OperationContract> Function GetグループAll(NID As String, NPWD As String) As グループ()
         <OperationContract> Function GetグループAllAsync(NID As String, NPWD As String) As Task(Of グループ())
+        <OperationContract> Function Get学習時間データ(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 学習開始時刻From As Date?, 学習開始時刻To As Date?) As 学習時間データ()
+        <OperationContract> Function Get学習時間データAsync(NID As String, NPWD As String, 科目ID As String, スクールID() As String, 学習開始時刻From As Date?, 学習開始時刻To As Date?) As Task(Of 学習時間データ())
+        <OperationContract> Function Get大学生協スタッフByログインID(NID As String, NPWD As String, ログインID As String) As 大学生協スタッフ
+        <OperationContract> Function Get大学生協スタッフByログインIDAsync(NID As String, NPWD As String, ログインID As String) As Task(Of 大学生協スタッフ)
+        <OperationContract> Function Getアンケート(NID As String, NPWD As String, アンケート区分 As String, 利用者識別子 As 利用者識別子) As アンケート
+        <OperationContract> Function GetアンケートAsync(NID As String, NPWD As String, アンケート区分 As String, 利用者識別子 As 利用者識別子) As Task(Of アンケート)
+        <OperationContract> Function Addアンケート(NID As String, NPWD As String, アンケート As アンケート) As アンケート
+        <OperationContract> Function AddアンケートAsync(NID As String, NPWD As String, アンケート As アンケート) As Task(Of アンケート)
+        ' Not in the generated proxy: named after the data contracts they carry, for the staff tool's log, mail and
+        ' PS利用権 screens.
+        <OperationContract> Function GetWorkerLogs(NID As String, NPWD As String) As WorkerLogData()
+        <OperationContract> Function GetWorkerLogsAsync(NID As String, NPWD As String) As Task(Of WorkerLogData())
+        <OperationContract> Function Get判定ログ(NID As String, NPWD As String, スクールID As String) As 判定ログ()
+        <OperationContract> Function Get判定ログAsync(NID As String, NPWD As String, スクールID As String) As Task(Of 判定ログ())
+        <OperationContract> Sub DeleteLoginLogs(NID As String, NPWD As String, RowKeys() As String)
+        <OperationContract> Function DeleteLoginLogsAsync(NID As String, NPWD As String, RowKeys() As String) As Task
+        <OperationContract> Function GetInfomationOfMails(NID As String, NPWD As String) As InfomationOfMail()
+        <OperationContract> Function GetInfomationOfMailsAsync(NID As String, NPWD As String) As Task(Of InfomationOfMail())
+        <OperationContract> Function GetPS利用権BySchoolID(NID As String, NPWD As String, SchoolID As String) As PS利用権()
+        <OperationContract> Function GetPS利用権BySchoolIDAsync(NID As String, NPWD As String, SchoolID As String) As Task(Of PS利用権())
+        <OperationContract> Function AddPS利用権(NID As String, NPWD As String, PS利用権 As PS利用権) As PS利用権
+        <OperationContract> Function AddPS利用権Async(NID As String, NPWD As String, PS利用権 As PS利用権) As Task(Of PS利用権)
+        <OperationContract> Sub UpdatePS利用権(NID As String, NPWD As String, PS利用権 As PS利用権)
+        <OperationContract> Function UpdatePS利用権Async(NID As String, NPWD As String, PS利用権 As PS利用権) As Task
+        <OperationContract> Sub DeletePS利用権(NID As String, NPWD As String, PS利用権ID() As Integer)
+        <OperationContract> Function DeletePS利用権Async(NID As String, NPWD As String, PS利用権ID() As Integer) As Task
+        <OperationContract> Function GetPS利用済(NID As String, NPWD As String, PS利用権ID() As Integer) As PS利用済()
+        <OperationContract> Function GetPS利用済Async(NID As String, NPWD As String, PS利用権ID() As Integer) As Task(Of PS利用済())
     End Interface
 
 End Namespace
