@@ -25,17 +25,18 @@ Public Class StaffToolTests
 
     ''' <summary>
     ''' Runs body while a timer answers the dialogs it opens: each step handles the next new form whose type name
-    ''' contains its key. Message boxes are closed; their messages (Mono's MessageBoxForm keeps it in msgbox_text) are returned.
+    ''' contains its key. Other message boxes are closed; their messages (Mono's MessageBoxForm keeps it in
+    ''' msgbox_text) are returned.
     ''' </summary>
     Private Shared Function Dialogs(body As Action, ParamArray steps() As KeyValuePair(Of String, Action(Of Form))) As List(Of String)
         Dim shown As New List(Of String), seen As New HashSet(Of Form), i = 0
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso Not seen.Contains(x)).ToList
-                                   If f.GetType.Name.Contains("MessageBox") Then
-                                       seen.Add(f) : shown.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))) : f.Close()
-                                   ElseIf i < steps.Length AndAlso f.GetType.Name.Contains(steps(i).Key) Then
+                                   If i < steps.Length AndAlso f.GetType.Name.Contains(steps(i).Key) Then
                                        seen.Add(f) : i += 1 : steps(i - 1).Value.Invoke(f)
+                                   ElseIf f.GetType.Name.Contains("MessageBox") Then
+                                       seen.Add(f) : shown.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))) : f.Close()
                                    End If
                                Next
                            End Sub
@@ -206,6 +207,39 @@ Public Class StaffToolTests
             Assert.Equal(ログイン区分.メイン運用者, psApp.ログイン区分)
             Assert.Equal(id, psApp.スクールID)
         End Using
+    End Sub
+
+    ''' <summary>AutomaticUserRegistration.ini names the school: this PC's key becomes a user of its first course.</summary>
+    <Fact>
+    Public Sub 利用者自動登録はこのPCの利用者を作ってログインする()
+        Dim id = スタッフツールで登録("自動登録校", "opepass1")
+        Dim course = sc.RunFunc1(Of コース, コース)(AddressOf psApp.Service.AddCourseReturn, New コース With {.スクールID = id, .コース名 = "自動講座"})
+        Dim ini = Path.Combine(Folder, "AutomaticUserRegistration.ini")
+        File.WriteAllText(ini, id)
+        Try
+            Assert.Equal("", Dalrorio.利用者自動登録Manager.ログイン())
+        Finally
+            File.Delete(ini)
+        End Try
+        Dim u = sc.RunFunc2(Of String, String(), 利用者())(AddressOf psApp.Service.GetUsersByLoginID, id, {Dalrorio.DalrorioUniqueKey}).Single
+        Assert.Equal(course.コースID, u.コースID)
+        Assert.Equal({ログイン区分.利用者.ToString, "自動講座"}, {psApp.ログイン区分.ToString, psApp.コース.コース名})
+    End Sub
+
+    ''' <summary>The year update moves the selected school's year start on a year and adds that year with the last limit.</summary>
+    <Fact>
+    Public Sub スクール年度更新で年度開始日と年度が進む()
+        Dim id = スタッフツールで登録("年度校", "opepass1")
+        Dim s = sc.RunFunc1(Of String, スクール)(AddressOf psApp.Service.GetSchool, id)
+        sc.RunFunc1(Of 年度, 年度)(AddressOf psApp.Service.AddYear, New 年度 With {.スクールID = id, .年 = s.年度開始日.Value.Year, .利用者登録最大数 = 40})
+        Using tool As New psスタッフツール
+            tool.Show()
+            DirectCast(Member(tool, "lvスクール"), ListView).Items.Cast(Of ListViewItem).First(Function(x) x.Text = id).Selected = True
+            Dialogs(Sub() Handler(tool, "menuスクール年度更新_Click"), Step_("MessageBox", Sub(f) f.DialogResult = DialogResult.OK))
+        End Using
+        Assert.Equal(CType(s.年度開始日.Value.AddYears(1), Date?), sc.RunFunc1(Of String, スクール)(AddressOf psApp.Service.GetSchool, id).年度開始日)
+        Dim y = sc.RunFunc1(Of String, 年度())(AddressOf psApp.Service.GetYearsBySchoolID, id).OrderBy(Function(x) x.年).Last
+        Assert.Equal({s.年度開始日.Value.Year + 1, 40}, {y.年.Value, y.利用者登録最大数.Value})
     End Sub
 
 End Class
