@@ -103,6 +103,7 @@ Public Class psフィードバック
         frm_Index
         frm_問題
         frm_スタートメニュー
+        ps管理ツール
     End Enum
 
     Private ReadOnly m_Invoker As Invoker

@@ -71,8 +71,6 @@ Namespace psService
         <OperationContract> Function GetUsersByLoginIDEnc2Async(NID As String, NPWD As String, SchoolID As String, UserLoginID() As String) As Task(Of 利用者())
         <OperationContract> Sub AddUsers(NID As String, NPWD As String, Users() As 利用者)
         <OperationContract> Function AddUsersAsync(NID As String, NPWD As String, Users() As 利用者) As Task
-        <OperationContract> Sub DeleteUsers(NID As String, NPWD As String, UserID() As Integer)
-        <OperationContract> Function DeleteUsersAsync(NID As String, NPWD As String, UserID() As Integer) As Task
         <OperationContract> Function Get利用者管理者登録ログ(NID As String, NPWD As String, スクールID As String, 開始日 As Date, 終了日 As Date) As 利用者管理者登録ログ()
         <OperationContract> Function Get利用者管理者登録ログAsync(NID As String, NPWD As String, スクールID As String, 開始日 As Date, 終了日 As Date) As Task(Of 利用者管理者登録ログ())
         <OperationContract> Function Get利用者管理者登録ログByスクールID(NID As String, NPWD As String, スクールID() As String, 開始日 As Date, 終了日 As Date) As 利用者管理者登録ログ()
@@ -99,8 +97,6 @@ Namespace psService
         <OperationContract> Function Get学習ログポイントサマリーAsync(NID As String, NPWD As String, 学習科目ログID() As Integer) As Task(Of 学習ログポイントサマリー())
         <OperationContract> Sub 学習ログポイントサマリー_クリア不一致を修正(NID As String, NPWD As String, 学習ログポイントサマリーc() As 学習ログポイントサマリー)
         <OperationContract> Function 学習ログポイントサマリー_クリア不一致を修正Async(NID As String, NPWD As String, 学習ログポイントサマリーc() As 学習ログポイントサマリー) As Task
-        <OperationContract> Function Get学習科目ログByコースID(NID As String, NPWD As String, コースID As Integer) As 学習科目ログ()
-        <OperationContract> Function Get学習科目ログByコースIDAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of 学習科目ログ())
         <OperationContract> Function Get学習科目ログByコースID_科目ID(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As 学習科目ログ()
         <OperationContract> Function Get学習科目ログByコースID_科目IDAsync(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As Task(Of 学習科目ログ())
         <OperationContract> Function Get学習科目ログByコース利用者ID_科目ID(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As 学習科目ログ()
@@ -111,10 +107,6 @@ Namespace psService
         <OperationContract> Function Set学習科目ログAsync(NID As String, NPWD As String, 学習科目ログ As 学習科目ログ) As Task
         <OperationContract> Sub Set学習科目ログ2(NID As String, NPWD As String, 学習科目ログ As 学習科目ログ)
         <OperationContract> Function Set学習科目ログ2Async(NID As String, NPWD As String, 学習科目ログ As 学習科目ログ) As Task
-        <OperationContract> Function Set学習科目ログ2Return(NID As String, NPWD As String, 学習科目ログ As 学習科目ログ) As 学習科目ログ
-        <OperationContract> Function Set学習科目ログ2ReturnAsync(NID As String, NPWD As String, 学習科目ログ As 学習科目ログ) As Task(Of 学習科目ログ)
-        <OperationContract> Sub Delete学習科目ログ(NID As String, NPWD As String, 利用者ID() As Integer)
-        <OperationContract> Function Delete学習科目ログAsync(NID As String, NPWD As String, 利用者ID() As Integer) As Task
         <OperationContract> Function Get学習問題ログByスクールID(NID As String, NPWD As String, スクールID() As String) As 学習問題ログ()
         <OperationContract> Function Get学習問題ログByスクールIDAsync(NID As String, NPWD As String, スクールID() As String) As Task(Of 学習問題ログ())
         <OperationContract> Function Get学習問題ログByコースID(NID As String, NPWD As String, コースID As Integer) As 学習問題ログ()
@@ -151,38 +143,22 @@ Namespace psService
         <OperationContract> Function GetポイントサマリーAsync(NID As String, NPWD As String, 利用者 As 利用者, 科目ID As String) As Task(Of ポイントサマリー())
         <OperationContract> Function GetRangeポイントサマリー(NID As String, NPWD As String, 利用者 As 利用者, 科目ID() As String) As ポイントサマリー()
         <OperationContract> Function GetRangeポイントサマリーAsync(NID As String, NPWD As String, 利用者 As 利用者, 科目ID() As String) As Task(Of ポイントサマリー())
-        <OperationContract> Function GetRangeポイントサマリーByコースID(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As ポイントサマリー()
-        <OperationContract> Function GetRangeポイントサマリーByコースIDAsync(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As Task(Of ポイントサマリー())
         <OperationContract> Function GetRangeポイントサマリーByコース利用者ID_科目ID(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As ポイントサマリー()
         <OperationContract> Function GetRangeポイントサマリーByコース利用者ID_科目IDAsync(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As Task(Of ポイントサマリー())
         <OperationContract> Function Setポイントサマリー(NID As String, NPWD As String, 利用者 As 利用者, 科目ID As String) As ポイントサマリー()
         <OperationContract> Function SetポイントサマリーAsync(NID As String, NPWD As String, 利用者 As 利用者, 科目ID As String) As Task(Of ポイントサマリー())
         <OperationContract> Function Getクリア(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As クリア()
         <OperationContract> Function GetクリアAsync(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As Task(Of クリア())
-        <OperationContract> Function GetクリアByコースID(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As クリア()
-        <OperationContract> Function GetクリアByコースIDAsync(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As Task(Of クリア())
         <OperationContract> Function GetクリアByコース利用者ID_科目ID(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As クリア()
         <OperationContract> Function GetクリアByコース利用者ID_科目IDAsync(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As Task(Of クリア())
         <OperationContract> Function GetクリアByUsersID(NID As String, NPWD As String, UsersID() As Integer) As クリア()
         <OperationContract> Function GetクリアByUsersIDAsync(NID As String, NPWD As String, UsersID() As Integer) As Task(Of クリア())
-        <OperationContract> Sub Deleteクリア(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String)
-        <OperationContract> Function DeleteクリアAsync(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As Task
         <OperationContract> Function Getボーナス(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As ボーナス()
         <OperationContract> Function GetボーナスAsync(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As Task(Of ボーナス())
         <OperationContract> Function GetボーナスByコースID(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As ボーナス()
         <OperationContract> Function GetボーナスByコースIDAsync(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As Task(Of ボーナス())
-        <OperationContract> Sub Deleteボーナス(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String)
-        <OperationContract> Function DeleteボーナスAsync(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As Task
         <OperationContract> Function Get学習計画(NID As String, NPWD As String, 利用者ID As Integer) As 学習計画()
         <OperationContract> Function Get学習計画Async(NID As String, NPWD As String, 利用者ID As Integer) As Task(Of 学習計画())
-        <OperationContract> Function Get学習計画ByコースID(NID As String, NPWD As String, コースID As Integer) As 学習計画()
-        <OperationContract> Function Get学習計画ByコースIDAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of 学習計画())
-        <OperationContract> Sub Update学習計画(NID As String, NPWD As String, 学習計画 As 学習計画)
-        <OperationContract> Function Update学習計画Async(NID As String, NPWD As String, 学習計画 As 学習計画) As Task
-        <OperationContract> Sub DeleteRange学習計画(NID As String, NPWD As String, 学習計画cID() As Integer)
-        <OperationContract> Function DeleteRange学習計画Async(NID As String, NPWD As String, 学習計画cID() As Integer) As Task
-        <OperationContract> Function GetRange学習計画タスク(NID As String, NPWD As String, 学習計画cID() As Integer) As 学習計画タスク()
-        <OperationContract> Function GetRange学習計画タスクAsync(NID As String, NPWD As String, 学習計画cID() As Integer) As Task(Of 学習計画タスク())
         <OperationContract> Function GetRange学習計画タスクBy科目ID(NID As String, NPWD As String, 学習計画cID() As Integer, 科目ID() As String) As 学習計画タスク()
         <OperationContract> Function GetRange学習計画タスクBy科目IDAsync(NID As String, NPWD As String, 学習計画cID() As Integer, 科目ID() As String) As Task(Of 学習計画タスク())
         <OperationContract> Function Add学習計画タスク(NID As String, NPWD As String, 学習計画タスク As 学習計画タスク) As 学習計画タスク
@@ -193,28 +169,14 @@ Namespace psService
         <OperationContract> Function UpdateRange学習計画タスクAsync(NID As String, NPWD As String, 学習計画タスク() As 学習計画タスク) As Task
         <OperationContract> Sub DeleteRange学習計画タスク(NID As String, NPWD As String, 学習計画タスクcID() As Integer)
         <OperationContract> Function DeleteRange学習計画タスクAsync(NID As String, NPWD As String, 学習計画タスクcID() As Integer) As Task
-        <OperationContract> Function Get学習計画テンプレート(NID As String, NPWD As String, コースID As Integer) As 学習計画テンプレート()
-        <OperationContract> Function Get学習計画テンプレートAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of 学習計画テンプレート())
-        <OperationContract> Function Add学習計画テンプレート(NID As String, NPWD As String, 学習計画テンプレート As 学習計画テンプレート) As 学習計画テンプレート
-        <OperationContract> Function Add学習計画テンプレートAsync(NID As String, NPWD As String, 学習計画テンプレート As 学習計画テンプレート) As Task(Of 学習計画テンプレート)
-        <OperationContract> Sub Update学習計画テンプレート(NID As String, NPWD As String, 学習計画テンプレート As 学習計画テンプレート)
-        <OperationContract> Function Update学習計画テンプレートAsync(NID As String, NPWD As String, 学習計画テンプレート As 学習計画テンプレート) As Task
-        <OperationContract> Sub DeleteRange学習計画テンプレート(NID As String, NPWD As String, 学習計画テンプレートcID() As Integer)
-        <OperationContract> Function DeleteRange学習計画テンプレートAsync(NID As String, NPWD As String, 学習計画テンプレートcID() As Integer) As Task
-        <OperationContract> Function GetRange学習計画タスクテンプレート(NID As String, NPWD As String, 学習計画テンプレートcID() As Integer) As 学習計画タスクテンプレート()
-        <OperationContract> Function GetRange学習計画タスクテンプレートAsync(NID As String, NPWD As String, 学習計画テンプレートcID() As Integer) As Task(Of 学習計画タスクテンプレート())
         <OperationContract> Function GetRange学習計画タスクテンプレートBy科目ID(NID As String, NPWD As String, 学習計画テンプレートcID() As Integer, 科目ID() As String) As 学習計画タスクテンプレート()
         <OperationContract> Function GetRange学習計画タスクテンプレートBy科目IDAsync(NID As String, NPWD As String, 学習計画テンプレートcID() As Integer, 科目ID() As String) As Task(Of 学習計画タスクテンプレート())
         <OperationContract> Function Add学習計画タスクテンプレート(NID As String, NPWD As String, 学習計画タスクテンプレート As 学習計画タスクテンプレート) As 学習計画タスクテンプレート
         <OperationContract> Function Add学習計画タスクテンプレートAsync(NID As String, NPWD As String, 学習計画タスクテンプレート As 学習計画タスクテンプレート) As Task(Of 学習計画タスクテンプレート)
-        <OperationContract> Function AddRange学習計画タスクテンプレート(NID As String, NPWD As String, 学習計画タスクテンプレートc() As 学習計画タスクテンプレート) As 学習計画タスクテンプレート()
-        <OperationContract> Function AddRange学習計画タスクテンプレートAsync(NID As String, NPWD As String, 学習計画タスクテンプレートc() As 学習計画タスクテンプレート) As Task(Of 学習計画タスクテンプレート())
         <OperationContract> Sub Update学習計画タスクテンプレート(NID As String, NPWD As String, 学習計画タスクテンプレート As 学習計画タスクテンプレート)
         <OperationContract> Function Update学習計画タスクテンプレートAsync(NID As String, NPWD As String, 学習計画タスクテンプレート As 学習計画タスクテンプレート) As Task
         <OperationContract> Sub UpdateRange学習計画タスクテンプレート(NID As String, NPWD As String, 学習計画タスクテンプレート() As 学習計画タスクテンプレート)
         <OperationContract> Function UpdateRange学習計画タスクテンプレートAsync(NID As String, NPWD As String, 学習計画タスクテンプレート() As 学習計画タスクテンプレート) As Task
-        <OperationContract> Sub DeleteRange学習計画タスクテンプレート(NID As String, NPWD As String, 学習計画タスクテンプレートcID() As Integer)
-        <OperationContract> Function DeleteRange学習計画タスクテンプレートAsync(NID As String, NPWD As String, 学習計画タスクテンプレートcID() As Integer) As Task
         <OperationContract> Function GetCAT環境設定(NID As String, NPWD As String, スクールID As String, コースID As Integer?) As CAT環境設定
         <OperationContract> Function GetCAT環境設定Async(NID As String, NPWD As String, スクールID As String, コースID As Integer?) As Task(Of CAT環境設定)
         <OperationContract> Function GetCAT環境設定All(NID As String, NPWD As String) As CAT環境設定()
@@ -229,8 +191,6 @@ Namespace psService
         <OperationContract> Function DeleteRangeCAT環境設定Async(NID As String, NPWD As String, CAT環境設定() As CAT環境設定) As Task
         <OperationContract> Function Get試験ログ(NID As String, NPWD As String, 利用者ID As Integer) As 試験ログ()
         <OperationContract> Function Get試験ログAsync(NID As String, NPWD As String, 利用者ID As Integer) As Task(Of 試験ログ())
-        <OperationContract> Function Get試験ログByコースID(NID As String, NPWD As String, コースID As Integer) As 試験ログ()
-        <OperationContract> Function Get試験ログByコースIDAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of 試験ログ())
         <OperationContract> Function Get試験ログByコースID_科目ID(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As 試験ログ()
         <OperationContract> Function Get試験ログByコースID_科目IDAsync(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As Task(Of 試験ログ())
         <OperationContract> Function Get試験ログByコース利用者ID_科目ID(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As 試験ログ()
@@ -305,12 +265,8 @@ Namespace psService
         <OperationContract> Function DeleteYearsAsync(NID As String, NPWD As String, YearID() As Integer) As Task
         <OperationContract> Function GetDepartmentsAll(NID As String, NPWD As String) As 学部()
         <OperationContract> Function GetDepartmentsAllAsync(NID As String, NPWD As String) As Task(Of 学部())
-        <OperationContract> Function GetDepartments(NID As String, NPWD As String, SchoolID As String) As 学部()
-        <OperationContract> Function GetDepartmentsAsync(NID As String, NPWD As String, SchoolID As String) As Task(Of 学部())
         <OperationContract> Sub AddDepartment(NID As String, NPWD As String, Department As 学部)
         <OperationContract> Function AddDepartmentAsync(NID As String, NPWD As String, Department As 学部) As Task
-        <OperationContract> Function AddDepartmentReturn(NID As String, NPWD As String, Department As 学部) As 学部
-        <OperationContract> Function AddDepartmentReturnAsync(NID As String, NPWD As String, Department As 学部) As Task(Of 学部)
         <OperationContract> Sub DeleteDepartments(NID As String, NPWD As String, DepartmentID() As Integer)
         <OperationContract> Function DeleteDepartmentsAsync(NID As String, NPWD As String, DepartmentID() As Integer) As Task
         <OperationContract> Function GetSubject(NID As String, NPWD As String, SubjectID As String) As 科目
@@ -321,28 +277,18 @@ Namespace psService
         <OperationContract> Function UpdateRangeSubjectAsync(NID As String, NPWD As String, Subjecst() As 科目) As Task
         <OperationContract> Function AddSubject(NID As String, NPWD As String, Subject As 科目) As 科目
         <OperationContract> Function AddSubjectAsync(NID As String, NPWD As String, Subject As 科目) As Task(Of 科目)
-        <OperationContract> Function GetCustomSubjectsBySchoolID(NID As String, NPWD As String, SchoolID As String) As カスタム科目()
-        <OperationContract> Function GetCustomSubjectsBySchoolIDAsync(NID As String, NPWD As String, SchoolID As String) As Task(Of カスタム科目())
         <OperationContract> Function GetCustomSubjects(NID As String, NPWD As String) As カスタム科目()
         <OperationContract> Function GetCustomSubjectsAsync(NID As String, NPWD As String) As Task(Of カスタム科目())
         <OperationContract> Function GetCustomSubject(NID As String, NPWD As String, SubjectID As Integer) As カスタム科目
         <OperationContract> Function GetCustomSubjectAsync(NID As String, NPWD As String, SubjectID As Integer) As Task(Of カスタム科目)
-        <OperationContract> Sub UpdateCustomSubject(NID As String, NPWD As String, Subject As カスタム科目)
-        <OperationContract> Function UpdateCustomSubjectAsync(NID As String, NPWD As String, Subject As カスタム科目) As Task
         <OperationContract> Sub UpdateRangeCustomSubjects(NID As String, NPWD As String, Subjects() As カスタム科目)
         <OperationContract> Function UpdateRangeCustomSubjectsAsync(NID As String, NPWD As String, Subjects() As カスタム科目) As Task
-        <OperationContract> Function AddCustomSubject(NID As String, NPWD As String, Subject As カスタム科目) As カスタム科目
-        <OperationContract> Function AddCustomSubjectAsync(NID As String, NPWD As String, Subject As カスタム科目) As Task(Of カスタム科目)
         <OperationContract> Function AddRangeCustomSubjects(NID As String, NPWD As String, Subjects() As カスタム科目) As カスタム科目()
         <OperationContract> Function AddRangeCustomSubjectsAsync(NID As String, NPWD As String, Subjects() As カスタム科目) As Task(Of カスタム科目())
-        <OperationContract> Sub DeleteCustomSubjects(NID As String, NPWD As String, SubjectID() As Integer)
-        <OperationContract> Function DeleteCustomSubjectsAsync(NID As String, NPWD As String, SubjectID() As Integer) As Task
         <OperationContract> Function GetCourses(NID As String, NPWD As String) As コース()
         <OperationContract> Function GetCoursesAsync(NID As String, NPWD As String) As Task(Of コース())
         <OperationContract> Function GetCourseByCourseID(NID As String, NPWD As String, CourseID As Integer) As コース
         <OperationContract> Function GetCourseByCourseIDAsync(NID As String, NPWD As String, CourseID As Integer) As Task(Of コース)
-        <OperationContract> Sub UpdateCourse(NID As String, NPWD As String, Course As コース)
-        <OperationContract> Function UpdateCourseAsync(NID As String, NPWD As String, Course As コース) As Task
         <OperationContract> Sub AddCourse(NID As String, NPWD As String, Course As コース)
         <OperationContract> Function AddCourseAsync(NID As String, NPWD As String, Course As コース) As Task
         <OperationContract> Sub DeleteCourses(NID As String, NPWD As String, CourseID() As Integer)
@@ -367,14 +313,6 @@ Namespace psService
         <OperationContract> Function AddCourseMailMessageAsync(NID As String, NPWD As String, CourseMailMessage As コースメールメッセージ) As Task
         <OperationContract> Sub DeleteCourseMailMessages(NID As String, NPWD As String, CourseMailMessageID() As Integer)
         <OperationContract> Function DeleteCourseMailMessagesAsync(NID As String, NPWD As String, CourseMailMessageID() As Integer) As Task
-        <OperationContract> Function Getスケジュール(NID As String, NPWD As String, コースID As Integer) As スケジュール()
-        <OperationContract> Function GetスケジュールAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of スケジュール())
-        <OperationContract> Function Addスケジュール(NID As String, NPWD As String, スケジュール As スケジュール) As スケジュール
-        <OperationContract> Function AddスケジュールAsync(NID As String, NPWD As String, スケジュール As スケジュール) As Task(Of スケジュール)
-        <OperationContract> Sub Updateスケジュール(NID As String, NPWD As String, スケジュール As スケジュール)
-        <OperationContract> Function UpdateスケジュールAsync(NID As String, NPWD As String, スケジュール As スケジュール) As Task
-        <OperationContract> Sub DeleteRangeスケジュール(NID As String, NPWD As String, スケジュールID() As Integer)
-        <OperationContract> Function DeleteRangeスケジュールAsync(NID As String, NPWD As String, スケジュールID() As Integer) As Task
         <OperationContract> Function GetAdministratorsBySchoolID_RegistrationDate(NID As String, NPWD As String, SchoolID() As String, StartDate As Date, EndDate As Date) As 管理者()
         <OperationContract> Function GetAdministratorsBySchoolID_RegistrationDateAsync(NID As String, NPWD As String, SchoolID() As String, StartDate As Date, EndDate As Date) As Task(Of 管理者())
         <OperationContract> Function GetAdministrators(NID As String, NPWD As String) As 管理者()
@@ -466,8 +404,6 @@ Namespace psService
         <OperationContract> Function GetUsersByConditionIsNotBelongToTheCourseEnc(NID As String, NPWD As String, SchoolID As String, CourseID As Integer, Condition As UserCondition) As 利用者()
         <OperationContract> Function GetUsersByConditionIsNotBelongToTheCourseEncAsync(NID As String, NPWD As String, SchoolID As String, CourseID As Integer, Condition As UserCondition) As Task(Of 利用者())
         <OperationContract> Function GetCATログByCATログID_コースID_WithinYearsAsync(NID As String, NPWD As String, 科目ID As String, Office区分 As String, コースID As String, CATログID() As Integer, 年 As Integer?) As Task(Of CATログ())
-        <OperationContract> Function GetCATログByコースID_科目ID(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As CATログ()
-        <OperationContract> Function GetCATログByコースID_科目IDAsync(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As Task(Of CATログ())
         <OperationContract> Function GetCATログByコース利用者ID_科目ID(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As CATログ()
         <OperationContract> Function GetCATログByコース利用者ID_科目IDAsync(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As Task(Of CATログ())
         <OperationContract> Function GetCATログByスクールID期間指定(NID As String, NPWD As String, 科目ID As String, Office区分() As String, スクールID() As String, startDate As Date?, endDate As Date?) As CATログ()
@@ -480,8 +416,6 @@ Namespace psService
         <OperationContract> Function UpdateRangeCATログAsync(NID As String, NPWD As String, CATログ() As CATログ) As Task
         <OperationContract> Sub DeleteCATログ(NID As String, NPWD As String, CATログID As Integer)
         <OperationContract> Function DeleteCATログAsync(NID As String, NPWD As String, CATログID As Integer) As Task
-        <OperationContract> Sub DeleteRangeCATログ(NID As String, NPWD As String, CATログIDc() As Integer)
-        <OperationContract> Function DeleteRangeCATログAsync(NID As String, NPWD As String, CATログIDc() As Integer) As Task
         <OperationContract> Sub DeletePermanentlyCATログ(NID As String, NPWD As String, CATログID As Integer)
         <OperationContract> Function DeletePermanentlyCATログAsync(NID As String, NPWD As String, CATログID As Integer) As Task
         <OperationContract> Sub DeleteRangePermanentlyCATログ(NID As String, NPWD As String, CATログIDc() As Integer)

@@ -68,6 +68,7 @@ Namespace psService
     <DataContract(Name:="カスタム科目", [Namespace]:="http://schemas.datacontract.org/2004/07/WCFServiceWebRole1")>
     Partial Public Class カスタム科目
         <DataMember> Public Property 科目ID As String
+        <DataMember> Public Property スクールID As String
         <DataMember> Public Property 科目名 As String
         <DataMember> Public Property 試験 As Boolean?
         <DataMember> Public Property 試験時間_分 As Integer?
@@ -104,6 +105,7 @@ Namespace psService
     <DataContract(Name:="試験ログ", [Namespace]:="http://schemas.datacontract.org/2004/07/WCFServiceWebRole1")>
     Partial Public Class 試験ログ
         <DataMember> Public Property 試験ログID As Integer
+        <DataMember> Public Property 利用者ID As Integer?
         <DataMember> Public Property 科目ID As String
         <DataMember> Public Property 問題数 As Integer?
         <DataMember> Public Property 正答数 As Integer?

@@ -1,0 +1,243 @@
+Imports System.Windows.Forms.DataVisualization.Charting
+
+' ps管理ツール: the learning logs of the courses' users (学習ログ tab), the rankings (and per faculty)
+' from their points, and the graphs of their logs.
+Partial Public Class ps管理ツール
+
+#Region "学習ログ"
+    Private Function 学習時間表示(ByVal 秒 As Integer?) As String
+        Return If(ck学習時間を秒で表示.Checked, CStr(秒.GetValueOrDefault), 時間表示(秒))
+    End Function
+
+    Private Sub 学習ログバインド()
+        If cmb学習ログ科目選択.Items.Count = 0 Then
+            For Each id In コース科目c
+                cmb学習ログ科目選択.Items.Add(id)
+            Next
+            rb学習ログすべての科目.Checked = True
+        End If
+        Dim 科目指定 = If(rb学習ログ科目指定.Checked, cmb学習ログ科目選択.Text, "")
+        Dim logs = 学習科目ログc.Where(Function(x) 科目指定 = "" OrElse x.科目ID = 科目指定).OrderByDescending(Function(x) x.学習開始時刻).ToArray
+
+        lv学習ログ.Items.Clear()
+        For Each l In logs
+            Dim u = 利用者(l.利用者ID)
+            lv学習ログ.Items.Add(行(l.学習科目ログID, u?.利用者ログインID, u?.利用者名, 科目名(l.科目ID), l.学習開始時刻?.ToLocalTime, 学習時間表示(l.学習時間_秒), l.問題数, l.習熟度A, l.習熟度B, l.クリア, l.ボーナスポイント))
+        Next
+        ' The newest log of each user, of each user and subject, and each user's totals.
+        lv最新の学習ログ.Items.Clear()
+        lv学習ログ_最新.Items.Clear()
+        lv学習ログ_最新の合計.Items.Clear()
+        For Each g In logs.GroupBy(Function(x) x.利用者ID.GetValueOrDefault)
+            Dim u = 利用者(g.Key)
+            Dim l = g.First
+            lv最新の学習ログ.Items.Add(行(g.Key, u?.利用者ログインID, u?.利用者名, l.学習開始時刻?.ToLocalTime, 科目名(l.科目ID), 学習時間表示(l.学習時間_秒), l.習熟度A, l.習熟度B))
+            For Each s In g.GroupBy(Function(x) x.科目ID)
+                lv学習ログ_最新.Items.Add(行(g.Key, u?.利用者ログインID, u?.利用者名, 科目名(s.Key), s.First.学習開始時刻?.ToLocalTime, s.First.習熟度A, s.First.習熟度B))
+            Next
+            lv学習ログ_最新の合計.Items.Add(行(g.Key, u?.利用者ログインID, u?.利用者名, 学習時間表示(g.Sum(Function(x) x.学習時間_秒.GetValueOrDefault)), g.Count))
+        Next
+        lv学習ログなし.Items.Clear()
+        For Each u In コース利用者c.Where(Function(x) Not logs.Any(Function(l) l.利用者ID = x.利用者ID))
+            lv学習ログなし.Items.Add(行(u.利用者ID, u.利用者ログインID, u.利用者名, u.登録日?.ToLocalTime.ToString("yyyy/MM/dd")))
+        Next
+        lbl学習ログありません.Visible = lv学習ログ.Items.Count = 0
+        lbl学習ログありません_最新.Visible = lv学習ログ_最新.Items.Count = 0
+        lbl学習ログありません_最新の合計.Visible = lv学習ログ_最新の合計.Items.Count = 0
+        lbl学習ログのある利用者.Text = "学習ログのある利用者（" & lv最新の学習ログ.Items.Count & "人）"
+        lbl学習ログの無い利用者.Text = "学習ログの無い利用者（" & lv学習ログなし.Items.Count & "人）"
+        lv問題ログ科目選択.Items.Clear()
+        For Each id In コース科目c
+            lv問題ログ科目選択.Items.Add(行(id, 科目名(id)))
+        Next
+    End Sub
+#End Region
+
+#Region "ランキング"
+    ''' <summary>A user's or a faculty's points over the course's subjects (ポイントサマリー).</summary>
+    Private Class ランキング行
+        Public 名前 As String, 人数 As Integer, クリア As Integer, A As Integer, B As Integer, ボーナス As Integer
+    End Class
+
+    ''' <summary>Ordered as psランキング orders a subject's: clears, then A, B and bonus points, most first.</summary>
+    Private Shared Function 順位順(ByVal c As IEnumerable(Of KeyValuePair(Of Object, ランキング行))) As KeyValuePair(Of Object, ランキング行)()
+        Return c.OrderByDescending(Function(x) x.Value.クリア).ThenByDescending(Function(x) x.Value.A).ThenByDescending(Function(x) x.Value.B).ThenByDescending(Function(x) x.Value.ボーナス).ToArray
+    End Function
+
+    Private Sub ランキングバインド()
+        Dim 科目 = コース科目c
+        lvランキング科目選択.Items.Clear()
+        For Each id In 科目
+            lvランキング科目選択.Items.Add(行(id, 科目名(id)))
+        Next
+        Dim p = ポイントサマリー科目c.Where(Function(x) 科目.Contains(x.Key)).SelectMany(Function(x) x.Value).ToArray
+        Dim 集計 = Function(c As IEnumerable(Of psService.ポイントサマリー)) New ランキング行 With {
+            .クリア = c.Sum(Function(x) x.クリア.GetValueOrDefault), .A = c.Sum(Function(x) x.A.GetValueOrDefault),
+            .B = c.Sum(Function(x) x.B.GetValueOrDefault), .ボーナス = c.Sum(Function(x) x.ボーナスポイント.GetValueOrDefault)}
+        Dim 利用者別 = 順位順(コース利用者c.Select(Function(u) New KeyValuePair(Of Object, ランキング行)(u, 集計(p.Where(Function(x) x.利用者ID = u.利用者ID)))))
+        Dim 上位 = If(ck上位表示.Checked AndAlso IsNumeric(txt上位表示_ランク.Text), CInt(txt上位表示_ランク.Text), Integer.MaxValue)
+        lvランキング.Items.Clear()
+        For i = 0 To Math.Min(利用者別.Length, 上位) - 1
+            Dim u = DirectCast(利用者別(i).Key, psService.利用者), r = 利用者別(i).Value
+            lvランキング.Items.Add(行(i + 1, u.利用者ログインID, u.利用者名, u.学部名, r.クリア, r.A, r.B, r.ボーナス))
+        Next
+        lblランキング基準.Text = "コースの科目のクリア、習熟度A、習熟度B、ボーナスポイントの順"
+        lblランキング件数.Text = lvランキング.Items.Count & "件"
+
+        Dim 学部別 = 順位順(コース利用者c.GroupBy(Function(u) If(u.学部名, "")).Select(Function(g)
+                                                                                    Dim ids = g.Select(Function(u) u.利用者ID).ToArray
+                                                                                    Dim r = 集計(p.Where(Function(x) ids.Contains(x.利用者ID)))
+                                                                                    r.人数 = ids.Length
+                                                                                    Return New KeyValuePair(Of Object, ランキング行)(g.Key, r)
+                                                                                End Function))
+        lv学部ランキング.Items.Clear()
+        For i = 0 To 学部別.Length - 1
+            Dim r = 学部別(i).Value
+            lv学部ランキング.Items.Add(行(i + 1, 学部別(i).Key, r.人数, r.クリア, r.A, r.B, r.ボーナス))
+        Next
+    End Sub
+
+    Private Sub btnツール_ランキング_Click(sender As Object, e As EventArgs) Handles btnツール_ランキング.Click
+        contextランキング.Show(btnツール_ランキング, New Point(0, -contextランキング.Height))
+    End Sub
+
+    Private Sub btnツール_学部ランキング_Click(sender As Object, e As EventArgs) Handles btnツール_学部ランキング.Click
+        context学部ランキング.Show(btnツール_学部ランキング, New Point(0, -context学部ランキング.Height))
+    End Sub
+
+    Private Sub menuCSV出力_ランキング_Click(sender As Object, e As EventArgs) Handles menuCSV出力_ランキング.Click
+        CSV出力(lvランキング, "ランキング")
+    End Sub
+
+    Private Sub menuCSV出力_学部ランキング_Click(sender As Object, e As EventArgs) Handles menuCSV出力_学部ランキング.Click
+        CSV出力(lv学部ランキング, "学部ランキング")
+    End Sub
+#End Region
+
+#Region "グラフ"
+    Private Sub グラフバインド()
+        If cmb集計単位.Items.Count = 0 Then
+            cmb集計単位.Items.AddRange([Enum].GetNames(GetType(集計単位)))
+            cmb集計単位.SelectedIndex = 集計単位.日計
+            cmb曜日.Items.AddRange([Enum].GetNames(GetType(集計曜日)))
+            cmb曜日.SelectedIndex = 0
+            rbポイントの合計.Checked = True
+            集計期間指定開始日.Value = Today.AddMonths(-1)
+            集計期間指定終了日.Value = Today
+        End If
+        lvグラフ科目選択.Items.Clear()
+        For Each id In コース科目c
+            lvグラフ科目選択.Items.Add(行(id, 科目名(id))).Checked = True
+        Next
+        lvグラフ利用者選択.Items.Clear()
+        For Each u In コース利用者c
+            lvグラフ利用者選択.Items.Add(行(u.利用者ID, u.利用者ログインID, u.利用者名)).Checked = True
+        Next
+        グラフ描画()
+    End Sub
+
+    ''' <summary>The first day of the period (日計, 週計 from cmb曜日's day, 月計) that holds the date.</summary>
+    Private Function 集計期間の開始(ByVal d As Date) As Date
+        Select Case CType(cmb集計単位.SelectedIndex, 集計単位)
+            Case 集計単位.週計
+                Return d.Date.AddDays(-((CInt(d.DayOfWeek) - cmb曜日.SelectedIndex + 7) Mod 7))
+            Case 集計単位.月計
+                Return New Date(d.Year, d.Month, 1)
+            Case Else
+                Return d.Date
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' One series per checked user over the checked subjects' logs, per period: the A of the newest log
+    ''' of each subject (習熟度Aの推移), the study minutes (学習時間), or the points the newest logs hold
+    ''' (ポイントの合計: 3 per A, 1 per B, 3 a question per clear, and the bonus, as a study plan task counts them).
+    ''' </summary>
+    Private Sub グラフ描画()
+        Chart1.Series.Clear()
+        If Chart1.ChartAreas.Count = 0 Then Chart1.ChartAreas.Add(New ChartArea("グラフ"))
+        If Chart1.Legends.Count = 0 Then Chart1.Legends.Add(New Legend("利用者"))
+        Dim 科目 = lvグラフ科目選択.CheckedItems.Cast(Of ListViewItem).Select(Function(x) x.Text).ToArray
+        Dim logs = 学習科目ログc.Where(Function(x) 科目.Contains(x.科目ID) AndAlso x.学習開始時刻.HasValue).ToArray
+        If ck集計期間を指定する.Checked Then
+            logs = logs.Where(Function(x) x.学習開始時刻.Value.ToLocalTime.Date >= 集計期間指定開始日.Value.Date AndAlso x.学習開始時刻.Value.ToLocalTime.Date <= 集計期間指定終了日.Value.Date).ToArray
+        End If
+        Dim 期間 = logs.Select(Function(x) 集計期間の開始(x.学習開始時刻.Value.ToLocalTime)).Distinct.OrderBy(Function(x) x).ToArray
+        For Each item As ListViewItem In lvグラフ利用者選択.CheckedItems
+            Dim id = CInt(item.Text)
+            Dim s As New Series(item.SubItems(2).Text) With {.ChartType = If(rb学習時間.Checked, SeriesChartType.Column, SeriesChartType.Line)}
+            Dim mine = logs.Where(Function(x) x.利用者ID = id).ToArray
+            For Each d In 期間
+                Dim 開始 = d
+                Dim 値 As Double
+                If rb学習時間.Checked Then
+                    値 = mine.Where(Function(x) 集計期間の開始(x.学習開始時刻.Value.ToLocalTime) = 開始).Sum(Function(x) x.学習時間_秒.GetValueOrDefault) / 60
+                Else
+                    Dim 最新 = mine.Where(Function(x) 集計期間の開始(x.学習開始時刻.Value.ToLocalTime) <= 開始).GroupBy(Function(x) x.科目ID).
+                        Select(Function(g) g.OrderByDescending(Function(x) x.学習開始時刻).First)
+                    値 = If(rb習熟度Aの推移.Checked, 最新.Sum(Function(x) x.習熟度A.GetValueOrDefault),
+                           最新.Sum(Function(x) 3 * x.習熟度A.GetValueOrDefault + x.習熟度B.GetValueOrDefault + 3 * x.問題数.GetValueOrDefault * x.クリア.GetValueOrDefault + x.ボーナスポイント.GetValueOrDefault))
+                End If
+                s.Points.AddXY(d.ToString("yyyy/MM/dd"), 値)
+            Next
+            Chart1.Series.Add(s)
+        Next
+    End Sub
+
+    Private Sub btnすべて選択_グラフ_Click(sender As Object, e As EventArgs) Handles btnすべて選択_グラフ.Click
+        For Each item As ListViewItem In lvグラフ利用者選択.Items
+            item.Checked = True
+        Next
+        グラフ描画()
+    End Sub
+
+    Private Sub btnすべて解除_グラフ_Click(sender As Object, e As EventArgs) Handles btnすべて解除_グラフ.Click
+        For Each item As ListViewItem In lvグラフ利用者選択.Items
+            item.Checked = False
+        Next
+        グラフ描画()
+    End Sub
+
+    Private Sub btnグラフツール_Click(sender As Object, e As EventArgs) Handles btnグラフツール.Click
+        グラフ描画()
+        contextグラフツール.Show(btnグラフツール, New Point(0, -contextグラフツール.Height))
+    End Sub
+
+    Private Function グラフ画像() As Image
+        Dim ms As New IO.MemoryStream
+        Chart1.SaveImage(ms, ChartImageFormat.Png)
+        ms.Position = 0
+        Return Image.FromStream(ms)
+    End Function
+
+    Private Sub menuグラフをクリップボードにコピー_Click(sender As Object, e As EventArgs) Handles menuグラフをクリップボードにコピー.Click
+        Clipboard.SetImage(グラフ画像())
+    End Sub
+
+    Private Sub menuグラフをファイルに保存_Click(sender As Object, e As EventArgs) Handles menuグラフをファイルに保存.Click
+        Using dlg As New SaveFileDialog With {.Filter = "PNGファイル(*.png)|*.png", .FileName = "グラフ.png", .RestoreDirectory = True}
+            If dlg.ShowDialog <> DialogResult.OK Then Exit Sub
+            Chart1.SaveImage(dlg.FileName, ChartImageFormat.Png)
+        End Using
+    End Sub
+
+    Private Sub menuグラフを印刷_Click(sender As Object, e As EventArgs) Handles menuグラフを印刷.Click
+        Chart1.Printing.Print(True)
+    End Sub
+
+    ''' <summary>The graph's values as CSV: one row per period, one column per user.</summary>
+    Private Sub menuグラフデータを保存_Click(sender As Object, e As EventArgs) Handles menuグラフデータを保存.Click
+        Dim path = CommonCode.CSV出力先を取得("グラフデータ")
+        If path = "" Then Exit Sub
+        Dim 期間 = Chart1.Series.SelectMany(Function(s) s.Points.Select(Function(p) p.AxisLabel)).Distinct.ToArray
+        Dim sb As New System.Text.StringBuilder
+        sb.AppendLine(String.Join(",", {"期間"}.Concat(Chart1.Series.Select(Function(s) s.Name))))
+        For Each d In 期間
+            sb.AppendLine(String.Join(",", {d}.Concat(Chart1.Series.Select(Function(s) CStr(If(s.Points.FirstOrDefault(Function(p) p.AxisLabel = d)?.YValues(0), 0))))))
+        Next
+        IO.File.WriteAllText(path, sb.ToString, System.Text.Encoding.GetEncoding("Shift_JIS"))
+        MsgBox("CSVファイルに出力しました" & vbCrLf & path)
+    End Sub
+#End Region
+
+End Class
