@@ -179,6 +179,7 @@ Partial Public Class frm_問題
                     .習熟度B = k.習熟度B
                     .更新()
                 End With
+                psApp.学習ログ_アップロード(Dalrorio.科目, Dalrorio.学習.学習経過時間)
             Catch ex As Exception
                 エラーを記録する(ex, "")
             End Try

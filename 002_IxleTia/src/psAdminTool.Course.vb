@@ -98,7 +98,7 @@ Partial Public Class ps管理ツール
     ''' <summary>The course's exams and their logs; ck中断した試験を表示しない leaves out the interrupted ones.</summary>
     Private Sub 試験ログバインド()
         lv試験.Items.Clear()
-        For Each id In コース科目c.Where(Function(x) Dalrorio.科目マスターc.FindBy科目ID(x)?.試験 OrElse If(psApp.カスタム科目c?.FirstOrDefault(Function(k) k.科目ID = x)?.試験, False))
+        For Each id In コース科目c.Where(Function(x) If(Dalrorio.科目マスターc.FindBy科目ID(x)?.試験, False) OrElse If(psApp.カスタム科目c?.FirstOrDefault(Function(k) k.科目ID = x)?.試験, False))
             lv試験.Items.Add(行(id, 科目名(id)))
         Next
         lv試験ログ.Items.Clear()

@@ -171,7 +171,7 @@ Partial Public Class ps管理ツール
     Private ReadOnly Property コース科目c As String()
         Get
             Dim c = コース
-            If c?.コース科目を指定する.GetValueOrDefault AndAlso c.コース科目 <> "" Then Return c.コース科目.Split(","c)
+            If c IsNot Nothing AndAlso c.コース科目を指定する.GetValueOrDefault AndAlso c.コース科目 <> "" Then Return c.コース科目.Split(","c)
             Return psApp.スクール科目c.Concat(If(psApp.カスタム科目c, {}).Where(Function(x) x(c?.コースID)).Select(Function(x) x.科目ID)).Distinct.ToArray
         End Get
     End Property
@@ -184,7 +184,7 @@ Partial Public Class ps管理ツール
     End Function
 
     Private Function 利用者(ByVal 利用者ID As Integer?) As psService.利用者
-        Return コース利用者c.FirstOrDefault(Function(x) x.利用者ID = 利用者ID)
+        Return コース利用者c.FirstOrDefault(Function(x) x.利用者ID = 利用者ID.GetValueOrDefault)
     End Function
 
     Private Shared Function 時間表示(ByVal 秒 As Integer?) As String

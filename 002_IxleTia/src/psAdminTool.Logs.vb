@@ -38,7 +38,7 @@ Partial Public Class ps管理ツール
             lv学習ログ_最新の合計.Items.Add(行(g.Key, u?.利用者ログインID, u?.利用者名, 学習時間表示(g.Sum(Function(x) x.学習時間_秒.GetValueOrDefault)), g.Count))
         Next
         lv学習ログなし.Items.Clear()
-        For Each u In コース利用者c.Where(Function(x) Not logs.Any(Function(l) l.利用者ID = x.利用者ID))
+        For Each u In コース利用者c.Where(Function(x) Not logs.Any(Function(l) l.利用者ID.GetValueOrDefault = x.利用者ID))
             lv学習ログなし.Items.Add(行(u.利用者ID, u.利用者ログインID, u.利用者名, u.登録日?.ToLocalTime.ToString("yyyy/MM/dd")))
         Next
         lbl学習ログありません.Visible = lv学習ログ.Items.Count = 0
@@ -148,41 +148,54 @@ Partial Public Class ps管理ツール
         End Select
     End Function
 
+    ''' <summary>The graph's periods and, per checked user, a value for each period.</summary>
+    Private グラフ期間 As String() = {}
+    Private グラフ値 As New List(Of KeyValuePair(Of String, Double()))
+    ''' <summary>Mono's Chart has no implementation (NotImplementedException): the values stay without a picture.</summary>
+    Private m_グラフを表示できない As Boolean
+
     ''' <summary>
     ''' One series per checked user over the checked subjects' logs, per period: the A of the newest log
     ''' of each subject (習熟度Aの推移), the study minutes (学習時間), or the points the newest logs hold
     ''' (ポイントの合計: 3 per A, 1 per B, 3 a question per clear, and the bonus, as a study plan task counts them).
     ''' </summary>
     Private Sub グラフ描画()
-        Chart1.Series.Clear()
-        If Chart1.ChartAreas.Count = 0 Then Chart1.ChartAreas.Add(New ChartArea("グラフ"))
-        If Chart1.Legends.Count = 0 Then Chart1.Legends.Add(New Legend("利用者"))
         Dim 科目 = lvグラフ科目選択.CheckedItems.Cast(Of ListViewItem).Select(Function(x) x.Text).ToArray
         Dim logs = 学習科目ログc.Where(Function(x) 科目.Contains(x.科目ID) AndAlso x.学習開始時刻.HasValue).ToArray
         If ck集計期間を指定する.Checked Then
             logs = logs.Where(Function(x) x.学習開始時刻.Value.ToLocalTime.Date >= 集計期間指定開始日.Value.Date AndAlso x.学習開始時刻.Value.ToLocalTime.Date <= 集計期間指定終了日.Value.Date).ToArray
         End If
         Dim 期間 = logs.Select(Function(x) 集計期間の開始(x.学習開始時刻.Value.ToLocalTime)).Distinct.OrderBy(Function(x) x).ToArray
+        グラフ期間 = 期間.Select(Function(d) d.ToString("yyyy/MM/dd")).ToArray
+        グラフ値.Clear()
         For Each item As ListViewItem In lvグラフ利用者選択.CheckedItems
             Dim id = CInt(item.Text)
-            Dim s As New Series(item.SubItems(2).Text) With {.ChartType = If(rb学習時間.Checked, SeriesChartType.Column, SeriesChartType.Line)}
-            Dim mine = logs.Where(Function(x) x.利用者ID = id).ToArray
-            For Each d In 期間
-                Dim 開始 = d
-                Dim 値 As Double
-                If rb学習時間.Checked Then
-                    値 = mine.Where(Function(x) 集計期間の開始(x.学習開始時刻.Value.ToLocalTime) = 開始).Sum(Function(x) x.学習時間_秒.GetValueOrDefault) / 60
-                Else
-                    Dim 最新 = mine.Where(Function(x) 集計期間の開始(x.学習開始時刻.Value.ToLocalTime) <= 開始).GroupBy(Function(x) x.科目ID).
-                        Select(Function(g) g.OrderByDescending(Function(x) x.学習開始時刻).First)
-                    値 = If(rb習熟度Aの推移.Checked, 最新.Sum(Function(x) x.習熟度A.GetValueOrDefault),
-                           最新.Sum(Function(x) 3 * x.習熟度A.GetValueOrDefault + x.習熟度B.GetValueOrDefault + 3 * x.問題数.GetValueOrDefault * x.クリア.GetValueOrDefault + x.ボーナスポイント.GetValueOrDefault))
-                End If
-                s.Points.AddXY(d.ToString("yyyy/MM/dd"), 値)
-            Next
-            Chart1.Series.Add(s)
+            Dim mine = logs.Where(Function(x) x.利用者ID.GetValueOrDefault = id).ToArray
+            グラフ値.Add(New KeyValuePair(Of String, Double())(item.SubItems(2).Text, 期間.Select(Function(開始) グラフの値(mine, 開始)).ToArray))
         Next
+        Try
+            Chart1.Series.Clear()
+            If Chart1.ChartAreas.Count = 0 Then Chart1.ChartAreas.Add(New ChartArea("グラフ"))
+            If Chart1.Legends.Count = 0 Then Chart1.Legends.Add(New Legend("利用者"))
+            For Each v In グラフ値
+                Dim s As New Series(v.Key) With {.ChartType = If(rb学習時間.Checked, SeriesChartType.Column, SeriesChartType.Line)}
+                For i = 0 To グラフ期間.Length - 1
+                    s.Points.AddXY(グラフ期間(i), v.Value(i))
+                Next
+                Chart1.Series.Add(s)
+            Next
+        Catch ex As NotImplementedException
+            m_グラフを表示できない = True
+        End Try
     End Sub
+
+    Private Function グラフの値(ByVal logs As psService.学習科目ログ(), ByVal 開始 As Date) As Double
+        If rb学習時間.Checked Then Return logs.Where(Function(x) 集計期間の開始(x.学習開始時刻.Value.ToLocalTime) = 開始).Sum(Function(x) x.学習時間_秒.GetValueOrDefault) / 60
+        Dim 最新 = logs.Where(Function(x) 集計期間の開始(x.学習開始時刻.Value.ToLocalTime) <= 開始).GroupBy(Function(x) x.科目ID).
+            Select(Function(g) g.OrderByDescending(Function(x) x.学習開始時刻).First)
+        If rb習熟度Aの推移.Checked Then Return 最新.Sum(Function(x) x.習熟度A.GetValueOrDefault)
+        Return 最新.Sum(Function(x) 3 * x.習熟度A.GetValueOrDefault + x.習熟度B.GetValueOrDefault + 3 * x.問題数.GetValueOrDefault * x.クリア.GetValueOrDefault + x.ボーナスポイント.GetValueOrDefault)
+    End Function
 
     Private Sub btnすべて選択_グラフ_Click(sender As Object, e As EventArgs) Handles btnすべて選択_グラフ.Click
         For Each item As ListViewItem In lvグラフ利用者選択.Items
@@ -211,10 +224,12 @@ Partial Public Class ps管理ツール
     End Function
 
     Private Sub menuグラフをクリップボードにコピー_Click(sender As Object, e As EventArgs) Handles menuグラフをクリップボードにコピー.Click
+        If m_グラフを表示できない Then MsgBox("この環境ではグラフを表示できません") : Exit Sub
         Clipboard.SetImage(グラフ画像())
     End Sub
 
     Private Sub menuグラフをファイルに保存_Click(sender As Object, e As EventArgs) Handles menuグラフをファイルに保存.Click
+        If m_グラフを表示できない Then MsgBox("この環境ではグラフを表示できません") : Exit Sub
         Using dlg As New SaveFileDialog With {.Filter = "PNGファイル(*.png)|*.png", .FileName = "グラフ.png", .RestoreDirectory = True}
             If dlg.ShowDialog <> DialogResult.OK Then Exit Sub
             Chart1.SaveImage(dlg.FileName, ChartImageFormat.Png)
@@ -222,6 +237,7 @@ Partial Public Class ps管理ツール
     End Sub
 
     Private Sub menuグラフを印刷_Click(sender As Object, e As EventArgs) Handles menuグラフを印刷.Click
+        If m_グラフを表示できない Then MsgBox("この環境ではグラフを表示できません") : Exit Sub
         Chart1.Printing.Print(True)
     End Sub
 
@@ -229,11 +245,11 @@ Partial Public Class ps管理ツール
     Private Sub menuグラフデータを保存_Click(sender As Object, e As EventArgs) Handles menuグラフデータを保存.Click
         Dim path = CommonCode.CSV出力先を取得("グラフデータ")
         If path = "" Then Exit Sub
-        Dim 期間 = Chart1.Series.SelectMany(Function(s) s.Points.Select(Function(p) p.AxisLabel)).Distinct.ToArray
         Dim sb As New System.Text.StringBuilder
-        sb.AppendLine(String.Join(",", {"期間"}.Concat(Chart1.Series.Select(Function(s) s.Name))))
-        For Each d In 期間
-            sb.AppendLine(String.Join(",", {d}.Concat(Chart1.Series.Select(Function(s) CStr(If(s.Points.FirstOrDefault(Function(p) p.AxisLabel = d)?.YValues(0), 0))))))
+        sb.AppendLine(String.Join(",", {"期間"}.Concat(グラフ値.Select(Function(v) v.Key))))
+        For i = 0 To グラフ期間.Length - 1
+            Dim n = i
+            sb.AppendLine(String.Join(",", {グラフ期間(i)}.Concat(グラフ値.Select(Function(v) CStr(Math.Round(v.Value(n), 2))))))
         Next
         IO.File.WriteAllText(path, sb.ToString, System.Text.Encoding.GetEncoding("Shift_JIS"))
         MsgBox("CSVファイルに出力しました" & vbCrLf & path)

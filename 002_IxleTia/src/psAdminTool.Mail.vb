@@ -9,7 +9,7 @@ Partial Public Class ps管理ツール
             cmb定期メール曜日値.Items.AddRange({"日", "月", "火", "水", "木", "金", "土"})
             cmb未利用日数.Items.AddRange({"3", "5", "7", "10", "14", "30"})
         End If
-        lblメールサポートステータス.Text = "メールサポート：" & If(c?.メールサポート有効.GetValueOrDefault, "有効", "無効")
+        lblメールサポートステータス.Text = "メールサポート：" & If(c IsNot Nothing AndAlso c.メールサポート有効.GetValueOrDefault, "有効", "無効")
         ckすべての問題の習熟度がAになりました.Checked = c IsNot Nothing AndAlso c.すべての問題の習熟度がAになりましたメール.GetValueOrDefault
         ckナレローを使っていますか.Checked = c IsNot Nothing AndAlso c.ナレローを使っていますかメール.GetValueOrDefault
         cmb未利用日数.Text = If(c?.未利用日数 Is Nothing, "", CStr(c.未利用日数))

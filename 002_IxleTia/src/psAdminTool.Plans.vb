@@ -20,14 +20,14 @@ Partial Public Class ps管理ツール
 
     Private Sub 学習計画タブバインド()
         Dim 前 = 計画の利用者?.利用者ID
-        cmb学習計画利用者.DisplayMember = "利用者名"
-        cmb学習計画利用者.Items.Clear()
-        cmb学習計画利用者.Items.AddRange(コース利用者c)
-        If コース利用者c.Length <> 0 Then cmb学習計画利用者.SelectedIndex = Math.Max(0, Array.FindIndex(コース利用者c, Function(x) x.利用者ID = 前))
         If 表示月 = Nothing Then
             表示月 = New Date(Today.Year, Today.Month, 1)
             SelectedDay = Today
         End If
+        cmb学習計画利用者.DisplayMember = "利用者名"
+        cmb学習計画利用者.Items.Clear()
+        cmb学習計画利用者.Items.AddRange(コース利用者c)
+        If コース利用者c.Length <> 0 Then cmb学習計画利用者.SelectedIndex = Math.Max(0, Array.FindIndex(コース利用者c, Function(x) x.利用者ID = 前.GetValueOrDefault))
         ' The tasks' place in their plan: the n-th task of a subject is its n-th clear's goal.
         For Each g In 学習計画タスクc.GroupBy(Function(x) x.学習計画ID.GetValueOrDefault & vbTab & x.科目ID)
             Dim n = 0
@@ -71,12 +71,12 @@ Partial Public Class ps管理ツール
         lv学習計画.Items.Clear()
         For Each k In 計画
             Dim item = 行(k.学習計画ID, k.作成日?.ToString("yyyy/MM/dd"), If(k.提出済.GetValueOrDefault, "提出済", ""), k.提出日?.ToString("yyyy/MM/dd"))
-            item.Selected = k.学習計画ID = 選択
+            item.Selected = k.学習計画ID = 選択.GetValueOrDefault
             lv学習計画.Items.Add(item)
         Next
         lbl学習計画がありません.Visible = 計画.Length = 0
         lv学習計画タスクALL.Items.Clear()
-        For Each t In 学習計画タスクc.Where(Function(x) 計画.Any(Function(k) k.学習計画ID = x.学習計画ID)).OrderBy(Function(x) x.期日)
+        For Each t In 学習計画タスクc.Where(Function(x) 計画.Any(Function(k) k.学習計画ID = x.学習計画ID.GetValueOrDefault)).OrderBy(Function(x) x.期日)
             lv学習計画タスクALL.Items.Add(タスク行(t))
         Next
         lbl学習計画を選択してくださいALL.Visible = lv学習計画タスクALL.Items.Count = 0
@@ -92,7 +92,7 @@ Partial Public Class ps管理ツール
         Dim k = 選択学習計画
         lv学習計画タスク.Items.Clear()
         If k IsNot Nothing Then
-            For Each t In 学習計画タスクc.Where(Function(x) x.学習計画ID = k.学習計画ID).OrderBy(Function(x) x.期日)
+            For Each t In 学習計画タスクc.Where(Function(x) x.学習計画ID.GetValueOrDefault = k.学習計画ID).OrderBy(Function(x) x.期日)
                 lv学習計画タスク.Items.Add(タスク行(t))
             Next
         End If
@@ -125,7 +125,7 @@ Partial Public Class ps管理ツール
         If MsgBox("学習計画を削除します。よろしいですか？", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
         実行(Sub(sc) sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteRange学習計画, {k.学習計画ID}, "学習計画を削除しています"))
         学習計画c = 学習計画c.Where(Function(x) x.学習計画ID <> k.学習計画ID).ToArray
-        学習計画タスクc = 学習計画タスクc.Where(Function(x) x.学習計画ID <> k.学習計画ID).ToArray
+        学習計画タスクc = 学習計画タスクc.Where(Function(x) x.学習計画ID.GetValueOrDefault <> k.学習計画ID).ToArray
         学習計画バインド()
     End Sub
 
@@ -141,12 +141,12 @@ Partial Public Class ps管理ツール
     End Function
 
     Private Function 日のスケジュール(ByVal d As Date) As psService.スケジュール()
-        Return スケジュールc.Where(Function(x) x.コースID = CurrentCourseID AndAlso x.スケジュール日.HasValue AndAlso x.スケジュール日.Value.Date = d.Date).ToArray
+        Return スケジュールc.Where(Function(x) x.コースID.GetValueOrDefault = CurrentCourseID AndAlso x.スケジュール日.HasValue AndAlso x.スケジュール日.Value.Date = d.Date).ToArray
     End Function
 
     Private Function 日のタスク(ByVal d As Date) As psService.学習計画タスク()
         Dim 計画 = 利用者の学習計画()
-        Return 学習計画タスクc.Where(Function(x) x.期日.HasValue AndAlso x.期日.Value.Date = d.Date AndAlso 計画.Any(Function(k) k.学習計画ID = x.学習計画ID)).ToArray
+        Return 学習計画タスクc.Where(Function(x) x.期日.HasValue AndAlso x.期日.Value.Date = d.Date AndAlso 計画.Any(Function(k) k.学習計画ID = x.学習計画ID.GetValueOrDefault)).ToArray
     End Function
 
     ''' <summary>Six weeks from the Sunday before the month's first day: the day (D), and its tasks and schedules (T).</summary>

@@ -13,7 +13,7 @@ Partial Public Class ps管理ツール
         cmb学部バインド()
         lv利用者.Items.Clear()
         For Each u In コース利用者c
-            lv利用者.Items.Add(行(u.利用者ID, u.利用者ログインID, 名簿の名前(u), u.学部名, psApp.コースc?.FirstOrDefault(Function(x) x.コースID = u.コースID)?.コース名,
+            lv利用者.Items.Add(行(u.利用者ID, u.利用者ログインID, 名簿の名前(u), u.学部名, psApp.コースc?.FirstOrDefault(Function(x) x.コースID = u.コースID.GetValueOrDefault)?.コース名,
                                   u.利用者メールアドレス1, If(u.メールサポート無効.GetValueOrDefault, "無効", "有効"), u.登録日?.ToLocalTime.ToString("yyyy/MM/dd")))
         Next
         利用者詳細バインド()

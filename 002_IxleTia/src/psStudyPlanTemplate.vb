@@ -67,7 +67,7 @@ Public Class ps学習計画テンプレート
         lvテンプレート.Items.Clear()
         For Each t In テンプレートc.OrderBy(Function(x) x.作成日)
             Dim item = New ListViewItem({CStr(t.学習計画テンプレートID), t.学習計画テンプレート名, t.作成日?.ToString("yyyy/MM/dd"), If(t.公開済.GetValueOrDefault, "公開", "")})
-            item.Selected = t.学習計画テンプレートID = 選択
+            item.Selected = t.学習計画テンプレートID = 選択.GetValueOrDefault
             lvテンプレート.Items.Add(item)
         Next
         タスクバインド()
@@ -81,7 +81,7 @@ Public Class ps学習計画テンプレート
         Dim t = 選択テンプレート
         lvタスク.Items.Clear()
         If t Is Nothing Then Exit Sub
-        For Each k In タスクテンプレートc.Where(Function(x) x.学習計画テンプレートID = t.学習計画テンプレートID).OrderBy(Function(x) x.期日)
+        For Each k In タスクテンプレートc.Where(Function(x) x.学習計画テンプレートID.GetValueOrDefault = t.学習計画テンプレートID).OrderBy(Function(x) x.期日)
             lvタスク.Items.Add(New ListViewItem({CStr(k.学習計画タスクテンプレートID), If(Dalrorio.科目マスターc.FindBy科目ID(k.科目ID)?.科目名, k.科目ID), k.期日?.ToString("yyyy/MM/dd")}))
         Next
     End Sub
@@ -111,7 +111,7 @@ Public Class ps学習計画テンプレート
     Private Sub btn公開_Click(sender As Object, e As EventArgs) Handles btn公開.Click
         Dim t = 選択テンプレート
         If t Is Nothing Then MsgBox("テンプレートを選択してください") : Exit Sub
-        If Not t.公開済.GetValueOrDefault AndAlso Not タスクテンプレートc.Any(Function(x) x.学習計画テンプレートID = t.学習計画テンプレートID) Then MsgBox("タスクがありません") : Exit Sub
+        If Not t.公開済.GetValueOrDefault AndAlso Not タスクテンプレートc.Any(Function(x) x.学習計画テンプレートID.GetValueOrDefault = t.学習計画テンプレートID) Then MsgBox("タスクがありません") : Exit Sub
         t.公開済 = Not t.公開済.GetValueOrDefault
         t.公開日 = If(t.公開済, Now, CType(Nothing, Date?))
         取得(Function(sc)

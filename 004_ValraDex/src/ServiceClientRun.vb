@@ -3,6 +3,28 @@ Imports System.ServiceModel
 Partial Public Class ServiceClientRun
     Inherits ServiceClientBase
 
+    ''' <summary>
+    ''' Runs a call with no SynchronizationContext. Mono's HTTP client at times posts the reply to the
+    ''' calling thread's context, and a Windows Forms thread blocked in the call never takes it: the call
+    ''' then ends only by its timeout. The context is put back afterwards.
+    ''' </summary>
+    Private Shared Function 文脈なしで(Of T)(ByVal f As Func(Of T)) As T
+        Dim ctx = Threading.SynchronizationContext.Current
+        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+        Try
+            Return f()
+        Finally
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        End Try
+    End Function
+
+    Private Shared Sub 文脈なしで(ByVal f As Action)
+        文脈なしで(Function()
+                  f()
+                  Return True
+              End Function)
+    End Sub
+
 #Region "RunFunc"
     ''' <summary>
     ''' Runs a synchronous service call and returns its result. The stored account name and password
@@ -39,7 +61,7 @@ Partial Public Class ServiceClientRun
         ' Nothing.
         Try
 
-            result = func.Invoke("dalrorio", "YOUR_PASSWORD")
+            result = 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD"))
 
             ' The window is closed on every path, before returning or before handing off to a
             ' handler, so it is already gone while a handler runs.
@@ -92,7 +114,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = func.Invoke("dalrorio", "YOUR_PASSWORD", a1)
+            result = 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD", a1))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
             Return result
@@ -144,7 +166,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2)
+            result = 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
             Return result
@@ -198,7 +220,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3)
+            result = 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
             Return result
@@ -252,7 +274,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            _sub.Invoke("dalrorio", "YOUR_PASSWORD")
+            文脈なしで(Sub() _sub.Invoke("dalrorio", "YOUR_PASSWORD"))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 
@@ -299,7 +321,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1)
+            文脈なしで(Sub() _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 
@@ -347,7 +369,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2)
+            文脈なしで(Sub() _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 
@@ -397,7 +419,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3)
+            文脈なしで(Sub() _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 
@@ -450,7 +472,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = Await func.Invoke("dalrorio", "YOUR_PASSWORD")
+            result = Await 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD"))
 
             ' The Await has no ConfigureAwait(False), so the continuation resumes on the captured
             ' context. When started on the UI thread, Close therefore runs on the UI thread as
@@ -502,7 +524,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = Await func.Invoke("dalrorio", "YOUR_PASSWORD", a1)
+            result = Await 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD", a1))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
             Return result
@@ -554,7 +576,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = Await func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2)
+            result = Await 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
             Return result
@@ -607,7 +629,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = Await func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3)
+            result = Await 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
             Return result
@@ -661,7 +683,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            Await _sub.Invoke("dalrorio", "YOUR_PASSWORD")
+            Await 文脈なしで(Function() _sub.Invoke("dalrorio", "YOUR_PASSWORD"))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 
@@ -708,7 +730,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            Await _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1)
+            Await 文脈なしで(Function() _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 
@@ -756,7 +778,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            Await _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2)
+            Await 文脈なしで(Function() _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 
@@ -805,7 +827,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            Await _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3)
+            Await 文脈なしで(Function() _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3))
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 

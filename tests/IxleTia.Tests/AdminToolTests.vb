@@ -1,0 +1,248 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports IxleTia
+Imports IxleTia.psService
+
+''' <summary>
+''' Issue 22: ps管理ツール, an administrator's tool, on data a school's users left on the premium
+''' replacement (services.sh starts it). Each test makes its own school, course and users there, opens
+''' the tool for the course and runs the form's own handlers; dialogs and messages are answered as
+''' they open.
+''' </summary>
+<Collection("ProductFolder")>
+Public Class AdminToolTests
+    Implements IDisposable
+
+    Private ReadOnly sc As New ServiceClientRun
+    Private ReadOnly 学校 As スクール
+    Private ReadOnly コース As コース
+    Private ReadOnly 利用者c As 利用者()
+    ''' <summary>The texts of the messages shown, in order.</summary>
+    Private ReadOnly 表示 As New List(Of String)
+    Private ReadOnly 応答 As New Dictionary(Of String, Action(Of Form))
+    Private WithEvents 監視 As Timer
+
+    ''' <summary>A school with one course, its administrator and two users; the first studied S01 once.</summary>
+    Public Sub New()
+        Dim id = "11" & Format(sc.RunFunc(Of Integer)(AddressOf psApp.Service.GetMaxSchoolID) + 1, "000") & "022"
+        学校 = sc.RunFunc1(Of スクール, スクール)(AddressOf psApp.Service.AddSchool, New スクール With {.スクールID = id, .スクール名 = "管理校", .スクール科目 = "S01,S03"})
+        コース = sc.RunFunc1(Of コース, コース)(AddressOf psApp.Service.AddCourseReturn, New コース With {.スクールID = id, .コース名 = "一組"})
+        利用者c = sc.RunFunc1(Of 利用者(), 利用者())(AddressOf psApp.Service.AddUsersReturn,
+            {New 利用者 With {.スクールID = id, .利用者ログインID = "u1", .利用者名 = "一郎", .コースID = コース.コースID, .学部名 = "文"},
+             New 利用者 With {.スクールID = id, .利用者ログインID = "u2", .利用者名 = "二郎", .コースID = コース.コースID, .学部名 = "理"}})
+        sc.RunFunc1(Of 学習科目ログ, 学習科目ログ)(AddressOf psApp.Service.Set学習科目ログ2Return, New 学習科目ログ With {
+            .利用者ID = 利用者c(0).利用者ID, .科目ID = "S01", .学習開始時刻 = Date.UtcNow.AddMinutes(-30), .学習時間_秒 = 1800, .問題数 = 10, .習熟度A = 4, .習熟度B = 3, .クリア = 0})
+        sc.RunFunc5(Of 利用者, String, Integer, Integer, Integer, ポイントサマリー())(AddressOf psApp.Service.Setポイントサマリー2, 利用者c(0), "S01", 4, 3, 0)
+        psApp.スクール = 学校
+        psApp.管理者 = New 管理者 With {.管理者名 = "先生", .管理者ログインID = "t1"}
+        psApp.ログイン区分 = ログイン区分.管理者
+        psApp.コースc = {コース}
+    End Sub
+
+    ''' <summary>Reads (Mono's MessageBoxForm keeps the text in msgbox_text) and answers every message box (OK / はい), and hands other dialogs to 応答.</summary>
+    Private Sub 監視_Tick(sender As Object, e As EventArgs) Handles 監視.Tick
+        For Each f In Application.OpenForms.Cast(Of Form).ToArray
+            If f.GetType.Name.Contains("MessageBox") Then
+                表示.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(f)))
+                Dim ok = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) {"OK", "はい", "Yes"}.Any(Function(t) b.Text.Replace("&", "").StartsWith(t)))
+                If ok IsNot Nothing Then ok.PerformClick() Else f.Close()
+            ElseIf 応答.ContainsKey(f.GetType.Name) AndAlso f.Visible Then
+                Dim a = 応答(f.GetType.Name)
+                応答.Remove(f.GetType.Name)
+                a(f)
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        監視?.Stop()
+    End Sub
+
+    ''' <summary>The tool for the course; the watch on dialogs runs on the test's thread, whose message loop it needs.</summary>
+    Private Function 開く() As ps管理ツール
+        監視 = New Timer With {.Interval = 200}
+        監視.Start()
+        Dim t As New ps管理ツール({コース.コースID}, Nothing, False)
+        t.Show()
+        Return t
+    End Function
+
+    Private Shared Function 項目(Of T)(f As Object, name As String) As T
+        Const 種類 = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+        Dim p = f.GetType.GetProperty(name, 種類)
+        Return DirectCast(If(p IsNot Nothing, p.GetValue(f), f.GetType.GetField(name, 種類).GetValue(f)), T)
+    End Function
+
+    ''' <summary>Shows a tab, as the administrator does before using it (its lists then have their handles).</summary>
+    Private Shared Sub タブ(t As ps管理ツール, name As String)
+        項目(Of TabControl)(t, "TabControl1").SelectedTab = 項目(Of TabPage)(t, name)
+    End Sub
+
+    Private Shared Sub 押す(f As Object, name As String)
+        f.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {Nothing, EventArgs.Empty})
+    End Sub
+
+    Private Shared Function 列(lv As ListView, i As Integer) As String()
+        Return lv.Items.Cast(Of ListViewItem).Select(Function(x) x.SubItems(i).Text).ToArray
+    End Function
+
+    <Fact>
+    Public Sub 利用者と学習ログとランキングが見える()
+        Using t = 開く()
+            Assert.Equal({"u1", "u2"}, 列(項目(Of ListView)(t, "lv利用者"), 1))
+            Assert.Equal({"一郎"}, 列(項目(Of ListView)(t, "lv最新の学習ログ"), 2))
+            Assert.Equal({"二郎"}, 列(項目(Of ListView)(t, "lv学習ログなし"), 2))
+            Assert.Equal("0:30:00", 列(項目(Of ListView)(t, "lv学習ログ"), 5).Single)
+            Dim ranking = 項目(Of ListView)(t, "lvランキング")
+            Assert.Equal({"一郎", "二郎"}, 列(ranking, 2))
+            Assert.Equal("4", ranking.Items(0).SubItems(5).Text)
+            Assert.Equal({"理", "文"}.OrderBy(Function(x) x), 列(項目(Of ListView)(t, "lv学部ランキング"), 1).OrderBy(Function(x) x))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub 利用者の一覧をCSVに出力する()
+        Dim csv = Path.Combine(Path.GetTempPath, "admin22-利用者.csv")
+        File.Delete(csv)
+        ' Mono's save dialog (CommonDialog+DialogForm): the file name box, then Save.
+        応答("DialogForm") = Sub(f)
+                                 全部(f).OfType(Of ComboBox).First(Function(c) c.Text.EndsWith(".csv")).Text = csv
+                                 全部(f).OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                             End Sub
+        Using t = 開く()
+            押す(t, "btnデータをCSV出力_Click")
+        End Using
+        Dim rows = File.ReadAllLines(csv, Text.Encoding.GetEncoding("Shift_JIS")).Select(Function(x) x.Replace(ChrW(34), "").Split(","c)).ToArray
+        Assert.Equal({"利用者ID", "ログインID", "利用者名", "学部", "コース", "メール1", "メールサポート", "登録日"}, rows(0))
+        Assert.Equal({"u1", "u2"}, rows.Skip(1).Select(Function(x) x(1)))
+    End Sub
+
+    <Fact>
+    Public Sub コースの設定を更新して読み戻す()
+        Using t = 開く()
+            タブ(t, "tpコース設定")
+            項目(Of TextBox)(t, "txtコース名c").Text = "一組（改）"
+            項目(Of CheckBox)(t, "ck指導する科目を指定する").Checked = True
+            項目(Of CheckedListBox)(t, "cklコース科目").SetItemChecked(1, True)
+            項目(Of CheckBox)(t, "ck目標正答確率を指定する").Checked = True
+            項目(Of TrackBar)(t, "TrackBar目標正答確率指定値").Value = 72
+            押す(t, "btn更新c_Click")
+        End Using
+        Dim c = sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, 学校.スクールID).Single
+        Assert.Equal("一組（改）", c.コース名)
+        Assert.Equal("S03", c.コース科目)
+        Assert.True(c.目標正答確率指定有効)
+        Assert.Equal(70.0, c.目標正答確率指定値) ' in steps of 5
+        Assert.Contains("コースを更新しました", 表示)
+    End Sub
+
+    <Fact>
+    Public Sub カスタム科目を作りコースに公開する()
+        応答("psカスタム科目") = Sub(f)
+                                  項目(Of TextBox)(f, "txtカスタム科目_科目名").Text = "表計算の基礎"
+                                  押す(f, "btnカスタム科目_OK_Click")
+                              End Sub
+        Using t = 開く()
+            タブ(t, "tpカスタム科目")
+            押す(t, "btnカスタム科目_新規_Click")
+            Assert.Equal({"表計算の基礎"}, 列(項目(Of ListView)(t, "lvカスタム科目"), 1))
+            項目(Of CheckedListBox)(t, "ckl公開するコース").SetItemChecked(0, True)
+            押す(t, "btnカスタム科目_更新_Click")
+        End Using
+        Dim k = sc.RunFunc1(Of String, カスタム科目())(AddressOf psApp.Service.GetCustomSubjectsBySchoolID, 学校.スクールID).Single
+        Assert.Equal("表計算の基礎", k.科目名)
+        Assert.Equal(k.科目ID, sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, 学校.スクールID).Single.コース科目)
+    End Sub
+
+    <Fact>
+    Public Sub カスタム問題の順序を入れ替える()
+        sc.RunFunc1(Of カスタム科目, カスタム科目)(AddressOf psApp.Service.AddCustomSubject, New カスタム科目 With {.スクールID = 学校.スクールID, .科目名 = "復習",
+            .カスタム問題c = {New カスタム問題 With {.科目ID = "S01", .問題ID = 1, .表示順 = 1}, New カスタム問題 With {.科目ID = "S01", .問題ID = 2, .表示順 = 2}}})
+        Using t = 開く()
+            タブ(t, "tpカスタム科目")
+            項目(Of ListView)(t, "lvカスタム科目").Items(0).Selected = True
+            項目(Of ListView)(t, "lvカスタム問題").Items(0).Selected = True
+            押す(t, "btnカスタム問題_下へ_Click")
+            押す(t, "btnカスタム科目_更新_Click")
+        End Using
+        Dim k = sc.RunFunc1(Of String, カスタム科目())(AddressOf psApp.Service.GetCustomSubjectsBySchoolID, 学校.スクールID).Single
+        Assert.Equal({2, 1}, k.カスタム問題c.OrderBy(Function(x) x.表示順).Select(Function(x) x.問題ID))
+    End Sub
+
+    <Fact>
+    Public Sub スケジュールを登録して削除する()
+        応答("psスケジュール入力") = Sub(f)
+                                   項目(Of TextBox)(f, "txtスケジュール").Text = "小テスト"
+                                   押す(f, "btnOK_Click")
+                               End Sub
+        Using t = 開く()
+            タブ(t, "tp学習計画")
+            押す(t, "btnスケジュール追加と変更_Click")
+            Dim s = sc.RunFunc1(Of Integer, スケジュール())(AddressOf psApp.Service.Getスケジュール, コース.コースID).Single
+            Assert.Equal("小テスト", s.スケジュール内容)
+            Assert.Equal(Today, s.スケジュール日.Value.Date)
+            Assert.Contains("小テスト", 項目(Of Label)(t, "lblスケジュール").Text)
+            押す(t, "btnスケジュール削除_Click")
+        End Using
+        Assert.Empty(sc.RunFunc1(Of Integer, スケジュール())(AddressOf psApp.Service.Getスケジュール, コース.コースID))
+    End Sub
+
+    <Fact>
+    Public Sub 利用者ごとの学習計画を提出済にする()
+        Dim k = sc.RunFunc1(Of 学習計画, 学習計画)(AddressOf psApp.Service.Add学習計画, New 学習計画 With {.利用者ID = 利用者c(0).利用者ID, .作成日 = Today, .提出済 = False})
+        sc.RunFunc1(Of 学習計画タスク(), 学習計画タスク())(AddressOf psApp.Service.AddRange学習計画タスク, {New 学習計画タスク With {.学習計画ID = k.学習計画ID, .科目ID = "S01", .期日 = Today}})
+        Using t = 開く()
+            タブ(t, "tp学習計画")
+            Dim plans = 項目(Of ListView)(t, "lv学習計画")
+            Assert.Equal(1, 項目(Of ListView)(t, "lv学習計画タスクALL").Items.Count)
+            押す(t, "btn学習計画利用者次へ_Click")
+            Assert.Empty(plans.Items.Cast(Of ListViewItem))
+            押す(t, "btn学習計画利用者前へ_Click")
+            plans.Items(0).Selected = True
+            押す(t, "btn学習計画提出済にする_Click")
+        End Using
+        Assert.True(sc.RunFunc1(Of Integer, 学習計画())(AddressOf psApp.Service.Get学習計画ByコースID, コース.コースID).Single.提出済)
+    End Sub
+
+    <Fact>
+    Public Sub 変更したメールサポートの設定は閉じるときに更新できる()
+        Using t = 開く()
+            タブ(t, "tpメールサポートの設定")
+            項目(Of CheckBox)(t, "ckメール署名を設定する").Checked = True
+            項目(Of TextBox)(t, "txtメール署名").Text = "一組担任"
+            押す(t, "btn終了_Click")
+        End Using
+        Dim c = sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, 学校.スクールID).Single
+        Assert.True(c.コースメール署名有効)
+        Assert.Equal("一組担任", c.コースメール署名)
+    End Sub
+
+    <Fact>
+    Public Sub 利用者の詳細を更新する()
+        Using t = 開く()
+            項目(Of ListView)(t, "lv利用者").Items(1).Selected = True
+            Assert.Equal("u2", 項目(Of TextBox)(t, "txt利用者ログインIDu").Text)
+            項目(Of TextBox)(t, "txt利用者名").Text = "二郎（改）"
+            押す(t, "btn利用者更新_Click")
+        End Using
+        Assert.Equal("二郎（改）", sc.RunFunc1(Of Integer, 利用者)(AddressOf psApp.Service.GetUserByUserID, 利用者c(1).利用者ID).利用者名)
+    End Sub
+
+    ''' <summary>Without a selection or a course name nothing is sent; the messages say why.</summary>
+    <Fact>
+    Public Sub 選択や入力がなければ送らない()
+        Using t = 開く()
+            押す(t, "btn利用者削除_Click")
+            項目(Of TextBox)(t, "txtコース名c").Text = ""
+            押す(t, "btn更新c_Click")
+        End Using
+        Assert.Equal({"利用者を選択してください", "コース名を入力してください"}, 表示)
+        Assert.Equal(2, sc.RunFunc1(Of Integer, 利用者())(AddressOf psApp.Service.GetUsersByCourseID, コース.コースID).Length)
+        Assert.Equal("一組", sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, 学校.スクールID).Single.コース名)
+    End Sub
+
+    Private Shared Function 全部(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(全部(x)))
+    End Function
+
+End Class
