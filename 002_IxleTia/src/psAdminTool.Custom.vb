@@ -57,13 +57,16 @@ Partial Public Class ps管理ツール
         Contextカスタム科目.Show(btnカスタム科目_ツール, New Point(0, -Contextカスタム科目.Height))
     End Sub
 
-    ''' <summary>A new subject of the school from psカスタム科目 (name, exam and its minutes); its questions follow.</summary>
+    ''' <summary>
+    ''' A new subject of the school from psカスタム科目 (name, exam and its minutes; 0 minutes when it is no
+    ''' exam, since クラウドカスタム科目 reads both values); its questions follow.
+    ''' </summary>
     Private Sub btnカスタム科目_新規_Click(sender As Object, e As EventArgs) Handles btnカスタム科目_新規.Click, menuカスタム科目_新規.Click
         Using dlg As New psカスタム科目
             If dlg.ShowDialog <> DialogResult.OK Then Exit Sub
             If dlg.txtカスタム科目_科目名.Text.Trim = "" Then MsgBox("科目名を入力してください") : Exit Sub
             カスタム科目を追加(New psService.カスタム科目 With {.スクールID = psApp.スクールID, .科目名 = dlg.txtカスタム科目_科目名.Text.Trim,
-                .試験 = dlg.ck試験.Checked, .試験時間_分 = If(dlg.ck試験.Checked, CInt(dlg.txt試験時間_分.Text), CType(Nothing, Integer?)), .カスタム問題c = {}})
+                .試験 = dlg.ck試験.Checked, .試験時間_分 = If(dlg.ck試験.Checked, CInt(dlg.txt試験時間_分.Text), 0), .カスタム問題c = {}})
         End Using
     End Sub
 
@@ -79,9 +82,11 @@ Partial Public Class ps管理ツール
         If k Is Nothing Then MsgBox("カスタム科目を選択してください") : Exit Sub
         If txtカスタム科目_科目名.Text.Trim = "" Then MsgBox("科目名を入力してください") : Exit Sub
         If ck試験.Checked AndAlso Not IsNumeric(txt試験時間_分.Text) Then MsgBox("試験時間（分）を入力してください") : Exit Sub
+        ' A published subject is made from its questions' subjects (クラウドカスタム科目.科目マスターFactory): it needs one at least.
+        If ckl公開するコース.CheckedIndices.Count > 0 AndAlso m_カスタム問題.Count = 0 Then MsgBox("問題のないカスタム科目はコースに公開できません") : Exit Sub
         k.科目名 = txtカスタム科目_科目名.Text.Trim
         k.試験 = ck試験.Checked
-        k.試験時間_分 = If(ck試験.Checked, CInt(txt試験時間_分.Text), CType(Nothing, Integer?))
+        k.試験時間_分 = If(ck試験.Checked, CInt(txt試験時間_分.Text), 0)
         k.カスタム問題c = m_カスタム問題.ToArray
         実行(Sub(sc) sc.RunSub1(Of psService.カスタム科目)(AddressOf psApp.Service.UpdateCustomSubject, k, "カスタム科目を更新しています"))
         Dim コースc = If(psApp.コースc, {})

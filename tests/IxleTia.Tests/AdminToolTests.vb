@@ -39,7 +39,7 @@ Public Class AdminToolTests
         psApp.コースc = {コース}
     End Sub
 
-    ''' <summary>Reads (Mono's MessageBoxForm keeps the text in msgbox_text) and answers every message box (OK / はい), and hands other dialogs to 応答.</summary>
+    ''' <summary>Reads (Mono's MessageBoxForm keeps its text in msgbox_text) and answers every message box (OK / Yes); hands other dialogs to 応答 by class name.</summary>
     Private Sub 監視_Tick(sender As Object, e As EventArgs) Handles 監視.Tick
         For Each f In Application.OpenForms.Cast(Of Form).ToArray
             If f.GetType.Name.Contains("MessageBox") Then
@@ -136,8 +136,9 @@ Public Class AdminToolTests
         Assert.Contains("コースを更新しました", 表示)
     End Sub
 
+    ''' <summary>A subject without questions is not published: a course's subjects are made from their questions.</summary>
     <Fact>
-    Public Sub カスタム科目を作りコースに公開する()
+    Public Sub カスタム科目を作る_問題がなければ公開しない()
         応答("psカスタム科目") = Sub(f)
                                   項目(Of TextBox)(f, "txtカスタム科目_科目名").Text = "表計算の基礎"
                                   押す(f, "btnカスタム科目_OK_Click")
@@ -150,23 +151,26 @@ Public Class AdminToolTests
             押す(t, "btnカスタム科目_更新_Click")
         End Using
         Dim k = sc.RunFunc1(Of String, カスタム科目())(AddressOf psApp.Service.GetCustomSubjectsBySchoolID, 学校.スクールID).Single
-        Assert.Equal("表計算の基礎", k.科目名)
-        Assert.Equal(k.科目ID, sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, 学校.スクールID).Single.コース科目)
+        Assert.Equal({"表計算の基礎", "0"}, {k.科目名, CStr(k.試験時間_分)})
+        Assert.Equal({"問題のないカスタム科目はコースに公開できません"}, 表示)
+        Assert.Null(sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, 学校.スクールID).Single.コース科目)
     End Sub
 
     <Fact>
-    Public Sub カスタム問題の順序を入れ替える()
-        sc.RunFunc1(Of カスタム科目, カスタム科目)(AddressOf psApp.Service.AddCustomSubject, New カスタム科目 With {.スクールID = 学校.スクールID, .科目名 = "復習",
-            .カスタム問題c = {New カスタム問題 With {.科目ID = "S01", .問題ID = 1, .表示順 = 1}, New カスタム問題 With {.科目ID = "S01", .問題ID = 2, .表示順 = 2}}})
+    Public Sub カスタム問題を並べ替えてコースに公開する()
+        Dim id = sc.RunFunc1(Of カスタム科目, カスタム科目)(AddressOf psApp.Service.AddCustomSubject, New カスタム科目 With {.スクールID = 学校.スクールID, .科目名 = "復習", .試験時間_分 = 0,
+            .カスタム問題c = {New カスタム問題 With {.科目ID = "S01", .問題ID = 1, .表示順 = 1}, New カスタム問題 With {.科目ID = "S01", .問題ID = 2, .表示順 = 2}}}).科目ID
         Using t = 開く()
             タブ(t, "tpカスタム科目")
             項目(Of ListView)(t, "lvカスタム科目").Items(0).Selected = True
             項目(Of ListView)(t, "lvカスタム問題").Items(0).Selected = True
             押す(t, "btnカスタム問題_下へ_Click")
+            項目(Of CheckedListBox)(t, "ckl公開するコース").SetItemChecked(0, True)
             押す(t, "btnカスタム科目_更新_Click")
         End Using
         Dim k = sc.RunFunc1(Of String, カスタム科目())(AddressOf psApp.Service.GetCustomSubjectsBySchoolID, 学校.スクールID).Single
         Assert.Equal({2, 1}, k.カスタム問題c.OrderBy(Function(x) x.表示順).Select(Function(x) x.問題ID))
+        Assert.Equal(id, sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, 学校.スクールID).Single.コース科目)
     End Sub
 
     <Fact>
