@@ -50,8 +50,8 @@ Public Class ps新規登録利用者
         ' Both this form's faculty list and the owner's are rebound, so a newly registered faculty
         ' appears in each.
         cmb学部_データバインド()
-        ' The owner must be a ps運用ツール, or the DirectCast throws.
-        DirectCast(Me.Owner, ps運用ツール).cmb学部_データバインド()
+        ' The owner is ps運用ツール or ps管理ツール (which rebinds its own list after this dialog).
+        TryCast(Me.Owner, ps運用ツール)?.cmb学部_データバインド()
 
     End Sub
 
