@@ -4,26 +4,25 @@ Partial Public Class ServiceClientRun
     Inherits ServiceClientBase
 
     ''' <summary>
-    ''' Runs a call with no SynchronizationContext. Mono's HTTP client at times posts the reply to the
-    ''' calling thread's context, and a Windows Forms thread blocked in the call never takes it: the call
-    ''' then ends only by its timeout. The context is put back afterwards.
+    ''' Runs a synchronous service call without the thread's synchronization context. Under Mono a
+    ''' synchronous WCF call made on a thread with a Windows Forms context (any form shown, such as the
+    ''' waiting window) can wait forever: HttpWebRequest posts its continuation to that blocked thread.
     ''' </summary>
-    Private Shared Function 文脈なしで(Of T)(ByVal f As Func(Of T)) As T
-        Dim ctx = Threading.SynchronizationContext.Current
+    Private Shared Sub 文脈なしで(ByVal 呼び出し As Action)
+        Dim 文脈 = Threading.SynchronizationContext.Current
         Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
         Try
-            Return f()
+            呼び出し()
         Finally
-            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            Threading.SynchronizationContext.SetSynchronizationContext(文脈)
         End Try
-    End Function
-
-    Private Shared Sub 文脈なしで(ByVal f As Action)
-        文脈なしで(Function()
-                  f()
-                  Return True
-              End Function)
     End Sub
+
+    Private Shared Function 文脈なしで(Of T)(ByVal 呼び出し As Func(Of T)) As T
+        Dim result As T
+        文脈なしで(Sub() result = 呼び出し())
+        Return result
+    End Function
 
 #Region "RunFunc"
     ''' <summary>
@@ -472,7 +471,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = Await 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD"))
+            result = Await func.Invoke("dalrorio", "YOUR_PASSWORD")
 
             ' The Await has no ConfigureAwait(False), so the continuation resumes on the captured
             ' context. When started on the UI thread, Close therefore runs on the UI thread as
@@ -524,7 +523,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = Await 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD", a1))
+            result = Await func.Invoke("dalrorio", "YOUR_PASSWORD", a1)
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
             Return result
@@ -576,7 +575,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = Await 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2))
+            result = Await func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2)
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
             Return result
@@ -629,7 +628,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = Await 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3))
+            result = Await func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3)
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
             Return result
@@ -683,7 +682,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            Await 文脈なしで(Function() _sub.Invoke("dalrorio", "YOUR_PASSWORD"))
+            Await _sub.Invoke("dalrorio", "YOUR_PASSWORD")
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 
@@ -730,7 +729,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            Await 文脈なしで(Function() _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1))
+            Await _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1)
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 
@@ -778,7 +777,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            Await 文脈なしで(Function() _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2))
+            Await _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2)
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 
@@ -827,7 +826,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            Await 文脈なしで(Function() _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3))
+            Await _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3)
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 

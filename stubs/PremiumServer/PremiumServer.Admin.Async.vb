@@ -87,10 +87,6 @@ Partial Public Class PremiumService
     Public Function GetCATログByコースID_科目IDAsync(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As Task(Of CATログ()) Implements IServiceCalled.GetCATログByコースID_科目IDAsync
         Return Task.FromResult(GetCATログByコースID_科目ID(NID, NPWD, コースID, 科目ID))
     End Function
-    Public Function DeleteRangeCATログAsync(NID As String, NPWD As String, CATログIDc() As Integer) As Task Implements IServiceCalled.DeleteRangeCATログAsync
-        DeleteRangeCATログ(NID, NPWD, CATログIDc)
-        Return Task.FromResult(0)
-    End Function
     Public Function Get学習計画テンプレートAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of 学習計画テンプレート()) Implements IServiceCalled.Get学習計画テンプレートAsync
         Return Task.FromResult(Get学習計画テンプレート(NID, NPWD, コースID))
     End Function

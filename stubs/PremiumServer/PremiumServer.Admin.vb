@@ -1,6 +1,6 @@
 ' The premium server's operations for ps管理ツール (the administration tool) and its dialogs: faculties,
 ' users, courses, the learning data of a course's users (learning logs, points, clears, bonuses, exam and
-' CAT logs), study plans and their templates, schedules and custom subjects. Part of the replacement
+' CAT logs; DeleteRangeCATログ is in PremiumServer.CAT.vb), study plans and their templates, schedules and custom subjects. Part of the replacement
 ' server described in PremiumServer.vb; the data stays in its XML files.
 Partial Public Class PremiumService
 
@@ -100,13 +100,6 @@ Partial Public Class PremiumService
         Dim users = コースの利用者ID(コースID)
         Return Load(Of CATログ)().Where(Function(x) x.利用者ID.HasValue AndAlso users.Contains(x.利用者ID.Value) AndAlso 科目指定(科目ID, x.科目ID) AndAlso Not x.削除.GetValueOrDefault).ToArray
     End Function
-
-    Public Sub DeleteRangeCATログ(NID As String, NPWD As String, CATログIDc() As Integer) Implements IServiceCalled.DeleteRangeCATログ
-        Login(NID, NPWD)
-        Dim all = Load(Of CATログ)()
-        all.Where(Function(x) CATログIDc.Contains(x.CATログID)).ToList.ForEach(Sub(x) x.削除 = True)
-        Save(all)
-    End Sub
 #End Region
 
 #Region "学習計画・テンプレート・スケジュール"

@@ -57,8 +57,6 @@ Namespace psService
         <OperationContract> Function Get試験ログByコースIDAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of 試験ログ())
         <OperationContract> Function GetCATログByコースID_科目ID(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As CATログ()
         <OperationContract> Function GetCATログByコースID_科目IDAsync(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As Task(Of CATログ())
-        <OperationContract> Sub DeleteRangeCATログ(NID As String, NPWD As String, CATログIDc() As Integer)
-        <OperationContract> Function DeleteRangeCATログAsync(NID As String, NPWD As String, CATログIDc() As Integer) As Task
         <OperationContract> Function Get学習計画テンプレート(NID As String, NPWD As String, コースID As Integer) As 学習計画テンプレート()
         <OperationContract> Function Get学習計画テンプレートAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of 学習計画テンプレート())
         <OperationContract> Function Add学習計画テンプレート(NID As String, NPWD As String, 学習計画テンプレート As 学習計画テンプレート) As 学習計画テンプレート
