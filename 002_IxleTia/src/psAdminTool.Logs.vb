@@ -176,7 +176,7 @@ Partial Public Class ps管理ツール
         Try
             Chart1.Series.Clear()
             If Chart1.ChartAreas.Count = 0 Then Chart1.ChartAreas.Add(New ChartArea("グラフ"))
-            If Chart1.Legends.Count = 0 Then Chart1.Legends.Add(New Legend("利用者"))
+            If Chart1.Legends.Count = 0 Then Chart1.Legends.Add(New Legend With {.Name = "利用者"})
             For Each v In グラフ値
                 Dim s As New Series(v.Key) With {.ChartType = If(rb学習時間.Checked, SeriesChartType.Column, SeriesChartType.Line)}
                 For i = 0 To グラフ期間.Length - 1

@@ -54,8 +54,14 @@ Public Class AdminToolTests
         Next
     End Sub
 
+    ''' <summary>The next tests start without this premium session.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         監視?.Stop()
+        psApp.ログイン区分 = ログイン区分.未ログイン
+        psApp.スクール = Nothing
+        psApp.管理者 = Nothing
+        psApp.コースc = Nothing
+        psApp.カスタム科目c = Nothing
     End Sub
 
     ''' <summary>The tool for the course; the watch on dialogs runs on the test's thread, whose message loop it needs.</summary>
