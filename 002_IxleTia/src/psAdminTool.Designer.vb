@@ -620,6 +620,8 @@ Partial Class ps管理ツール
                 DirectCast(k, ListView).View = View.Details
                 DirectCast(k, ListView).FullRowSelect = True
                 k.Size = New Size(300, 160)
+            ElseIf TypeOf k Is DataVisualization.Charting.Chart Then
+                k.Size = New Size(600, 300)
             ElseIf c.Name = "pnCalender" Then
                 k.Size = New Size(130, If(k.Name.StartsWith("T"), 40, 20))
             ElseIf TypeOf k Is Label OrElse TypeOf k Is ButtonBase Then

@@ -156,7 +156,7 @@ Partial Public Class ps管理ツール
         lvグラフ科目選択.CheckBoxes = True
         lvグラフ利用者選択.CheckBoxes = True
         一覧の列(lvグラフ科目選択, "科目ID", "科目名")
-        lvグラフ利用者選択ItemSorter = 一覧の列(lvグラフ利用者選択, "利用者ID=0", "ログインID", "利用者名")
+        lvグラフ利用者選択ItemSorter = 一覧の列(lvグラフ利用者選択, "利用者ID#", "ログインID", "利用者名")
         lv学習計画ItemSorter = 一覧の列(lv学習計画, "学習計画ID=0", "作成日@", "提出済", "提出日@")
         lv学習計画タスクItemSorter = 一覧の列(lv学習計画タスク, "学習計画タスクID=0", "科目", "期日@", "状況")
         lv学習計画タスクALLItemSorter = 一覧の列(lv学習計画タスクALL, "学習計画タスクID=0", "科目", "期日@", "状況", "学習計画ID#")

@@ -184,6 +184,7 @@ Partial Public Class ps管理ツール
                 Next
                 Chart1.Series.Add(s)
             Next
+            Chart1.Invalidate()
         Catch ex As NotImplementedException
             m_グラフを表示できない = True
         End Try
