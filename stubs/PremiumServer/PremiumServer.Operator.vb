@@ -1,6 +1,7 @@
 ' The premium server's operations for ps運用ツール (the operations tool): its load, the user list by
-' condition and page, deletions of users, administrators and courses, course updates, faculties,
-' years and the registration log. Data as in PremiumServer.vb (one XML file per data contract).
+' condition and page, deletions of administrators and courses, and the registration log (the user,
+' course, faculty and year operations it shares with the other tools are in PremiumServer.Admin.vb
+' and PremiumServer.Staff.vb). Data as in PremiumServer.vb (one XML file per data contract).
 Partial Public Class PremiumService
 
     ''' <summary>What the tool lists for one school (the ID as a number, as the contract has it).</summary>
@@ -38,21 +39,11 @@ Partial Public Class PremiumService
         Return 条件に合う利用者(SchoolID, Condition).Count
     End Function
 
-    Public Sub DeleteUsers(NID As String, NPWD As String, UserID() As Integer) Implements IServiceCalled.DeleteUsers
-        Login(NID, NPWD)
-        Remove(Of 利用者)(UserID.Select(Function(x) CStr(x)), Function(x) CStr(x.利用者ID))
-    End Sub
-
     ''' <summary>The administrators and their course links.</summary>
     Public Sub DeleteAdministrators(NID As String, NPWD As String, AdministratorID() As Integer) Implements IServiceCalled.DeleteAdministrators
         Login(NID, NPWD)
         Remove(Of 管理者)(AdministratorID.Select(Function(x) CStr(x)), Function(x) CStr(x.管理者ID))
         Remove(Of コース管理者)(AdministratorID.Select(Function(x) CStr(x)), Function(x) CStr(x.管理者ID))
-    End Sub
-
-    Public Sub UpdateCourse(NID As String, NPWD As String, Course As コース) Implements IServiceCalled.UpdateCourse
-        Login(NID, NPWD)
-        Replace({Course}, Function(x) CStr(x.コースID))
     End Sub
 
     ''' <summary>The courses and their administrator links; their users stay, without a course.</summary>
@@ -65,30 +56,6 @@ Partial Public Class PremiumService
             u.コースID = Nothing
         Next
         Save(users)
-    End Sub
-
-    Public Function AddDepartmentReturn(NID As String, NPWD As String, Department As 学部) As 学部 Implements IServiceCalled.AddDepartmentReturn
-        Login(NID, NPWD)
-        Return Add({Department}, Function(x) x.学部ID, Sub(x, n) x.学部ID = n)(0)
-    End Function
-
-    Public Sub UpdateYear(NID As String, NPWD As String, Year As 年度) Implements IServiceCalled.UpdateYear
-        Login(NID, NPWD)
-        Replace({Year}, Function(x) CStr(x.年度ID))
-    End Sub
-
-    Public Sub Deleteクリア(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) Implements IServiceCalled.Deleteクリア
-        Login(NID, NPWD)
-        Dim all = Load(Of クリア)()
-        all.RemoveAll(Function(x) x.利用者ID.Equals(利用者ID) AndAlso 科目ID.Contains(x.科目ID))
-        Save(all)
-    End Sub
-
-    Public Sub Deleteボーナス(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) Implements IServiceCalled.Deleteボーナス
-        Login(NID, NPWD)
-        Dim all = Load(Of ボーナス)()
-        all.RemoveAll(Function(x) x.利用者ID.Equals(利用者ID) AndAlso 科目ID.Contains(x.科目ID))
-        Save(all)
     End Sub
 
     ''' <summary>The logs of the schools registered from 開始日 to 終了日.</summary>
@@ -116,35 +83,12 @@ Partial Public Class PremiumService
     Public Function GetCountUsers2Async(NID As String, NPWD As String, SchoolID As String, Condition As UserCondition2) As Task(Of Integer) Implements IServiceCalled.GetCountUsers2Async
         Return Task.FromResult(GetCountUsers2(NID, NPWD, SchoolID, Condition))
     End Function
-    Public Function DeleteUsersAsync(NID As String, NPWD As String, UserID() As Integer) As Task Implements IServiceCalled.DeleteUsersAsync
-        DeleteUsers(NID, NPWD, UserID)
-        Return Task.FromResult(0)
-    End Function
     Public Function DeleteAdministratorsAsync(NID As String, NPWD As String, AdministratorID() As Integer) As Task Implements IServiceCalled.DeleteAdministratorsAsync
         DeleteAdministrators(NID, NPWD, AdministratorID)
         Return Task.FromResult(0)
     End Function
-    Public Function UpdateCourseAsync(NID As String, NPWD As String, Course As コース) As Task Implements IServiceCalled.UpdateCourseAsync
-        UpdateCourse(NID, NPWD, Course)
-        Return Task.FromResult(0)
-    End Function
     Public Function DeleteCoursesAsync(NID As String, NPWD As String, CourseID() As Integer) As Task Implements IServiceCalled.DeleteCoursesAsync
         DeleteCourses(NID, NPWD, CourseID)
-        Return Task.FromResult(0)
-    End Function
-    Public Function AddDepartmentReturnAsync(NID As String, NPWD As String, Department As 学部) As Task(Of 学部) Implements IServiceCalled.AddDepartmentReturnAsync
-        Return Task.FromResult(AddDepartmentReturn(NID, NPWD, Department))
-    End Function
-    Public Function UpdateYearAsync(NID As String, NPWD As String, Year As 年度) As Task Implements IServiceCalled.UpdateYearAsync
-        UpdateYear(NID, NPWD, Year)
-        Return Task.FromResult(0)
-    End Function
-    Public Function DeleteクリアAsync(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As Task Implements IServiceCalled.DeleteクリアAsync
-        Deleteクリア(NID, NPWD, 利用者ID, 科目ID)
-        Return Task.FromResult(0)
-    End Function
-    Public Function DeleteボーナスAsync(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As Task Implements IServiceCalled.DeleteボーナスAsync
-        Deleteボーナス(NID, NPWD, 利用者ID, 科目ID)
         Return Task.FromResult(0)
     End Function
     Public Function Get利用者管理者登録ログAsync(NID As String, NPWD As String, スクールID As String, 開始日 As Date, 終了日 As Date) As Task(Of 利用者管理者登録ログ()) Implements IServiceCalled.Get利用者管理者登録ログAsync

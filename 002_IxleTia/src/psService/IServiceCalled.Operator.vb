@@ -10,22 +10,10 @@ Namespace psService
         <OperationContract> Function GetUsersByCondition2Async(NID As String, NPWD As String, SchoolID As String, Condition As UserCondition2) As Task(Of 利用者())
         <OperationContract> Function GetCountUsers2(NID As String, NPWD As String, SchoolID As String, Condition As UserCondition2) As Integer
         <OperationContract> Function GetCountUsers2Async(NID As String, NPWD As String, SchoolID As String, Condition As UserCondition2) As Task(Of Integer)
-        <OperationContract> Sub DeleteUsers(NID As String, NPWD As String, UserID() As Integer)
-        <OperationContract> Function DeleteUsersAsync(NID As String, NPWD As String, UserID() As Integer) As Task
         <OperationContract> Sub DeleteAdministrators(NID As String, NPWD As String, AdministratorID() As Integer)
         <OperationContract> Function DeleteAdministratorsAsync(NID As String, NPWD As String, AdministratorID() As Integer) As Task
-        <OperationContract> Sub UpdateCourse(NID As String, NPWD As String, Course As コース)
-        <OperationContract> Function UpdateCourseAsync(NID As String, NPWD As String, Course As コース) As Task
         <OperationContract> Sub DeleteCourses(NID As String, NPWD As String, CourseID() As Integer)
         <OperationContract> Function DeleteCoursesAsync(NID As String, NPWD As String, CourseID() As Integer) As Task
-        <OperationContract> Function AddDepartmentReturn(NID As String, NPWD As String, Department As 学部) As 学部
-        <OperationContract> Function AddDepartmentReturnAsync(NID As String, NPWD As String, Department As 学部) As Task(Of 学部)
-        <OperationContract> Sub UpdateYear(NID As String, NPWD As String, Year As 年度)
-        <OperationContract> Function UpdateYearAsync(NID As String, NPWD As String, Year As 年度) As Task
-        <OperationContract> Sub Deleteクリア(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String)
-        <OperationContract> Function DeleteクリアAsync(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As Task
-        <OperationContract> Sub Deleteボーナス(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String)
-        <OperationContract> Function DeleteボーナスAsync(NID As String, NPWD As String, 利用者ID As Integer, 科目ID() As String) As Task
         <OperationContract> Function Get利用者管理者登録ログ(NID As String, NPWD As String, スクールID As String, 開始日 As Date, 終了日 As Date) As 利用者管理者登録ログ()
         <OperationContract> Function Get利用者管理者登録ログAsync(NID As String, NPWD As String, スクールID As String, 開始日 As Date, 終了日 As Date) As Task(Of 利用者管理者登録ログ())
         <OperationContract> Function Get利用者管理者登録ログByスクールID(NID As String, NPWD As String, スクールID() As String, 開始日 As Date, 終了日 As Date) As 利用者管理者登録ログ()
