@@ -76,7 +76,7 @@ Partial Public Class ps運用ツール
         m_データバインド中 = True
         cmbFilter.Items.Clear()
         For p = 0 To Math.Max(0, (_利用者数 - 1) \ 利用者表示数)
-            cmbFilter.Items.Add((p * 利用者表示数 + 1) & " - " & Math.Min((p + 1) * 利用者表示数, _利用者数) & " / " & _利用者数)
+            cmbFilter.Items.Add(Math.Min(p * 利用者表示数 + 1, _利用者数) & " - " & Math.Min((p + 1) * 利用者表示数, _利用者数) & " / " & _利用者数)
         Next
         _CurrentUserPage = Math.Min(_CurrentUserPage, cmbFilter.Items.Count - 1)
         cmbFilter.SelectedIndex = _CurrentUserPage
