@@ -23,7 +23,9 @@ for dll in tests/*/bin/Debug/net48/*.Tests.dll; do
     name=$(basename "$dll" .dll)
     # The program folder of the code under test is the runner's folder: a fresh copy per test project and run.
     mkdir -p "$RUN/$name" && cp -r "$RUNNER_DIR" "$RUN/$name/runner"
-    xvfb-run -a mono "$RUN/$name/runner/xunit.console.exe" "$dll" -noshadow > "$RUN/$name.log" 2>&1
+    # -noreset: Xvfb resets when its last client leaves (a ValraDex.exe a test ends), and a form the
+    # runner opens during the reset finds no display.
+    xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" mono "$RUN/$name/runner/xunit.console.exe" "$dll" -noshadow > "$RUN/$name.log" 2>&1
     cat "$RUN/$name.log" | grep -E "\[FAIL\]|Total:" 
     line=$(grep -E "Total: [0-9]+" "$RUN/$name.log" | tail -1)
     if [ -z "$line" ]; then tail -20 "$RUN/$name.log"; failed=$((failed+1)); continue; fi

@@ -5,13 +5,14 @@ Namespace psService
     ''' <summary>
     ''' The operations the program calls that the generated parts lack, in the same form, and the
     ''' constructor psApp.Service uses: the endpoint is the named one in the program's .config, with
-    ''' TaskOperationBehavior so that the Async forms also work under Mono.
+    ''' TaskOperationBehavior so that the Async forms also work under Mono, and NoSyncContextBehavior.
     ''' </summary>
     Partial Public Class ServiceClient
 
         Public Sub New(ByVal endpointConfigurationName As String)
             MyBase.New(endpointConfigurationName)
             Endpoint.Behaviors.Add(New TaskOperationBehavior)
+            Endpoint.Behaviors.Add(New DalrorioCloudService.NoSyncContextBehavior)
         End Sub
 
         Public Function Addダイレクトリンクログ(ByVal NID As String, ByVal NPWD As String, ByVal ダイレクトリンクログ As ダイレクトリンクログ) As ダイレクトリンクログ Implements IxleTia.psService.IService.Addダイレクトリンクログ

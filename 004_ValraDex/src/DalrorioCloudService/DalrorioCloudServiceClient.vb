@@ -34,6 +34,7 @@ Namespace DalrorioCloudService
         ''' </summary>
         Public Sub New(ByVal endpointConfigurationName As String)
             MyBase.New(endpointConfigurationName)
+            Endpoint.Behaviors.Add(New NoSyncContextBehavior)
         End Sub
         
         ''' <summary>
