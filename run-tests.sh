@@ -18,6 +18,9 @@ trap cleanup EXIT
 wait_port() { for i in $(seq 1 120); do (exec 3<>/dev/tcp/127.0.0.1/$1) 2>/dev/null && return 0; sleep 0.5; done; echo "port $1 did not open"; return 1; }
 # Services (each only where it is part of the build).
 source ./services.sh
+# A home of the run's own, with the folders a user's profile has (AppData, Local, Desktop): the code under test
+# keeps 既定のフォルダ (Documents) and its admin data under HOME, and other runs on this machine would change them.
+export HOME=$PWD/$RUN/home; mkdir -p "$HOME/.config" "$HOME/.local/share" "$HOME/Desktop"
 passed=0; failed=0
 for dll in tests/*/bin/Debug/net48/*.Tests.dll; do
     name=$(basename "$dll" .dll)
