@@ -18,12 +18,17 @@ trap cleanup EXIT
 wait_port() { for i in $(seq 1 120); do (exec 3<>/dev/tcp/127.0.0.1/$1) 2>/dev/null && return 0; sleep 0.5; done; echo "port $1 did not open"; return 1; }
 # Services (each only where it is part of the build).
 source ./services.sh
+# A home of the run's own, with the folders a user's profile has (AppData, Local, Desktop): the code under test
+# keeps 既定のフォルダ (Documents) and its admin data under HOME, and other runs on this machine would change them.
+export HOME=$PWD/$RUN/home; mkdir -p "$HOME/.config" "$HOME/.local/share" "$HOME/Desktop"
 passed=0; failed=0
 for dll in tests/*/bin/Debug/net48/*.Tests.dll; do
     name=$(basename "$dll" .dll)
     # The program folder of the code under test is the runner's folder: a fresh copy per test project and run.
     mkdir -p "$RUN/$name" && cp -r "$RUNNER_DIR" "$RUN/$name/runner"
-    xvfb-run -a mono "$RUN/$name/runner/xunit.console.exe" "$dll" -noshadow > "$RUN/$name.log" 2>&1
+    # -noreset: Xvfb resets when its last client leaves (a ValraDex.exe a test ends), and a form the
+    # runner opens during the reset finds no display.
+    xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" mono "$RUN/$name/runner/xunit.console.exe" "$dll" -noshadow > "$RUN/$name.log" 2>&1
     cat "$RUN/$name.log" | grep -E "\[FAIL\]|Total:" 
     line=$(grep -E "Total: [0-9]+" "$RUN/$name.log" | tail -1)
     if [ -z "$line" ]; then tail -20 "$RUN/$name.log"; failed=$((failed+1)); continue; fi
