@@ -3,27 +3,6 @@ Imports System.ServiceModel
 Partial Public Class ServiceClientRun
     Inherits ServiceClientBase
 
-    ''' <summary>
-    ''' Runs a synchronous service call without the thread's synchronization context. Under Mono a
-    ''' synchronous WCF call made on a thread with a Windows Forms context (any form shown, such as the
-    ''' waiting window) can wait forever: HttpWebRequest posts its continuation to that blocked thread.
-    ''' </summary>
-    Private Shared Sub 文脈なしで(ByVal 呼び出し As Action)
-        Dim 文脈 = Threading.SynchronizationContext.Current
-        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
-        Try
-            呼び出し()
-        Finally
-            Threading.SynchronizationContext.SetSynchronizationContext(文脈)
-        End Try
-    End Sub
-
-    Private Shared Function 文脈なしで(Of T)(ByVal 呼び出し As Func(Of T)) As T
-        Dim result As T
-        文脈なしで(Sub() result = 呼び出し())
-        Return result
-    End Function
-
 #Region "RunFunc"
     ''' <summary>
     ''' Runs a synchronous service call and returns its result. The stored account name and password
@@ -60,7 +39,7 @@ Partial Public Class ServiceClientRun
         ' Nothing.
         Try
 
-            result = 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD"))
+            result = func.Invoke("dalrorio", "YOUR_PASSWORD")
 
             ' The window is closed on every path, before returning or before handing off to a
             ' handler, so it is already gone while a handler runs.
@@ -113,7 +92,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD", a1))
+            result = func.Invoke("dalrorio", "YOUR_PASSWORD", a1)
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
             Return result
@@ -165,7 +144,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2))
+            result = func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2)
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
             Return result
@@ -219,7 +198,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            result = 文脈なしで(Function() func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3))
+            result = func.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3)
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
             Return result
@@ -273,7 +252,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            文脈なしで(Sub() _sub.Invoke("dalrorio", "YOUR_PASSWORD"))
+            _sub.Invoke("dalrorio", "YOUR_PASSWORD")
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 
@@ -320,7 +299,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            文脈なしで(Sub() _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1))
+            _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1)
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 
@@ -368,7 +347,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            文脈なしで(Sub() _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2))
+            _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2)
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 
@@ -418,7 +397,7 @@ Partial Public Class ServiceClientRun
 
         Try
 
-            文脈なしで(Sub() _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3))
+            _sub.Invoke("dalrorio", "YOUR_PASSWORD", a1, a2, a3)
 
             If WaitingForm IsNot Nothing Then WaitingForm.Close()
 

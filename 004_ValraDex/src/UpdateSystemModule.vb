@@ -521,7 +521,6 @@ Module UpdateSystemModule
         Get
             If m_Service Is Nothing OrElse m_Service.State <> ServiceModel.CommunicationState.Opened Then
                 m_Service = New DalrorioCloudService.DalrorioCloudServiceClient("BasicHttpBinding_IDalrorioCloudService")
-                m_Service.Endpoint.Behaviors.Add(New DalrorioCloudService.SynchronizationContextBehavior) ' under Mono no request waits on the WaitingForm thread's context
             End If
             Return m_Service
         End Get
