@@ -115,8 +115,8 @@ Public Class CATManager
     End Property
 
     ''' <summary>
-    ''' 継続=False: CAT環境設定を取得し、最初のOffice区分から始める。継続=True: 次のOffice区分を始め、
-    ''' 直前能力継承有効なら直前の能力値から開始する。
+    ''' 継続=False: CAT環境設定を取得し、最初のOffice区分から始める。継続=True: 次のOffice区分へ進む で進んだ
+    ''' Office区分を始め、直前能力継承有効なら直前の能力値から開始する。
     ''' </summary>
     Public Sub 試験準備(ByVal 継続 As Boolean)
         Dim 科目 = Dalrorio.科目
@@ -125,7 +125,6 @@ Public Class CATManager
         Dim items = If(科目.アイテムc, {}).Where(Function(x) Not If(x.除外, False) AndAlso 科目.問題ALLc.FindBy問題ID(x.問題ID) IsNot Nothing).ToArray
         m_Office区分c = items.Select(Function(x) x.Office区分).Distinct.ToList
         If 継続 Then
-            Office区分 = m_Office区分c(m_Office区分c.IndexOf(Office区分) + 1)
             m_直前CATログID = CATログ?.CATログID
             If Not If(CAT環境設定.直前能力継承有効, False) Then θ = 0
         Else
@@ -140,6 +139,11 @@ Public Class CATManager
         m_開始能力 = θ
         m_試験開始時間 = DateTime.UtcNow
         Dalrorio.問題c.Clear()
+    End Sub
+
+    ''' <summary>試験を終えたOffice区分の次のOffice区分に進む（frm_CAT試験継続はこのOffice区分の試験を示して始める）</summary>
+    Public Sub 次のOffice区分へ進む()
+        Office区分 = m_Office区分c(m_Office区分c.IndexOf(Office区分) + 1)
     End Sub
 
     ''' <summary>終了条件（項目数・収束値・出題できるアイテムなし）を満たしたか</summary>
@@ -208,6 +212,16 @@ Public Class CATManager
         Return {θ, Math.Sqrt(Math.Max(二乗 / 分母 - θ * θ, 0))}
     End Function
 
+    ''' <summary>この PC の科目（CAT科目を除く、学習記録のあるもの）の学習記録（CATログ分析ツールの学習記録）</summary>
+    Private Shared Function 学習記録c() As CATLearningRecord()
+        Return Dalrorio.科目c.Where(Function(k) k.科目マスター IsNot Nothing AndAlso Not k.科目マスター.CAT AndAlso k.LearningRecord.DataTable_LearningRecordデータ.Rows.Count > 0).
+            Select(Function(k) New CATLearningRecord With {.科目ID = k.科目ID, .科目名 = k.科目マスター.科目名, .WindowsOrOffice = k.科目マスター.WindowsOrOffice,
+                .Word = k.科目マスター.Word, .Excel = k.科目マスター.Excel, .PowerPoint = k.科目マスター.PowerPoint, .WindowsVersion = k.科目マスター.WindowsVersion.ToString,
+                .OfficeVersion = k.科目マスター.OfficeVersion.ToString, .最終学習日 = k.LearningRecord.最終学習日, .最終学習時間 = k.LearningRecord.最終学習時間,
+                .学習時間 = k.LearningRecord.学習時間_秒, .習熟度A = k.LearningRecord.習熟度A, .習熟度B = k.LearningRecord.習熟度B,
+                .習熟度C = k.LearningRecord.問題数 - k.LearningRecord.習熟度A - k.LearningRecord.習熟度B}).ToArray
+    End Function
+
     ''' <summary>
     ''' このOffice区分の試験結果をCATログとしてサーバーに送信する。試験の終わりに呼び、
     ''' 次のOffice区分がある なら 画面遷移区分.試験継続（frm_CAT試験継続）へ進む。
@@ -223,7 +237,7 @@ Public Class CATManager
             .直前CATログID = m_直前CATログID, .直前能力継承有効 = CAT環境設定.直前能力継承有効, .直前問題を出題しない = CAT環境設定.直前問題を出題しない,
             .終了方法_収束値 = CAT環境設定.終了方法_収束値, .終了方法_試験時間 = CAT環境設定.終了方法_試験時間, .終了方法_項目数 = CAT環境設定.終了方法_項目数,
             .試験時間_分 = CAT環境設定.試験時間_分, .項目数 = CAT環境設定.項目数,
-            .CAT詳細ログ = CommonCode.DataContractシリアル化ToString(詳細ログc.ToArray)}
+            .CAT詳細ログ = CommonCode.DataContractシリアル化ToString(詳細ログc.ToArray), .CATLearningRecords = CommonCode.DataContractシリアル化ToString(学習記録c())}
         Dim sr As New ServiceClientRun
         Do
             Try

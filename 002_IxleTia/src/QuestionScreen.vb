@@ -194,7 +194,10 @@ Partial Public Class frm_問題
     ''' <summary>A CAT exam sends its CAT log; a finished one goes on to the next Office区分 (frm_CAT試験継続) while one is left.</summary>
     Private Async Sub CAT試験を終える()
         Await Dalrorio.CATManager.CATログを送信する(Dalrorio.学習.試験終了区分)
-        If Dalrorio.学習.試験終了区分 <> 試験終了区分.中断 AndAlso Dalrorio.CATManager.次のOffice区分がある Then 次の画面遷移区分 = 画面遷移区分.試験継続
+        If Dalrorio.学習.試験終了区分 <> 試験終了区分.中断 AndAlso Dalrorio.CATManager.次のOffice区分がある Then
+            Dalrorio.CATManager.次のOffice区分へ進む()
+            次の画面遷移区分 = 画面遷移区分.試験継続
+        End If
         Close()
     End Sub
 

@@ -64,8 +64,11 @@ Public Class CATToolsTests
         Dalrorio.科目マスターc.Add(New 科目マスター With {.科目ID = id, .科目名 = "CAT", .CAT = True})
         Dalrorio.科目c.Add(k)
         Dalrorio.科目c.SetCurrent(id)
+        Dim w As New 科目("W" & id) ' a subject studied here: its learning record goes with the CAT log
+        w.LearningRecord.データバインド(Path.GetTempPath(), id & ".LearningRecord.xml") : w.LearningRecord.習熟度A = 1
+        Dalrorio.科目マスターc.Add(New 科目マスター With {.科目ID = w.科目ID, .科目名 = "Word"}) : Dalrorio.科目c.Add(w)
         CATManager.CAT環境設定 = New psService.CAT環境設定 With {.D = 1.0, .終了方法_項目数 = True, .項目数 = 1, .直前能力継承有効 = False}
-        Dalrorio.CATManager.Office区分 = Nothing ' 継続 starts after it: from the first Office区分
+        Dalrorio.CATManager.Office区分 = "Word" ' 継続 starts the Office区分 it holds
         Dalrorio.学習.試験開始(True).Wait()
         Dalrorio.CATManager.解答を記録する(True)
         Assert.False(Dalrorio.CATManager.次のアイテムを出題する())
@@ -73,11 +76,13 @@ Public Class CATToolsTests
         Using f As New frm_問題
             f.GetType.GetMethod("メインメニューへ戻る", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {False})
             Until(Function() f.次の画面遷移区分 = 画面遷移区分.試験継続)
+            Assert.Equal("Excel", Dalrorio.CATManager.Office区分) ' the one frm_CAT試験継続 shows and starts
             Assert.Equal(id, Dalrorio.CATManager.CATログ.科目ID)
         End Using
         Dim stored = psApp.Service.GetCATログForCAT可視化ツール("dalrorio", "YOUR_PASSWORD", id, Nothing, Today.AddDays(-1), Today.AddDays(2), 0, 100)
         Assert.Equal({"Word"}, stored.Select(Function(x) x.Office区分))
         Assert.Equal(1, stored(0).正答数)
+        Assert.Contains(CommonCode.DataContract非シリアル化FromString(Of CATLearningRecord())(stored(0).CATLearningRecords), Function(r) r.科目ID = w.科目ID AndAlso r.習熟度A = 1)
     End Sub
 
     ''' <summary>The previous log (local file): list, details of a selected log, 対象外, analyses; the filter refuses without logs.</summary>

@@ -104,12 +104,12 @@ Public Class ValraDexTests
             Assert.True(File.Exists(T(f)), f)
         Next
         Assert.False(Directory.Exists(T("Guide\S02")))
-        Assert.Equal({"S01", "S03", "S04", "S05", "S06"}, Subjects().Rows.Cast(Of DataRow).Select(Function(r) CStr(r("科目ID"))))
+        Assert.Equal({"S01", "S03", "S04", "S05", "S06", "50001"}, Subjects().Rows.Cast(Of DataRow).Select(Function(r) CStr(r("科目ID"))))
 
         Dim log As New Global.ValraDex.DataSetInstallLog
         log.ReadXml(T("InstallLog.ini"), XmlReadMode.IgnoreSchema)
         Assert.Equal(1, log.Tables(0).Rows(0)("SeihinID"))
-        Assert.Equal("S01,S02,S03,S04,S05,S06", log.Tables(0).Rows(0)("SubjectString"))
+        Assert.Equal("S01,S02,S03,S04,S05,S06,50001", log.Tables(0).Rows(0)("SubjectString"))
 
         Assert.Equal(target & "\Dalrorio.exe %1", Reg("SOFTWARE\Classes\narerodirectlink\shell\open\command", ""))
         Assert.Equal("True", Reg(Key, "psプレミアムシステム有効_初期値"))
