@@ -26,6 +26,7 @@ Public Class CATTests
     <Fact>
     Public Sub TheExamFollowsTheAnswersAndEndsAtTheItemCount()
         CATSubject()
+        Dalrorio.CATManager.Office区分 = "Word" ' 継続 starts the Office区分 it holds
         Dalrorio.学習.試験開始(True).Wait()
         Dim m = Dalrorio.CATManager
         Assert.Equal(学習モード区分.CATモード, Dalrorio.学習.学習モード)

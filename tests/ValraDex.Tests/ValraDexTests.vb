@@ -163,7 +163,7 @@ Public Class ValraDexTests
         Assert.False(File.Exists(T("Guide\S01_old.txt")))
         Assert.False(File.Exists(T("Simulation\S03\シミュレーション.txt")))
         Assert.False(Directory.Exists(T("Guide\S02")))
-        Assert.Equal(5, Subjects().Rows.Count)
+        Assert.Equal(6, Subjects().Rows.Count)
         Assert.Equal("2024.5.1", Left(Subjects().Rows.Find("S01")("Version"), 8))
         Assert.Equal(target & "\Dalrorio.exe %1", Reg("SOFTWARE\Classes\narerodirectlink\shell\open\command", ""))
     End Sub
