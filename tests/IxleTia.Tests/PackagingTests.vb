@@ -108,9 +108,11 @@ Public Class PackagingTests
         End Using
     End Sub
 
-    Private Sub SetRegistry(reg As String, value As String)
-        Dim bin = Path.Combine(Root, "001_DorteRio", "src", "bin", "Debug", "net48")
-        Exec(Path.Combine(bin, "DorteRio.exe"), "SetRegistry """ & value & """", bin, reg)
+    ''' <summary>The HKLM value the product's installer writes, in Mono's registry store reg.</summary>
+    Private Shared Sub SetRegistry(reg As String, name As String, value As String)
+        Dim key = Path.Combine(reg, "LocalMachine", "software", "dalrorio", "dalrorio12")
+        Directory.CreateDirectory(key)
+        File.WriteAllText(Path.Combine(key, "values.xml"), New Xml.Linq.XElement("values", New Xml.Linq.XElement("value", New Xml.Linq.XAttribute("name", name), New Xml.Linq.XAttribute("type", "string"), value)).ToString)
     End Sub
 
     ''' <summary>The updater's DLLs of the build beside the updater the package carries.</summary>
@@ -141,7 +143,7 @@ Public Class PackagingTests
         Dim target = Path.Combine(tmp, "target")
         Dim reg = Path.Combine(tmp, "reg")
         ValraDexを置く(pkg, target)
-        SetRegistry(reg, "Source-" & pkg & "/")
+        SetRegistry(reg, "Source", pkg & "/")
         Exec(Path.Combine(target, "ValraDex.exe"), "MediaInstall Install", target, reg)
 
         ' The second product of the program's master is the one installed: the package lists it first.
@@ -176,7 +178,7 @@ Public Class PackagingTests
         CommonCode.DataContractシリアル化(Of Date?)(新.AddMonths(-2), Path.Combine(target, "SyncTime", "K91.SyncTime.xml"))
         Dim reg = Path.Combine(tmp, "reg")
         ValraDexを置く(sp, sp)
-        SetRegistry(reg, "Target-" & target)
+        SetRegistry(reg, "Target", target)
         ' Run as a service pack is: no arguments, from its folder; it ends with a message box once InstallLog.ini is written.
         Exec(Path.Combine(sp, "ValraDex.exe"), "", sp, reg, Function() File.Exists(Path.Combine(target, "InstallLog.ini")))
 
