@@ -21,6 +21,9 @@ Public Class DalrorioCloud
         Get
             If m_Service Is Nothing OrElse m_Service.State <> System.ServiceModel.CommunicationState.Opened Then
                 m_Service = New DalrorioCloudService.DalrorioCloudServiceClient("BasicHttpBinding_IDalrorioCloudService")
+                ' Under Mono: the Task forms complete, and no request waits on the UI thread's context (nothing changes on .NET).
+                m_Service.Endpoint.Behaviors.Add(New psService.TaskOperationBehavior)
+                m_Service.Endpoint.Behaviors.Add(New DalrorioCloudService.SynchronizationContextBehavior)
             End If
             Return m_Service
         End Get

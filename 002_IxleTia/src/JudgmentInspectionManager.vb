@@ -24,7 +24,7 @@ Public Class JudgmentInspectionManager
     ''' <summary>
     ''' 出力先
     ''' </summary>
-    Private ReadOnly Property 出力先 As String
+    Public Shared ReadOnly Property 出力先 As String
         Get
             ' This is a fixed file on the current user's desktop.
             Return Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\JudgmentInspection.txt"

@@ -807,10 +807,31 @@ End Class
 ''' <summary>The sub-questions of one question.</summary>
 Public Class 設問c
     Inherits List(Of 設問)
+    Private ReadOnly m_Parent As 問題
     Public Sub New(ByVal Parent As 問題)
+        m_Parent = Parent
         For Each i In DalrorioCloudQuestionData.設問.Where(Function(x) x.問題ID = Parent.問題ID).OrderBy(Function(x) x.設問ID)
-            Add(New 設問({i.問題ID, i.設問ID}))
+            MyBase.Add(New 設問({i.問題ID, i.設問ID}))
         Next
+    End Sub
+    ''' <summary>Adds a sub-question under the next free ID (問題Builder).</summary>
+    Public Overloads Function Add() As 設問
+        Dim id = If(Count = 0, 1, Me.Max(Function(x) x.設問ID) + 1)
+        DalrorioCloudQuestionData.設問.配列の末尾に値を追加(New DalrorioCloudService.設問 With {.科目ID = m_Parent.科目ID, .問題ID = m_Parent.問題ID, .設問ID = id})
+        Dalrorio.科目.DalrorioCloudQuestionDataシリアル化()
+        Dim k As New 設問({m_Parent.問題ID, id})
+        MyBase.Add(k)
+        Return k
+    End Function
+    ''' <summary>Removes the sub-question with its judging (and their criteria) and its settings.</summary>
+    Public Overloads Sub Remove(ByVal 設問ID As Integer)
+        Dim k = FindBy設問ID(設問ID)
+        If k Is Nothing Then Exit Sub
+        k.設問判定c.RemoveAll()
+        DalrorioCloudQuestionData.設問設定.配列の指定要素を削除(Function(x) x.問題ID = m_Parent.問題ID AndAlso x.設問ID = 設問ID)
+        DalrorioCloudQuestionData.設問.配列の指定要素を削除(Function(x) x.問題ID = m_Parent.問題ID AndAlso x.設問ID = 設問ID)
+        Dalrorio.科目.DalrorioCloudQuestionDataシリアル化()
+        MyBase.Remove(k)
     End Sub
     Public Function FindBy設問ID(ByVal 設問ID As Integer) As 設問
         Return Me.FirstOrDefault(Function(x) x.設問ID = 設問ID)

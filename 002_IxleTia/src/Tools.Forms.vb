@@ -1,24 +1,47 @@
 ' Form members the authoring builders, the setup builder and the serial search call and the project lacked.
 
 ''' <summary>
-''' The question builder: lists the sub-questions (設問) of the current question. A double-click opens the
+''' The question builder: the current question's own fields (its data row, saved with 登録) and its
+''' sub-questions (設問): 設問新規 adds one, 設問削除 removes one with its judging, a double-click opens the
 ''' 設問Builder, which redraws this list when it closes.
 ''' </summary>
 Public Class 問題Builder
     Inherits Form
 
     Private WithEvents list設問 As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .MultiSelect = False}
+    Private ReadOnly grid問題 As New PropertyGrid With {.Dock = DockStyle.Top, .Height = 260, .ToolbarVisible = False}
+    Private WithEvents btn登録 As New Button With {.Text = "登録", .Location = New Point(6, 6)}
+    Private WithEvents btn設問新規 As New Button With {.Text = "設問新規", .Location = New Point(87, 6)}
+    Private WithEvents btn設問削除 As New Button With {.Text = "設問削除", .Location = New Point(168, 6)}
 
     Public Sub New()
         Text = "問題Builder"
         list設問.Columns.Add("設問ID", 80)
         list設問.Columns.Add("評価タスクID", 100)
         list設問.Columns.Add("設問判定結合", 200)
+        Dim 下 As New Panel With {.Dock = DockStyle.Bottom, .Height = 36}
+        下.Controls.AddRange({btn登録, btn設問新規, btn設問削除})
         Controls.Add(list設問)
+        Controls.Add(grid問題)
+        Controls.Add(下)
+        ClientSize = New Size(420, 460)
     End Sub
 
     Private Sub 問題Builder_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = DalrorioIcon
+        Dim q = Dalrorio.問題c.現在の問題
+        Text = "問題Builder：" & q.問題ID
+        grid問題.SelectedObject = q.DalrorioCloudObj
+        ' The sub-question builders list the checks and settings of the question's Office program
+        ' (App構造's, set when the question is shown; set here when the builder opens elsewhere).
+        Dim 構造 As Office構造 = Nothing
+        Select Case q.アプリケーション区分
+            Case アプリケーション区分.Word : 構造 = New Word構造
+            Case アプリケーション区分.Excel : 構造 = New Excel構造
+            Case アプリケーション区分.PowerPoint : 構造 = New PowerPoint構造
+            Case アプリケーション区分.Access : 構造 = New Access構造
+        End Select
+        If 構造 IsNot Nothing AndAlso Dalrorio.App構造.Office構造?.GetType IsNot 構造.GetType Then Dalrorio.App構造.Office構造 = 構造
         list設問再描画()
     End Sub
 
@@ -30,6 +53,25 @@ Public Class 問題Builder
             lvi.SubItems.Add(設問1.設問判定結合)
             list設問.Items.Add(lvi)
         Next
+    End Sub
+
+    Private Sub btn登録_Click(sender As Object, e As EventArgs) Handles btn登録.Click
+        Dalrorio.問題c.現在の問題.更新()
+        TryCast(Owner, frm_Index)?.リスト再描画(Dalrorio.学習.学習モード)
+    End Sub
+
+    Private Sub btn設問新規_Click(sender As Object, e As EventArgs) Handles btn設問新規.Click
+        Dalrorio.問題c.現在の問題.設問c.Add()
+        list設問再描画()
+    End Sub
+
+    Private Sub btn設問削除_Click(sender As Object, e As EventArgs) Handles btn設問削除.Click
+        If list設問.SelectedItems.Count = 0 Then
+            MsgBox("設問を選択してください", MsgBoxStyle.OkOnly, "削除")
+            Exit Sub
+        End If
+        Dalrorio.問題c.現在の問題.設問c.Remove(CInt(list設問.SelectedItems(0).Text))
+        list設問再描画()
     End Sub
 
     Private Sub list設問_DoubleClick(sender As Object, e As EventArgs) Handles list設問.DoubleClick

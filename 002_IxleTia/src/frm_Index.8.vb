@@ -375,7 +375,7 @@ Partial Public Class frm_Index
     End Sub
 
 
-    Private Sub menuCSV出力_Click(sender As System.Object, e As System.EventArgs) Handles menuCSV出力.Click
+    Private Sub menuCSV出力_Click(sender As System.Object, e As System.EventArgs) Handles menuCSV出力.Click, menuリストをCSV出力.Click
         Dim tmpFile = "Index." & Dalrorio.科目マスター.科目ID & ".csv"
 
         Dim dlg As New SaveFileDialog()
@@ -435,6 +435,7 @@ Partial Public Class frm_Index
         Else
             Call リスト形成(学習モード区分)
         End If
+        If 応募スクール表示 Then 応募スクールを表示()
 
     End Sub
 
