@@ -174,7 +174,7 @@ Partial Public Class 問題
 
     Public ReadOnly Property 学習分野名 As String
         Get
-            Dim k = m_Parent.DalrorioCloudQuestionData.学習分野.Where(Function(x) x.学習分野ID = 学習分野ID).FirstOrDefault
+            Dim k = m_Parent.DalrorioCloudQuestionData.学習分野.Where(Function(x) x.学習分野ID = 学習分野ID.GetValueOrDefault(-1)).FirstOrDefault
             Return If(k Is Nothing, "", k.学習分野名)
         End Get
     End Property

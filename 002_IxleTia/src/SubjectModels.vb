@@ -56,6 +56,10 @@ Public Class 科目
             Return m_QuestionData
         End Get
         Set(value As DalrorioCloudService.QuestionData)
+            ' A table the file leaves out (read back as Nothing) is an empty one, as the models read it.
+            For Each p In If(value Is Nothing, {}, GetType(DalrorioCloudService.QuestionData).GetProperties.Where(Function(x) x.PropertyType.IsArray AndAlso x.GetValue(value) Is Nothing))
+                p.SetValue(value, Array.CreateInstance(p.PropertyType.GetElementType, 0))
+            Next
             m_QuestionData = value
             m_問題ALLc = Nothing
             m_学習分野c = Nothing

@@ -9,7 +9,7 @@ Public Class 問題Builder
     Inherits Form
 
     Private WithEvents list設問 As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .MultiSelect = False}
-    Private ReadOnly grid問題 As New PropertyGrid With {.Dock = DockStyle.Top, .Height = 260, .ToolbarVisible = False}
+    Private ReadOnly grid問題 As New PropertyGrid With {.Dock = DockStyle.Top, .Height = 470, .ToolbarVisible = False, .HelpVisible = False}
     Private WithEvents btn登録 As New Button With {.Text = "登録", .Location = New Point(6, 6)}
     Private WithEvents btn設問新規 As New Button With {.Text = "設問新規", .Location = New Point(87, 6)}
     Private WithEvents btn設問削除 As New Button With {.Text = "設問削除", .Location = New Point(168, 6)}
@@ -24,30 +24,28 @@ Public Class 問題Builder
         Controls.Add(list設問)
         Controls.Add(grid問題)
         Controls.Add(下)
-        ClientSize = New Size(420, 460)
+        ClientSize = New Size(420, 660)
     End Sub
+
+    ' The question shown when the builder opened, looked up in the run again on every access (as the sub-question builders do).
+    Private m_問題ID As Integer
+    Private ReadOnly Property 問題 As 問題
+        Get
+            Return Dalrorio.問題c.FindBy問題ID(m_問題ID)
+        End Get
+    End Property
 
     Private Sub 問題Builder_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = DalrorioIcon
-        Dim q = Dalrorio.問題c.現在の問題
-        Text = "問題Builder：" & q.問題ID
-        grid問題.SelectedObject = q.DalrorioCloudObj
-        ' The sub-question builders list the checks and settings of the question's Office program
-        ' (App構造's, set when the question is shown; set here when the builder opens elsewhere).
-        Dim 構造 As Office構造 = Nothing
-        Select Case q.アプリケーション区分
-            Case アプリケーション区分.Word : 構造 = New Word構造
-            Case アプリケーション区分.Excel : 構造 = New Excel構造
-            Case アプリケーション区分.PowerPoint : 構造 = New PowerPoint構造
-            Case アプリケーション区分.Access : 構造 = New Access構造
-        End Select
-        If 構造 IsNot Nothing AndAlso Dalrorio.App構造.Office構造?.GetType IsNot 構造.GetType Then Dalrorio.App構造.Office構造 = 構造
+        m_問題ID = Dalrorio.問題c.現在の問題.問題ID
+        Text = "問題Builder：" & m_問題ID
+        grid問題.SelectedObject = 問題.DalrorioCloudObj
         list設問再描画()
     End Sub
 
     Public Sub list設問再描画()
         list設問.Items.Clear()
-        For Each 設問1 As 設問 In Dalrorio.問題c.現在の問題.設問c
+        For Each 設問1 As 設問 In 問題.設問c
             Dim lvi As New ListViewItem(CStr(設問1.設問ID))
             lvi.SubItems.Add(設問1.評価タスクID.ToString)
             lvi.SubItems.Add(設問1.設問判定結合)
@@ -56,12 +54,13 @@ Public Class 問題Builder
     End Sub
 
     Private Sub btn登録_Click(sender As Object, e As EventArgs) Handles btn登録.Click
-        Dalrorio.問題c.現在の問題.更新()
+        問題.更新()
         TryCast(Owner, frm_Index)?.リスト再描画(Dalrorio.学習.学習モード)
+        Dalrorio.問題c.現在の出題順 = Dalrorio.問題c.IndexOf(問題) + 1 ' the redraw builds the run again; the sub-question builders read the question shown
     End Sub
 
     Private Sub btn設問新規_Click(sender As Object, e As EventArgs) Handles btn設問新規.Click
-        Dalrorio.問題c.現在の問題.設問c.Add()
+        問題.設問c.Add()
         list設問再描画()
     End Sub
 
@@ -70,13 +69,23 @@ Public Class 問題Builder
             MsgBox("設問を選択してください", MsgBoxStyle.OkOnly, "削除")
             Exit Sub
         End If
-        Dalrorio.問題c.現在の問題.設問c.Remove(CInt(list設問.SelectedItems(0).Text))
+        問題.設問c.Remove(CInt(list設問.SelectedItems(0).Text))
         list設問再描画()
     End Sub
 
     Private Sub list設問_DoubleClick(sender As Object, e As EventArgs) Handles list設問.DoubleClick
         If list設問.SelectedItems.Count = 0 Then Exit Sub
-        Dim f As New 設問Builder(New Object() {Dalrorio.問題c.現在の問題.問題ID, CInt(list設問.SelectedItems(0).Text)})
+        ' The sub-question builders list the checks and settings of the question's Office program
+        ' (App構造's, set when the question is shown; set here when the builder opens elsewhere).
+        Dim 構造 As Office構造 = Nothing
+        Select Case 問題.アプリケーション区分
+            Case アプリケーション区分.Word : 構造 = New Word構造
+            Case アプリケーション区分.Excel : 構造 = New Excel構造
+            Case アプリケーション区分.PowerPoint : 構造 = New PowerPoint構造
+            Case アプリケーション区分.Access : 構造 = New Access構造
+        End Select
+        If 構造 IsNot Nothing AndAlso Dalrorio.App構造.Office構造?.GetType IsNot 構造.GetType Then Dalrorio.App構造.Office構造 = 構造
+        Dim f As New 設問Builder(New Object() {m_問題ID, CInt(list設問.SelectedItems(0).Text)})
         f.Owner = Me
         f.Show()
     End Sub
