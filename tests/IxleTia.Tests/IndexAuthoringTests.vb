@@ -10,6 +10,12 @@ Imports IxleTia.DalrorioCloudService
 ''' </summary>
 <Collection("ProductFolder")>
 Public Class IndexAuthoringTests
+    Implements IDisposable
+
+    ''' <summary>The categories are read once from the master these tests lay out: later tests read their own.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        GetType(Dalrorio).GetField("m_科目カテゴリc", Flags).SetValue(Nothing, Nothing)
+    End Sub
 
     Private Shared ReadOnly Folder As String = Dalrorio.GetPath(DalrorioPath.ProductFolder)
     Private Const Flags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public
