@@ -16,7 +16,6 @@ Public Class 学習分野Builder
         Text = "学習分野ビルダ"
         list学習分野.Columns.Add("学習分野ID", 80)
         list学習分野.Columns.Add("学習分野名", 340)
-        list学習分野.Columns.Add("問題数", 60, HorizontalAlignment.Right)
         Dim 下 As New Panel With {.Dock = DockStyle.Bottom, .Height = 40}
         下.Controls.AddRange({txt学習分野名, btn追加, btn更新, btn削除, btn閉じる})
         Controls.Add(list学習分野)
@@ -34,7 +33,7 @@ Public Class 学習分野Builder
     Private Sub list学習分野再描画()
         list学習分野.Items.Clear()
         For Each k As 学習分野 In Dalrorio.学習分野c
-            list学習分野.Items.Add(New ListViewItem({CStr(k.学習分野ID), k.学習分野名, CStr(k.問題数)}))
+            list学習分野.Items.Add(New ListViewItem({CStr(k.学習分野ID), k.学習分野名}))
         Next
     End Sub
 

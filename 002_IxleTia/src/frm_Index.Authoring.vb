@@ -50,28 +50,33 @@ Partial Public Class frm_Index
         {"指導書", DalrorioCloudContainerType.instruction}, {"完成例", DalrorioCloudContainerType.completionexample}}
 
     ''' <summary>
-    ''' Uploads the files to the container (the blob keeps the file's name) and, unless アップデートしない,
+    ''' Uploads the files to their containers (the blob keeps the file's name) and, unless アップデートしない,
     ''' registers each as an update of the subject's data, as the start menu's 一括アップロード does.
     ''' </summary>
-    Private Async Function ファイルをアップロード(ByVal containerType As DalrorioCloudContainerType, ByVal ファイル() As String, ByVal アップデートしない As Boolean) As Task
-        If ファイル.Length = 0 Then
+    Private Async Function ファイルをアップロード(ByVal ファイル As IEnumerable(Of KeyValuePair(Of DalrorioCloudContainerType, String)), ByVal アップデートしない As Boolean) As Task
+        If Not ファイル.Any Then
             MsgBox("アップロードするファイルがありません")
             Return
         End If
         Dim psアップデート情報入力 As New psアップデート情報入力
         If Not アップデートしない AndAlso psアップデート情報入力.ShowDialog() <> DialogResult.OK Then Return
-        Dim コンテナ名 = DalrorioCloud.GetContainerName(containerType)
         Dim wait As New WaitingForm
         wait.Show()
         Dim updates As New List(Of アップデート)
         For Each f In ファイル
-            wait.msg.Text = コンテナ名 & "をアップロードしています：" & Path.GetFileName(f)
+            Dim コンテナ名 = DalrorioCloud.GetContainerName(f.Key)
+            wait.msg.Text = コンテナ名 & "をアップロードしています：" & Path.GetFileName(f.Value)
             wait.Refresh()
-            DalrorioCloud.UploadFileToBlob(containerType, Path.GetFileName(f), f)
-            If Not アップデートしない Then updates.Add(psアップデート情報入力.Getアップデート(UpdateType.SubjectData, Dalrorio.科目.科目ID, コンテナ名, Path.GetFileName(f)))
+            DalrorioCloud.UploadFileToBlob(f.Key, Path.GetFileName(f.Value), f.Value)
+            If Not アップデートしない Then updates.Add(psアップデート情報入力.Getアップデート(UpdateType.SubjectData, Dalrorio.科目.科目ID, コンテナ名, Path.GetFileName(f.Value)))
         Next
         If updates.Count <> 0 Then Await DalrorioCloud.アップデート情報を登録(updates.ToArray)
         wait.Close()
+    End Function
+
+    ''' <summary>The files of the questions in a content folder, each with its container.</summary>
+    Private Shared Function 問題のファイル(ByVal containerType As DalrorioCloudContainerType, ByVal qs As IEnumerable(Of 問題)) As IEnumerable(Of KeyValuePair(Of DalrorioCloudContainerType, String))
+        Return qs.SelectMany(Function(q) 問題のファイル(containerType, q)).Select(Function(f) New KeyValuePair(Of DalrorioCloudContainerType, String)(containerType, f)).ToArray
     End Function
 
     ''' <summary>Lists the items (path, name) preselected and returns those still selected on OK (none on cancel).</summary>
@@ -212,7 +217,7 @@ Partial Public Class frm_Index
     Private Sub menu問題表示順_Click(sender As Object, e As EventArgs) Handles menu問題表示順.Click, menu問題表示順lv.Click
         Dim qs = 選択された問題()
         If qs.Length = 0 Then Exit Sub
-        Dim s = InputBox("表示順を入力してください（問題ID：" & qs(0).問題ID & "）", menu問題表示順.Text, CStr(qs(0).表示順))
+        Dim s = InputBox("表示順を入力してください（問題ID：" & qs(0).問題ID & "）", menu問題表示順.Text, If(qs(0).表示順?.ToString, ""))
         If s = "" Then Exit Sub
         If Not Integer.TryParse(s, Nothing) Then
             MsgBox("表示順は整数で指定してください")
@@ -329,13 +334,17 @@ Partial Public Class frm_Index
             Exit Sub
         End If
         If 解説.Length > 1 Then 解説 = 確認して選択("編集する解説を選択してください", 解説).Take(1).ToArray
-        If 解説.Length = 1 Then Process.Start(解説(0))
+        Try
+            If 解説.Length = 1 Then Process.Start(解説(0))
+        Catch ex As Exception ' no program is registered for the file
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Async Sub menu解説ビルダアップロード_Click(sender As Object, e As EventArgs) Handles menu解説ビルダアップロード.Click, menu解説ビルダアップロードlv.Click
         Dim qs = 選択された問題()
         If qs.Length = 0 Then Exit Sub
-        Await ファイルをアップロード(DalrorioCloudContainerType.guide, qs.SelectMany(Function(q) 問題のファイル(DalrorioCloudContainerType.guide, q)).ToArray, False)
+        Await ファイルをアップロード(問題のファイル(DalrorioCloudContainerType.guide, qs), False)
     End Sub
 
     ''' <summary>Takes an image as the question's completion example: CompletionExample\&lt;科目ID&gt;.&lt;問題ID&gt;.&lt;拡張子&gt; (replacing the one it had).</summary>
@@ -373,7 +382,7 @@ Partial Public Class frm_Index
     Private Async Sub menu完成例ビルダ_アップロード_Click(sender As Object, e As EventArgs) Handles menu完成例ビルダ_アップロード.Click, menu完成例ビルダ_アップロードlv.Click
         Dim qs = 選択された問題()
         If qs.Length = 0 Then Exit Sub
-        Await ファイルをアップロード(DalrorioCloudContainerType.completionexample, qs.SelectMany(Function(q) 問題のファイル(DalrorioCloudContainerType.completionexample, q)).ToArray, False)
+        Await ファイルをアップロード(問題のファイル(DalrorioCloudContainerType.completionexample, qs), False)
     End Sub
 #End Region
 
@@ -422,10 +431,7 @@ Partial Public Class frm_Index
         一括処理設定.ckアップデートしない.Checked = CBool(Dalrorio.GetRegistry(サブキー区分.CurrentUser_Staff, "BatchProcessing_NotUpdate", False))
         If 一括処理設定.ShowDialog() <> DialogResult.OK Then Exit Sub
         Dalrorio.SetRegistry(サブキー区分.CurrentUser_Staff, "BatchProcessing_NotUpdate", 一括処理設定.ckアップデートしない.Checked)
-        For Each item As ListViewItem In 一括処理設定.lvアイテム.SelectedItems
-            Dim c = コンテンツ(item.Text)
-            Await ファイルをアップロード(c, qs.SelectMany(Function(q) 問題のファイル(c, q)).ToArray, 一括処理設定.ckアップデートしない.Checked)
-        Next
+        Await ファイルをアップロード(一括処理設定.lvアイテム.SelectedItems.Cast(Of ListViewItem).SelectMany(Function(i) 問題のファイル(コンテンツ(i.Text), qs)).ToArray, 一括処理設定.ckアップデートしない.Checked)
     End Sub
 
     Private Sub menu一括削除ローカル_Click(sender As Object, e As EventArgs) Handles menu一括削除ローカル.Click, menu一括削除ローカルlv.Click
@@ -468,7 +474,7 @@ Partial Public Class frm_Index
         Dim qs = 選択された問題()
         If qs.Length = 0 Then Exit Sub
         Dim fbd As New FolderBrowserDialog With {.ShowNewFolderButton = True, .Description = "出力先を指定してください"}
-        If fbd.ShowDialog() <> DialogResult.OK Then Exit Sub
+        If fbd.ShowDialog() <> DialogResult.OK OrElse fbd.SelectedPath = "" Then Exit Sub
         Dim デモなし As New List(Of Integer)
         For Each q In qs
             Dim デモ = 問題のファイル(DalrorioCloudContainerType.demo, q).FirstOrDefault
@@ -492,7 +498,7 @@ Partial Public Class frm_Index
     ''' <summary>The style sheet (demo.css) the demo web pages link to, in the folder chosen.</summary>
     Private Sub menuデモCss作成_Click(sender As Object, e As EventArgs) Handles menuデモCss作成.Click, menuデモCss作成lv.Click
         Dim fbd As New FolderBrowserDialog With {.ShowNewFolderButton = True, .Description = "出力先を指定してください"}
-        If fbd.ShowDialog() <> DialogResult.OK Then Exit Sub
+        If fbd.ShowDialog() <> DialogResult.OK OrElse fbd.SelectedPath = "" Then Exit Sub
         File.WriteAllText(Path.Combine(fbd.SelectedPath, "demo.css"),
             "body { font-family: ""Meiryo"", ""MS UI Gothic"", sans-serif; margin: 16px; }" & vbLf &
             "h1 { font-size: 14pt; color: #555555; }" & vbLf &
