@@ -137,6 +137,7 @@ Partial Public Class セットアップBuilder
         txt認証済科目.Text = s("ActivatedSubjectsID", "")
         ck利用者識別有効.Checked = b("EnableUserIdentification")
         cmb利用者識別区分.SelectedValue = s("UserIdentificationType", "")
+        cmbテンプレート_アップロード.SelectedIndex = cmbテンプレート_アップロード.Items.IndexOf(s("TemplateUpload", ""))
     End Sub
 
 End Class
@@ -144,31 +145,32 @@ End Class
 Partial Public Class シリアルNO検索
 
     ''' <summary>
-    ''' Downloads the serials of the first condition given (serial NO, management NO range, note, customer), narrows them
-    ''' by the note and the customer, and attaches each serial's activations (m_Ninsyous).
+    ''' Downloads the serials of the first condition given (serial NO without the Formatter's hyphens, management NO
+    ''' range, note, customer), narrows them by the note and the customer, and attaches each serial's activations
+    ''' (m_Ninsyous).
     ''' </summary>
     Private Sub ダウンロード()
         Dim scr As New ServiceClientRun
         Const msg As String = "シリアルNOをダウンロードしています"
         Dim serials As DalrorioCloudService.シリアル()
         If txtシリアルNO.Text <> "" Then
-            Dim s = scr.RunFunc1(Of String, DalrorioCloudService.シリアル)(AddressOf DalrorioCloud.Service.GetシリアルByシリアルNO, txtシリアルNO.Text, msg)
+            Dim s = 再試行(Function() scr.RunFunc1(Of String, DalrorioCloudService.シリアル)(AddressOf DalrorioCloud.Service.GetシリアルByシリアルNO, 指定した文字を除去(txtシリアルNO.Text, {"-"}), msg))
             serials = If(s Is Nothing, New DalrorioCloudService.シリアル() {}, {s})
         ElseIf txtシリアル管理NOfrom.Text <> "" Then
             Dim from As Integer = CInt(txtシリアル管理NOfrom.Text)
             Dim [to] As Integer = If(txtシリアル管理NOto.Text = "", from, CInt(txtシリアル管理NOto.Text))
-            serials = scr.RunFunc2(Of Integer, Integer, DalrorioCloudService.シリアル())(AddressOf DalrorioCloud.Service.GetRangeシリアルByシリアル管理NO, from, [to], msg)
+            serials = 再試行(Function() scr.RunFunc2(Of Integer, Integer, DalrorioCloudService.シリアル())(AddressOf DalrorioCloud.Service.GetRangeシリアルByシリアル管理NO, from, [to], msg))
         ElseIf txt検索条件_備考.Text <> "" Then
-            serials = scr.RunFunc1(Of String, DalrorioCloudService.シリアル())(AddressOf DalrorioCloud.Service.GetシリアルBy備考, txt検索条件_備考.Text, msg)
+            serials = 再試行(Function() scr.RunFunc1(Of String, DalrorioCloudService.シリアル())(AddressOf DalrorioCloud.Service.GetシリアルBy備考, txt検索条件_備考.Text, msg))
         Else
-            serials = scr.RunFunc1(Of Integer, DalrorioCloudService.シリアル())(AddressOf DalrorioCloud.Service.GetシリアルBy販売先ID, CInt(cmb販売先.SelectedValue), msg)
+            serials = 再試行(Function() scr.RunFunc1(Of Integer, DalrorioCloudService.シリアル())(AddressOf DalrorioCloud.Service.GetシリアルBy販売先ID, CInt(cmb販売先.SelectedValue), msg))
         End If
         If serials Is Nothing Then serials = {}
         If txt検索条件_備考.Text <> "" Then serials = serials.Where(Function(x) x.備考 IsNot Nothing AndAlso x.備考.Contains(txt検索条件_備考.Text)).ToArray
         If cmb販売先.SelectedIndex > 0 Then serials = serials.Where(Function(x) x.販売先ID = CInt(cmb販売先.SelectedValue)).ToArray
 
         m_Ninsyous = If(serials.Length = 0, New DalrorioCloudService.認証() {},
-            scr.RunFunc1(Of String(), DalrorioCloudService.認証())(AddressOf DalrorioCloud.Service.GetRange認証ByシリアルNO, serials.Select(Function(x) x.シリアルNO).ToArray, msg))
+            再試行(Function() scr.RunFunc1(Of String(), DalrorioCloudService.認証())(AddressOf DalrorioCloud.Service.GetRange認証ByシリアルNO, serials.Select(Function(x) x.シリアルNO).ToArray, msg)))
         If m_Ninsyous Is Nothing Then m_Ninsyous = {}
         For Each s In serials
             s.認証c = m_Ninsyous.Where(Function(x) x.シリアル管理NO = s.シリアル管理NO).ToArray
@@ -181,8 +183,9 @@ Partial Public Class シリアルNO検索
         lvシリアル.Items.Clear()
         For Each s In m_Serials
             Dim lvi As New ListViewItem(s.管理NO)
+            ' Mono's AddRange leaves out a Nothing, which would move the later values under the wrong columns.
             lvi.SubItems.AddRange({s.シリアルNO_表示用, s.製品ID.ToString, s.製品名, s.販売先ID.ToString, s.販売先名, s.ライセンス数.ToString,
-                s.販売価格.ToString, s.備考, s.ProductID, s.クラウド.ToString, If(s.発行日.HasValue, s.発行日.Value.ToString("yyyy/MM/dd"), ""),
+                s.販売価格.ToString, If(s.備考, ""), If(s.ProductID, ""), s.クラウド.ToString, If(s.発行日.HasValue, s.発行日.Value.ToString("yyyy/MM/dd"), ""),
                 s.使用不可.ToString, CStr(s.ライセンス数.GetValueOrDefault - s.認証c.Count(Function(x) Not x.認証取消.GetValueOrDefault)),
                 s.利用期限有効.ToString, If(s.利用期限.HasValue, s.利用期限.Value.ToString("yyyy/MM/dd"), "")})
             lvi.Tag = s

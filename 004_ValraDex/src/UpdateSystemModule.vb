@@ -709,7 +709,7 @@ Module UpdateSystemModule
         Try
             Dim psi As New Process()
 
-            psi.StartInfo.FileName = Path
+            psi.StartInfo.FileName = Path.Replace("\"c, IO.Path.DirectorySeparatorChar) ' under Mono the started program finds the DLLs beside it
 
             If CmdArgs <> "" Then
                 psi.StartInfo.Arguments = CmdArgs
