@@ -55,7 +55,9 @@ Public Class 問題Builder
 
     Private Sub btn登録_Click(sender As Object, e As EventArgs) Handles btn登録.Click
         問題.更新()
-        TryCast(Owner, frm_Index)?.リスト再描画(Dalrorio.学習.学習モード)
+        Dim index = TryCast(Owner, frm_Index)
+        If index Is Nothing Then Exit Sub
+        index.リスト再描画(Dalrorio.学習.学習モード)
         Dalrorio.問題c.現在の出題順 = Dalrorio.問題c.IndexOf(問題) + 1 ' the redraw builds the run again; the sub-question builders read the question shown
     End Sub
 

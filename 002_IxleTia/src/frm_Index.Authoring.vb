@@ -324,7 +324,7 @@ Partial Public Class frm_Index
 #End Region
 
 #Region "解説ビルダ・完成例ビルダ"
-    ''' <summary>Opens the question's explanation file (one of them, chosen, when it has several) in the program registered for it.</summary>
+    ''' <summary>Opens the question's explanation page (one of them, chosen, when it has several) in Word to edit it, as the question screen's 解説ビルダ編集 does.</summary>
     Private Sub menu解説ビルダ編集_Click(sender As Object, e As EventArgs) Handles menu解説ビルダ編集.Click, menu解説ビルダ編集lv.Click
         Dim qs = 選択された問題()
         If qs.Length = 0 Then Exit Sub
@@ -334,11 +334,10 @@ Partial Public Class frm_Index
             Exit Sub
         End If
         If 解説.Length > 1 Then 解説 = 確認して選択("編集する解説を選択してください", 解説).Take(1).ToArray
-        Try
-            If 解説.Length = 1 Then Process.Start(解説(0))
-        Catch ex As Exception ' no program is registered for the file
-            MsgBox(ex.Message)
-        End Try
+        If 解説.Length <> 1 Then Exit Sub
+        Dim w As New Microsoft.Office.Interop.Word.Application
+        w.Visible = True
+        w.Documents.Open(解説(0))
     End Sub
 
     Private Async Sub menu解説ビルダアップロード_Click(sender As Object, e As EventArgs) Handles menu解説ビルダアップロード.Click, menu解説ビルダアップロードlv.Click
