@@ -62,16 +62,21 @@ Partial Public Class frm_Index
         If Not アップデートしない AndAlso psアップデート情報入力.ShowDialog() <> DialogResult.OK Then Return
         Dim wait As New WaitingForm
         wait.Show()
-        Dim updates As New List(Of アップデート)
-        For Each f In ファイル
-            Dim コンテナ名 = DalrorioCloud.GetContainerName(f.Key)
-            wait.msg.Text = コンテナ名 & "をアップロードしています：" & Path.GetFileName(f.Value)
-            wait.Refresh()
-            DalrorioCloud.UploadFileToBlob(f.Key, Path.GetFileName(f.Value), f.Value)
-            If Not アップデートしない Then updates.Add(psアップデート情報入力.Getアップデート(UpdateType.SubjectData, Dalrorio.科目.科目ID, コンテナ名, Path.GetFileName(f.Value)))
-        Next
-        If updates.Count <> 0 Then Await DalrorioCloud.アップデート情報を登録(updates.ToArray)
-        wait.Close()
+        Try
+            Dim updates As New List(Of アップデート)
+            For Each f In ファイル
+                Dim コンテナ名 = DalrorioCloud.GetContainerName(f.Key)
+                wait.msg.Text = コンテナ名 & "をアップロードしています：" & Path.GetFileName(f.Value)
+                wait.Refresh()
+                DalrorioCloud.UploadFileToBlob(f.Key, Path.GetFileName(f.Value), f.Value)
+                If Not アップデートしない Then updates.Add(psアップデート情報入力.Getアップデート(UpdateType.SubjectData, Dalrorio.科目.科目ID, コンテナ名, Path.GetFileName(f.Value)))
+            Next
+            If updates.Count <> 0 Then Await DalrorioCloud.アップデート情報を登録(updates.ToArray)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            wait.Close()
+        End Try
     End Function
 
     ''' <summary>The files of the questions in a content folder, each with its container.</summary>
@@ -445,7 +450,7 @@ Partial Public Class frm_Index
         Next
     End Sub
 
-    Private Sub menu一括削除クラウド_Click(sender As Object, e As EventArgs) Handles menu一括削除クラウド.Click, menu一括削除クラウドlv.Click
+    Private Async Sub menu一括削除クラウド_Click(sender As Object, e As EventArgs) Handles menu一括削除クラウド.Click, menu一括削除クラウドlv.Click
         Dim qs = 選択された問題()
         If qs.Length = 0 Then Exit Sub
         Dim 一括処理設定 As New 一括処理設定
@@ -458,9 +463,19 @@ Partial Public Class frm_Index
             ブロブ.AddRange(DalrorioCloud.GetBlobList(コンテナ名, "ブロブリストをダウンロードしています：" & コンテナ名).
                 Where(Function(b) qs.Any(Function(q) b.StartsWith(q.科目ID & "." & q.問題ID & "."))).Select(Function(b) コンテナ名 & "/" & b))
         Next
-        For Each b In 確認して選択("削除するブロブを選択してください（クラウド）", ブロブ)
-            DalrorioCloud.DeleteFileFromBlob(b.Split("/"c)(0), b.Substring(b.IndexOf("/"c) + 1))
-        Next
+        Dim 削除 = 確認して選択("削除するブロブを選択してください（クラウド）", ブロブ)
+        If 削除.Length = 0 Then Exit Sub
+        Dim psアップデート情報入力 As New psアップデート情報入力
+        If psアップデート情報入力.ShowDialog() <> DialogResult.OK Then Exit Sub
+        Try
+            For Each b In 削除
+                DalrorioCloud.DeleteFileFromBlob(b.Split("/"c)(0), b.Substring(b.IndexOf("/"c) + 1))
+            Next
+            ' Each deletion is registered as an update: the updater deletes the file on the installed PCs.
+            Await DalrorioCloud.アップデート情報を登録(削除.Select(Function(b) psアップデート情報入力.Getアップデート(UpdateType.SubjectDataDelete, Dalrorio.科目.科目ID, b.Split("/"c)(0), b.Substring(b.IndexOf("/"c) + 1))).ToArray)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 #End Region
 
