@@ -1,32 +1,35 @@
+Imports System.ServiceModel
 Imports System.ServiceModel.Channels
 Imports System.ServiceModel.Description
 Imports System.ServiceModel.Dispatcher
 Imports System.Threading
 
-Namespace psService
+Namespace DalrorioCloudService
 
     ''' <summary>
-    ''' Mono's HTTP client finishes reading a reply through continuations posted to the calling
-    ''' thread's SynchronizationContext. Called from a form (WindowsFormsSynchronizationContext), a
-    ''' synchronous call blocks that very thread, so now and then a reply that has arrived is never
-    ''' read and the call ends in a TimeoutException. This clears the context while a request is on
-    ''' its way and puts it back with the reply. On .NET nothing changes.
+    ''' Under Mono a synchronous call over HTTP runs HttpWebRequest's async code on the calling thread,
+    ''' and some of its awaits resume on that thread's SynchronizationContext. On a Windows Forms
+    ''' thread the call then waits for work that only the blocked thread itself could run: the reply
+    ''' arrives, the call times out after a minute, and a retry sends it again. So the request is
+    ''' sent without the context, and the reply puts it back (after a fault or a timeout the thread's
+    ''' next control does, as every Control constructor installs it). Added by the cloud and premium
+    ''' clients; on .NET nothing changes.
     ''' </summary>
-    Public Class NoSynchronizationContextBehavior
+    Public Class NoSyncContextBehavior
         Implements IEndpointBehavior, IClientMessageInspector
 
         Public Sub ApplyClientBehavior(ByVal endpoint As ServiceEndpoint, ByVal runtime As ClientRuntime) Implements IEndpointBehavior.ApplyClientBehavior
             runtime.MessageInspectors.Add(Me)
         End Sub
 
-        Public Function BeforeSendRequest(ByRef request As Message, ByVal channel As System.ServiceModel.IClientChannel) As Object Implements IClientMessageInspector.BeforeSendRequest
+        Public Function BeforeSendRequest(ByRef request As Message, ByVal channel As IClientChannel) As Object Implements IClientMessageInspector.BeforeSendRequest
             Dim context = SynchronizationContext.Current
             SynchronizationContext.SetSynchronizationContext(Nothing)
             Return context
         End Function
 
         Public Sub AfterReceiveReply(ByRef reply As Message, ByVal correlationState As Object) Implements IClientMessageInspector.AfterReceiveReply
-            SynchronizationContext.SetSynchronizationContext(DirectCast(correlationState, SynchronizationContext))
+            SynchronizationContext.SetSynchronizationContext(correlationState)
         End Sub
 
         Public Sub AddBindingParameters(ByVal endpoint As ServiceEndpoint, ByVal parameters As BindingParameterCollection) Implements IEndpointBehavior.AddBindingParameters
