@@ -12,10 +12,6 @@ Imports IxleTia.psService
 <Collection("ProductFolder")>
 Public Class CATToolsTests
 
-    Private Shared Sub Handler(target As Object, name As String, Optional e As EventArgs = Nothing)
-        target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {Nothing, If(e, EventArgs.Empty)})
-    End Sub
-
     ''' <summary>A control of the form (the designer's Friend members).</summary>
     Private Shared Function C(target As Object, name As String) As Object
         Return target.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(target)

@@ -64,15 +64,6 @@ Public Class IndexAuthoringTests
         Return f
     End Function
 
-    Private Shared Function Member(Of T)(target As Object, name As String) As T
-        Dim f = target.GetType.GetField(name, Flags)
-        Return CType(If(f IsNot Nothing, f.GetValue(target), target.GetType.GetProperty(name, Flags).GetValue(target)), T)
-    End Function
-
-    Private Shared Sub Handler(target As Object, name As String)
-        target.GetType.GetMethod(name, Flags).Invoke(target, {Nothing, EventArgs.Empty})
-    End Sub
-
     Private Shared Sub Until(done As Func(Of Boolean))
         Dim limit = Now.AddSeconds(60)
         While Not done() AndAlso Now < limit

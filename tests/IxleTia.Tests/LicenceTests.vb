@@ -50,14 +50,6 @@ Public Class LicenceTests
         Return shown
     End Function
 
-    Private Shared Function Member(target As Object, name As String) As Object
-        Return target.GetType.GetProperty(name, Flags).GetValue(target)
-    End Function
-
-    Private Shared Sub Handler(target As Object, name As String)
-        target.GetType.GetMethod(name, Flags).Invoke(target, {Nothing, EventArgs.Empty})
-    End Sub
-
     Private Shared Sub Main(問題ID As String)
         Dim payload = CommonCode.Base64エンコード(CommonCode.EncryptString("QuestionDirectOpen,https://www.example.jp,S01," & 問題ID, "YOUR_DIRECT_LINK_KEY"))
         GetType(Dalrorio).Assembly.GetType("IxleTia.StartUp").GetMethod("Main", Flags).Invoke(Nothing, {New String() {"narerodirectlink:" & payload}})

@@ -52,37 +52,6 @@ Public Class PackagingTests
         Next
     End Sub
 
-    Private Shared Function Member(Of T)(target As Object, name As String) As T
-        Return CType(target.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(target), T)
-    End Function
-
-    Private Shared Sub Handler(target As Object, name As String)
-        target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {Nothing, EventArgs.Empty})
-    End Sub
-
-    ''' <summary>While it runs, each message box is answered OK (its text kept) and each other modal dialog handed to 応答.</summary>
-    Private Shared Function 応答しながら(ByVal 処理 As Action, Optional ByVal 応答 As Action(Of Form) = Nothing) As List(Of String)
-        Dim shown As New List(Of String)
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form).ToList
-                                   If f.GetType.Name.Contains("MessageBox") Then
-                                       shown.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
-                                       f.DialogResult = DialogResult.OK
-                                   ElseIf f.Modal AndAlso 応答 IsNot Nothing Then
-                                       応答(f)
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            処理()
-        Finally
-            t.Stop()
-        End Try
-        Return shown
-    End Function
-
     ''' <summary>The builder with product 9 selected.</summary>
     Private Shared Function Builder() As セットアップBuilder
         Dim form As New セットアップBuilder

@@ -16,14 +16,6 @@ Public Class QuestionBuilderTests
         Return GetType(QuestionPracticeTests).GetMethod("問題画面", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, {科目ID})
     End Function
 
-    Private Shared Sub Handler(target As Object, name As String)
-        target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, {Nothing, EventArgs.Empty})
-    End Sub
-
-    Private Shared Function Member(target As Object, name As String) As Object
-        Return target.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(target)
-    End Function
-
     ''' <summary>
     ''' Answers every dialog that opens while the timer runs, as staff would: the list's item named
     ''' 選択 is chosen, an input box gets the clipboard, then OK. The text each showed is kept.

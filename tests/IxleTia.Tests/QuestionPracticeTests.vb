@@ -56,14 +56,6 @@ Public Class QuestionPracticeTests
         Return f
     End Function
 
-    Private Shared Sub Handler(target As Object, name As String, Optional e As EventArgs = Nothing)
-        target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, {Nothing, If(e, EventArgs.Empty)})
-    End Sub
-
-    Private Shared Function Member(target As Object, name As String) As Object
-        Return target.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
-    End Function
-
     Private Shared Function Field(target As Object, name As String) As Object
         Return target.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
     End Function

@@ -11,7 +11,6 @@ Imports IxleTia.DalrorioCloudService
 <Collection("ProductFolder")>
 Public Class SerialToolsTests
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
     Private Shared ReadOnly Temp As String = Path.Combine(Path.GetTempPath, "SerialToolsTests")
 
     Public Sub New()
@@ -20,63 +19,6 @@ Public Class SerialToolsTests
         Dalrorio.製品マスターc.Add(New 製品マスター With {.製品ID = 7, .製品名 = "Word基礎"})
         File.Delete(Path.Combine(Dalrorio.GetPath(DalrorioPath.ProductFolder), "OfflineAct.xml"))
     End Sub
-
-    Private Shared Function Member(target As Object, name As String) As Object
-        Dim p = target.GetType.GetProperty(name, Flags)
-        Return If(p IsNot Nothing, p.GetValue(target), target.GetType.GetField(name, Flags).GetValue(target))
-    End Function
-
-    Private Shared Sub Handler(target As Object, name As String)
-        target.GetType.GetMethod(name, Flags).Invoke(target, {Nothing, EventArgs.Empty})
-    End Sub
-
-    ''' <summary>
-    ''' Runs the handler while a timer answers what it opens: a message box is read ("caption|text") and its first button
-    ''' clicked; any other new window gets the next answer.
-    ''' </summary>
-    Private Shared Function Answering(handler As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
-        Dim messages As New List(Of String)
-        Dim pending As New Queue(Of Action(Of Form))(answers)
-        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form).ToArray
-                                   If seen.Contains(f) OrElse Not f.Visible OrElse TypeOf f Is WaitingForm Then Continue For
-                                   seen.Add(f)
-                                   If f.GetType.Name = "MessageBoxForm" Then
-                                       messages.Add(f.Text & "|" & CStr(Member(f, "msgbox_text")))
-                                       CType(Member(f, "buttons"), Button())(0).PerformClick()
-                                   ElseIf pending.Count > 0 Then
-                                       pending.Dequeue()(f)
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            handler()
-        Finally
-            t.Stop()
-        End Try
-        Return messages
-    End Function
-
-    ''' <summary>A file dialog (Mono's) given the path and accepted.</summary>
-    Private Shared Function FileName(file As String) As Action(Of Form)
-        Return Sub(f)
-                   Dim d = Member(f, "owner")
-                   CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(d), ComboBox).Text = file
-                   CType(GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(d), Button).PerformClick()
-               End Sub
-    End Function
-
-    ''' <summary>An input box given the text and accepted.</summary>
-    Private Shared Function Input(text As String) As Action(Of Form)
-        Return Sub(f)
-                   Dim all = CommonCode.GetAllControls(f)
-                   all.OfType(Of TextBox).First.Text = text
-                   all.OfType(Of Button).First(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
-               End Sub
-    End Function
 
     Private Shared Function Refused(messages As List(Of String)) As Boolean
         Return messages.Count > 0 AndAlso messages.All(Function(m) m.StartsWith("FaultException|") AndAlso m.Contains("LicenceRefused"))

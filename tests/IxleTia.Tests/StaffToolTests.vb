@@ -15,14 +15,6 @@ Public Class StaffToolTests
 
     Private Shared ReadOnly Folder As String = Dalrorio.GetPath(DalrorioPath.ProductFolder)
 
-    Private Shared Function Member(target As Object, name As String) As Object
-        Return target.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(target)
-    End Function
-
-    Private Shared Sub Handler(target As Object, name As String)
-        target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {Nothing, EventArgs.Empty})
-    End Sub
-
     ''' <summary>
     ''' Runs body while a timer answers the dialogs it opens: each step handles the next new form whose type name
     ''' contains its key. Other message boxes are closed; their messages (Mono's MessageBoxForm keeps it in

@@ -29,14 +29,6 @@ Public Class StartMenuTests
         Dalrorio.科目モード = 科目モード.すべて
     End Sub
 
-    Private Shared Function Member(target As Object, name As String) As Object
-        Return target.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
-    End Function
-
-    Private Shared Sub Handler(target As Object, name As String)
-        target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {Nothing, EventArgs.Empty})
-    End Sub
-
     Private Shared Function StartMenu() As frm_スタートメニュー
         LayOut()
         Dim form As New frm_スタートメニュー(False)

@@ -29,37 +29,6 @@ Public Class UpdateTests
         Next
     End Sub
 
-    Private Shared Function Member(target As Object, name As String) As Object
-        Return target.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
-    End Function
-
-    Private Shared Sub Handler(target As Object, name As String)
-        target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {Nothing, EventArgs.Empty})
-    End Sub
-
-    ''' <summary>While it runs, each dialog that opens is handed to 応答 and each message box is answered OK, its text kept.</summary>
-    Private Shared Function 応答しながら(ByVal 処理 As Action, Optional ByVal 応答 As Action(Of Form) = Nothing) As List(Of String)
-        Dim shown As New List(Of String)
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form).ToList
-                                   If f.GetType.Name.Contains("MessageBox") Then
-                                       shown.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
-                                       f.DialogResult = DialogResult.OK
-                                   ElseIf f.Modal AndAlso 応答 IsNot Nothing Then
-                                       応答(f)
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            処理()
-        Finally
-            t.Stop()
-        End Try
-        Return shown
-    End Function
-
     Private Shared Function サーバーのアップデート(ByVal ブロブ名 As String) As アップデート
         Return DalrorioCloud.Service.GetアップデートAll("dalrorio", "YOUR_PASSWORD", {""}).FirstOrDefault(Function(x) x.ブロブ名 = ブロブ名)
     End Function
