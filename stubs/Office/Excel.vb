@@ -1,6 +1,6 @@
 ' Stand-in for Office (no Office on these machines): Excel (Microsoft.Office.Interop.Excel).
 ' Plain objects: workbooks and worksheets keep their cells (value, formula, number format) in memory;
-' nothing is calculated or rendered and no .xlsx is read or written (SaveCopyAs copies the opened file).
+' nothing is calculated or rendered and no .xlsx is read or written (SaveCopyAs copies the opened file, SaveAs makes an empty one).
 Imports System.Runtime.InteropServices
 
 Namespace Microsoft.Office.Interop.Excel
@@ -94,7 +94,7 @@ Namespace Microsoft.Office.Interop.Excel
             Me.App = app
             Me.Name = name
             Me.Path = path
-            m_ActiveSheet = New Worksheet With {.Name = "Sheet1"}
+            m_ActiveSheet = New Worksheet With {.Name = "Sheet1", .Parent = Worksheets}
             Worksheets.Add(m_ActiveSheet)
             Window.RangeSelection = m_ActiveSheet.Range("A1")
         End Sub
@@ -125,6 +125,12 @@ Namespace Microsoft.Office.Interop.Excel
         End Sub
         Public Sub RemoveDocumentInformation(RemoveDocInfoType As XlRemoveDocInfoType)
         End Sub
+        ''' <summary>The workbook takes the new name; its file is an empty one of that name (no .xlsx is written).</summary>
+        Public Sub SaveAs(Filename As Object)
+            Dim f = IO.Path.GetFullPath(CStr(Filename))
+            If Not IO.File.Exists(f) Then IO.File.WriteAllBytes(f, {})
+            Name = IO.Path.GetFileName(f) : Path = IO.Path.GetDirectoryName(f) : Saved = True
+        End Sub
     End Class
 
     ''' <summary>Worksheets or chart sheets; Item returns Object as Excel's Sheets does.</summary>
@@ -137,7 +143,23 @@ Namespace Microsoft.Office.Interop.Excel
         Public Property ProtectContents As Boolean
         Public Property ProtectDrawingObjects As Boolean
         Public Property ProtectScenarios As Boolean
+        Friend Parent As Sheets
         Friend ReadOnly CellData As New Dictionary(Of Long, CellValue)
+        ''' <summary>A copy with the same cells, put before or after the given sheet (of any open workbook).</summary>
+        Public Sub Copy(Optional Before As Object = Nothing, Optional After As Object = Nothing)
+            Dim target = DirectCast(If(Before, After), Worksheet)
+            Dim c As New Worksheet With {.Name = Name, .Parent = target.Parent}
+            For Each kv In CellData
+                c.CellData(kv.Key) = New CellValue With {.Value = kv.Value.Value, .Formula = kv.Value.Formula, .NumberFormat = kv.Value.NumberFormat}
+            Next
+            While target.Parent.List.OfType(Of Worksheet).Any(Function(x) x.Name = c.Name)
+                c.Name &= " (2)"
+            End While
+            target.Parent.List.Insert(target.Parent.List.IndexOf(target) + If(Before Is Nothing, 1, 0), c)
+        End Sub
+        Public Sub Delete()
+            Parent.List.Remove(Me)
+        End Sub
         Friend Const MaxRows = 1048576, MaxColumns = 16384
         Friend Function Data(r As Integer, c As Integer) As CellValue
             Dim k = CLng(r) * 100000 + c

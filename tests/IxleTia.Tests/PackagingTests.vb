@@ -254,4 +254,17 @@ Public Class PackagingTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub 複数のExcelワークブックを結合して保存する()
+        LayOut(Date.UtcNow)
+        Dim book = Path.Combine(Folder, "pk27.xlsx"), merged = Path.Combine(Folder, "pk27結合.xlsx")
+        File.WriteAllText(book, "")
+        File.Delete(merged)
+        Using form As New frm_スタートメニュー(False)
+            Dim shown = Answering(Sub() Handler(form, "menu複数のExcelワークブックを結合_Click"), FileName(book), FileName(merged))
+            Assert.Equal({"Dalrorio|結合しました：" & vbCrLf & merged}, shown)
+        End Using
+        Assert.True(File.Exists(merged))
+    End Sub
+
 End Class
