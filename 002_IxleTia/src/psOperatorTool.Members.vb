@@ -44,14 +44,18 @@ Partial Public Class ps運用ツール
         Return 利用権
     End Function
 
-    ''' <summary>Records one use of the grant per administrator.</summary>
+    ''' <summary>Records one use of the grant per administrator, here and on the service (AddPS利用済).</summary>
     Private Sub PS利用済登録For管理者(ByVal 利用権 As psService.PS利用権, ByVal 管理者s As psService.管理者(), ByVal 新規継続区分 As String)
-        For Each admin In 管理者s
-            配列の末尾に値を追加(Of psService.PS利用済)(_PS利用済c, New psService.PS利用済 With {
+        PS利用済登録(利用権, 管理者s.Select(Function(admin) New psService.PS利用済 With {
                 .PS利用権ID = 利用権.PS利用権ID, .利用日 = Date.UtcNow, .利用済数 = 1, .利用者管理者ID = CStr(admin.管理者ID),
-                .利用者管理者区分 = "管理者", .新規継続区分 = 新規継続区分, .管理者名 = admin.管理者名})
-        Next
-        利用権.利用済数計 += 管理者s.Length
+                .利用者管理者区分 = "管理者", .新規継続区分 = 新規継続区分, .管理者名 = admin.管理者名}).ToArray)
+    End Sub
+
+    Private Sub PS利用済登録(ByVal 利用権 As psService.PS利用権, ByVal 利用済c As psService.PS利用済())
+        Dim sc As New ServiceClientRun
+        sc.RunSub1(Of psService.PS利用済())(AddressOf psApp.Service.AddPS利用済, 利用済c)
+        配列の末尾に値を追加(Of psService.PS利用済)(_PS利用済c, 利用済c)
+        利用権.利用済数計 += 利用済c.Length
     End Sub
 
     Private Sub lvPS利用権_バインド()

@@ -580,12 +580,9 @@ Partial Public Class ps運用ツール
     End Function
 
     Private Sub PS利用済登録For利用者(ByVal 利用権 As psService.PS利用権, ByVal 利用者s As psService.利用者(), ByVal 新規継続区分 As String)
-        For Each u In 利用者s
-            配列の末尾に値を追加(Of psService.PS利用済)(_PS利用済c, New psService.PS利用済 With {
+        PS利用済登録(利用権, 利用者s.Select(Function(u) New psService.PS利用済 With {
                 .PS利用権ID = 利用権.PS利用権ID, .利用日 = Date.UtcNow, .利用済数 = 1, .利用者管理者ID = CStr(u.利用者ID),
-                .利用者管理者区分 = "利用者", .新規継続区分 = 新規継続区分, .管理者名 = u.利用者名})
-        Next
-        利用権.利用済数計 += 利用者s.Length
+                .利用者管理者区分 = "利用者", .新規継続区分 = 新規継続区分, .管理者名 = u.利用者名}).ToArray)
     End Sub
 
     ''' <summary>Staff: the selected users' registration date.</summary>

@@ -11,6 +11,7 @@ Partial Public Class ps運用ツール
         ckスタッフ専用_CheckedChanged(Nothing, Nothing)
 
         データバインド()
+        lvPS利用権_バインド()
         lv管理者ItemSorter = New ListViewItemComparer(0, SortOrder.Ascending, ListViewItemComparer.ComparerMode.Integer)
         lv管理者a.ListViewItemSorter = lv管理者ItemSorter
         管理者名簿をバインド()
@@ -26,7 +27,7 @@ Partial Public Class ps運用ツール
         ヘッダー_バインド()
     End Sub
 
-    ''' <summary>The school's administrators, course links, courses, faculties and years (GetOperatorToolData).</summary>
+    ''' <summary>The school's administrators, course links, courses, faculties and years (GetOperatorToolData); its PS利用権 grants and their uses.</summary>
     Private Sub データバインド()
         Dim sc As New ServiceClientRun
         Dim data As psService.OperatorToolData
@@ -41,6 +42,11 @@ Partial Public Class ps運用ツール
         学部c = If(data.Departments, {})
         _年度c = If(data.Years, {})
         _利用者学部c = If(data.UserDepartments, {})
+        _PS利用権c = If(sc.RunFunc1(Of String, psService.PS利用権())(AddressOf psApp.Service.GetPS利用権BySchoolID, psApp.スクールID), {})
+        _PS利用済c = If(sc.RunFunc1(Of Integer(), psService.PS利用済())(AddressOf psApp.Service.GetPS利用済, _PS利用権c.Select(Function(x) x.PS利用権ID).ToArray), {})
+        For Each r In _PS利用権c
+            r.利用済数計 = _PS利用済c.Where(Function(x) Nullable.Equals(x.PS利用権ID, CType(r.PS利用権ID, Integer?))).Sum(Function(x) x.利用済数.GetValueOrDefault)
+        Next
         ServerTime = Date.UtcNow
     End Sub
 

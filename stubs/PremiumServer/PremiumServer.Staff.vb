@@ -306,6 +306,11 @@ Partial Public Class PremiumService
         Login(NID, NPWD)
         Return Load(Of PS利用済)().Where(Function(x) x.PS利用権ID.HasValue AndAlso PS利用権ID.Contains(x.PS利用権ID.Value)).ToArray
     End Function
+
+    Public Sub AddPS利用済(NID As String, NPWD As String, PS利用済c() As PS利用済) Implements IServiceCalled.AddPS利用済
+        Login(NID, NPWD)
+        Add(PS利用済c, Function(x) x.PS利用済ID, Sub(x, n) x.PS利用済ID = n)
+    End Sub
 #End Region
 
 #Region "学習時間・大学生協スタッフ・アンケート"
@@ -485,6 +490,10 @@ Partial Public Class PremiumService
     End Function
     Public Function GetPS利用済Async(NID As String, NPWD As String, PS利用権ID() As Integer) As Task(Of PS利用済()) Implements IServiceCalled.GetPS利用済Async
         Return Task.FromResult(GetPS利用済(NID, NPWD, PS利用権ID))
+    End Function
+    Public Function AddPS利用済Async(NID As String, NPWD As String, PS利用済c() As PS利用済) As Task Implements IServiceCalled.AddPS利用済Async
+        AddPS利用済(NID, NPWD, PS利用済c)
+        Return Task.FromResult(0)
     End Function
 End Class
 ' </Task forms>

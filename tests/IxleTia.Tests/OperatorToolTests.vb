@@ -125,6 +125,24 @@ Public Class OperatorToolTests
         End Using
     End Sub
 
+    ''' <summary>With 利用期限有効 each registration uses the school's PS利用権 (issued in the staff tool); the use is kept on the service.</summary>
+    <Fact>
+    Public Sub 利用期限有効のスクールはPS利用権を使って登録する()
+        Dim s = School(Sub(x) x.利用期限有効 = True)
+        Dim 利用権 = sc.RunFunc1(Of PS利用権, PS利用権)(AddressOf psApp.Service.AddPS利用権, New PS利用権 With {
+            .スクールID = s.スクールID, .利用権数 = 1, .利用月数 = 6, .発行日 = Date.UtcNow, .有効期限 = Today.AddDays(30)})
+        Using f = Tool()
+            Assert.Contains("PS利用権が足りません（必要数：2）", Dialogs(Sub() Assert.False(Upload(f, {"u1", "一郎"}, {"u2", "二郎"}))))
+            Dialogs(Sub() Assert.True(Upload(f, {"u1", "一郎"})))
+        End Using
+        Assert.Equal(6, Users(s).Single.利用月数.Value)
+        Dim 利用済 = sc.RunFunc1(Of Integer(), PS利用済())(AddressOf psApp.Service.GetPS利用済, {利用権.PS利用権ID})
+        Assert.Equal({"利用者"}, 利用済.Select(Function(x) x.利用者管理者区分))
+        Using f = Tool() ' the grant is used up for the next opening too
+            Assert.Contains("PS利用権が足りません（必要数：1）", Dialogs(Sub() Assert.False(Upload(f, {"u2", "二郎"}))))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub 今年度の利用者登録可能数を超える登録は断られる()
         School(Sub(x) x.年度開始日 = New Date(2000, 4, 1))

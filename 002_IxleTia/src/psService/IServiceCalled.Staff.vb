@@ -94,6 +94,8 @@ Namespace psService
         <OperationContract> Function DeletePS利用権Async(NID As String, NPWD As String, PS利用権ID() As Integer) As Task
         <OperationContract> Function GetPS利用済(NID As String, NPWD As String, PS利用権ID() As Integer) As PS利用済()
         <OperationContract> Function GetPS利用済Async(NID As String, NPWD As String, PS利用権ID() As Integer) As Task(Of PS利用済())
+        <OperationContract> Sub AddPS利用済(NID As String, NPWD As String, PS利用済c() As PS利用済)
+        <OperationContract> Function AddPS利用済Async(NID As String, NPWD As String, PS利用済c() As PS利用済) As Task
     End Interface
 
 End Namespace

@@ -75,6 +75,14 @@ Namespace psService
             Return MyBase.Channel.GetPS利用済Async(NID, NPWD, PS利用権ID)
         End Function
 
+        Public Sub AddPS利用済(ByVal NID As String, ByVal NPWD As String, ByVal PS利用済c() As PS利用済) Implements IxleTia.psService.IService.AddPS利用済
+            MyBase.Channel.AddPS利用済(NID, NPWD, PS利用済c)
+        End Sub
+
+        Public Function AddPS利用済Async(ByVal NID As String, ByVal NPWD As String, ByVal PS利用済c() As PS利用済) As Task Implements IxleTia.psService.IService.AddPS利用済Async
+            Return MyBase.Channel.AddPS利用済Async(NID, NPWD, PS利用済c)
+        End Function
+
     End Class
 
 End Namespace
