@@ -311,6 +311,12 @@ Partial Public Class PremiumService
         Login(NID, NPWD)
         Add(PS利用済c, Function(x) x.PS利用済ID, Sub(x, n) x.PS利用済ID = n)
     End Sub
+
+    ''' <summary>The manuals: マニュアル.xml in the data folder (区分, 共通 or the schools, the file on the manual container).</summary>
+    Public Function Getマニュアル(NID As String, NPWD As String) As マニュアル() Implements IServiceCalled.Getマニュアル
+        Login(NID, NPWD)
+        Return Load(Of マニュアル)().ToArray
+    End Function
 #End Region
 
 #Region "学習時間・大学生協スタッフ・アンケート"
@@ -494,6 +500,9 @@ Partial Public Class PremiumService
     Public Function AddPS利用済Async(NID As String, NPWD As String, PS利用済c() As PS利用済) As Task Implements IServiceCalled.AddPS利用済Async
         AddPS利用済(NID, NPWD, PS利用済c)
         Return Task.FromResult(0)
+    End Function
+    Public Function GetマニュアルAsync(NID As String, NPWD As String) As Task(Of マニュアル()) Implements IServiceCalled.GetマニュアルAsync
+        Return Task.FromResult(Getマニュアル(NID, NPWD))
     End Function
 End Class
 ' </Task forms>

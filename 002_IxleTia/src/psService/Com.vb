@@ -126,10 +126,11 @@ Public Class マニュアルManager
     End Property
 
     Public Shared Function マニュアルクライドパス取得(マニュアル区分 As String) As String
+        If マニュアルc Is Nothing Then マニュアルc = If(New ServiceClientRun().RunFunc(Of マニュアル())(AddressOf psApp.Service.Getマニュアル), {})
 
         If psApp.ログイン区分 = ログイン区分.未ログイン Then
-            ' Requires マニュアルc to be loaded and to hold a 共通 entry for the requested 区分; with no
-            ' match, FirstOrDefault yields Nothing and reading its path throws.
+            ' Requires a 共通 entry for the requested 区分; with no match, FirstOrDefault yields Nothing
+            ' and reading its path throws.
             Return マニュアルc.Where(Function(x) x.マニュアル区分 = マニュアル区分 AndAlso x.マニュアルスクール区分 = "共通").FirstOrDefault.マニュアルクラウドパス
         Else
             Dim schoolId = psApp.スクール.スクールID

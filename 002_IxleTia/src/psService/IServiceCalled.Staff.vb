@@ -96,6 +96,8 @@ Namespace psService
         <OperationContract> Function GetPS利用済Async(NID As String, NPWD As String, PS利用権ID() As Integer) As Task(Of PS利用済())
         <OperationContract> Sub AddPS利用済(NID As String, NPWD As String, PS利用済c() As PS利用済)
         <OperationContract> Function AddPS利用済Async(NID As String, NPWD As String, PS利用済c() As PS利用済) As Task
+        <OperationContract> Function Getマニュアル(NID As String, NPWD As String) As マニュアル()
+        <OperationContract> Function GetマニュアルAsync(NID As String, NPWD As String) As Task(Of マニュアル())
     End Interface
 
 End Namespace

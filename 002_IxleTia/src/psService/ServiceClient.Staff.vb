@@ -83,6 +83,14 @@ Namespace psService
             Return MyBase.Channel.AddPS利用済Async(NID, NPWD, PS利用済c)
         End Function
 
+        Public Function Getマニュアル(ByVal NID As String, ByVal NPWD As String) As マニュアル() Implements IxleTia.psService.IService.Getマニュアル
+            Return MyBase.Channel.Getマニュアル(NID, NPWD)
+        End Function
+
+        Public Function GetマニュアルAsync(ByVal NID As String, ByVal NPWD As String) As Task(Of マニュアル()) Implements IxleTia.psService.IService.GetマニュアルAsync
+            Return MyBase.Channel.GetマニュアルAsync(NID, NPWD)
+        End Function
+
     End Class
 
 End Namespace
