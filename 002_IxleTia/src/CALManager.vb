@@ -19,7 +19,7 @@ Public Class CALManager
         Get
             If m_CATログc Is Nothing Then
                 Dim m = Dalrorio.科目.科目マスター, utid = Dalrorio.利用者識別子
-                Dim logs = サーバーから取得(Function(sr) sr.RunFunc2(Of String, String, psService.CATログ())(AddressOf psApp.Service.GetCATログ_All_中断した試験を含む, m.参照元のCAT, m.CAL_Office区分, "CATログ"))
+                Dim logs = ServiceClientRun.再試行(Function(sr) sr.RunFunc2(Of String, String, psService.CATログ())(AddressOf psApp.Service.GetCATログ_All_中断した試験を含む, m.参照元のCAT, m.CAL_Office区分, "CATログ"))
                 m_CATログc = logs.Where(Function(x) x.Is利用者識別子(utid) AndAlso x.試験終了区分 <> "中断" AndAlso Not If(x.削除, False)).ToArray
             End If
             Return m_CATログc
@@ -32,7 +32,7 @@ Public Class CALManager
     ''' <summary>今回利用者にとって有効なCALログ（初めて読むときにダウンロードする）</summary>
     Public Property CALログc As psService.CALログ()
         Get
-            If m_CALログc Is Nothing Then m_CALログc = サーバーから取得(Function(sr) sr.RunFunc2(Of String, psService.利用者識別子, psService.CALログ())(AddressOf psApp.Service.GetCALログBy利用者識別子, Dalrorio.科目.科目ID, Dalrorio.利用者識別子, "CALログ"))
+            If m_CALログc Is Nothing Then m_CALログc = ServiceClientRun.再試行(Function(sr) sr.RunFunc2(Of String, psService.利用者識別子, psService.CALログ())(AddressOf psApp.Service.GetCALログBy利用者識別子, Dalrorio.科目.科目ID, Dalrorio.利用者識別子, "CALログ"))
             Return m_CALログc
         End Get
         Set(value As psService.CALログ())
@@ -41,15 +41,6 @@ Public Class CALManager
     End Property
     Private m_CALログc As psService.CALログ()
 
-    Private Shared Function サーバーから取得(Of T)(ByVal 取得 As Func(Of ServiceClientRun, T)) As T
-        Dim sr As New ServiceClientRun
-        Do
-            Try
-                Return 取得(sr)
-            Catch ex As ServiceClientRunException
-            End Try
-        Loop
-    End Function
     ''' <summary>現在のアンケート</summary>
     Public Property アンケート As psService.アンケート
 

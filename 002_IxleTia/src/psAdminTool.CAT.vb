@@ -6,7 +6,7 @@ Partial Public Class ps管理ツール
 
     ''' <summary>The courses' CAT logs, fetched when a CAT tool needs them.</summary>
     Private Function CATログc() As psService.CATログ()
-        Return CurrentCourseIDc_Multiple.SelectMany(Function(id) 取得(Function(sc) sc.RunFunc2(Of Integer, String(), psService.CATログ())(AddressOf psApp.Service.GetCATログByコースID_科目ID, id, {CAT科目ID}, "CATログを取得しています"))).ToArray
+        Return CurrentCourseIDc_Multiple.SelectMany(Function(id) ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Integer, String(), psService.CATログ())(AddressOf psApp.Service.GetCATログByコースID_科目ID, id, {CAT科目ID}, "CATログを取得しています"))).ToArray
     End Function
 
     Private Function CATログの利用者(ByVal log As psService.CATログ) As String
@@ -83,7 +83,7 @@ Partial Public Class ps管理ツール
 
     Private Function CATアンケート(ByVal logs As psService.CATログ()) As psService.アンケート()
         Dim ids = logs.Select(Function(x) psService.利用者識別子.Get利用者識別子FromCATログ(x)).ToArray
-        Return 取得(Function(sc) sc.RunFunc1(Of psService.利用者識別子(), psService.アンケート())(AddressOf psApp.Service.GetRangeアンケートForCATログ分析2, ids, "アンケートを取得しています"))
+        Return ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of psService.利用者識別子(), psService.アンケート())(AddressOf psApp.Service.GetRangeアンケートForCATログ分析2, ids, "アンケートを取得しています"))
     End Function
 
     Private Sub menuCATツール_学習記録_Click(sender As Object, e As EventArgs) Handles menuCATツール_学習記録.Click
@@ -118,7 +118,7 @@ Partial Public Class ps管理ツール
             ids = dlg.lv選択.SelectedItems.Cast(Of ListViewItem).Select(Function(x) CInt(x.Text)).ToArray
         End Using
         If MsgBox(ids.Length & "件のCATログを削除します。よろしいですか？", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
-        実行(Sub(sc) sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteRangeCATログ, ids, "CATログを削除しています"))
+        ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteRangeCATログ, ids, "CATログを削除しています"))
     End Sub
 
     ''' <summary>Each user's best deviation score in the Office chosen at the bottom (gpOffice区分).</summary>

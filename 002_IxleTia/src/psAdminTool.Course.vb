@@ -63,7 +63,7 @@ Partial Public Class ps管理ツール
     End Sub
 
     Private Shared Sub コースを更新する(ByVal c As psService.コース, ByVal msg As String)
-        実行(Sub(sc) sc.RunSub1(Of psService.コース)(AddressOf psApp.Service.UpdateCourse, c, msg))
+        ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of psService.コース)(AddressOf psApp.Service.UpdateCourse, c, msg))
     End Sub
 
     Private Sub btnコース科目すべて選択_Click(sender As Object, e As EventArgs) Handles btnコース科目すべて選択.Click

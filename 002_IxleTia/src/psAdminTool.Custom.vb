@@ -71,7 +71,7 @@ Partial Public Class ps管理ツール
     End Sub
 
     Private Sub カスタム科目を追加(ByVal k As psService.カスタム科目)
-        k = 取得(Function(sc) sc.RunFunc1(Of psService.カスタム科目, psService.カスタム科目)(AddressOf psApp.Service.AddCustomSubject, k, "カスタム科目を登録しています"))
+        k = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of psService.カスタム科目, psService.カスタム科目)(AddressOf psApp.Service.AddCustomSubject, k, "カスタム科目を登録しています"))
         psApp.カスタム科目c = If(psApp.カスタム科目c, {}).Concat({k}).ToArray
         カスタム科目バインド(k.科目ID)
     End Sub
@@ -88,7 +88,7 @@ Partial Public Class ps管理ツール
         k.試験 = ck試験.Checked
         k.試験時間_分 = If(ck試験.Checked, CInt(txt試験時間_分.Text), 0)
         k.カスタム問題c = m_カスタム問題.ToArray
-        実行(Sub(sc) sc.RunSub1(Of psService.カスタム科目)(AddressOf psApp.Service.UpdateCustomSubject, k, "カスタム科目を更新しています"))
+        ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of psService.カスタム科目)(AddressOf psApp.Service.UpdateCustomSubject, k, "カスタム科目を更新しています"))
         Dim コースc = If(psApp.コースc, {})
         For i = 0 To コースc.Length - 1
             Dim c = コースc(i), 公開 = ckl公開するコース.GetItemChecked(i)
@@ -106,7 +106,7 @@ Partial Public Class ps管理ツール
         Dim k = 選択カスタム科目
         If k Is Nothing Then MsgBox("カスタム科目を選択してください") : Exit Sub
         If MsgBox("「" & k.科目名 & "」を削除します。よろしいですか？", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
-        実行(Sub(sc) sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteCustomSubjects, {CInt(k.科目ID)}, "カスタム科目を削除しています"))
+        ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteCustomSubjects, {CInt(k.科目ID)}, "カスタム科目を削除しています"))
         psApp.カスタム科目c = psApp.カスタム科目c.Where(Function(x) x IsNot k).ToArray
         カスタム科目バインド()
     End Sub

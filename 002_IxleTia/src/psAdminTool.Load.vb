@@ -43,20 +43,20 @@ Partial Public Class ps管理ツール
     ''' <summary>The courses (fresh from the school), their users and the learning data of those users.</summary>
     Private Sub データ取得()
         Dim ids = CurrentCourseIDc_Multiple
-        psApp.コースc = 取得(Function(sc) sc.RunFunc1(Of String, psService.コース())(AddressOf psApp.Service.GetCoursesBySchoolID, psApp.スクールID, "コースを取得しています"))
-        ps運用ツール.学部c = 取得(Function(sc) sc.RunFunc1(Of String, psService.学部())(AddressOf psApp.Service.GetDepartments, psApp.スクールID, "学部を取得しています"))
-        psApp.カスタム科目c = 取得(Function(sc) sc.RunFunc1(Of String, psService.カスタム科目())(AddressOf psApp.Service.GetCustomSubjectsBySchoolID, psApp.スクールID, "カスタム科目を取得しています"))
-        コース利用者c = ids.SelectMany(Function(id) 取得(Function(sc) sc.RunFunc1(Of Integer, psService.利用者())(AddressOf psApp.Service.GetUsersByCourseID, id, "利用者を取得しています"))).ToArray
-        学習科目ログc = ids.SelectMany(Function(id) 取得(Function(sc) sc.RunFunc1(Of Integer, psService.学習科目ログ())(AddressOf psApp.Service.Get学習科目ログByコースID, id, "学習ログを取得しています"))).ToArray
+        psApp.コースc = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of String, psService.コース())(AddressOf psApp.Service.GetCoursesBySchoolID, psApp.スクールID, "コースを取得しています"))
+        ps運用ツール.学部c = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of String, psService.学部())(AddressOf psApp.Service.GetDepartments, psApp.スクールID, "学部を取得しています"))
+        psApp.カスタム科目c = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of String, psService.カスタム科目())(AddressOf psApp.Service.GetCustomSubjectsBySchoolID, psApp.スクールID, "カスタム科目を取得しています"))
+        コース利用者c = ids.SelectMany(Function(id) ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer, psService.利用者())(AddressOf psApp.Service.GetUsersByCourseID, id, "利用者を取得しています"))).ToArray
+        学習科目ログc = ids.SelectMany(Function(id) ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer, psService.学習科目ログ())(AddressOf psApp.Service.Get学習科目ログByコースID, id, "学習ログを取得しています"))).ToArray
         Dim 科目ID As String() = Nothing
-        Dim ポイント = ids.SelectMany(Function(id) 取得(Function(sc) sc.RunFunc2(Of Integer, String(), psService.ポイントサマリー())(AddressOf psApp.Service.GetRangeポイントサマリーByコースID, id, 科目ID, "ポイントを取得しています"))).ToArray
+        Dim ポイント = ids.SelectMany(Function(id) ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Integer, String(), psService.ポイントサマリー())(AddressOf psApp.Service.GetRangeポイントサマリーByコースID, id, 科目ID, "ポイントを取得しています"))).ToArray
         ポイントサマリー科目c = ポイント.GroupBy(Function(x) x.科目ID).ToDictionary(Function(g) g.Key, Function(g) g.ToArray)
-        クリアc = ids.SelectMany(Function(id) 取得(Function(sc) sc.RunFunc2(Of Integer, String(), psService.クリア())(AddressOf psApp.Service.GetクリアByコースID, id, 科目ID, "クリアを取得しています"))).ToArray
-        学習計画c = ids.SelectMany(Function(id) 取得(Function(sc) sc.RunFunc1(Of Integer, psService.学習計画())(AddressOf psApp.Service.Get学習計画ByコースID, id, "学習計画を取得しています"))).ToArray
+        クリアc = ids.SelectMany(Function(id) ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Integer, String(), psService.クリア())(AddressOf psApp.Service.GetクリアByコースID, id, 科目ID, "クリアを取得しています"))).ToArray
+        学習計画c = ids.SelectMany(Function(id) ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer, psService.学習計画())(AddressOf psApp.Service.Get学習計画ByコースID, id, "学習計画を取得しています"))).ToArray
         Dim 計画ID = 学習計画c.Select(Function(x) x.学習計画ID).ToArray
-        学習計画タスクc = 取得(Function(sc) sc.RunFunc1(Of Integer(), psService.学習計画タスク())(AddressOf psApp.Service.GetRange学習計画タスク, 計画ID, "学習計画タスクを取得しています"))
-        スケジュールc = ids.SelectMany(Function(id) 取得(Function(sc) sc.RunFunc1(Of Integer, psService.スケジュール())(AddressOf psApp.Service.Getスケジュール, id, "スケジュールを取得しています"))).ToArray
-        試験ログc = ids.SelectMany(Function(id) 取得(Function(sc) sc.RunFunc1(Of Integer, psService.試験ログ())(AddressOf psApp.Service.Get試験ログByコースID, id, "試験ログを取得しています"))).ToArray
+        学習計画タスクc = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer(), psService.学習計画タスク())(AddressOf psApp.Service.GetRange学習計画タスク, 計画ID, "学習計画タスクを取得しています"))
+        スケジュールc = ids.SelectMany(Function(id) ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer, psService.スケジュール())(AddressOf psApp.Service.Getスケジュール, id, "スケジュールを取得しています"))).ToArray
+        試験ログc = ids.SelectMany(Function(id) ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer, psService.試験ログ())(AddressOf psApp.Service.Get試験ログByコースID, id, "試験ログを取得しています"))).ToArray
     End Sub
 
     ''' <summary>Pending mail-support changes are offered for saving before the tool closes.</summary>
@@ -92,23 +92,6 @@ Partial Public Class ps管理ツール
     End Sub
 
 #Region "共通"
-    ''' <summary>Runs a service call again while ServiceClientRun asks for a retry (as the code's other callers do).</summary>
-    Private Shared Function 取得(Of T)(ByVal 処理 As Func(Of ServiceClientRun, T)) As T
-        Dim sc As New ServiceClientRun
-        Do
-            Try
-                Return 処理(sc)
-            Catch ex As ServiceClientRunException
-            End Try
-        Loop
-    End Function
-
-    Private Shared Sub 実行(ByVal 処理 As Action(Of ServiceClientRun))
-        取得(Function(sc)
-               処理(sc)
-               Return True
-           End Function)
-    End Sub
 
     ''' <summary>
     ''' Columns of a list and its sorter: "名前" sorts as text, "名前#" as a number, "名前@" as a date;

@@ -115,7 +115,7 @@ Partial Public Class ps管理ツール
         If k Is Nothing Then MsgBox("学習計画を選択してください") : Exit Sub
         k.提出済 = 提出済
         k.提出日 = If(提出済, Now, CType(Nothing, Date?))
-        実行(Sub(sc) sc.RunSub1(Of psService.学習計画)(AddressOf psApp.Service.Update学習計画, k, "学習計画を更新しています"))
+        ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of psService.学習計画)(AddressOf psApp.Service.Update学習計画, k, "学習計画を更新しています"))
         学習計画バインド()
     End Sub
 
@@ -123,7 +123,7 @@ Partial Public Class ps管理ツール
         Dim k = 選択学習計画
         If k Is Nothing Then MsgBox("学習計画を選択してください") : Exit Sub
         If MsgBox("学習計画を削除します。よろしいですか？", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
-        実行(Sub(sc) sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteRange学習計画, {k.学習計画ID}, "学習計画を削除しています"))
+        ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteRange学習計画, {k.学習計画ID}, "学習計画を削除しています"))
         学習計画c = 学習計画c.Where(Function(x) x.学習計画ID <> k.学習計画ID).ToArray
         学習計画タスクc = 学習計画タスクc.Where(Function(x) x.学習計画ID.GetValueOrDefault <> k.学習計画ID).ToArray
         学習計画バインド()
@@ -201,12 +201,12 @@ Partial Public Class ps管理ツール
             If s Is Nothing Then
                 s = New psService.スケジュール With {.コースID = CurrentCourseID, .スケジュール日 = SelectedDay.Date, .スケジュール内容 = dlg.txtスケジュール.Text}
                 Dim 追加 = s
-                s = 取得(Function(sc) sc.RunFunc1(Of psService.スケジュール, psService.スケジュール)(AddressOf psApp.Service.Addスケジュール, 追加, "スケジュールを登録しています"))
+                s = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of psService.スケジュール, psService.スケジュール)(AddressOf psApp.Service.Addスケジュール, 追加, "スケジュールを登録しています"))
                 スケジュールc = スケジュールc.Concat({s}).ToArray
             Else
                 s.スケジュール内容 = dlg.txtスケジュール.Text
                 Dim 変更 = s
-                実行(Sub(sc) sc.RunSub1(Of psService.スケジュール)(AddressOf psApp.Service.Updateスケジュール, 変更, "スケジュールを更新しています"))
+                ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of psService.スケジュール)(AddressOf psApp.Service.Updateスケジュール, 変更, "スケジュールを更新しています"))
             End If
         End Using
         カレンダー描画()
@@ -217,7 +217,7 @@ Partial Public Class ps管理ツール
         If s.Length = 0 Then MsgBox("この日のスケジュールはありません") : Exit Sub
         If MsgBox(SelectedDay.ToString("yyyy/MM/dd") & "のスケジュールを削除します。よろしいですか？", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
         Dim ids = s.Select(Function(x) x.スケジュールID).ToArray
-        実行(Sub(sc) sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteRangeスケジュール, ids, "スケジュールを削除しています"))
+        ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteRangeスケジュール, ids, "スケジュールを削除しています"))
         スケジュールc = スケジュールc.Where(Function(x) Not ids.Contains(x.スケジュールID)).ToArray
         カレンダー描画()
     End Sub

@@ -65,7 +65,7 @@ Partial Public Class ps管理ツール
         u.学部名 = dlg.cmb学部.Text
         Dim コースID = CType(dlg.cmb利用者コース.SelectedValue, Integer?)
         u.コースID = If(コースID = -1, Nothing, コースID)
-        Dim 追加 = 取得(Function(sc) sc.RunFunc1(Of psService.利用者(), psService.利用者())(AddressOf psApp.Service.AddUsersReturn, {u}, "利用者を登録しています"))
+        Dim 追加 = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of psService.利用者(), psService.利用者())(AddressOf psApp.Service.AddUsersReturn, {u}, "利用者を登録しています"))
         If u.コースID.HasValue AndAlso CurrentCourseIDc_Multiple.Contains(u.コースID.Value) Then コース利用者c = コース利用者c.Concat(追加).ToArray
         利用者一覧の更新()
     End Sub
@@ -74,7 +74,7 @@ Partial Public Class ps管理ツール
         Dim ids = 選択利用者ID
         If ids.Length = 0 Then MsgBox("利用者を選択してください") : Exit Sub
         If MsgBox(ids.Length & "人の利用者を削除します。よろしいですか？", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
-        実行(Sub(sc) sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteUsers, ids, "利用者を削除しています"))
+        ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteUsers, ids, "利用者を削除しています"))
         コース利用者c = コース利用者c.Where(Function(x) Not ids.Contains(x.利用者ID)).ToArray
         利用者一覧の更新()
     End Sub
@@ -114,7 +114,7 @@ Partial Public Class ps管理ツール
         If c Is Nothing Then Exit Sub
         For Each u In c
             For Each 科目ID In コース科目c
-                実行(Sub(sc) sc.RunSub2(Of Integer, String)(AddressOf psApp.Service.Delete習熟度, u.利用者ID, 科目ID, "習熟度をリセットしています"))
+                ServiceClientRun.再試行(Sub(sc) sc.RunSub2(Of Integer, String)(AddressOf psApp.Service.Delete習熟度, u.利用者ID, 科目ID, "習熟度をリセットしています"))
             Next
         Next
         MsgBox("習熟度をリセットしました")
@@ -126,12 +126,12 @@ Partial Public Class ps管理ツール
         If c Is Nothing Then Exit Sub
         Dim ids = c.Select(Function(x) x.利用者ID).ToArray
         Dim 科目 = コース科目c
-        実行(Sub(sc) sc.RunSub1(Of Integer())(AddressOf psApp.Service.Delete学習科目ログ, ids, "学習ログを削除しています"))
+        ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of Integer())(AddressOf psApp.Service.Delete学習科目ログ, ids, "学習ログを削除しています"))
         For Each id In ids
-            実行(Sub(sc) sc.RunSub2(Of Integer, String())(AddressOf psApp.Service.Deleteクリア, id, 科目, "クリアを削除しています"))
-            実行(Sub(sc) sc.RunSub2(Of Integer, String())(AddressOf psApp.Service.Deleteボーナス, id, 科目, "ボーナスを削除しています"))
+            ServiceClientRun.再試行(Sub(sc) sc.RunSub2(Of Integer, String())(AddressOf psApp.Service.Deleteクリア, id, 科目, "クリアを削除しています"))
+            ServiceClientRun.再試行(Sub(sc) sc.RunSub2(Of Integer, String())(AddressOf psApp.Service.Deleteボーナス, id, 科目, "ボーナスを削除しています"))
             For Each 科目ID In 科目
-                実行(Sub(sc) sc.RunSub2(Of Integer, String)(AddressOf psApp.Service.Delete習熟度, id, 科目ID, "習熟度を削除しています"))
+                ServiceClientRun.再試行(Sub(sc) sc.RunSub2(Of Integer, String)(AddressOf psApp.Service.Delete習熟度, id, 科目ID, "習熟度を削除しています"))
             Next
         Next
         学習科目ログc = 学習科目ログc.Where(Function(x) Not ids.Contains(x.利用者ID.GetValueOrDefault)).ToArray
@@ -150,8 +150,8 @@ Partial Public Class ps管理ツール
         Dim 科目ID = 科目を選ぶ("習熟度をクリアに移行する科目を選択してください")
         If 科目ID Is Nothing Then Exit Sub
         For Each id In 選択利用者ID
-            Dim クリア = 取得(Function(sc) sc.RunFunc2(Of Integer, String, psService.クリア)(AddressOf psApp.Service.Addクリア, id, 科目ID, "クリアを登録しています"))
-            実行(Sub(sc) sc.RunSub2(Of Integer, String)(AddressOf psApp.Service.Delete習熟度, id, 科目ID, "習熟度をリセットしています"))
+            Dim クリア = ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Integer, String, psService.クリア)(AddressOf psApp.Service.Addクリア, id, 科目ID, "クリアを登録しています"))
+            ServiceClientRun.再試行(Sub(sc) sc.RunSub2(Of Integer, String)(AddressOf psApp.Service.Delete習熟度, id, 科目ID, "習熟度をリセットしています"))
             クリアc = クリアc.Concat({クリア}).ToArray
         Next
         MsgBox("習熟度をクリアに移行しました")

@@ -34,42 +34,30 @@ Partial Public Class psApp
         End Get
     End Property
 
-    Private Shared Sub 送信(ByVal 処理 As Action(Of ServiceClientRun))
-        Dim srv As New ServiceClientRun
-        While True
-            Try
-                処理(srv)
-            Catch er As ServiceClientRunException
-                Continue While
-            End Try
-            Exit While
-        End While
-    End Sub
-
     Public Shared Sub Set習熟度(ByVal 科目ID As String, ByVal 問題ID As Integer, ByVal 習熟度 As String)
         If Not 習熟度を送信する Then Exit Sub
         Dim k As New psService.習熟度 With {.利用者ID = 利用者.利用者ID, .科目ID = 科目ID, .問題ID = 問題ID, .習熟度レベル = 習熟度}
-        送信(Sub(srv) srv.RunSub1(Of psService.習熟度)(AddressOf Service.Set習熟度, k, ""))
+        ServiceClientRun.再試行(Sub(srv) srv.RunSub1(Of psService.習熟度)(AddressOf Service.Set習熟度, k, ""))
     End Sub
 
     Public Shared Sub SetRange習熟度(ByVal 科目ID As String, ByVal 習熟度 As Dictionary(Of Integer, String))
         If Not 習熟度を送信する Then Exit Sub
         Dim c = 習熟度.Select(Function(x) New psService.習熟度 With {.利用者ID = 利用者.利用者ID, .科目ID = 科目ID, .問題ID = x.Key, .習熟度レベル = x.Value}).ToArray
-        送信(Sub(srv) srv.RunSub1(Of psService.習熟度())(AddressOf Service.SetRange習熟度, c, ""))
+        ServiceClientRun.再試行(Sub(srv) srv.RunSub1(Of psService.習熟度())(AddressOf Service.SetRange習熟度, c, ""))
     End Sub
 
     Public Shared Sub Delete習熟度(ByVal 科目ID As String)
         If Not 習熟度を送信する Then Exit Sub
-        送信(Sub(srv) srv.RunSub2(Of Integer, String)(AddressOf Service.Delete習熟度, 利用者.利用者ID, 科目ID, ""))
+        ServiceClientRun.再試行(Sub(srv) srv.RunSub2(Of Integer, String)(AddressOf Service.Delete習熟度, 利用者.利用者ID, 科目ID, ""))
     End Sub
 
     ''' <summary>Records a clear of the subject (and its bonus points, when given) for the logged-in user.</summary>
     Public Shared Sub クリア(ByVal 科目ID As String, ByVal ボーナスポイント As Integer?)
         If Not 習熟度を送信する Then Exit Sub
-        送信(Sub(srv) srv.RunFunc2(Of Integer, String, psService.クリア)(AddressOf Service.Addクリア, 利用者.利用者ID, 科目ID, ""))
+        ServiceClientRun.再試行(Sub(srv) srv.RunFunc2(Of Integer, String, psService.クリア)(AddressOf Service.Addクリア, 利用者.利用者ID, 科目ID, ""))
         If ボーナスポイント IsNot Nothing Then
             Dim b As New psService.ボーナス With {.利用者ID = 利用者.利用者ID, .科目ID = 科目ID, .ボーナスポイント = ボーナスポイント, .ボーナス日 = Now}
-            送信(Sub(srv) srv.RunFunc1(Of psService.ボーナス, psService.ボーナス)(AddressOf Service.Addボーナス, b, ""))
+            ServiceClientRun.再試行(Sub(srv) srv.RunFunc1(Of psService.ボーナス, psService.ボーナス)(AddressOf Service.Addボーナス, b, ""))
         End If
     End Sub
 #End Region

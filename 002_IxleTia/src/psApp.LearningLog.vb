@@ -12,7 +12,7 @@ Partial Public Class psApp
         Dim log As New psService.学習科目ログ With {.利用者ID = 利用者.利用者ID, .科目ID = 科目.科目ID,
             .学習開始時刻 = Date.UtcNow.AddSeconds(-学習時間_秒), .学習時間_秒 = 学習時間_秒,
             .問題数 = 科目.問題ALLc.Count, .習熟度A = k.習熟度A, .習熟度B = k.習熟度B, .クリア = 科目.クリア}
-        送信(Sub(srv) srv.RunFunc1(Of psService.学習科目ログ, psService.学習科目ログ)(AddressOf Service.Set学習科目ログ2Return, log, ""))
+        ServiceClientRun.再試行(Sub(srv) srv.RunFunc1(Of psService.学習科目ログ, psService.学習科目ログ)(AddressOf Service.Set学習科目ログ2Return, log, ""))
         ポイントサマリー_アップロード(科目.科目ID)
     End Sub
 

@@ -52,8 +52,7 @@ Partial Public Class ps運用ツール
     End Sub
 
     Private Sub PS利用済登録(ByVal 利用権 As psService.PS利用権, ByVal 利用済c As psService.PS利用済())
-        Dim sc As New ServiceClientRun
-        sc.RunSub1(Of psService.PS利用済())(AddressOf psApp.Service.AddPS利用済, 利用済c)
+        ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of psService.PS利用済())(AddressOf psApp.Service.AddPS利用済, 利用済c))
         配列の末尾に値を追加(Of psService.PS利用済)(_PS利用済c, 利用済c)
         利用権.利用済数計 += 利用済c.Length
     End Sub

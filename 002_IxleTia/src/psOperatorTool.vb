@@ -42,8 +42,8 @@ Partial Public Class ps運用ツール
         学部c = If(data.Departments, {})
         _年度c = If(data.Years, {})
         _利用者学部c = If(data.UserDepartments, {})
-        _PS利用権c = If(sc.RunFunc1(Of String, psService.PS利用権())(AddressOf psApp.Service.GetPS利用権BySchoolID, psApp.スクールID), {})
-        _PS利用済c = If(sc.RunFunc1(Of Integer(), psService.PS利用済())(AddressOf psApp.Service.GetPS利用済, _PS利用権c.Select(Function(x) x.PS利用権ID).ToArray), {})
+        _PS利用権c = If(ServiceClientRun.再試行(Function(s) s.RunFunc1(Of String, psService.PS利用権())(AddressOf psApp.Service.GetPS利用権BySchoolID, psApp.スクールID)), {})
+        _PS利用済c = If(ServiceClientRun.再試行(Function(s) s.RunFunc1(Of Integer(), psService.PS利用済())(AddressOf psApp.Service.GetPS利用済, _PS利用権c.Select(Function(x) x.PS利用権ID).ToArray)), {})
         For Each r In _PS利用権c
             r.利用済数計 = _PS利用済c.Where(Function(x) Nullable.Equals(x.PS利用権ID, CType(r.PS利用権ID, Integer?))).Sum(Function(x) x.利用済数.GetValueOrDefault)
         Next

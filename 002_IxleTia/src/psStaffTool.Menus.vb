@@ -18,14 +18,14 @@ Partial Public Class psスタッフツール
     ''' schools can be made (a group's スクールID lists its schools, comma separated).
     ''' </summary>
     Private Sub menuグループ_Click(sender As Object, e As EventArgs) Handles menuグループ.Click
-        Dim g = If(呼び出し(Function(sc) sc.RunFunc(Of グループ())(AddressOf psApp.Service.GetグループAll, "グループをダウンロードしています")), {})
+        Dim g = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc(Of グループ())(AddressOf psApp.Service.GetグループAll, "グループをダウンロードしています")), {})
         If g.Length = 0 Then
             Dim c = 選択スクールc
             If c.Length = 0 Then MsgBox("グループがありません。グループにするスクールを選択してください") : Exit Sub
             Dim 名前 = InputBox("グループがありません。選択したスクールのグループを作ります。" & vbCrLf & "グループ名を入力してください", "グループ").Trim
             If 名前 = "" Then Exit Sub
             Dim ng As New グループ With {.グループ名 = 名前, .スクールID = String.Join(",", c.Select(Function(x) x.スクールID)), .管理者ID = ""}
-            g = {呼び出し(Function(sc) sc.RunFunc1(Of グループ, グループ)(AddressOf psApp.Service.Addグループ, ng, "グループを登録しています"))}
+            g = {ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of グループ, グループ)(AddressOf psApp.Service.Addグループ, ng, "グループを登録しています"))}
         End If
         Dim dlg As New ps選択
         dlg.Text = "グループ"
@@ -70,7 +70,7 @@ Partial Public Class psスタッフツール
         Next
         If dlg.ShowDialog(Me) <> DialogResult.OK OrElse dlg.lv選択.SelectedItems.Count = 0 Then Exit Sub
         s.スクール科目 = DirectCast(dlg.lv選択.SelectedItems(0).Tag, 製品マスター).科目文字列
-        呼び出し(Sub(sc) sc.RunSub1(Of スクール)(AddressOf psApp.Service.UpdateSchool, s, "スクールを更新しています"))
+        ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of スクール)(AddressOf psApp.Service.UpdateSchool, s, "スクールを更新しています"))
         lvスクール_データバインド(s.スクールID)
     End Sub
 
@@ -102,21 +102,21 @@ Partial Public Class psスタッフツール
         明細からスクールへ(m_スクール, False)
         Dim s = m_スクール
         s.スクール科目 = Dalrorio.科目c.文字列表現()
-        呼び出し(Function(sc) sc.RunFunc1(Of スクール, スクール)(AddressOf psApp.Service.AddSchool, s, "スクールを登録しています"))
-        Dim course = 呼び出し(Function(sc) sc.RunFunc1(Of コース, コース)(AddressOf psApp.Service.AddCourseReturn,
+        ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of スクール, スクール)(AddressOf psApp.Service.AddSchool, s, "スクールを登録しています"))
+        Dim course = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of コース, コース)(AddressOf psApp.Service.AddCourseReturn,
             New コース With {.スクールID = s.スクールID, .コース名 = "コンピュータリテラシー講座", .メールサポート有効 = False, .登録日 = Date.UtcNow,
                              .コース科目 = s.スクール科目, .psTestUnlocks = ""}, "コースを登録しています"))
-        Dim admin = 呼び出し(Function(sc) sc.RunFunc1(Of 管理者, 管理者)(AddressOf psApp.Service.AddAdministratorReturn,
+        Dim admin = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of 管理者, 管理者)(AddressOf psApp.Service.AddAdministratorReturn,
             New 管理者 With {.スクールID = s.スクールID, .登録日 = Date.UtcNow, .管理者ログインID = "admin", .管理者名 = 運用者 & "（管理者）", .管理者区分 = 0,
                            .管理者パスワード = If(s.管理者本人がパスワードを設定する.GetValueOrDefault, "", CommonCode.パスワード生成(8)),
                            .管理者メールアドレス1 = "", .管理者メールアドレス2 = ""}, "管理者を登録しています"))
-        呼び出し(Function(sc) sc.RunFunc1(Of コース管理者, コース管理者)(AddressOf psApp.Service.AddCourseAdministratorReturn,
+        ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of コース管理者, コース管理者)(AddressOf psApp.Service.AddCourseAdministratorReturn,
             New コース管理者 With {.コースID = course.コースID, .管理者ID = admin.管理者ID}, "コース管理者を登録しています"))
         Dim user = ps運用ツール.既定の利用者新規作成(s.スクールID, "user")
         user.利用者名 = 運用者 & "（利用者）"
         user.コースID = course.コースID
         user.利用者パスワード = If(s.利用者本人がパスワードを設定する.GetValueOrDefault, "", CommonCode.パスワード生成(8))
-        呼び出し(Function(sc) sc.RunFunc1(Of 利用者(), 利用者())(AddressOf psApp.Service.AddUsersReturn, {user}, "利用者を登録しています"))
+        ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of 利用者(), 利用者())(AddressOf psApp.Service.AddUsersReturn, {user}, "利用者を登録しています"))
         lvスクール_データバインド(s.スクールID)
         MsgBox("スクールID：" & s.スクールID & vbCrLf & "メイン運用者パスワード：" & s.メイン運用者パスワード & vbCrLf &
                "管理者ログインID：admin" & vbCrLf & "利用者ログインID：user")
@@ -132,7 +132,7 @@ Partial Public Class psスタッフツール
         If Not IsDate(入力) Then MsgBox("日付を正しく入力してください") : Exit Sub
         For Each s In c
             s.契約終了日 = CDate(入力)
-            呼び出し(Sub(sc) sc.RunSub1(Of スクール)(AddressOf psApp.Service.UpdateSchool, s, "スクールを更新しています"))
+            ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of スクール)(AddressOf psApp.Service.UpdateSchool, s, "スクールを更新しています"))
         Next
         lvスクール_データバインド(c(0).スクールID)
     End Sub
@@ -148,12 +148,12 @@ Partial Public Class psスタッフツール
                   "年度を更新します。よろしいですか？", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
         For Each s In c.Where(Function(x) x.年度開始日.HasValue)
             s.年度開始日 = s.年度開始日.Value.AddYears(1)
-            呼び出し(Sub(sc) sc.RunSub1(Of スクール)(AddressOf psApp.Service.UpdateSchool, s, "スクールを更新しています"))
-            Dim 年度c = If(呼び出し(Function(sc) sc.RunFunc1(Of String, 年度())(AddressOf psApp.Service.GetYearsBySchoolID, s.スクールID, "")), {})
+            ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of スクール)(AddressOf psApp.Service.UpdateSchool, s, "スクールを更新しています"))
+            Dim 年度c = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of String, 年度())(AddressOf psApp.Service.GetYearsBySchoolID, s.スクールID, "")), {})
             If 年度c.Any(Function(x) x.年.GetValueOrDefault = s.年度開始日.Value.Year) Then Continue For
             Dim 前年度 = 年度c.OrderByDescending(Function(x) x.年.GetValueOrDefault).FirstOrDefault
             Dim y As New 年度 With {.スクールID = s.スクールID, .年 = s.年度開始日.Value.Year, .利用者登録数 = 0, .利用者登録最大数 = 前年度?.利用者登録最大数}
-            呼び出し(Function(sc) sc.RunFunc1(Of 年度, 年度)(AddressOf psApp.Service.AddYear, y, "年度を登録しています"))
+            ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of 年度, 年度)(AddressOf psApp.Service.AddYear, y, "年度を登録しています"))
         Next
         lvスクール_データバインド(c(0).スクールID)
     End Sub
@@ -167,7 +167,7 @@ Partial Public Class psスタッフツール
     Private Sub menuユーザー登録情報を出力_Click(sender As Object, e As EventArgs) Handles menuユーザー登録情報を出力.Click
         Dim c = If(選択スクールc.Length = 0, m_スクールc, 選択スクールc)
         Dim ids = c.Select(Function(x) x.スクールID).ToArray
-        Dim users = If(呼び出し(Function(sc) sc.RunFunc1(Of String(), 利用者())(AddressOf psApp.Service.GetUsersBySchoolsID, ids, "利用者をダウンロードしています")), {})
+        Dim users = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of String(), 利用者())(AddressOf psApp.Service.GetUsersBySchoolsID, ids, "利用者をダウンロードしています")), {})
         Dim path = CommonCode.CSV出力先を取得("ユーザー登録情報")
         If path = "" Then Exit Sub
         Using lv As New ListView
@@ -233,15 +233,15 @@ Partial Public Class psスタッフツール
         If c.Length = 0 Then MsgBox("スクールを選択してください") : Exit Sub
         If MsgBox(String.Join(vbCrLf, c.Select(Function(x) x.スクール名)) & vbCrLf & vbCrLf & "このスクールのログインログを削除します。よろしいですか？", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
         For Each s In c
-            Dim logs = If(呼び出し(Function(sc) sc.RunFunc1(Of String, LoginLogData())(AddressOf psApp.Service.GetLoginLogsBySchoolID, s.スクールID, "ログインログをダウンロードしています")), {})
+            Dim logs = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of String, LoginLogData())(AddressOf psApp.Service.GetLoginLogsBySchoolID, s.スクールID, "ログインログをダウンロードしています")), {})
             Dim keys = logs.Select(Function(x) x.RowKey).ToArray
-            呼び出し(Sub(sc) sc.RunSub1(Of String())(AddressOf psApp.Service.DeleteLoginLogs, keys, "ログインログを削除しています"))
+            ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of String())(AddressOf psApp.Service.DeleteLoginLogs, keys, "ログインログを削除しています"))
         Next
     End Sub
 
     ''' <summary>The mail the service has sent (InfomationOfMail), as CSV.</summary>
     Private Sub menuメール送信ログを出力_Click(sender As Object, e As EventArgs) Handles menuメール送信ログを出力.Click
-        Dim mails = If(呼び出し(Function(sc) sc.RunFunc(Of InfomationOfMail())(AddressOf psApp.Service.GetInfomationOfMails, "メール送信ログをダウンロードしています")), {})
+        Dim mails = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc(Of InfomationOfMail())(AddressOf psApp.Service.GetInfomationOfMails, "メール送信ログをダウンロードしています")), {})
         Dim path = CommonCode.CSV出力先を取得("メール送信ログ")
         If path = "" Then Exit Sub
         Using lv As New ListView
@@ -270,9 +270,9 @@ Partial Public Class psスタッフツール
     Private Sub menu定期メールサポートテスト_Click(sender As Object, e As EventArgs) Handles menu定期メールサポートテスト.Click
         Dim s = 選択スクール()
         If s Is Nothing Then Exit Sub
-        Dim courses = If(呼び出し(Function(sc) sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, s.スクールID, "")), {})
+        Dim courses = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, s.スクールID, "")), {})
         If courses.Length = 0 Then MsgBox("このスクールにはコースがありません") : Exit Sub
-        Dim r = courses.Select(Function(x) 呼び出し(Function(sc) sc.RunFunc2(Of Date, Integer, String)(AddressOf psApp.Service.CheckRegularMailSupport, Date.UtcNow, x.コースID, "定期メールサポートを確認しています")))
+        Dim r = courses.Select(Function(x) ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Date, Integer, String)(AddressOf psApp.Service.CheckRegularMailSupport, Date.UtcNow, x.コースID, "定期メールサポートを確認しています")))
         Dim dlg As New テキストDisplay
         dlg.Text = "定期メールサポートテスト：" & s.スクール名
         dlg.txtテキスト.Text = String.Join(vbCrLf, r)

@@ -52,7 +52,7 @@ Partial Public Class psスタッフツール
 
     ''' <summary>Reads every school and lists it; selects the school with スクールID (none when Nothing).</summary>
     Private Sub lvスクール_データバインド(ByVal スクールID As String)
-        m_スクールc = If(呼び出し(Function(sc) sc.RunFunc(Of スクール())(AddressOf psApp.Service.GetSchools, "スクールをダウンロードしています")), {})
+        m_スクールc = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc(Of スクール())(AddressOf psApp.Service.GetSchools, "スクールをダウンロードしています")), {})
         lvスクール.BeginUpdate()
         lvスクール.Items.Clear()
         For Each s In m_スクールc
@@ -120,7 +120,7 @@ Partial Public Class psスタッフツール
 
     ''' <summary>Faculty choice in the survey is offered only when the school has faculties.</summary>
     Private Sub 学部表示(ByVal s As スクール)
-        Dim 学部c = If(呼び出し(Function(sc) sc.RunFunc1(Of String, 学部())(AddressOf psApp.Service.GetDepartments, s.スクールID, "")), {})
+        Dim 学部c = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of String, 学部())(AddressOf psApp.Service.GetDepartments, s.スクールID, "")), {})
         lblアンケート学部選択有効.Visible = 学部c.Length = 0
         ckアンケート学部選択有効.Visible = 学部c.Length <> 0
     End Sub
@@ -259,7 +259,7 @@ Partial Public Class psスタッフツール
     ''' template's settings. Nothing is registered before 更新.
     ''' </summary>
     Private Sub btn新規_Click(sender As Object, e As EventArgs) Handles btn新規.Click
-        Dim max_id = 呼び出し(Function(sc) sc.RunFunc(Of Integer)(AddressOf psApp.Service.GetMaxSchoolID, "スクール情報をダウンロードしています"))
+        Dim max_id = ServiceClientRun.再試行(Function(sc) sc.RunFunc(Of Integer)(AddressOf psApp.Service.GetMaxSchoolID, "スクール情報をダウンロードしています"))
         lvスクール.SelectedItems.Clear()
         Dim 年度開始 = New Date(If(Today.Month >= 4, Today.Year, Today.Year - 1), 4, 1)
         m_スクール = New スクール With {.スクールID = 新規スクールID(max_id), .登録日 = Date.UtcNow, .契約開始日 = Today, .契約終了日 = 年度開始.AddYears(1).AddDays(-1),
@@ -300,9 +300,9 @@ Partial Public Class psスタッフツール
         明細からスクールへ(m_スクール, False)
         Dim s = m_スクール
         If m_新規 Then
-            呼び出し(Function(sc) sc.RunFunc1(Of スクール, スクール)(AddressOf psApp.Service.AddSchool, s, "スクールを登録しています"))
+            ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of スクール, スクール)(AddressOf psApp.Service.AddSchool, s, "スクールを登録しています"))
         Else
-            呼び出し(Sub(sc) sc.RunSub1(Of スクール)(AddressOf psApp.Service.UpdateSchool, s, "スクールを更新しています"))
+            ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of スクール)(AddressOf psApp.Service.UpdateSchool, s, "スクールを更新しています"))
         End If
         lvスクール_データバインド(s.スクールID)
     End Sub
@@ -324,7 +324,7 @@ Partial Public Class psスタッフツール
         If MsgBox(String.Join(vbCrLf, c.Select(Function(x) x.スクールID & "　" & x.スクール名)) & vbCrLf & vbCrLf &
                   "このスクールとそのコース、管理者、利用者を削除します。よろしいですか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.Exclamation) <> MsgBoxResult.Ok Then Exit Sub
         Dim ids = c.Select(Function(x) x.スクールID).ToArray
-        呼び出し(Sub(sc) sc.RunSub1(Of String())(AddressOf psApp.Service.DeleteSchools, ids, "スクールを削除しています"))
+        ServiceClientRun.再試行(Sub(sc) sc.RunSub1(Of String())(AddressOf psApp.Service.DeleteSchools, ids, "スクールを削除しています"))
         lvスクール_データバインド(Nothing)
     End Sub
 
@@ -366,7 +366,7 @@ Partial Public Class psスタッフツール
     Private Sub btn学部登録_Click(sender As Object, e As EventArgs) Handles btn学部登録.Click
         If m_スクール Is Nothing OrElse m_新規 Then MsgBox("スクールを登録してから学部を登録してください") : Exit Sub
         スクールで開く(m_スクール, Sub()
-                                   ps運用ツール.学部c = 呼び出し(Function(sc) sc.RunFunc1(Of String, 学部())(AddressOf psApp.Service.GetDepartments, m_スクール.スクールID, ""))
+                                   ps運用ツール.学部c = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of String, 学部())(AddressOf psApp.Service.GetDepartments, m_スクール.スクールID, ""))
                                    Dim dlg As New ps学部
                                    dlg.ShowDialog(Me)
                                End Sub)
@@ -437,23 +437,6 @@ Partial Public Class psスタッフツール
 #End Region
 
 #Region " 共通 "
-    ''' <summary>Runs a service call, repeating it while ServiceClientRun asks for a retry (as the premium forms do).</summary>
-    Private Shared Function 呼び出し(Of T)(ByVal f As Func(Of ServiceClientRun, T)) As T
-        Dim sc As New ServiceClientRun
-        Do
-            Try
-                Return f(sc)
-            Catch ex As ServiceClientRunException
-            End Try
-        Loop
-    End Function
-
-    Private Shared Sub 呼び出し(ByVal f As Action(Of ServiceClientRun))
-        呼び出し(Function(sc)
-                 f(sc)
-                 Return True
-             End Function)
-    End Sub
 
     ''' <summary>
     ''' The school tools work on psApp's school: this opens one for school s as its main operator would
@@ -461,7 +444,7 @@ Partial Public Class psスタッフツール
     ''' </summary>
     Private Sub スクールで開く(ByVal s As スクール, ByVal 開く As Action)
         psApp.スクール = s
-        psApp.コースc = 呼び出し(Function(sc) sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, s.スクールID, ""))
+        psApp.コースc = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, s.スクールID, ""))
         psApp.ログイン区分 = ログイン区分.メイン運用者
         開く()
     End Sub

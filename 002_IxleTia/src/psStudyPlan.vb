@@ -43,29 +43,19 @@ Partial Public Class ps学習計画
     End Sub
 
 #Region "共通"
-    ''' <summary>Runs a service call again while ServiceClientRun asks for a retry, as the template handler does.</summary>
-    Private Shared Function サービス(Of T)(ByVal 処理 As Func(Of ServiceClientRun, T)) As T
-        Dim sc As New ServiceClientRun
-        Do
-            Try
-                Return 処理(sc)
-            Catch ex As ServiceClientRunException
-            End Try
-        Loop
-    End Function
 
     ''' <summary>The learner's plans and their tasks, the course's plan templates and schedules, read from the service.</summary>
     Private Sub 学習計画読み込み()
         Dim u = psApp.利用者
-        psApp.学習計画c = If(サービス(Function(sc) sc.RunFunc1(Of Integer, psService.学習計画())(AddressOf psApp.Service.Get学習計画, u.利用者ID, "学習計画を取得しています")), {})
+        psApp.学習計画c = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer, psService.学習計画())(AddressOf psApp.Service.Get学習計画, u.利用者ID, "学習計画を取得しています")), {})
         Dim ids = psApp.学習計画c.Select(Function(x) x.学習計画ID).ToArray
-        psApp.学習計画タスクc = If(サービス(Function(sc) sc.RunFunc1(Of Integer(), psService.学習計画タスク())(AddressOf psApp.Service.GetRange学習計画タスク, ids, "")), {})
+        psApp.学習計画タスクc = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer(), psService.学習計画タスク())(AddressOf psApp.Service.GetRange学習計画タスク, ids, "")), {})
         psApp.学習計画バインド()
         If u.コースID Is Nothing Then Exit Sub
-        psApp.学習計画テンプレートc = If(サービス(Function(sc) sc.RunFunc1(Of Integer, psService.学習計画テンプレート())(AddressOf psApp.Service.Get学習計画テンプレート, u.コースID.Value, "")), {})
+        psApp.学習計画テンプレートc = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer, psService.学習計画テンプレート())(AddressOf psApp.Service.Get学習計画テンプレート, u.コースID.Value, "")), {})
         Dim tids = psApp.学習計画テンプレートc.Select(Function(x) x.学習計画テンプレートID).ToArray
-        psApp.学習計画タスクテンプレートc = If(サービス(Function(sc) sc.RunFunc1(Of Integer(), psService.学習計画タスクテンプレート())(AddressOf psApp.Service.GetRange学習計画タスクテンプレート, tids, "")), {})
-        スケジュールc = If(サービス(Function(sc) sc.RunFunc1(Of Integer, psService.スケジュール())(AddressOf psApp.Service.Getスケジュール, u.コースID.Value, "")), {})
+        psApp.学習計画タスクテンプレートc = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer(), psService.学習計画タスクテンプレート())(AddressOf psApp.Service.GetRange学習計画タスクテンプレート, tids, "")), {})
+        スケジュールc = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer, psService.スケジュール())(AddressOf psApp.Service.Getスケジュール, u.コースID.Value, "")), {})
     End Sub
 
     ''' <summary>The course's subjects: the chosen ones of コース科目, or all the school's subjects.</summary>
@@ -145,7 +135,7 @@ Partial Public Class ps学習計画
     ''' <summary>Adds the plan and its tasks (科目ID, 期日) to the service and the local lists, and selects it.</summary>
     Private Sub 学習計画作成(ByVal タスク As IEnumerable(Of KeyValuePair(Of String, Date)))
         Dim k As New psService.学習計画 With {.利用者ID = psApp.利用者.利用者ID, .作成日 = Now, .提出済 = False, .提出日 = Nothing}
-        Dim nk = サービス(Function(sc) sc.RunFunc1(Of psService.学習計画, psService.学習計画)(AddressOf psApp.Service.Add学習計画, k, CommonCode.GetResourceString("r161122095532097", "IxleTia.LocalizeResourceString")))
+        Dim nk = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of psService.学習計画, psService.学習計画)(AddressOf psApp.Service.Add学習計画, k, CommonCode.GetResourceString("r161122095532097", "IxleTia.LocalizeResourceString")))
         If nk Is Nothing Then Exit Sub
         CommonCode.配列の末尾に値を追加(Of psService.学習計画)(psApp.学習計画c, nk)
         タスク追加(nk, タスク)
@@ -156,7 +146,7 @@ Partial Public Class ps学習計画
     Private Sub タスク追加(ByVal k As psService.学習計画, ByVal タスク As IEnumerable(Of KeyValuePair(Of String, Date)))
         Dim kt = タスク.Select(Function(x) New psService.学習計画タスク With {.学習計画ID = k.学習計画ID, .科目ID = x.Key, .期日 = x.Value}).ToArray
         If kt.Length = 0 Then Exit Sub
-        Dim nt = サービス(Function(sc) sc.RunFunc1(Of psService.学習計画タスク(), psService.学習計画タスク())(AddressOf psApp.Service.AddRange学習計画タスク, kt, "タスクを登録しています"))
+        Dim nt = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of psService.学習計画タスク(), psService.学習計画タスク())(AddressOf psApp.Service.AddRange学習計画タスク, kt, "タスクを登録しています"))
         If nt Is Nothing Then Exit Sub
         CommonCode.配列の末尾に値を追加(Of psService.学習計画タスク)(psApp.学習計画タスクc, nt)
         psApp.学習計画バインド()
@@ -169,7 +159,7 @@ Partial Public Class ps学習計画
         End If
         If MsgBox(タスク.Length & "件のタスクを削除します。よろしいですか？", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
         Dim ids = タスク.Select(Function(x) x.学習計画タスクID).ToArray
-        サービス(Function(sc)
+        ServiceClientRun.再試行(Function(sc)
                   sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteRange学習計画タスク, ids, "タスクを削除しています")
                   Return True
               End Function)
@@ -193,7 +183,7 @@ Partial Public Class ps学習計画
         For Each t In タスク
             t.期日 = 期日
         Next
-        サービス(Function(sc)
+        ServiceClientRun.再試行(Function(sc)
                   sc.RunSub1(Of psService.学習計画タスク())(AddressOf psApp.Service.UpdateRange学習計画タスク, タスク, "タスクの期日を移動しています")
                   Return True
               End Function)
@@ -209,7 +199,7 @@ Partial Public Class ps学習計画
         End If
         k.提出済 = 提出済
         k.提出日 = If(提出済, Now, CType(Nothing, Date?))
-        サービス(Function(sc)
+        ServiceClientRun.再試行(Function(sc)
                   sc.RunSub1(Of psService.学習計画)(AddressOf psApp.Service.Update学習計画, k, If(提出済, "学習計画を提出しています", "提出を取り消しています"))
                   Return True
               End Function)
@@ -263,7 +253,7 @@ Partial Public Class ps学習計画
         Dim k = 選択学習計画
         If Not 変更できる(k) Then Exit Sub
         If MsgBox("学習計画を削除します。よろしいですか？", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
-        サービス(Function(sc)
+        ServiceClientRun.再試行(Function(sc)
                   sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteRange学習計画, {k.学習計画ID}, "学習計画を削除しています")
                   Return True
               End Function)

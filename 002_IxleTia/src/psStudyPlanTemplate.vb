@@ -38,21 +38,11 @@ Public Class ps学習計画テンプレート
         Controls.AddRange({split, 下})
     End Sub
 
-    Private Shared Function 取得(Of T)(ByVal 処理 As Func(Of ServiceClientRun, T)) As T
-        Dim sc As New ServiceClientRun
-        Do
-            Try
-                Return 処理(sc)
-            Catch ex As ServiceClientRunException
-            End Try
-        Loop
-    End Function
-
     Private Sub ps学習計画テンプレート_Load(sender As Object, e As EventArgs) Handles Me.Load
         Icon = Dalrorio.DalrorioIcon
-        テンプレートc = 取得(Function(sc) sc.RunFunc1(Of Integer, psService.学習計画テンプレート())(AddressOf psApp.Service.Get学習計画テンプレート, m_コースID, "学習計画テンプレートを取得しています"))
+        テンプレートc = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer, psService.学習計画テンプレート())(AddressOf psApp.Service.Get学習計画テンプレート, m_コースID, "学習計画テンプレートを取得しています"))
         Dim ids = テンプレートc.Select(Function(x) x.学習計画テンプレートID).ToArray
-        タスクテンプレートc = 取得(Function(sc) sc.RunFunc1(Of Integer(), psService.学習計画タスクテンプレート())(AddressOf psApp.Service.GetRange学習計画タスクテンプレート, ids, ""))
+        タスクテンプレートc = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer(), psService.学習計画タスクテンプレート())(AddressOf psApp.Service.GetRange学習計画タスクテンプレート, ids, ""))
         テンプレートバインド(Nothing)
     End Sub
 
@@ -90,7 +80,7 @@ Public Class ps学習計画テンプレート
         Dim 名前 = InputBox("テンプレート名を入力してください", Text).Trim
         If 名前 = "" Then Exit Sub
         Dim t As New psService.学習計画テンプレート With {.コースID = m_コースID, .学習計画テンプレート名 = 名前, .作成日 = Now, .公開済 = False}
-        t = 取得(Function(sc) sc.RunFunc1(Of psService.学習計画テンプレート, psService.学習計画テンプレート)(AddressOf psApp.Service.Add学習計画テンプレート, t, "学習計画テンプレートを登録しています"))
+        t = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of psService.学習計画テンプレート, psService.学習計画テンプレート)(AddressOf psApp.Service.Add学習計画テンプレート, t, "学習計画テンプレートを登録しています"))
         テンプレートc = テンプレートc.Concat({t}).ToArray
         テンプレートバインド(t.学習計画テンプレートID)
     End Sub
@@ -99,7 +89,7 @@ Public Class ps学習計画テンプレート
         Dim t = 選択テンプレート
         If t Is Nothing Then MsgBox("テンプレートを選択してください") : Exit Sub
         If MsgBox("「" & t.学習計画テンプレート名 & "」を削除します。よろしいですか？", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
-        取得(Function(sc)
+        ServiceClientRun.再試行(Function(sc)
                sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteRange学習計画テンプレート, {t.学習計画テンプレートID}, "学習計画テンプレートを削除しています")
                Return True
            End Function)
@@ -114,7 +104,7 @@ Public Class ps学習計画テンプレート
         If Not t.公開済.GetValueOrDefault AndAlso Not タスクテンプレートc.Any(Function(x) x.学習計画テンプレートID.GetValueOrDefault = t.学習計画テンプレートID) Then MsgBox("タスクがありません") : Exit Sub
         t.公開済 = Not t.公開済.GetValueOrDefault
         t.公開日 = If(t.公開済, Now, CType(Nothing, Date?))
-        取得(Function(sc)
+        ServiceClientRun.再試行(Function(sc)
                sc.RunSub1(Of psService.学習計画テンプレート)(AddressOf psApp.Service.Update学習計画テンプレート, t, "学習計画テンプレートを更新しています")
                Return True
            End Function)
@@ -145,7 +135,7 @@ Public Class ps学習計画テンプレート
             期日 = dlg.MonthCalendar1.SelectionStart.Date
         End Using
         Dim k As New psService.学習計画タスクテンプレート With {.学習計画テンプレートID = t.学習計画テンプレートID, .科目ID = 科目ID, .期日 = 期日}
-        Dim r = 取得(Function(sc) sc.RunFunc1(Of psService.学習計画タスクテンプレート(), psService.学習計画タスクテンプレート())(AddressOf psApp.Service.AddRange学習計画タスクテンプレート, {k}, "タスクを登録しています"))
+        Dim r = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of psService.学習計画タスクテンプレート(), psService.学習計画タスクテンプレート())(AddressOf psApp.Service.AddRange学習計画タスクテンプレート, {k}, "タスクを登録しています"))
         タスクテンプレートc = タスクテンプレートc.Concat(r).ToArray
         タスクバインド()
     End Sub
@@ -153,7 +143,7 @@ Public Class ps学習計画テンプレート
     Private Sub btnタスク削除_Click(sender As Object, e As EventArgs) Handles btnタスク削除.Click
         If lvタスク.SelectedItems.Count = 0 Then MsgBox("タスクを選択してください") : Exit Sub
         Dim ids = lvタスク.SelectedItems.Cast(Of ListViewItem).Select(Function(x) CInt(x.Text)).ToArray
-        取得(Function(sc)
+        ServiceClientRun.再試行(Function(sc)
                sc.RunSub1(Of Integer())(AddressOf psApp.Service.DeleteRange学習計画タスクテンプレート, ids, "タスクを削除しています")
                Return True
            End Function)

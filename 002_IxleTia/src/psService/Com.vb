@@ -126,7 +126,7 @@ Public Class マニュアルManager
     End Property
 
     Public Shared Function マニュアルクライドパス取得(マニュアル区分 As String) As String
-        If マニュアルc Is Nothing Then マニュアルc = If(New ServiceClientRun().RunFunc(Of マニュアル())(AddressOf psApp.Service.Getマニュアル), {})
+        If マニュアルc Is Nothing Then マニュアルc = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc(Of マニュアル())(AddressOf psApp.Service.Getマニュアル)), {})
 
         If psApp.ログイン区分 = ログイン区分.未ログイン Then
             ' Requires a 共通 entry for the requested 区分; with no match, FirstOrDefault yields Nothing
