@@ -30,34 +30,9 @@ Partial Public Class frm_問題
         Return DalrorioCloud.GetBlobList(コンテナ名, "ブロブリストをダウンロードしています：" & コンテナ名).Where(Function(b) b.StartsWith(科目ID & "." & q.問題ID & ".")).ToArray
     End Function
 
-    ''' <summary>
-    ''' Uploads the files to the container (the blob keeps the file's name) and, unless アップデートしない,
-    ''' registers each as an update of the subject's data (the update information asked first).
-    ''' </summary>
-    Private Async Function ファイルをアップロード(ByVal containerType As DalrorioCloudContainerType, ByVal ファイル() As String, ByVal アップデートしない As Boolean) As Task
-        If ファイル.Length = 0 Then
-            MsgBox("アップロードするファイルがありません")
-            Return
-        End If
-        Dim psアップデート情報入力 As New psアップデート情報入力
-        If Not アップデートしない AndAlso psアップデート情報入力.ShowDialog() <> DialogResult.OK Then Return
-        Dim コンテナ名 = DalrorioCloud.GetContainerName(containerType)
-        Dim wait As New WaitingForm
-        wait.Show()
-        Try
-            Dim updates As New List(Of アップデート)
-            For Each f In ファイル
-                wait.msg.Text = コンテナ名 & "をアップロードしています：" & Path.GetFileName(f)
-                wait.Refresh()
-                DalrorioCloud.UploadFileToBlob(containerType, Path.GetFileName(f), f)
-                If Not アップデートしない Then updates.Add(psアップデート情報入力.Getアップデート(UpdateType.SubjectData, Dalrorio.科目.科目ID, コンテナ名, Path.GetFileName(f)))
-            Next
-            If updates.Count <> 0 Then Await DalrorioCloud.アップデート情報を登録(updates.ToArray)
-        Catch ex As Exception
-            MsgBox(ex.Message)
-        Finally
-            wait.Close()
-        End Try
+    ''' <summary>The files to the container, registered as updates unless アップデートしない, as the index screen uploads them.</summary>
+    Private Shared Function ファイルをアップロード(ByVal containerType As DalrorioCloudContainerType, ByVal ファイル() As String, ByVal アップデートしない As Boolean) As Task
+        Return frm_Index.ファイルをアップロード(ファイル.Select(Function(f) New KeyValuePair(Of DalrorioCloudContainerType, String)(containerType, f)), アップデートしない)
     End Function
 
     ''' <summary>

@@ -53,7 +53,7 @@ Partial Public Class frm_Index
     ''' Uploads the files to their containers (the blob keeps the file's name) and, unless アップデートしない,
     ''' registers each as an update of the subject's data, as the start menu's 一括アップロード does.
     ''' </summary>
-    Private Async Function ファイルをアップロード(ByVal ファイル As IEnumerable(Of KeyValuePair(Of DalrorioCloudContainerType, String)), ByVal アップデートしない As Boolean) As Task
+    Friend Shared Async Function ファイルをアップロード(ByVal ファイル As IEnumerable(Of KeyValuePair(Of DalrorioCloudContainerType, String)), ByVal アップデートしない As Boolean) As Task
         If Not ファイル.Any Then
             MsgBox("アップロードするファイルがありません")
             Return
