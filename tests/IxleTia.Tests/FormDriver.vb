@@ -75,6 +75,16 @@ Friend Module FormDriver
         Return shown
     End Function
 
+    ''' <summary>Ends the question's application, then closes the question screen.</summary>
+    Friend Sub 閉じる(f As frm_問題)
+        Try
+            Dalrorio.App構造.App操作.終了()
+        Finally
+            f.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>A file dialog (Mono's) given the path and accepted.</summary>
     Friend Function FileName(file As String) As Action(Of Form)
         Return Sub(f)

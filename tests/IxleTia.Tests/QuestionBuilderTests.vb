@@ -29,29 +29,16 @@ Public Class QuestionBuilderTests
                     For Each lv In w.Controls.Find("listリスト", True).Cast(Of ListView)
                         lv.Items.Cast(Of ListViewItem).First(Function(i) i.Text = 選択).Selected = True
                     Next
-                    For Each tb In AllControls(w).OfType(Of TextBox).Where(Function(x) w.GetType Is GetType(Form)) ' InputBox
+                    For Each tb In CommonCode.GetAllControls(w).OfType(Of TextBox).Where(Function(x) w.GetType Is GetType(Form)) ' InputBox
                         tb.Text = Clipboard.GetText()
                     Next
-                    Dim ok = AllControls(w).OfType(Of Button).First(Function(b) b.Text = "OK")
+                    Dim ok = CommonCode.GetAllControls(w).OfType(Of Button).First(Function(b) b.Text = "OK")
                     ok.PerformClick()
                 Next
             End Sub
         t.Start()
         Return t
     End Function
-
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
-
-    Private Shared Sub 閉じる(f As frm_問題)
-        Try
-            Dalrorio.App構造.App操作.終了()
-        Finally
-            f.Close()
-            f.Dispose()
-        End Try
-    End Sub
 
     ''' <summary>
     ''' PowerPoint question 2 (its setting hides the grid): the grid shown, 正解として保存 makes its correct

@@ -64,15 +64,6 @@ Public Class QuestionPracticeTests
         Return Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") & "\" & ファイル
     End Function
 
-    Private Shared Sub 閉じる(f As frm_問題)
-        Try
-            Dalrorio.App構造.App操作.終了()
-        Finally
-            f.Close()
-            f.Dispose()
-        End Try
-    End Sub
-
     ''' <summary>
     ''' Question 1 answered through the stand-in's object model: 次へ judges it right, the mastery
     ''' rises and question 2 opens with its exercise file. Back on question 1 (a fresh copy), 次へ
