@@ -21,6 +21,8 @@ source ./services.sh
 # A home of the run's own, with the folders a user's profile has (AppData, Local, Desktop): the code under test
 # keeps 既定のフォルダ (Documents) and its admin data under HOME, and other runs on this machine would change them.
 export HOME=$PWD/$RUN/home; mkdir -p "$HOME/.config" "$HOME/.local/share" "$HOME/Desktop"
+# Temporary files of the run's own too (Path.GetTempPath reads TMPDIR), so runs side by side don't meet there.
+export TMPDIR=$PWD/$RUN/tmp; mkdir -p "$TMPDIR"
 passed=0; failed=0
 for dll in tests/*/bin/Debug/net48/*.Tests.dll; do
     name=$(basename "$dll" .dll)
