@@ -211,10 +211,16 @@ Partial Public Class ps研究開発_アイテムバンク
 
     ''' <summary>CSV（問題ID,Office区分,識別力,難易度[,問題制限時間]、1行目は見出し）のアイテムを、あるものは更新し、ないものは加える</summary>
     Private Sub menuインポート_Click(sender As Object, e As EventArgs) Handles menuインポート.Click
-        If 科目ID Is Nothing Then MsgBox("アイテムバンクを選択してください") : Exit Sub
-        Dim d As New OpenFileDialog With {.Filter = "CSVファイル(*.csv)|*.csv"}
-        If d.ShowDialog(Me) = DialogResult.OK Then インポート(d.FileName)
+        Dim f = CSVファイルを選ぶ()
+        If f <> "" Then インポート(f)
     End Sub
+
+    ''' <summary>アイテムバンクを選んでいれば、読み込むCSVファイルを選ばせる（選ばなければ""）</summary>
+    Private Function CSVファイルを選ぶ() As String
+        If 科目ID Is Nothing Then MsgBox("アイテムバンクを選択してください") : Return ""
+        Dim d As New OpenFileDialog With {.Filter = "CSVファイル(*.csv)|*.csv"}
+        Return If(d.ShowDialog(Me) = DialogResult.OK, d.FileName, "")
+    End Function
 
     Public Sub インポート(ByVal ファイル As String)
         Dim rows = CommonCode.CSVToList_エンコード取得(ファイル).Skip(1).Where(Function(r) r.Length >= 4 AndAlso IsNumeric(r(0))).ToArray
@@ -227,6 +233,51 @@ Partial Public Class ps研究開発_アイテムバンク
         If 既存.Length > 0 Then アイテムを更新(既存)
         Dim 新規 = items.Except(既存).ToArray
         If 新規.Length > 0 Then アイテムを追加(新規) Else アイテムをダウンロード()
+    End Sub
+
+    ''' <summary>CSV（問題ID,参照元の科目ID,参照元の問題ID、1行目は見出し）で、アイテムの参照元（元アイテム）を設定する</summary>
+    Private Sub menu参照元問題IDをインポート_Click(sender As Object, e As EventArgs) Handles menu参照元問題IDをインポート.Click
+        Dim f = CSVファイルを選ぶ()
+        If f <> "" Then 参照元問題IDをインポート(f)
+    End Sub
+
+    Public Sub 参照元問題IDをインポート(ByVal ファイル As String)
+        アイテムの列を更新(ファイル, 3, Sub(x, r)
+                                 x.参照元の科目ID = If(r(1) = "", Nothing, r(1))
+                                 x.参照元の問題ID = If(IsNumeric(r(2)), CInt(r(2)), CType(Nothing, Integer?))
+                             End Sub)
+    End Sub
+
+    ''' <summary>CSV（問題ID,問題制限時間（秒）、1行目は見出し）の問題制限時間をアイテムに送る（数値でなければ制限時間なし）</summary>
+    Private Sub menu問題制限時間アップロード_Click(sender As Object, e As EventArgs) Handles menu問題制限時間アップロード.Click
+        Dim f = CSVファイルを選ぶ()
+        If f <> "" Then 問題制限時間をアップロード(f)
+    End Sub
+
+    Public Sub 問題制限時間をアップロード(ByVal ファイル As String)
+        アイテムの列を更新(ファイル, 2, Sub(x, r) x.問題制限時間 = If(IsNumeric(r(1)), CInt(r(1)), CType(Nothing, Integer?)))
+    End Sub
+
+    ''' <summary>CSVの行（1列目が問題ID）ごとにアイテムバンクのアイテムへ値を設定し、まとめて更新する（アイテムバンクにない問題IDの行は読み飛ばす）</summary>
+    Private Sub アイテムの列を更新(ByVal ファイル As String, ByVal 列数 As Integer, ByVal 設定 As Action(Of DalrorioCloudService.アイテム, String()))
+        Dim items As New List(Of DalrorioCloudService.アイテム)
+        For Each r In CommonCode.CSVToList_エンコード取得(ファイル).Skip(1).Where(Function(c) c.Length >= 列数 AndAlso IsNumeric(c(0)))
+            Dim x = m_アイテムバンク.FirstOrDefault(Function(y) y.問題ID = CInt(r(0)))
+            If x Is Nothing Then Continue For
+            設定(x, r) : items.Add(x)
+        Next
+        If items.Count > 0 Then アイテムを更新(items.ToArray)
+    End Sub
+
+    ''' <summary>一覧のアイテム（選んだOffice区分のもの）をCSVファイルに出力する</summary>
+    Private Sub menuCSVファイルに出力_Click(sender As Object, e As EventArgs) Handles menuCSVファイルに出力.Click
+        If m_アイテムバンク Is Nothing Then MsgBox("アイテムバンクを選択してください") : Exit Sub
+        Dim f = CommonCode.CSV出力先を取得("アイテム_" & 科目ID)
+        If f <> "" Then CommonCode.ExportCSVFromListViewItems(lvアイテム, f)
+    End Sub
+
+    Private Sub btnツール_Click(sender As Object, e As EventArgs) Handles btnツール.Click
+        CommonCode.Context表示(contextアイテム, btnツール)
     End Sub
 #End Region
 

@@ -167,14 +167,7 @@ Public Class CATToolsTests
     ''' <summary>The item bank of the cloud replacement: items listed, one excluded on the server, a simulation of answers always right.</summary>
     <Fact>
     Public Sub TheItemBankExcludesAnItemAndSimulatesAnExam()
-        Dim id = "IB" & Guid.NewGuid.ToString("N").Substring(0, 6)
-        Dim sr As New ServiceClientRun
-        sr.RunFunc1(Of DalrorioCloudService.アイテム(), DalrorioCloudService.アイテム())(AddressOf DalrorioCloud.Service.AddRangeアイテム,
-            {-1.0, 0.0, 1.0, 2.0}.Select(Function(b, i) New DalrorioCloudService.アイテム With {.科目ID = id, .問題ID = i + 1, .Office区分 = "Word", .難易度 = b, .識別力 = 1}).ToArray)
-        Dalrorio.科目マスターc.Add(New 科目マスター With {.科目ID = id, .科目名 = "CAT", .CAT = True})
-        Using f As New ps研究開発_アイテムバンク
-            f.Show()
-            CType(C(f, "lvアイテムバンク"), ListView).Items.Cast(Of ListViewItem).First(Function(x) x.Text = id).Selected = True
+        Using f = アイテムバンク()
             Assert.Equal(4, C(f, "lvアイテム").Items.Count)
             C(f, "lvアイテム").Items(3).Selected = True
             Handler(f, "menu除外_Click")
@@ -194,6 +187,72 @@ Public Class CATToolsTests
             Assert.True(run(0).Zip(run(0).Skip(1), Function(a, b) b.theta > a.theta).All(Function(x) x))
             Assert.DoesNotContain(4, run(0).Select(Function(x) x.問題ID))
             Assert.Equal(2, C(f, "lvシミュレーションサマリ").Items.Count)
+        End Using
+    End Sub
+
+    ''' <summary>A new CAT subject with four Word items (問題ID 1-4, 難易度 -1..2) on the cloud replacement, its item bank chosen in the form.</summary>
+    Private Shared Function アイテムバンク() As ps研究開発_アイテムバンク
+        Dim id = "IB" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim sr As New ServiceClientRun
+        sr.RunFunc1(Of DalrorioCloudService.アイテム(), DalrorioCloudService.アイテム())(AddressOf DalrorioCloud.Service.AddRangeアイテム,
+            {-1.0, 0.0, 1.0, 2.0}.Select(Function(b, i) New DalrorioCloudService.アイテム With {.科目ID = id, .問題ID = i + 1, .Office区分 = "Word", .難易度 = b, .識別力 = 1}).ToArray)
+        Dalrorio.科目マスターc.Add(New 科目マスター With {.科目ID = id, .科目名 = "CAT", .CAT = True})
+        Dim f As New ps研究開発_アイテムバンク
+        f.Show()
+        CType(C(f, "lvアイテムバンク"), ListView).Items.Cast(Of ListViewItem).First(Function(x) x.Text = id).Selected = True
+        Return f
+    End Function
+
+    ''' <summary>A CSV file (Shift_JIS, as the tools write them) of the given lines in a folder of its own.</summary>
+    Private Shared Function CSV(ParamArray lines As String()) As String
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath, Guid.NewGuid.ToString("N"), "in.csv")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+        IO.File.WriteAllLines(file, lines, Text.Encoding.GetEncoding("Shift_JIS"))
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub TheItemBankToolButtonOpensTheItemMenu()
+        Using f = アイテムバンク()
+            Handler(f, "btnツール_Click")
+            Assert.True(CType(C(f, "contextアイテム"), ContextMenuStrip).Visible)
+        End Using
+    End Sub
+
+    ''' <summary>Without a chosen bank the list is not written; with one, the listed items go to the CSV file chosen.</summary>
+    <Fact>
+    Public Sub TheItemBankWritesItsItemListToCSV()
+        Using f As New ps研究開発_アイテムバンク
+            f.Show()
+            Assert.Contains("Dalrorio|アイテムバンクを選択してください", Answering(Sub() Handler(f, "menuCSVファイルに出力_Click")))
+        End Using
+        Dim file = IO.Path.ChangeExtension(CSV(), ".out.csv")
+        Using f = アイテムバンク()
+            Answering(Sub() Handler(f, "menuCSVファイルに出力_Click"), FileName(file))
+        End Using
+        Dim lines = IO.File.ReadAllLines(file, Text.Encoding.GetEncoding("Shift_JIS"))
+        Assert.Equal("問題ID,Office区分,学習内容,識別力,難易度,問題制限時間,除外", lines(0))
+        Assert.Equal({"1", "2", "3", "4"}, lines.Skip(1).Select(Function(x) x.Split(","c)(0)))
+    End Sub
+
+    ''' <summary>Each row's source subject and question go to the bank's item; a 問題ID the bank lacks is not added.</summary>
+    <Fact>
+    Public Sub TheItemBankImportsTheSourceQuestionIDs()
+        Using f = アイテムバンク()
+            Answering(Sub() Handler(f, "menu参照元問題IDをインポート_Click"), FileName(CSV("問題ID,参照元の科目ID,参照元の問題ID", "1,S04,7", "3,S03,2", "99,S04,9")))
+            f.アイテムをダウンロード()
+            Dim items = CType(Member(f, "m_アイテムバンク"), DalrorioCloudService.アイテム()).OrderBy(Function(x) x.問題ID).ToArray
+            Assert.Equal({"S04:7", ":", "S03:2", ":"}, items.Select(Function(x) x.参照元の科目ID & ":" & x.参照元の問題ID))
+        End Using
+    End Sub
+
+    ''' <summary>Each row's time limit goes to the bank's item; a time that is not a number leaves the item without one.</summary>
+    <Fact>
+    Public Sub TheItemBankUploadsTheQuestionTimeLimits()
+        Using f = アイテムバンク()
+            Answering(Sub() Handler(f, "menu問題制限時間アップロード_Click"), FileName(CSV("問題ID,問題制限時間", "1,60", "2,90", "2,x", "4,120")))
+            f.アイテムをダウンロード()
+            Assert.Equal({"60", "", "", "120"}, CType(C(f, "lvアイテム"), ListView).Items.Cast(Of ListViewItem).Select(Function(x) x.SubItems(5).Text))
         End Using
     End Sub
 
