@@ -331,6 +331,20 @@ Namespace Microsoft.Office.Interop.Excel
                 Return New Range(Sheet, r, c, r, c)
             End Get
         End Property
+        Public ReadOnly Property EntireColumn As Range
+            Get
+                Return New Range(Sheet, 1, Column, Worksheet.MaxRows, LastColumn) With {.Unit = "C"}
+            End Get
+        End Property
+        Public ReadOnly Property EntireRow As Range
+            Get
+                Return New Range(Sheet, Row, 1, LastRow, Worksheet.MaxColumns) With {.Unit = "R"}
+            End Get
+        End Property
+        ''' <summary>Nothing to fit: the stand-in keeps no column widths or row heights.</summary>
+        Public Function AutoFit() As Object
+            Return True
+        End Function
     End Class
 
     Public Class Window

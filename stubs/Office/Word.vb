@@ -1,6 +1,7 @@
 ' Stand-in for Office (no Office on these machines): Word (Microsoft.Office.Interop.Word).
 ' Plain objects: a document keeps its text as paragraphs (each with its own font and paragraph format),
-' its tables, sections, fields and shapes in memory; nothing is rendered and no .docx is read or written.
+' its tables, sections, fields and shapes in memory; nothing is rendered and no .docx is read or written
+' (SaveAs2 to a new name makes an empty file of that name, as Excel's SaveAs does).
 Imports System.Runtime.InteropServices
 Imports Microsoft.Office.Core
 
@@ -211,6 +212,7 @@ Namespace Microsoft.Office.Interop.Word
             If FileName IsNot Nothing Then
                 Name = IO.Path.GetFileName(CStr(FileName))
                 Path = IO.Path.GetDirectoryName(IO.Path.GetFullPath(CStr(FileName)))
+                If Not IO.File.Exists(FullName) Then IO.File.WriteAllBytes(FullName, {})
             End If
             If FileFormat IsNot Nothing Then SaveFormat = CInt(FileFormat)
             Save()

@@ -230,6 +230,32 @@ Public Class IndexAuthoringTests
     End Sub
 
     <Fact>
+    Public Sub TheLearningContentsOutputFillsAnExcelWorkbookAndShowsIt()
+        Dim id = "IL" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Using f = Index(Data(id, New DalrorioCloudService.問題 With {.問題ID = 1, .学習内容 = "Content", .問題文 = "Text"}, New DalrorioCloudService.問題 With {.問題ID = 2, .出題しない = True}))
+            Handler(f, "menu学習内容を出力_Click")
+        End Using
+        Assert.Empty(Application.OpenForms.OfType(Of WaitingForm))
+        Dim excel = CType(GetType(Microsoft.Office.Interop.Excel.Application).GetField("最後に起動", Flags).GetValue(Nothing), Microsoft.Office.Interop.Excel.Application)
+        Assert.True(excel.Visible)
+        Dim cells = CType(excel.ActiveSheet, Microsoft.Office.Interop.Excel.Worksheet).Cells
+        Assert.Equal({"Authoring " & id, "1", "Content", "Text", ""}, {cells(1, 1), cells(3, 1), cells(3, 2), cells(3, 3), cells(4, 1)}.Select(Function(c) CStr(c.Text)))
+    End Sub
+
+    <Fact>
+    Public Sub TheGuidePrintWritesTheWordDocumentChosen()
+        Dim id = "IG" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim file = Path.Combine(Path.GetTempPath(), id & ".docx")
+        Directory.CreateDirectory(Dalrorio.GetPath(DalrorioPath.Guide))
+        IO.File.WriteAllText(Dalrorio.GetPath(DalrorioPath.Guide) & "\" & id & ".1.x.解説1.docx", "")
+        Using f = Index(Data(id, New DalrorioCloudService.問題 With {.問題ID = 1, .学習内容 = "Content"}))
+            Assert.Equal({"解説の出力が完了しました。"}, Answering(Sub() Handler(f, "menu解説の印刷_Click"), Sub(d) If TypeOf d Is 解説印刷の設定 Then Member(Of Button)(d, "OK").PerformClick() Else Enter(d, file)))
+        End Using
+        Assert.True(IO.File.Exists(file))
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
     Public Sub TheStartMenuImportsTheQuestionDataOfAnotherSubject()
         Dim target = "IT" & Guid.NewGuid.ToString("N").Substring(0, 6), source = "IS" & Guid.NewGuid.ToString("N").Substring(0, 6)
         LayOut(False, Data(target, New DalrorioCloudService.問題 With {.問題ID = 1}),
