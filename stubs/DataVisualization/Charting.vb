@@ -93,8 +93,18 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Function
     End Class
 
+    ''' <summary>The chart repaints when its series change (each redraw of the program clears and adds them).</summary>
     Public Class SeriesCollection
         Inherits ChartNamedElementCollection(Of Series)
+        Friend Chart As Chart
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            Chart?.Invalidate()
+        End Sub
+        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As Series)
+            MyBase.InsertItem(index, item)
+            Chart?.Invalidate()
+        End Sub
         Public Overloads Function Add(ByVal name As String) As Series
             Dim s As New Series(name)
             Add(s)
@@ -248,6 +258,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Public Sub New()
             Printing = New PrintingManager(Me)
+            Series.Chart = Me
             DoubleBuffered = True
             BackColor = Color.White
         End Sub

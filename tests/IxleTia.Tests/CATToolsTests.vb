@@ -100,7 +100,14 @@ Public Class CATToolsTests
         Using f As New CATログ分析ツール(CATManager.Invoker区分.研究開発, CATManager.ログ表示方法区分.前回のログを表示, id, Nothing, Nothing, Nothing, Nothing)
             f.Show()
             Until(Function() C(f, "lvCATログ").Items.Count = 3)
+            C(f, "TabControl1").SelectedIndex = 1 ' the θ graph
+            Dim drawn = ""
+            AddHandler CType(C(f, "Chart1"), Control).Paint, Sub() drawn = String.Join(",", CType(C(f, "Chart1").Series, IEnumerable).Cast(Of Object).Select(Function(x) CStr(x.Name)))
+            C(f, "lvCATログ").Items(1).Selected = True
+            Until(Function() drawn = C(f, "lvCATログ").Items(1).Text)
+            C(f, "lvCATログ").Items(1).Selected = False
             C(f, "lvCATログ").Items(0).Selected = True
+            Until(Function() drawn = C(f, "lvCATログ").Items(0).Text) ' repainted with the log selected next
             Assert.Equal(2, C(f, "lvCAT詳細ログ").Items.Count)
             Assert.Equal(2, C(f, "Chart1").Series(0).Points.Count)
             Handler(f, "menu対象外_Click")
