@@ -89,7 +89,7 @@ Partial Public Class frm_スタートメニュー
         ダイアログ.lblMsg.Text = "アップロードするファイルを選択してください（複数選択可）"
         ダイアログ.listリスト.Columns.Add("ファイル名", 0)
         ダイアログ.listリスト.Columns.Add("ブロブ名", 300)
-        For Each ファイル In IO.Directory.GetFiles(Application.StartupPath).Where(Function(x) x.EndsWith(".exe") OrElse x.EndsWith(".dll") OrElse x.EndsWith(".exe.config"))
+        For Each ファイル In IO.Directory.GetFiles(Application.StartupPath).Where(Function(x) x.EndsWith(".exe") OrElse x.EndsWith(".dll") OrElse x.EndsWith(".exe.config") OrElse x.EndsWith(".xml"))
             ダイアログ.listリスト.Items.Add(New ListViewItem({ファイル, IO.Path.GetFileName(ファイル)}))
         Next
         For Each ファイル In IO.Directory.GetFiles(Application.StartupPath, "Dalrorio.resources.dll", IO.SearchOption.AllDirectories)

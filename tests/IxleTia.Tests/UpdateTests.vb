@@ -131,4 +131,41 @@ Public Class UpdateTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An update of the updater: ValraDex.exe, its config and ValraDex.xml (the build's documentation file) go up through
+    ''' プログラムをアップロード; the download アップデートを実行 makes before it starts ValraDex brings all three back into the
+    ''' program folder through DorteRio (FileCopy2). The rest, ValraDex started and this program ended, is left out.
+    ''' </summary>
+    <Fact>
+    Public Sub アップデートシステムのアップロードとダウンロードにValraDex_xmlが入る()
+        LayOut(Date.UtcNow.AddMinutes(-1))
+        Dim root = Path.Combine(Path.GetDirectoryName(GetType(UpdateTests).Assembly.Location), "..", "..", "..", "..", "..")
+        Dim bin = Path.Combine(root, "004_ValraDex", "src", "bin", "Debug", "net48")
+        Dim updater = {"ValraDex.exe", "ValraDex.exe.config", "ValraDex.xml"}
+        For Each f In updater
+            IO.File.Copy(Path.Combine(bin, f), Path.Combine(Folder, f), True)
+        Next
+        IO.File.Copy(Path.Combine(root, "001_DorteRio", "src", "bin", "Debug", "net48", "DorteRio.exe"), Path.Combine(Folder, "DorteRio.exe"), True)
+        Dalrorio.SetRegistry(サブキー区分.CurrentUser_Dalrorio, "NotDisplayWellcomeDalrorio", True)
+        Using form As New frm_スタートメニュー(False)
+            Answering(Sub() Handler(form, "menuプログラムをアップロード_Click"),
+                      Sub(f)
+                          For Each item As ListViewItem In Member(Of ListView)(f, "listリスト").Items
+                              item.Selected = updater.Contains(item.SubItems(1).Text)
+                          Next
+                          Member(Of Button)(f, "OK_Button").PerformClick()
+                      End Sub, Input("アップデートシステム"))
+        End Using
+        Dim updates = updater.Select(Function(x) サーバーのアップデート(x)).ToArray
+        Try
+            Assert.All(updates, Sub(x) Assert.Equal("アップデートシステム", x.アップデート概要))
+            Assert.Contains(DalrorioCloud.UpdateCheck(True).Result, Function(x) x.ブロブ名 = "ValraDex.exe")
+            IO.File.Delete(Path.Combine(Folder, "ValraDex.xml"))
+            Assert.True(GetType(DalrorioCloud).GetMethod("アップデートシステムをダウンロード", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing))
+            Assert.Equal(IO.File.ReadAllText(Path.Combine(bin, "ValraDex.xml")), IO.File.ReadAllText(Path.Combine(Folder, "ValraDex.xml")))
+        Finally
+            DalrorioCloud.Service.DeleteRangeアップデート("dalrorio", "YOUR_PASSWORD", updates.Where(Function(x) x IsNot Nothing).ToArray)
+        End Try
+    End Sub
+
 End Class
