@@ -140,7 +140,11 @@ Partial Public Class セットアップBuilder
             {"NotDisplayLicenseActivationURL", txtライセンス認証を表示しない有効URL.Text}, {"SuperAdministrator", ckスーパー管理者有効.Checked.ToString},
             {"SuperAdministratorInfo", txtスーパー管理者情報.Text}, {"EnableActivatedSubjects", ck認証済科目有効.Checked.ToString},
             {"ActivatedSubjectsID", txt認証済科目.Text}, {"EnableUserIdentification", ck利用者識別有効.Checked.ToString},
-            {"UserIdentificationType", v(cmb利用者識別区分.SelectedValue)}, {"TemplateUpload", v(cmbテンプレート_アップロード.SelectedItem)}}
+            {"UserIdentificationType", v(cmb利用者識別区分.SelectedValue)}, {"TemplateUpload", v(cmbテンプレート_アップロード.SelectedItem)},
+            {"SemiAutoUpdate", ck準自動.Checked.ToString}, {"VirtualDesktopEnabled", ck仮想デスクトップ有効.Checked.ToString},
+            {"RegisterSchoolIDIndividually", ckスクールIDを個別に登録する.Checked.ToString}, {"NonCancelableActivateByUser", ck利用者による認証取消不可.Checked.ToString},
+            {"CloudProducts", ckクラウド製品.Checked.ToString}, {"CloudSubjects", ckクラウド科目を指定する.Checked.ToString}, {"CloudSubjectsID", txtクラウド科目を指定する.Text},
+            {"AutomaticUserRegistration", ck利用者自動登録有効.Checked.ToString}, {"AutomaticUserRegistrationSchoolID", v(cmb利用者自動登録スクールID.SelectedValue)}}
     End Function
 
     Private ReadOnly Property 選択したテンプレート As String

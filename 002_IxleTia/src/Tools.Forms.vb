@@ -100,8 +100,8 @@ Partial Public Class セットアップBuilder
     End Function
 
     ''' <summary>
-    ''' Sets the options from the chosen template (SetupBuilderTemplates\&lt;name&gt;, the keys セットアップテンプレート lists);
-    ''' a key the file lacks takes the same default as there.
+    ''' Sets the options from the chosen template (SetupBuilderTemplates\&lt;name&gt;, the keys 設定を取得 saves);
+    ''' a key the file lacks takes the same default as セットアップテンプレート (False or empty for those it does not list).
     ''' </summary>
     Private Sub テンプレート適用()
         If cmbテンプレート.SelectedItem Is Nothing Then Exit Sub
@@ -140,6 +140,15 @@ Partial Public Class セットアップBuilder
         ck利用者識別有効.Checked = b("EnableUserIdentification")
         cmb利用者識別区分.SelectedValue = s("UserIdentificationType", "")
         cmbテンプレート_アップロード.SelectedIndex = cmbテンプレート_アップロード.Items.IndexOf(s("TemplateUpload", ""))
+        ck準自動.Checked = b("SemiAutoUpdate")
+        ck仮想デスクトップ有効.Checked = b("VirtualDesktopEnabled")
+        ckスクールIDを個別に登録する.Checked = b("RegisterSchoolIDIndividually")
+        ck利用者による認証取消不可.Checked = b("NonCancelableActivateByUser")
+        ckクラウド製品.Checked = b("CloudProducts")
+        ckクラウド科目を指定する.Checked = b("CloudSubjects")
+        txtクラウド科目を指定する.Text = s("CloudSubjectsID", "")
+        ck利用者自動登録有効.Checked = b("AutomaticUserRegistration")
+        cmb利用者自動登録スクールID.SelectedValue = s("AutomaticUserRegistrationSchoolID", "")
     End Sub
 
 End Class

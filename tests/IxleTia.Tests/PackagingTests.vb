@@ -187,13 +187,23 @@ Public Class PackagingTests
         Assert.False(Directory.Exists(Path.Combine(Folder, "DalrorioProducts")) AndAlso Directory.GetDirectories(Path.Combine(Folder, "DalrorioProducts"), "MediaInstall*").Any)
     End Sub
 
-    ''' <summary>The template names the product; the batch builds and compresses its package, signing once, and ends the batch mode.</summary>
+    ''' <summary>
+    ''' The template, saved with 追加, names the product and keeps the options; the batch applies it, builds and compresses its
+    ''' package, signing once, and ends the batch mode.
+    ''' </summary>
     <Fact>
     Public Sub 一括処理はチェックしたテンプレートのパッケージをビルドして圧縮する()
         LayOut(Date.UtcNow)
-        Directory.CreateDirectory(Path.Combine(Folder, "SetupBuilderTemplates"))
-        CommonCode.DataContractシリアル化(New Dictionary(Of String, String) From {{"InstallWithProduct", "True"}, {"InstallWithProductID", "9"}},
-                                           Path.Combine(Folder, "SetupBuilderTemplates", "pk27batch"))
+        Dim オプション = {"ck自動アップデート有効", "ck準自動", "ck仮想デスクトップ有効", "ckスクールIDを個別に登録する", "ck利用者による認証取消不可", "ckクラウド製品", "ckクラウド科目を指定する", "ck利用者自動登録有効"}
+        Using form = Builder()
+            Member(Of CheckBox)(form, "ckインストールする製品を指定する").Checked = True
+            Member(Of ComboBox)(form, "cmbインストールする製品を指定する").SelectedValue = "9"
+            For Each ck In オプション
+                Member(Of CheckBox)(form, ck).Checked = True
+            Next
+            Member(Of TextBox)(form, "txtクラウド科目を指定する").Text = "K92"
+            Answering(Sub() Handler(form, "btn追加_Click"), Input("pk27batch"))
+        End Using
         Dim shown As List(Of String)
         Using form As New セットアップBuilder
             form.Show()
@@ -210,6 +220,10 @@ Public Class PackagingTests
         Dim pkg = Directory.GetDirectories(Path.Combine(Folder, "DalrorioProducts"), "MediaInstall_*_9_pk27batch").Single
         Assert.True(File.Exists(pkg & ".zip"))
         Assert.False(セットアップBuilder.パッケージ一括ビルド)
+        Assert.Equal("SetupSettings.ini,AutoUpdate.ini,AutomaticUserRegistration.ini,NonCancelableActivateByUser.ini,CloudProducts.ini,CloudSubjects.ini,VirtualDesktopEnabled.ini",
+                     File.ReadAllText(Path.Combine(pkg, "FilesFromPackageToProgramFiles.ini")).Trim)
+        Assert.Equal({"SemiAutoUpdate", "K92"}, {"AutoUpdate.ini", "CloudSubjects.ini"}.Select(Function(f) File.ReadAllText(Path.Combine(pkg, f)).Trim))
+        Assert.True(CommonCode.DataContract非シリアル化(Of Dictionary(Of String, Boolean))(Path.Combine(pkg, "VirtualDesktopEnabled.ini"))("RegisterSchoolIDIndividually"))
     End Sub
 
     <Fact>
