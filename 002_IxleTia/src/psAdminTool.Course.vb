@@ -113,6 +113,34 @@ Partial Public Class ps管理ツール
     Private Sub ck中断した試験を表示しない_CheckedChanged(sender As Object, e As EventArgs) Handles ck中断した試験を表示しない.CheckedChanged
         試験ログバインド()
     End Sub
+
+    ''' <summary>The selected exam logs with every field (as the CAT lists show them).</summary>
+    Private Sub btn試験の詳細を表示_Click(sender As Object, e As EventArgs) Handles btn試験の詳細を表示.Click
+        Dim ids = lv試験ログ.SelectedItems.Cast(Of ListViewItem).Select(Function(x) CInt(x.Text)).ToArray
+        If ids.Length = 0 Then MsgBox("試験ログを選択してください") : Exit Sub
+        CAT一覧を表示("試験の詳細", 試験ログc.Where(Function(x) ids.Contains(x.試験ログID)))
+    End Sub
+
+    ''' <summary>The course's exam locks in ps試験のロックと解除, as the operations tool opens it; OK sends them (UpdateCourse).</summary>
+    Private Sub btn試験のロックと解除_Click(sender As Object, e As EventArgs) Handles btn試験のロックと解除.Click
+        Dim c = コース
+        If c Is Nothing Then Exit Sub
+        Using dlg As New ps試験のロックと解除 With {.Text = c.コース名}
+            dlg.psTestUnlocksObject.Unlocks.AddRange(c.psTestUnlocksObject.Unlocks)
+            dlg.psTestUnlocksObject.AutomaticLock = c.psTestUnlocksObject.AutomaticLock
+            dlg.psTestUnlocksObject.AutomaticLockMinites = c.psTestUnlocksObject.AutomaticLockMinites
+            dlg.psOfficeUnlocksObject.Unlocks.AddRange(c.psOfficeUnlocksObject.Unlocks)
+            ps運用ツール.ServerTime = Date.UtcNow
+            If dlg.ShowDialog <> DialogResult.OK Then Exit Sub
+            c.psTestUnlocks = CommonCode.DataContractシリアル化ToString(dlg.psTestUnlocksObject)
+            c.psOfficeUnlocks = CommonCode.DataContractシリアル化ToString(dlg.psOfficeUnlocksObject)
+        End Using
+        c.psTestUnlocksObjectをクリア()
+        c.psOfficeUnlocksObjectをクリア()
+        コースを更新する(c, "コースを更新しています")
+        ck自動ロック.Checked = c.psTestUnlocksObject.AutomaticLock
+        cmb自動ロック時間.Text = CStr(c.psTestUnlocksObject.AutomaticLockMinites)
+    End Sub
 #End Region
 
 #Region "常に正解にする問題"

@@ -43,6 +43,18 @@ Partial Public Class ps管理ツール
         SplitContainerカスタム科目問題メイン.Enabled = k IsNot Nothing
     End Sub
 
+    Private Sub btn公開するコース_すべて選択_Click(sender As Object, e As EventArgs) Handles btn公開するコース_すべて選択.Click
+        For i = 0 To ckl公開するコース.Items.Count - 1
+            ckl公開するコース.SetItemChecked(i, True)
+        Next
+    End Sub
+
+    Private Sub btn公開するコース_すべて解除_Click(sender As Object, e As EventArgs) Handles btn公開するコース_すべて解除.Click
+        For i = 0 To ckl公開するコース.Items.Count - 1
+            ckl公開するコース.SetItemChecked(i, False)
+        Next
+    End Sub
+
     Private Sub カスタム問題バインド(Optional ByVal 選択 As Integer = -1)
         lvカスタム問題.Items.Clear()
         For i = 0 To m_カスタム問題.Count - 1

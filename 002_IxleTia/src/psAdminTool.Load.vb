@@ -91,6 +91,11 @@ Partial Public Class ps管理ツール
         閉じる("Cancel")
     End Sub
 
+    ''' <summary>The names of the tool's courses, one a line (as the CAT tools' link shows them).</summary>
+    Private Sub llbl複数コース名_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles llbl複数コース名.LinkClicked
+        MsgBox(CommonCode.複数コース名(CurrentCourseIDc_Multiple.Select(Function(id) psApp.コースc?.FirstOrDefault(Function(x) x.コースID = id)?.コース名).ToArray))
+    End Sub
+
 #Region "共通"
 
     ''' <summary>

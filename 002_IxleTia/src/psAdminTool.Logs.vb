@@ -51,6 +51,34 @@ Partial Public Class ps管理ツール
             lv問題ログ科目選択.Items.Add(行(id, 科目名(id)))
         Next
     End Sub
+
+    Private Sub btnツール_学習ログ_Click(sender As Object, e As EventArgs) Handles btnツール_学習ログ.Click
+        contextツール_学習ログ.Show(btnツール_学習ログ, New Point(0, -contextツール_学習ログ.Height))
+    End Sub
+
+    Private Sub menuCSV出力_学習ログ_Click(sender As Object, e As EventArgs) Handles menuCSV出力_学習ログ.Click, menu学習ログ_CSV出力.Click
+        CSV出力(lv学習ログ, "学習ログ")
+    End Sub
+
+    Private Sub menuCSV出力_最新の学習ログ_Click(sender As Object, e As EventArgs) Handles menuCSV出力_最新の学習ログ.Click, menu学習ログ_最新_CSV出力.Click
+        CSV出力(lv学習ログ_最新, "最新の学習ログ")
+    End Sub
+
+    Private Sub menuCSV出力_最新の学習ログ_合計_Click(sender As Object, e As EventArgs) Handles menuCSV出力_最新の学習ログ_合計.Click, menu学習ログ_最新の合計_CSV出力.Click
+        CSV出力(lv学習ログ_最新の合計, "最新の学習ログ_合計")
+    End Sub
+
+    Private Sub menuCSV出力_学習ログなし_Click(sender As Object, e As EventArgs) Handles menuCSV出力_学習ログなし.Click, menu学習ログ_学習ログなし_CSV出力.Click
+        CSV出力(lv学習ログなし, "学習ログなし")
+    End Sub
+
+    ''' <summary>Every user of the courses: the newest log (lv最新の学習ログ), or for a user without one (lv学習ログなし) the user with the log's columns empty.</summary>
+    Private Sub menuCSV出力_最新の学習ログ_すべての利用者_Click(sender As Object, e As EventArgs) Handles menuCSV出力_最新の学習ログ_すべての利用者.Click
+        Dim 列 = lv最新の学習ログ.Columns.Cast(Of ColumnHeader).Select(Function(x) x.Text).ToArray
+        Dim 行c = lv最新の学習ログ.Items.Cast(Of ListViewItem).Select(Function(x) 列.Select(Function(c, i) CObj(x.SubItems(i).Text)).ToArray).
+            Concat(lv学習ログなし.Items.Cast(Of ListViewItem).Select(Function(x) 列.Select(Function(c, i) CObj(If(i < 3, x.SubItems(i).Text, ""))).ToArray))
+        行をCSV出力("最新の学習ログ_すべての利用者", 列, 行c)
+    End Sub
 #End Region
 
 #Region "ランキング"

@@ -97,4 +97,62 @@ Partial Public Class ps管理ツール
         End Using
     End Sub
 
+    ''' <summary>Turns the course's mail support on (off when it runs) and sends it with the tab's settings.</summary>
+    Private Sub btnメールサポートを開始する_Click(sender As Object, e As EventArgs) Handles btnメールサポートを開始する.Click
+        Dim c = コース
+        If c Is Nothing Then Exit Sub
+        Dim 有効 = c.メールサポート有効.GetValueOrDefault
+        If MsgBox(If(有効, "メールサポートを停止します。よろしいですか？", "メールサポートを開始します。よろしいですか？"), MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
+        c.メールサポート有効 = Not 有効
+        If Not メールサポート更新() Then c.メールサポート有効 = 有効
+    End Sub
+
+    ''' <summary>The settings a new course gets (psご利用申し込み, the operations tool's 新規); 更新 sends them.</summary>
+    Private Sub btnメールサポート既定値_Click(sender As Object, e As EventArgs) Handles btnメールサポート既定値.Click
+        ckすべての問題の習熟度がAになりました.Checked = True
+        ckナレローを使っていますか.Checked = True
+        cmb未利用日数.Text = "7"
+        ck定期メール毎日.Checked = False
+        ck定期メール曜日.Checked = True
+        cmb定期メール曜日値.SelectedIndex = 1
+        txt定期メール日付値.Text = ""
+        ck定期メール日付.Checked = False
+        ck定期メール月初.Checked = False
+        ck定期メール月末.Checked = False
+        ck管理者にもメールを送信する.Checked = True
+        m_メールサポート情報の更新が必要 = True
+    End Sub
+
+    ''' <summary>Whether today is a sending day of the course's regular mail support as stored on the service.</summary>
+    Private Sub btn定期メールサポートをテスト_Click(sender As Object, e As EventArgs) Handles btn定期メールサポートをテスト.Click
+        MsgBox(ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Date, Integer, String)(AddressOf psApp.Service.CheckRegularMailSupport, Date.UtcNow, CurrentCourseID, "定期メールサポートをテストしています")))
+    End Sub
+
+    Private Sub btnプレビュー1_Click(sender As Object, e As EventArgs) Handles btnプレビュー1.Click
+        メールのプレビュー("1")
+    End Sub
+
+    Private Sub btnプレビュー5_Click(sender As Object, e As EventArgs) Handles btnプレビュー5.Click
+        メールのプレビュー("5")
+    End Sub
+
+    ''' <summary>
+    ''' The mail support's message of that ID (GetMailMessages) as psApp.GetSupportMail makes it for a user of
+    ''' the course: the user selected on 利用者情報, else the first one with a mail address.
+    ''' </summary>
+    Private Sub メールのプレビュー(ByVal メールメッセージID As String)
+        Dim m = ServiceClientRun.再試行(Function(sc) sc.RunFunc(Of psService.メールメッセージ())(AddressOf psApp.Service.GetMailMessages, "メールメッセージを取得しています"))?.FirstOrDefault(Function(x) x.メールメッセージID = メールメッセージID)
+        If m Is Nothing Then MsgBox("メールメッセージがありません") : Exit Sub
+        Dim 選択 = 選択利用者ID
+        Dim mail = コース利用者c.Where(Function(u) 選択.Contains(u.利用者ID)).Concat(コース利用者c).
+            Select(Function(u) psApp.GetSupportMail(psApp.スクール, コース, u, {psApp.管理者}, Nothing, m, Nothing)).FirstOrDefault(Function(x) x IsNot Nothing)
+        If mail Is Nothing Then MsgBox("メールアドレスが登録されている利用者がいません") : Exit Sub
+        Using dlg As New テキストDisplay With {.Text = "メールのプレビュー"}
+            dlg.txtテキスト.ReadOnly = True
+            dlg.クリア_Button.Visible = False
+            dlg.txtテキスト.Text = "宛先：" & String.Join(",", mail.To_) & vbCrLf & "件名：" & mail.Subject & vbCrLf & vbCrLf & mail.Body
+            dlg.ShowDialog()
+        End Using
+    End Sub
+
 End Class

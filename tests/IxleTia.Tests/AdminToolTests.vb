@@ -251,6 +251,137 @@ Public Class AdminToolTests
         Assert.Equal("一組", sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, 学校.スクールID).Single.コース名)
     End Sub
 
+    ''' <summary>Issue 33: Mono's save dialog (CommonDialog+DialogForm) given the file name and saved.</summary>
+    Private Sub CSVの保存先(csv As String)
+        File.Delete(csv)
+        応答("DialogForm") = Sub(f)
+                                 全部(f).OfType(Of ComboBox).First(Function(c) c.Text.EndsWith(".csv")).Text = csv
+                                 全部(f).OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                             End Sub
+    End Sub
+
+    Private Shared Function CSV(path As String) As String()()
+        Return File.ReadAllLines(path, Text.Encoding.GetEncoding("Shift_JIS")).Select(Function(x) x.Replace(ChrW(34), "").Split(","c)).ToArray
+    End Function
+
+    ''' <summary>Issue 33: the learning-log page's ツール menu and the lists' menus write the lists; すべての利用者 adds the users without a log.</summary>
+    <Fact>
+    Public Sub 学習ログをCSVに出力する()
+        Dim csv1 = Path.Combine(Path.GetTempPath, "admin33-学習ログ.csv"), csv2 = Path.Combine(Path.GetTempPath, "admin33-すべての利用者.csv")
+        Using t = 開く()
+            タブ(t, "tp学習ログ")
+            押す(t, "btnツール_学習ログ_Click")
+            Assert.True(項目(Of ContextMenuStrip)(t, "contextツール_学習ログ").Visible)
+            項目(Of ContextMenuStrip)(t, "contextツール_学習ログ").Close()
+            CSVの保存先(csv1)
+            項目(Of ToolStripMenuItem)(t, "menu学習ログ_CSV出力").PerformClick()
+            CSVの保存先(csv2)
+            項目(Of ToolStripMenuItem)(t, "menuCSV出力_最新の学習ログ_すべての利用者").PerformClick()
+        End Using
+        Dim logs = CSV(csv1), all = CSV(csv2)
+        Assert.Equal({"u1", "一郎", "S01", "0:30:00"}, {logs(1)(1), logs(1)(2), logs(1)(3).Substring(0, 3), logs(1)(5)})
+        Assert.Equal(2, logs.Length)
+        Assert.Equal({"利用者ID", "ログインID", "利用者名", "最終学習日", "科目", "学習時間", "習熟度A", "習熟度B"}, all(0))
+        Assert.Equal({"u1", "4"}, {all(1)(1), all(1)(6)})
+        Assert.Equal({"u2", "二郎", "", ""}, {all(2)(1), all(2)(2), all(2)(3), all(2)(6)})
+    End Sub
+
+    ''' <summary>Issue 33: 既定値 sets a new course's settings, 開始する sends them with mail support on, テスト asks the service about today.</summary>
+    <Fact>
+    Public Sub メールサポートを既定値で開始してテストする()
+        Using t = 開く()
+            タブ(t, "tpメールサポートの設定")
+            項目(Of TextBox)(t, "txt定期メール日付値").Text = "40"
+            押す(t, "btnメールサポートを開始する_Click")
+            押す(t, "btnメールサポート既定値_Click")
+            押す(t, "btnメールサポートを開始する_Click")
+            Assert.Equal("メールサポート：有効", 項目(Of Label)(t, "lblメールサポートステータス").Text)
+            押す(t, "btn定期メールサポートをテスト_Click")
+        End Using
+        Dim c = sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, 学校.スクールID).Single
+        Assert.Equal({True, True, False}, {c.メールサポート有効.Value, c.定期メール曜日.Value, c.定期メール日付.Value})
+        Assert.Equal({7, 1}, {c.未利用日数.Value, c.定期メール曜日値.Value})
+        Assert.Equal("定期メールの日付を1～31の数値（カンマ区切り）で指定してください", 表示(1))
+        Assert.StartsWith("一組：" & Date.UtcNow.ToString("yyyy/MM/dd") & " は", 表示.Last)
+    End Sub
+
+    ''' <summary>Issue 33: プレビュー5 shows message 5 as a user with a mail address gets it.</summary>
+    <Fact>
+    Public Sub メールをプレビューする()
+        sc.RunSub1(Of メールメッセージ)(AddressOf psApp.Service.AddMailMessage, New メールメッセージ With {.メールメッセージID = "5", .Subject = "習熟度A", .Body = "すべての問題がAです"}, "")
+        利用者c(1).利用者メールアドレス1 = "u2@example.jp"
+        sc.RunSub1(Of 利用者())(AddressOf psApp.Service.UpdateUsers, {利用者c(1)}, "")
+        Dim 内容 = ""
+        応答("テキストDisplay") = Sub(f)
+                                  内容 = 項目(Of TextBox)(f, "txtテキスト").Text
+                                  f.Close()
+                              End Sub
+        Using t = 開く()
+            押す(t, "btnプレビュー5_Click")
+        End Using
+        Assert.Equal({"宛先：u2@example.jp", "件名：習熟度A", "", "すべての問題がAです"}, 内容.Split({vbCrLf}, StringSplitOptions.None))
+    End Sub
+
+    ''' <summary>Issue 33: the course's automatic exam lock set in ps試験のロックと解除 is sent with the course.</summary>
+    <Fact>
+    Public Sub 試験のロックと解除で自動ロックを設定する()
+        応答("ps試験のロックと解除") = Sub(f)
+                                    項目(Of CheckBox)(f, "ck自動ロック").Checked = True
+                                    押す(f, "btnOK_Click")
+                                End Sub
+        Using t = 開く()
+            タブ(t, "tpコース設定")
+            押す(t, "btn試験のロックと解除_Click")
+            Assert.True(項目(Of CheckBox)(t, "ck自動ロック").Checked)
+        End Using
+        Dim c = sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, 学校.スクールID).Single
+        Assert.True(c.psTestUnlocksObject.AutomaticLock)
+    End Sub
+
+    ''' <summary>Issue 33: the selected exam log's fields; without a selection a message says so.</summary>
+    <Fact>
+    Public Sub 試験の詳細を表示する()
+        Dim 詳細 As ListView = Nothing
+        応答("CAT一覧`1") = Sub(f)
+                             詳細 = 全部(f).OfType(Of ListView).First
+                             f.Close()
+                         End Sub
+        Using t = 開く()
+            ' The replacement takes no exam log (the program sends none): the tool is given the one it would read.
+            t.GetType.GetField("試験ログc", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(t, {New 試験ログ With {
+                .試験ログID = 1, .利用者ID = 利用者c(1).利用者ID, .科目ID = "S03", .問題数 = 20, .正答数 = 15, .試験終了区分 = "終了", .試験開始時間 = Date.UtcNow}})
+            押す(t, "ck中断した試験を表示しない_CheckedChanged")
+            タブ(t, "tp試験ログ")
+            押す(t, "btn試験の詳細を表示_Click")
+            項目(Of ListView)(t, "lv試験ログ").Items(0).Selected = True
+            押す(t, "btn試験の詳細を表示_Click")
+        End Using
+        Assert.Equal({"試験ログを選択してください"}, 表示)
+        Dim 列名 = 詳細.Columns.Cast(Of ColumnHeader).Select(Function(x) x.Text).ToList
+        Assert.Equal("15", 詳細.Items.Cast(Of ListViewItem).Single.SubItems(列名.IndexOf("正答数")).Text)
+    End Sub
+
+    ''' <summary>Issue 33: すべて選択 / すべて解除 of the courses a custom subject is published to, and the header's link of the courses.</summary>
+    <Fact>
+    Public Sub 公開するコースをすべて選択して解除する_コース名の一覧()
+        Dim c2 = sc.RunFunc1(Of コース, コース)(AddressOf psApp.Service.AddCourseReturn, New コース With {.スクールID = 学校.スクールID, .コース名 = "二組"})
+        psApp.コースc = {コース, c2}
+        監視 = New Timer With {.Interval = 200}
+        監視.Start()
+        Using t As New ps管理ツール({コース.コースID, c2.コースID}, Nothing, False)
+            t.Show()
+            タブ(t, "tpカスタム科目")
+            Dim ckl = 項目(Of CheckedListBox)(t, "ckl公開するコース")
+            押す(t, "btn公開するコース_すべて選択_Click")
+            Assert.Equal(2, ckl.CheckedItems.Count)
+            押す(t, "btn公開するコース_すべて解除_Click")
+            Assert.Equal(0, ckl.CheckedItems.Count)
+            Assert.True(項目(Of LinkLabel)(t, "llbl複数コース名").Visible)
+            t.GetType.GetMethod("llbl複数コース名_LinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(t, {Nothing, Nothing})
+        End Using
+        Assert.Equal({"一組" & vbCrLf & "二組"}, 表示)
+    End Sub
+
     Private Shared Function 全部(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(全部(x)))
     End Function
