@@ -505,9 +505,9 @@ Partial Class ps管理ツール
         Me.TabControl2.TabPages.AddRange({Me.TabPage1, Me.TabPage2})
         Me.tpランキング.Controls.AddRange({Me.TabControl2})
         Me.tp利用者情報.Controls.AddRange({Me.lv利用者, Me.Panel21, Me.pnUserFooter})
-        Me.Panel21.Controls.AddRange({Me.Label7, Me.Label10, Me.Label15, Me.Label17, Me.Label6})
+        Me.Panel21.Controls.AddRange({Me.Label15, Me.txt利用者IDu, Me.Label17, Me.txt利用者ログインIDu, Me.Label6, Me.txt利用者名, Me.lbl利用者パスワードu, Me.txt利用者パスワード, Me.lbl利用者メールアドレス1, Me.txt利用者メールアドレス1, Me.lbl利用者メールアドレス2, Me.txt利用者メールアドレス2, Me.lbl入学卒業学部, Me.cmb学部, Me.btn学部登録, Me.Label7, Me.Label10, Me.btn利用者更新, Me.txt登録日u})
         Me.pnUserFooter.Controls.AddRange({Me.btnすべて選択_利用者, Me.btnすべて解除_利用者, Me.btn利用者情報ツール, Me.btn利用者削除, Me.btn利用者追加})
-        Me.tpコース設定.Controls.AddRange({Me.Panel8, Me.pnOfficeロック, Me.Label9, Me.Label11, Me.Panel25, Me.lv常に正解にする問題})
+        Me.tpコース設定.Controls.AddRange({Me.Panel8, Me.pnOfficeロック, Me.Panel25, Me.lv常に正解にする問題})
         Me.Panel8.Controls.AddRange({Me.btnコース科目すべて解除, Me.btnコース科目すべて選択, Me.cklコース科目, Me.ck指導する科目を指定する})
         Me.pnOfficeロック.Controls.AddRange({Me.ckOfficeごとにロックを解除する, Me.ckWordロック解除, Me.ckExcelロック解除, Me.ckPowerPointロック解除})
         Me.Panel25.Controls.AddRange({Me.lbl常に正解にする問題, Me.btnツール_常に正解にする問題})
@@ -519,7 +519,7 @@ Partial Class ps管理ツール
         Me.SplitContainer4.Panel2.Controls.AddRange({Me.Label19, Me.lbl学習ログありません_最新の合計, Me.lv学習ログ_最新の合計})
         Me.tp問題ログ.Controls.AddRange({Me.pn問題ログ利用者選択, Me.lv問題ログ科目選択, Me.lbl問題ログありません, Me.lv問題ログ, Me.txt問題文, Me.btn解説})
         Me.pn問題ログ利用者選択.Controls.AddRange({Me.rb問題ログすべての利用者, Me.rb問題ログ利用者選択, Me.cmb問題ログ利用者選択, Me.lbl問題ログメッセージ})
-        Me.tp試験ログ.Controls.AddRange({Me.lbl試験情報がありません_試験選択, Me.lv試験, Me.lbl試験情報がありません_試験, Me.lv試験ログ, Me.btn試験の詳細を表示, Me.Label4})
+        Me.tp試験ログ.Controls.AddRange({Me.lbl試験情報がありません_試験選択, Me.lv試験, Me.Label4, Me.lbl試験情報がありません_試験, Me.lv試験ログ, Me.btn試験の詳細を表示})
         Me.TabPage1.Controls.AddRange({Me.pnLearningHeader, Me.lvランキング科目選択, Me.lvランキング, Me.btnツール_ランキング})
         Me.pnLearningHeader.Controls.AddRange({Me.lblランキング基準, Me.lblランキング件数, Me.ck上位表示, Me.txt上位表示_ランク, Me.Label20})
         Me.TabPage2.Controls.AddRange({Me.lv学部ランキング, Me.btnツール_学部ランキング})
@@ -533,12 +533,12 @@ Partial Class ps管理ツール
         Me.SplitContainer2.Panel1.Controls.AddRange({Me.Label16, Me.lbl学習計画がありません, Me.lv学習計画, Me.btn学習計画テンプレート, Me.btn学習計画提出済にする, Me.btn学習計画提出取消, Me.btn学習計画削除})
         Me.SplitContainer2.Panel2.Controls.AddRange({Me.Label13})
         Me.SplitContainer3.Panel1.Controls.AddRange({Me.lbl学習計画を選択してくださいALL, Me.lv学習計画タスクALL})
-        Me.SplitContainer3.Panel2.Controls.AddRange({Me.pn科目タスク, Me.Label18, Me.lbl学習計画を選択してください, Me.lv学習計画タスク})
-        Me.pn科目タスク.Controls.AddRange({Me.rb科目タスク_すべての科目, Me.rb科目タスク_科目を指定する, Me.cmb科目タスク})
-        Me.tpメールサポートの設定.Controls.AddRange({Me.GroupBox1, Me.lblメールサポートステータス, Me.btnメールサポートを開始する, Me.grp即時メールサポート, Me.grp定期メールサポート, Me.grp管理者の設定, Me.GroupBox2, Me.btnメールサポート既定値, Me.btnメールサポート更新, Me.ckナレローを使っていますか})
+        Me.SplitContainer3.Panel2.Controls.AddRange({Me.pn科目タスク, Me.lbl学習計画を選択してください, Me.lv学習計画タスク})
+        Me.pn科目タスク.Controls.AddRange({Me.Label18, Me.rb科目タスク_すべての科目, Me.rb科目タスク_科目を指定する, Me.cmb科目タスク})
+        Me.tpメールサポートの設定.Controls.AddRange({Me.GroupBox1, Me.lblメールサポートステータス, Me.btnメールサポートを開始する, Me.grp即時メールサポート, Me.grp定期メールサポート, Me.grp管理者の設定, Me.GroupBox2, Me.btnメールサポート既定値, Me.btnメールサポート更新})
         Me.grp即時メールサポート.Controls.AddRange({Me.ckすべての問題の習熟度がAになりました, Me.btnプレビュー5})
-        Me.grp定期メールサポート.Controls.AddRange({Me.Label3, Me.cmb未利用日数, Me.btnプレビュー1, Me.btn定期メールサポートをテスト, Me.grp定期メールサポートの送信方法})
-        Me.grp定期メールサポートの送信方法.Controls.AddRange({Me.ck定期メール毎日, Me.ck定期メール曜日, Me.cmb定期メール曜日値, Me.ck定期メール日付, Me.txt定期メール日付値, Me.Label1, Me.ck定期メール月初, Me.ck定期メール月末, Me.Label2, Me.Label23, Me.Label24, Me.Label25, Me.Label26})
+        Me.grp定期メールサポート.Controls.AddRange({Me.ckナレローを使っていますか, Me.cmb未利用日数, Me.Label3, Me.btnプレビュー1, Me.btn定期メールサポートをテスト, Me.grp定期メールサポートの送信方法})
+        Me.grp定期メールサポートの送信方法.Controls.AddRange({Me.ck定期メール毎日, Me.ck定期メール曜日, Me.cmb定期メール曜日値, Me.ck定期メール日付, Me.Label1, Me.txt定期メール日付値, Me.Label2, Me.ck定期メール月初, Me.ck定期メール月末, Me.Label23, Me.Label24, Me.Label25, Me.Label26})
         Me.GroupBox1.Controls.AddRange({Me.btnメールサポートの利用者を指定する, Me.btn任意のメールを送信する, Me.Label5})
         Me.grp管理者の設定.Controls.AddRange({Me.ck管理者にもメールを送信する, Me.Label8})
         Me.GroupBox2.Controls.AddRange({Me.ckメール署名を設定する, Me.txtメール署名})
@@ -564,8 +564,8 @@ Partial Class ps管理ツール
         Me.contextランキング.Items.AddRange({Me.menuCSV出力_ランキング})
         Me.context学部ランキング.Items.AddRange({Me.menuCSV出力_学部ランキング})
         Me.pnCalender.Controls.AddRange({Me.Y1, Me.Y2, Me.Y3, Me.Y4, Me.Y5, Me.Y6, Me.Y7, Me.D1, Me.D2, Me.D3, Me.D4, Me.D5, Me.D6, Me.D7, Me.T1, Me.T2, Me.T3, Me.T4, Me.T5, Me.T6, Me.T7, Me.D8, Me.D9, Me.D10, Me.D11, Me.D12, Me.D13, Me.D14, Me.T8, Me.T9, Me.T10, Me.T11, Me.T12, Me.T13, Me.T14, Me.D15, Me.D16, Me.D17, Me.D18, Me.D19, Me.D20, Me.D21, Me.T15, Me.T16, Me.T17, Me.T18, Me.T19, Me.T20, Me.T21, Me.D22, Me.D23, Me.D24, Me.D25, Me.D26, Me.D27, Me.D28, Me.T22, Me.T23, Me.T24, Me.T25, Me.T26, Me.T27, Me.T28, Me.D29, Me.D30, Me.D31, Me.D32, Me.D33, Me.D34, Me.D35, Me.T29, Me.T30, Me.T31, Me.T32, Me.T33, Me.T34, Me.T35, Me.D36, Me.D37, Me.D38, Me.D39, Me.D40, Me.D41, Me.D42, Me.T36, Me.T37, Me.T38, Me.T39, Me.T40, Me.T41, Me.T42})
-        Me.tpコース設定.Controls.AddRange({Me.cmb自動ロック時間, Me.ck自動ロック, Me.btn試験のロックと解除, Me.btn更新c, Me.txt登録日c, Me.txtコースIDc, Me.txtコース名c, Me.ck中断した試験を表示しない, Me.ck習熟度の連続アップを許可する, Me.ck習熟度をダウンさせる, Me.ck過去の試験結果を表示する, Me.ck試験直後に試験結果を表示しない, Me.ck目標正答確率を指定する, Me.lbl目標正答確率指定値, Me.TrackBar目標正答確率指定値, Me.lbl正答確率低い, Me.lbl正答確率高い})
-        Me.tp利用者情報.Controls.AddRange({Me.btnコース名簿, Me.lblコース名簿, Me.btnコース名簿編集, Me.txt利用者メールアドレス2, Me.lbl利用者メールアドレス2, Me.cmb学部, Me.btn利用者更新, Me.txt登録日u, Me.lbl入学卒業学部, Me.txt利用者メールアドレス1, Me.txt利用者パスワード, Me.txt利用者IDu, Me.txt利用者ログインIDu, Me.txt利用者名, Me.lbl利用者メールアドレス1, Me.lbl利用者パスワードu, Me.btnデータをCSV出力, Me.lblコース名簿パス, Me.btn学部登録})
+        Me.tpコース設定.Controls.AddRange({Me.ck自動ロック, Me.cmb自動ロック時間, Me.Label9, Me.btn試験のロックと解除, Me.btn更新c, Me.txt登録日c, Me.txtコースIDc, Me.Label11, Me.txtコース名c, Me.ck中断した試験を表示しない, Me.ck習熟度の連続アップを許可する, Me.ck習熟度をダウンさせる, Me.ck過去の試験結果を表示する, Me.ck試験直後に試験結果を表示しない, Me.ck目標正答確率を指定する, Me.lbl目標正答確率指定値, Me.TrackBar目標正答確率指定値, Me.lbl正答確率低い, Me.lbl正答確率高い})
+        Me.tp利用者情報.Controls.AddRange({Me.lblコース名簿, Me.lblコース名簿パス, Me.btnコース名簿, Me.btnコース名簿編集, Me.btnデータをCSV出力})
         Me.Panel3.Dock = DockStyle.Top
         Me.Panel1.Dock = DockStyle.Bottom
         Me.TabControl1.Dock = DockStyle.Fill
@@ -585,7 +585,90 @@ Partial Class ps管理ツール
         Me.lvカスタム問題.ContextMenuStrip = Me.Contextカスタム問題
         Me.Name = "ps管理ツール"
         Me.Text = "管理ツール"
+        ' 名前の表示名が画面の文言にならないコントロール（他の画面の .resx とコードが言う文言）。
+        Me.btnFinish.Text = "閉じる"
+        Me.Label15.Text = "利用者ID"
+        Me.Label17.Text = "ログインID"
+        Me.Label6.Text = "利用者名"
+        Me.lbl利用者パスワードu.Text = "利用者パスワード"
+        Me.Label7.Text = "コース"
+        Me.lblコース名簿.Text = "コース名簿："
+        Me.btnコース名簿.Text = "参照"
+        Me.btnコース名簿編集.Text = "編集"
+        Me.btnすべて選択_利用者.Text = "すべて選択"
+        Me.btnすべて解除_利用者.Text = "すべて解除"
+        Me.Label9.Text = "分後"
+        Me.Label11.Text = "コース名"
+        Me.btn更新c.Text = "更新"
+        Me.btnツール_常に正解にする問題.Text = "ツール"
+        Me.rb学習ログすべての科目.Text = "すべての科目"
+        Me.rb学習ログ科目指定.Text = "科目を指定する"
+        Me.btnツール_学習ログ.Text = "ツール"
+        Me.lbl学習ログありません.Text = "学習ログがありません"
+        Me.lbl学習ログありません_最新.Text = "学習ログがありません"
+        Me.lbl学習ログありません_最新の合計.Text = "学習ログがありません"
+        Me.Label14.Text = "最新の学習ログ"
+        Me.Label19.Text = "最新の学習ログの合計"
+        Me.rb問題ログすべての利用者.Text = "すべての利用者"
+        Me.rb問題ログ利用者選択.Text = "利用者を選択する"
+        Me.lbl問題ログありません.Text = "問題ログがありません"
+        Me.Label4.Text = "試験ログ"
+        Me.lbl試験情報がありません_試験選択.Text = "試験情報がありません"
+        Me.lbl試験情報がありません_試験.Text = "試験情報がありません"
+        Me.Label20.Text = "位まで"
+        Me.btnツール_ランキング.Text = "ツール"
+        Me.btnツール_学部ランキング.Text = "ツール"
+        Me.GroupBox3.Text = "集計"
+        Me.lbl集計期間記号.Text = "～"
+        Me.btnすべて選択_グラフ.Text = "すべて選択"
+        Me.btnすべて解除_グラフ.Text = "すべて解除"
+        Me.cmdPrev.Text = "<"
+        Me.CmdNext.Text = ">"
+        Me.btn学習計画利用者前へ.Text = "前へ"
+        Me.btn学習計画利用者次へ.Text = "次へ"
+        Me.Label16.Text = "学習計画"
+        Me.Label13.Text = "学習計画のタスク"
+        Me.Label18.Text = "科目"
+        Me.rb科目タスク_すべての科目.Text = "すべての科目"
+        Me.rb科目タスク_科目を指定する.Text = "科目を指定する"
+        Me.lbl学習計画を選択してくださいALL.Text = "学習計画を選択してください"
+        Me.GroupBox1.Text = "利用者へのメール"
+        Me.btnプレビュー5.Text = "プレビュー"
+        Me.btnプレビュー1.Text = "プレビュー"
+        Me.Label3.Text = "日以上利用していない利用者に送信"
+        Me.ck定期メール毎日.Text = "毎日"
+        Me.ck定期メール曜日.Text = "毎週"
+        Me.ck定期メール日付.Text = "日付"
+        Me.Label1.Text = "毎月"
+        Me.Label2.Text = "日（例：1,15）"
+        Me.ck定期メール月初.Text = "月初"
+        Me.ck定期メール月末.Text = "月末"
+        Me.Label8.Text = "利用者へのメールのCCに管理者のメールアドレスを入れます"
+        Me.GroupBox2.Text = "メール署名"
+        Me.lblカスタム科目_科目ID.Text = "科目ID"
+        Me.lblカスタム科目_科目名.Text = "科目名"
+        Me.lblカスタム科目_コース.Text = "コース"
+        Me.lbl試験時間_分.Text = "試験時間"
+        Me.Label12.Text = "分"
+        Me.btn公開するコース_すべて選択.Text = "すべて選択"
+        Me.btn公開するコース_すべて解除.Text = "すべて解除"
+        Me.btnカスタム科目_新規.Text = "新規"
+        Me.btnカスタム科目_削除.Text = "削除"
+        Me.btnカスタム科目_更新.Text = "更新"
+        Me.btnカスタム科目_ツール.Text = "ツール"
+        Me.btnカスタム問題_追加.Text = "追加"
+        Me.btnカスタム問題_削除.Text = "削除"
+        Me.btnカスタム問題_上へ.Text = "上へ"
+        Me.btnカスタム問題_下へ.Text = "下へ"
+        ' 文言の手掛かりのないラベルは、設計時の名前を見せないよう隠します。
+        For Each l In {Me.Label5, Me.Label23, Me.Label24, Me.Label25, Me.Label26} : l.Visible = False : Next
+        ' コードが後で書き換えるラベル: この日のタスクとスケジュールはその文言が収まる幅、利用者のコースはコース名の幅。
+        Me.lblこの日のタスク.MinimumSize = New System.Drawing.Size(460, 0)
+        Me.lblスケジュール.MinimumSize = New System.Drawing.Size(460, 0)
+        Me.Label10.MinimumSize = New System.Drawing.Size(200, 20)
         既定の配置(Me)
+        ' Load がラベルに入れた文言（タイトル、名簿のパス、件数など）の幅でもう一度並べます。
+        AddHandler Me.Load, Sub() 並べる(Me)
     End Sub
     ' 位置と大きさの情報がないため、フィールド名を Name（空の Text にも）に入れ、子コントロールを左上から順に並べます。
     Private Sub 既定の配置(f As Form)

@@ -32,7 +32,8 @@ Partial Public Class ps管理ツール
         txt利用者メールアドレス1.Text = u?.利用者メールアドレス1
         txt利用者メールアドレス2.Text = u?.利用者メールアドレス2
         cmb学部.Text = If(u?.学部名, "")
-        txt登録日u.Text = If(u?.登録日 Is Nothing, "", u.登録日.Value.ToLocalTime.ToString)
+        Label10.Text = If(u Is Nothing, "", psApp.コースc?.FirstOrDefault(Function(x) x.コースID = u.コースID.GetValueOrDefault)?.コース名)
+        txt登録日u.Text = If(u?.登録日 Is Nothing, "", GetResourceString("r161119155800615", "IxleTia.LocalizeResourceString") & "：" & u.登録日.Value.ToLocalTime.ToString)
         btn利用者更新.Enabled = u IsNot Nothing AndAlso Not m_ローカル
     End Sub
 

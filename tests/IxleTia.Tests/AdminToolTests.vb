@@ -191,7 +191,9 @@ Public Class AdminToolTests
             Dim s = sc.RunFunc1(Of Integer, スケジュール())(AddressOf psApp.Service.Getスケジュール, コース.コースID).Single
             Assert.Equal("小テスト", s.スケジュール内容)
             Assert.Equal(Today, s.スケジュール日.Value.Date)
-            Assert.Contains("小テスト", 項目(Of Label)(t, "lblスケジュール").Text)
+            Dim lbl = 項目(Of Label)(t, "lblスケジュール")
+            Assert.Contains("小テスト", lbl.Text)
+            Assert.True(lbl.Width >= TextRenderer.MeasureText(lbl.Text, lbl.Font).Width, lbl.Text & " は幅 " & lbl.Width & " に収まらない")
             押す(t, "btnスケジュール削除_Click")
         End Using
         Assert.Empty(sc.RunFunc1(Of Integer, スケジュール())(AddressOf psApp.Service.Getスケジュール, コース.コースID))
@@ -249,6 +251,21 @@ Public Class AdminToolTests
         Assert.Equal({"利用者を選択してください", "コース名を入力してください"}, 表示)
         Assert.Equal(2, sc.RunFunc1(Of Integer, 利用者())(AddressOf psApp.Service.GetUsersByCourseID, コース.コースID).Length)
         Assert.Equal("一組", sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, 学校.スクールID).Single.コース名)
+    End Sub
+
+    ''' <summary>No label, button or frame on a tab shows its design name (Label7, GroupBox1, cmdPrev, すべて選択_利用者, 更新c).</summary>
+    <Fact>
+    Public Sub 設計時の名前を表示しない()
+        Dim 名前 As New List(Of String)
+        Using t = 開く()
+            Dim tc = 項目(Of TabControl)(t, "TabControl1")
+            For Each p As TabPage In tc.TabPages
+                tc.SelectedTab = p
+                名前.AddRange(全部(t).Where(Function(c) c.Visible AndAlso (TypeOf c Is Label OrElse TypeOf c Is Button OrElse TypeOf c Is GroupBox) AndAlso
+                    (c.Name.EndsWith(c.Text) AndAlso Text.RegularExpressions.Regex.IsMatch(c.Text, "^[A-Za-z][A-Za-z0-9]*$") OrElse Text.RegularExpressions.Regex.IsMatch(c.Text, "_|[^\x00-\x7F][a-z]$"))).Select(Function(c) c.Name & "=" & c.Text))
+            Next
+        End Using
+        Assert.Empty(名前.Distinct)
     End Sub
 
     Private Shared Function 全部(c As Control) As IEnumerable(Of Control)
