@@ -84,15 +84,20 @@ Partial Public Class ps運用ツール
         管理者利用期限継続()
     End Sub
 
+    ''' <summary>Staff: the renewal from before PS利用権 grants, the registration date a year on whatever the school's 利用期限有効.</summary>
+    Private Sub menu利用期限継続a_staff_old_Click(sender As Object, e As EventArgs) Handles menu利用期限継続a_staff_old.Click
+        管理者利用期限継続(True)
+    End Sub
+
     ''' <summary>
     ''' With 利用期限有効 a PS利用権 grant adds its months to each administrator; otherwise the registration
-    ''' date moves a year on (Get利用者管理者継続ログFrom管理者); logged in 利用者管理者登録ログ.
+    ''' date moves a year on (always, 登録日で継続; Get利用者管理者継続ログFrom管理者); logged in 利用者管理者登録ログ.
     ''' </summary>
-    Private Sub 管理者利用期限継続()
+    Private Sub 管理者利用期限継続(Optional ByVal 登録日で継続 As Boolean = False)
         If Not 管理者を選択している() Then Exit Sub
         Dim c = 選択管理者c
         Dim 利用権 As psService.PS利用権 = Nothing
-        If psApp.スクール.利用期限有効.GetValueOrDefault Then
+        If psApp.スクール.利用期限有効.GetValueOrDefault AndAlso Not 登録日で継続 Then
             Dim 表 As String = ""
             利用権 = PS利用権チェック(c.Length, 表)
             If 利用権 Is Nothing Then
@@ -102,7 +107,7 @@ Partial Public Class ps運用ツール
         ElseIf MsgBox("選択した管理者（" & c.Length & "人）の利用期限を継続します。よろしいですか？", vbOKCancel) <> MsgBoxResult.Ok Then
             Exit Sub
         End If
-        Dim ログc = c.Select(Function(a) Get利用者管理者継続ログFrom管理者(a, If(利用権?.利用月数, 0))).ToArray
+        Dim ログc = c.Select(Function(a) Get利用者管理者継続ログFrom管理者(a, If(利用権?.利用月数, 0), 登録日で継続)).ToArray
         For i = 0 To c.Length - 1
             c(i).登録日 = ログc(i).継続後登録日
             c(i).利用月数 = ログc(i).継続後利用月数

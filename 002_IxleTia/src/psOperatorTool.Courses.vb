@@ -1,4 +1,4 @@
-' ps運用ツール (operator tool), course tab (コース登録): new, update and deletion of courses, the
+' ps運用ツール (operator tool), course tab (コース登録): new, update and deletion of courses, their CSV upload and download, the
 ' course's users, and locking and unlocking its exams (psTestUnlocks / psOfficeUnlocks of the course).
 Partial Public Class ps運用ツール
 
@@ -50,11 +50,15 @@ Partial Public Class ps運用ツール
         Contextツールc.Show(btnツールc, New Point(0, -Contextツールc.Height))
     End Sub
 
-    ''' <summary>A course of the school with the defaults a school's first course gets (psご利用申し込み).</summary>
     Private Sub btn新規c_Click(sender As Object, e As EventArgs) Handles btn新規c.Click
         Dim コース名 = InputBox("コース名", Text).Trim
         If コース名 = "" Then Exit Sub
         If psApp.コースc.Any(Function(x) x.コース名 = コース名) Then MsgBox("同じコース名がすでに登録されています。") : Exit Sub
+        コース一覧を更新(コース登録(コース名).コースID)
+    End Sub
+
+    ''' <summary>Registers a course of the school with the defaults a school's first course gets (psご利用申し込み).</summary>
+    Private Function コース登録(ByVal コース名 As String) As psService.コース
         Dim Course As New psService.コース With {.スクールID = psApp.スクールID, .コース名 = コース名, .メールサポート有効 = False,
             .一度ナレローを使ってみませんかメール = True, .ナレローを使っていますかメール = True, .お久しぶりですメール = True,
             .習熟度Cの問題が無くなりましたメール = True, .すべての問題の習熟度がAになりましたメール = True, .管理者にもメールを送信する = True,
@@ -67,7 +71,38 @@ Partial Public Class ps運用ツール
             Catch ex As ServiceClientRunException
             End Try : Loop
         psApp.コースc = psApp.コースc.Concat({Course}).ToArray
-        コース一覧を更新(Course.コースID)
+        Return Course
+    End Function
+
+    ''' <summary>Courses from a CSV without headings, one コース名 a row; names the school has already are skipped.</summary>
+    Private Sub menuコース情報をアップロード_Click(sender As Object, e As EventArgs) Handles menuコース情報をアップロード.Click
+        Dim strMsg = "次のようなCSVファイルを指定してください" & vbCrLf & "見出しなし" & vbCrLf & "1列目：コース名" & vbCrLf & vbCrLf &
+                     "（CSVファイルの例）" & vbCrLf & "1年A組" & vbCrLf & "1年B組"
+        If MsgBox(strMsg, MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
+        Dim dialog As New OpenFileDialog With {.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal),
+            .Filter = GetResourceString("r161119162138681", "IxleTia.LocalizeResourceString") & "(*.CSV;*.csv)|*.CSV;*.csv|" & GetResourceString("r161116110224828", "IxleTia.LocalizeResourceString") & "(*.*)|*.*",
+            .FilterIndex = 1, .Title = "アップロードするコース情報のCSVファイルを選択", .RestoreDirectory = True, .CheckFileExists = True, .CheckPathExists = True}
+        If dialog.ShowDialog <> DialogResult.OK Then Exit Sub
+        Dim list = CSVToList_エンコード取得(dialog.FileName)
+        If list Is Nothing Then MsgBox(GetResourceString("r161119162242855", "IxleTia.LocalizeResourceString")) : Exit Sub
+        If list.Count = 0 Then MsgBox(GetResourceString("r161119162646650", "IxleTia.LocalizeResourceString"), MsgBoxStyle.Information) : Exit Sub
+        If list.Any(Function(r) r.Length <> 1 OrElse r(0).Trim = "") Then MsgBox("CSVファイルの列の数が正しくありません。各行をコース名の1列にしてください。", MsgBoxStyle.Information) : Exit Sub
+        For Each 名前 In list.Select(Function(r) r(0).Trim).Distinct.ToArray
+            If Not psApp.コースc.Any(Function(x) x.コース名 = 名前) Then コース登録(名前)
+        Next
+        コース一覧を更新(Nothing)
+        MsgBox(GetResourceString("r161119162303008", "IxleTia.LocalizeResourceString"))
+    End Sub
+
+    ''' <summary>The course list as shown (CourseInfo.csv), as the administrators' list is written.</summary>
+    Private Sub menuコース情報をダウンロード_Click(sender As Object, e As EventArgs) Handles menuコース情報をダウンロード.Click
+        Dim Form1 As New SaveFileDialog With {.FileName = "CourseInfo.csv", .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal),
+            .Filter = GetResourceString("r161119162138681", "IxleTia.LocalizeResourceString") & "(*.csv)|*.csv|" & GetResourceString("r161116110224828", "IxleTia.LocalizeResourceString") & "(*.*)|*.*",
+            .FilterIndex = 1, .Title = "コース一覧をCSVファイルに保存", .RestoreDirectory = True, .OverwritePrompt = True, .CheckPathExists = True}
+        If Form1.ShowDialog() = DialogResult.OK Then
+            CommonCode.ExportCSVFromListViewItems(lvコースc, Form1.FileName, Nothing, Nothing, True, Nothing)
+            MsgBox(GetResourceString("r161119171449464", "IxleTia.LocalizeResourceString"))
+        End If
     End Sub
 
     ''' <summary>Lists the courses again (selecting コースID) with the course lists of the user tab.</summary>

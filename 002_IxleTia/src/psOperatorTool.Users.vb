@@ -535,15 +535,20 @@ Partial Public Class ps運用ツール
         利用者利用期限継続()
     End Sub
 
+    ''' <summary>Staff: the renewal from before PS利用権 grants, the registration date a year on whatever the school's 利用期限有効.</summary>
+    Private Sub menu利用期限継続u_staff_old_Click(sender As Object, e As EventArgs) Handles menu利用期限継続u_staff_old.Click
+        利用者利用期限継続(True)
+    End Sub
+
     ''' <summary>
     ''' The twin of the administrators' renewal: with 利用期限有効 a PS利用権 grant adds its months, otherwise
-    ''' the registration date moves a year on; logged in 利用者管理者登録ログ.
+    ''' the registration date moves a year on (always, 登録日で継続); logged in 利用者管理者登録ログ.
     ''' </summary>
-    Private Sub 利用者利用期限継続()
+    Private Sub 利用者利用期限継続(Optional ByVal 登録日で継続 As Boolean = False)
         If Not 利用者を選択している() Then Exit Sub
         Dim c = 選択利用者c
         Dim 利用権 As psService.PS利用権 = Nothing
-        If psApp.スクール.利用期限有効.GetValueOrDefault Then
+        If psApp.スクール.利用期限有効.GetValueOrDefault AndAlso Not 登録日で継続 Then
             Dim 表 As String = ""
             利用権 = PS利用権チェック(c.Length, 表)
             If 利用権 Is Nothing Then
@@ -553,7 +558,7 @@ Partial Public Class ps運用ツール
         ElseIf MsgBox("選択した利用者（" & c.Length & "人）の利用期限を継続します。よろしいですか？", vbOKCancel) <> MsgBoxResult.Ok Then
             Exit Sub
         End If
-        Dim ログc = c.Select(Function(u) Get利用者管理者継続ログFrom利用者(u, If(利用権?.利用月数, 0))).ToArray
+        Dim ログc = c.Select(Function(u) Get利用者管理者継続ログFrom利用者(u, If(利用権?.利用月数, 0), 登録日で継続)).ToArray
         For i = 0 To c.Length - 1
             c(i).登録日 = ログc(i).継続後登録日
             c(i).利用月数 = ログc(i).継続後利用月数
@@ -566,11 +571,11 @@ Partial Public Class ps運用ツール
         利用者管理者登録ログを追加(ログc)
     End Sub
 
-    Private Function Get利用者管理者継続ログFrom利用者(ByVal u As psService.利用者, ByVal 利用月数 As Integer) As psService.利用者管理者登録ログ
+    Private Function Get利用者管理者継続ログFrom利用者(ByVal u As psService.利用者, ByVal 利用月数 As Integer, Optional ByVal 登録日で継続 As Boolean = False) As psService.利用者管理者登録ログ
         Dim ログ = New psService.利用者管理者登録ログ With {.利用者管理者区分 = "利用者", .利用者管理者ID = u.利用者ID, .スクールID = u.スクールID,
             .利用者管理者ログインID = u.利用者ログインID, .利用者管理者名 = u.利用者名, .管理者区分 = "", .登録日 = Date.UtcNow, .継続 = True,
             .継続前登録日 = u.登録日, .継続後登録日 = u.登録日, .継続前利用月数 = u.利用月数, .継続後利用月数 = u.利用月数}
-        If u.PS利用権有効 Then
+        If u.PS利用権有効 AndAlso Not 登録日で継続 Then
             ログ.利用月数 = 利用月数
             ログ.継続後利用月数 = u.利用月数 + 利用月数
         ElseIf u.登録日.HasValue Then

@@ -218,12 +218,26 @@ Partial Public Class ps運用ツール
 #End Region
 
 #Region "フォーム"
-    ''' <summary>The staff menus show while the box (shown to staff only) is checked.</summary>
+    ''' <summary>The staff menus show while the box (shown to staff only) is checked; the school tab's right click then opens Contextスタッフツール.</summary>
     Private Sub ckスタッフ専用_CheckedChanged(sender As Object, e As EventArgs) Handles ckスタッフ専用.CheckedChanged
         Dim v = ckスタッフ専用.Visible AndAlso ckスタッフ専用.Checked
         For Each item As ToolStripItem In {menuスタッフ専用, separatorStaff, menuスタッフ専用a, SeparatorStaff_a, menuスタッフ専用u, SeparatorStaff_u}
             item.Visible = v
         Next
+        pnSchool.ContextMenuStrip = If(v, Contextスタッフツール, Nothing)
+    End Sub
+
+    ''' <summary>Staff: the school's subjects (psスクール科目 on psApp.スクール, as the staff tool opens it).</summary>
+    Private Sub menuスクール科目_Click(sender As Object, e As EventArgs) Handles menuスクール科目.Click
+        Call New psスクール科目().ShowDialog(Me)
+        スクール情報_データバインド()
+    End Sub
+
+    ''' <summary>Staff: the school's years (ps年度, as the staff tool's スクール年度); the registration limit is read again.</summary>
+    Private Sub menu年度_Click(sender As Object, e As EventArgs) Handles menu年度.Click
+        Call New ps年度(psApp.スクール).ShowDialog(Me)
+        _年度c = If(ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of String, psService.年度())(AddressOf psApp.Service.GetYearsBySchoolID, psApp.スクールID, "")), {})
+        ヘッダー_バインド()
     End Sub
 
     Private Sub btnツール_Click(sender As Object, e As EventArgs) Handles btnツール.Click

@@ -313,10 +313,10 @@ Partial Public Class ps運用ツール
 
     ''' <summary>
     ''' Builds a renewal log entry. With a licence, the registration date is kept and months are
-    ''' added, e.g. 12 plus 6 gives 18. Without one, the registration date moves 365 days forward
-    ''' and 利用月数 is not used.
+    ''' added, e.g. 12 plus 6 gives 18. Without one (or with 登録日で継続), the registration date moves
+    ''' 365 days forward and 利用月数 stays as it was.
     ''' </summary>
-    Private Function Get利用者管理者継続ログFrom管理者(ByVal admin As psService.管理者, ByVal 利用月数 As Integer) As psService.利用者管理者登録ログ
+    Private Function Get利用者管理者継続ログFrom管理者(ByVal admin As psService.管理者, ByVal 利用月数 As Integer, Optional ByVal 登録日で継続 As Boolean = False) As psService.利用者管理者登録ログ
         Dim ログ = New psService.利用者管理者登録ログ
         ログ.利用者管理者区分 = "管理者"
         ログ.利用者管理者ID = admin.管理者ID
@@ -339,7 +339,7 @@ Partial Public Class ps運用ツール
         ログ.登録日 = Date.UtcNow
         ログ.継続 = True
 
-        If admin.PS利用権有効 Then
+        If admin.PS利用権有効 AndAlso Not 登録日で継続 Then
             ログ.利用月数 = 利用月数
             ログ.継続前登録日 = admin.登録日
             ログ.継続後登録日 = admin.登録日
@@ -347,6 +347,8 @@ Partial Public Class ps運用ツール
             ログ.継続後利用月数 = admin.利用月数 + 利用月数
         Else
             ログ.継続前登録日 = admin.登録日
+            ログ.継続前利用月数 = admin.利用月数
+            ログ.継続後利用月数 = admin.利用月数
             If admin.登録日 IsNot Nothing Then
                 ログ.継続後登録日 = DateAdd(DateInterval.Day, 365, Date.Parse(admin.登録日))
             Else

@@ -301,4 +301,89 @@ Public Class OperatorToolTests
         End Using
     End Sub
 
+    ''' <summary>Course names from a CSV (one already there is skipped, a row of two columns stops the upload); the list goes to CSV.</summary>
+    <Fact>
+    Public Sub コース情報をCSVでアップロードしダウンロードする()
+        Dim s = School()
+        Dim dir = Path.Combine(Path.GetTempPath, "ops-course-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(dir)
+        Dim csv = Path.Combine(dir, "courses.csv"), bad = Path.Combine(dir, "bad.csv"), saved = Path.Combine(dir, "CourseInfo.csv")
+        File.WriteAllLines(csv, {"C組", "D組", "A組", "C組"})
+        File.WriteAllLines(bad, {"E組", "F組,1"})
+        Using f = Tool()
+            Dim shown = Answering(Sub() Run(f, "menuコース情報をアップロード_Click"), FileName(bad))
+            Assert.Contains(shown, Function(m) m.EndsWith("各行をコース名の1列にしてください。"))
+            Assert.Null(Course(s, "E組"))
+            Answering(Sub() Run(f, "menuコース情報をアップロード_Click"), FileName(csv))
+            Assert.Equal({"A組", "B組", "C組", "D組"}, sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, s.スクールID).Select(Function(x) x.コース名).OrderBy(Function(x) x))
+            Assert.Equal(4, Field(Of ListView)(f, "lvコースc").Items.Count)
+            Answering(Sub() Run(f, "menuコース情報をダウンロード_Click"), FileName(saved))
+            Dim lines = File.ReadAllLines(saved, Text.Encoding.GetEncoding("Shift_JIS"))
+            Assert.Equal(5, lines.Length)
+            Assert.EndsWith(",D組", lines.Last)
+        End Using
+    End Sub
+
+    ''' <summary>The staff's old renewal needs no PS利用権 where the new one asks for it: the registration date goes a year on, 利用月数 stays.</summary>
+    <Fact>
+    Public Sub 旧利用期限継続は利用権なしで登録日を一年進める_利用者()
+        Dim s = School(Sub(x) x.利用期限有効 = True)
+        Dim 登録日 = New Date(2025, 5, 1, 0, 0, 0, DateTimeKind.Utc)
+        sc.RunFunc1(Of 利用者(), 利用者())(AddressOf psApp.Service.AddUsersReturn, {
+            New 利用者 With {.スクールID = s.スクールID, .利用者ログインID = "u1", .利用者名 = "一郎", .登録日 = 登録日, .利用月数 = 6},
+            New 利用者 With {.スクールID = s.スクールID, .利用者ログインID = "u2", .利用者名 = "二郎", .登録日 = 登録日}})
+        Using f = Tool()
+            SelectItems(Field(Of ListView)(f, "lv利用者u"), "u1", "u2")
+            Assert.Contains("PS利用権が足りません（必要数：2）", Dialogs(Sub() Run(f, "menu利用期限継続u_staff_Click")))
+            Assert.Equal(登録日, Users(s)(0).登録日.Value)
+            Dialogs(Sub() Run(f, "menu利用期限継続u_staff_old_Click"))
+        End Using
+        Assert.Equal({登録日.AddDays(365), 登録日.AddDays(365)}, Users(s).Select(Function(x) x.登録日.Value))
+        Assert.Equal(New Integer?() {6, Nothing}, Users(s).Select(Function(x) x.利用月数))
+    End Sub
+
+    <Fact>
+    Public Sub 旧利用期限継続は利用権なしで登録日を一年進める_管理者()
+        Dim s = School(Sub(x) x.利用期限有効 = True)
+        Dim 登録日 = New Date(2025, 5, 1, 0, 0, 0, DateTimeKind.Utc)
+        Dim admin = sc.RunFunc1(Of 管理者, 管理者)(AddressOf psApp.Service.AddAdministratorReturn, New 管理者 With {.スクールID = s.スクールID, .登録日 = 登録日, .管理者ログインID = "t1", .管理者名 = "先生", .管理者区分 = 0, .利用月数 = 6})
+        Using f = Tool()
+            Assert.Single(Dialogs(Sub() Run(f, "menu利用期限継続a_staff_old_Click"))) ' none selected
+            SelectItems(Field(Of ListView)(f, "lv管理者a"), CStr(admin.管理者ID))
+            Dialogs(Sub() Run(f, "menu利用期限継続a_staff_old_Click"))
+        End Using
+        Dim a = sc.RunFunc1(Of Integer, 管理者)(AddressOf psApp.Service.GetAdministratorByAdminID, admin.管理者ID)
+        Assert.Equal(登録日.AddDays(365), a.登録日.Value)
+        Assert.Equal(6, a.利用月数.Value)
+    End Sub
+
+    ''' <summary>Staff (the school tab's right click): ps年度 adds a year, psスクール科目 drops a subject; the tool shows both.</summary>
+    <Fact>
+    Public Sub スタッフは運用ツールから年度とスクール科目を開く()
+        Dim s = School()
+        Using f = Tool()
+            Dim ck = Field(Of CheckBox)(f, "ckスタッフ専用")
+            ck.Visible = True
+            ck.Checked = True
+            Assert.Same(Member(f, "Contextスタッフツール"), Field(Of Panel)(f, "pnSchool").ContextMenuStrip)
+            Dim 年 = Today.Year + 1
+            Answering(Sub() Run(f, "menu年度_Click"),
+                      Sub(d) d.BeginInvoke(Sub()
+                                               CommonCode.GetAllControls(d).OfType(Of Button).First(Function(b) b.Text = "追加").PerformClick()
+                                               d.Close()
+                                           End Sub),
+                      Input(CStr(年)))
+            Assert.Equal({年}, sc.RunFunc1(Of String, 年度())(AddressOf psApp.Service.GetYearsBySchoolID, s.スクールID).Select(Function(x) x.年.Value))
+            Assert.Equal({年}, DirectCast(GetType(ps運用ツール).GetField("_年度c", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing), 年度()).Select(Function(x) x.年.Value))
+            Answering(Sub() Run(f, "menuスクール科目_Click"),
+                      Sub(d) d.BeginInvoke(Sub()
+                                               SelectItems(Field(Of ListView)(d, "lv科目右"), "X01")
+                                               Field(Of Button)(d, "btnRemove").PerformClick()
+                                               d.Close()
+                                           End Sub))
+            Assert.Equal("S01", sc.RunFunc1(Of String, スクール)(AddressOf psApp.Service.GetSchool, s.スクールID).スクール科目)
+            Assert.Equal({"Windows"}, Field(Of ListBox)(f, "lbスクール科目").Items.Cast(Of String))
+        End Using
+    End Sub
+
 End Class
