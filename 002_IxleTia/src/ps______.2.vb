@@ -134,6 +134,37 @@ Public Class psログインログ
         Me.Close()
     End Sub
 
+    ''' <summary>The selected logs, by RowKey (as psエラーログ deletes its logs); the list is read again.</summary>
+    Private Sub menu削除_Click(sender As System.Object, e As System.EventArgs) Handles menu削除.Click
+        If lvログインログ.SelectedItems.Count = 0 Then
+            MsgBox("削除するログインログを選択してください", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        ログインログ削除(lvログインログ.SelectedItems.Cast(Of ListViewItem))
+    End Sub
+
+    ''' <summary>Every log of the list as last loaded.</summary>
+    Private Sub menuすべて削除_Click(sender As System.Object, e As System.EventArgs) Handles menuすべて削除.Click
+        If lvログインログ.Items.Count = 0 Then
+            MsgBox("削除するログインログがありません", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        ログインログ削除(lvログインログ.Items.Cast(Of ListViewItem))
+    End Sub
+
+    ''' <summary>DeleteLoginLogs in units of 50 keys, then the download again.</summary>
+    Private Sub ログインログ削除(ByVal items As IEnumerable(Of ListViewItem))
+        Dim U As New ServiceClientRunUnits(Of String)(items.Select(Function(x) x.SubItems(1).Text).ToArray, 50)
+        For I = 0 To U.Units.Length - 1
+            Do : Try
+                    U.RunUnits(AddressOf psApp.Service.DeleteLoginLogs, I, "ログインログを削除しています")
+                    Exit Do
+                Catch ex As ServiceClientRunException
+                End Try : Loop
+        Next
+        ダウンロード()
+    End Sub
+
     Private Sub btnダウンロード_Click(sender As System.Object, e As System.EventArgs)
         ダウンロード()
 

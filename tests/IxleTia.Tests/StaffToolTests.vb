@@ -234,4 +234,36 @@ Public Class StaffToolTests
         Assert.Equal({s.年度開始日.Value.Year + 1, 40}, {y.年.Value, y.利用者登録最大数.Value})
     End Sub
 
+    ''' <summary>The staff's login log of a school: 削除 the selected log (none selected: the code's message), すべて削除 the rest.</summary>
+    <Fact>
+    Public Sub ログインログを選んで削除しすべて削除する()
+        Dim id = スタッフツールで登録("ログ校", "opepass1")
+        For Each n In {"a1", "a2", "a3"}
+            sc.RunFunc1(Of アクセス, アクセス)(AddressOf psApp.Service.アクセスログイン, New アクセス With {.スクールID = id, .ログインID = n, .ログイン名 = n, .ログイン区分 = "管理者"})
+        Next
+        Dim ログ = Function() sc.RunFunc1(Of String, LoginLogData())(AddressOf psApp.Service.GetLoginLogsBySchoolID, id)
+        Using f As New psログインログ({id})
+            f.Show()
+            Dim lv As ListView = Member(f, "lvログインログ")
+            Dim 待つ = Sub(件数 As Integer)
+                         For i = 1 To 100
+                             Application.DoEvents()
+                             If DirectCast(Member(f, "lblダウンロード件数"), Label).Text = "ダウンロード件数：" & 件数 Then Exit For
+                             Threading.Thread.Sleep(100)
+                         Next
+                         Assert.Equal(件数, lv.Items.Count)
+                     End Sub
+            待つ(3)
+            Assert.Equal({"削除するログインログを選択してください"}, Dialogs(Sub() Handler(f, "menu削除_Click")))
+            Dim 選択 = lv.Items.Cast(Of ListViewItem).First(Function(x) x.SubItems(5).Text = "a2")
+            選択.Selected = True
+            Handler(f, "menu削除_Click")
+            待つ(2)
+            Assert.Equal({"a1", "a3"}, ログ().Select(Function(x) x.LoginID).OrderBy(Function(x) x))
+            Handler(f, "menuすべて削除_Click")
+            待つ(0)
+            Assert.Empty(ログ())
+        End Using
+    End Sub
+
 End Class
