@@ -231,6 +231,37 @@ Partial Public Class frm_Index
         qs(0).表示順 = CInt(s)
         問題データを保存して再描画()
     End Sub
+
+    ''' <summary>The selected questions leave the run (and so the list).</summary>
+    Private Sub menu問題出題しない_Click(sender As Object, e As EventArgs) Handles menu問題出題しない.Click, menu問題出題しないlv.Click
+        Dim qs = 選択された問題()
+        If qs.Length = 0 Then Exit Sub
+        For Each q In qs
+            q.出題しない = True
+        Next
+        問題データを保存して再描画()
+    End Sub
+
+    ''' <summary>The questions marked 出題しない, which the list does not show, chosen from a list and set again.</summary>
+    Private Sub menu問題出題する_Click(sender As Object, e As EventArgs) Handles menu問題出題する.Click, menu問題出題するlv.Click
+        Dim dlg As New リストSelecter
+        dlg.lblMsg.Text = "出題する問題を選択してください"
+        dlg.listリスト.MultiSelect = True
+        dlg.listリスト.Columns.Add("問題ID", 80)
+        dlg.listリスト.Columns.Add("学習内容", 300)
+        For Each q In Dalrorio.問題ALLc.Where(Function(x) x.出題しない)
+            dlg.listリスト.Items.Add(New ListViewItem({CStr(q.問題ID), q.学習内容}))
+        Next
+        If dlg.listリスト.Items.Count = 0 Then
+            MsgBox("対象がありません")
+            Exit Sub
+        End If
+        If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
+        For Each x As ListViewItem In dlg.listリスト.SelectedItems
+            Dalrorio.問題ALLc.FindBy問題ID(CInt(x.Text)).出題しない = False
+        Next
+        問題データを保存して再描画()
+    End Sub
 #End Region
 
 #Region "問題の出力・インポート"

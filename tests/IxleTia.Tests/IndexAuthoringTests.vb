@@ -138,6 +138,25 @@ Public Class IndexAuthoringTests
     End Sub
 
     <Fact>
+    Public Sub AQuestionLeftOutOfTheRunIsSetAgainFromTheListOfThoseLeftOut()
+        Dim id = "IO" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Using f = Index(Data(id, New DalrorioCloudService.問題 With {.問題ID = 1}, New DalrorioCloudService.問題 With {.問題ID = 2}), 2)
+            Handler(f, "menu問題出題しない_Click")
+            Assert.True(CommonCode.DataContract非シリアル化(Of QuestionData)(QuestionDataFile(id)).問題(1).出題しない)
+            Assert.Equal({1}, Dalrorio.問題c.Select(Function(x) x.問題ID).ToArray)
+            Assert.Equal({"1"}, Member(Of ListView)(f, "myListView").Items.Cast(Of ListViewItem).Select(Function(x) x.Text).ToArray)
+            Answering(Sub() Handler(f, "menu問題出題する_Click"), Sub(d)
+                                                                  Dim l = CType(d, リストSelecter).listリスト
+                                                                  Assert.Equal({"2"}, l.Items.Cast(Of ListViewItem).Select(Function(x) x.Text).ToArray)
+                                                                  l.Items(0).Selected = True
+                                                                  CType(d, リストSelecter).OK_Button_Click(Nothing, EventArgs.Empty)
+                                                              End Sub)
+            Assert.False(CommonCode.DataContract非シリアル化(Of QuestionData)(QuestionDataFile(id)).問題(1).出題しない)
+            Assert.Equal({1, 2}, Dalrorio.問題c.Select(Function(x) x.問題ID).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub QuestionDataUploadedToTheCloudComesBackOnADownload()
         Dim id = "IU" & Guid.NewGuid.ToString("N").Substring(0, 6)
         Dim qd = Data(id, New DalrorioCloudService.問題 With {.問題ID = 1, .学習内容 = "Upload"})
