@@ -121,9 +121,9 @@ Partial Public Class frm_スタートメニュー
     ''' </summary>
     Dim m_科目ID As String
     ''' <summary>
-    ''' Starts False and stays False until code in this class sets it.
+    ''' Evaluated once per instance, as the index screen's: the subject list is grouped by category where it is True.
     ''' </summary>
-    Dim isRunningXPOrLater As Boolean
+    Dim isRunningXPOrLater As Boolean = OSFeature.Feature.IsPresent(OSFeature.Themes)
     ''' <summary>
     ''' The array is Nothing until it is created, and a new array of Hashtable holds Nothing in
     ''' every slot until each table is made. Hashtable values come back as Object and need a cast.

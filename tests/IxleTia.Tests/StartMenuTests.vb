@@ -42,6 +42,7 @@ Public Class StartMenuTests
             Dim list As ListView = Member(form, "myListView")
             Assert.Equal({"S01", "X01"}, list.Items.Cast(Of ListViewItem).Select(Function(x) x.Text).OrderBy(Function(x) x).ToArray)
             Assert.Equal("Windows入門編", list.Items(0).Group.Header)
+            Assert.True(list.ShowGroups) ' one group per category, as the index screen shows its learning fields
         End Using
     End Sub
 
