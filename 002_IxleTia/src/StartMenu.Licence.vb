@@ -40,6 +40,10 @@ Partial Public Class frm_スタートメニュー
         ライセンス認証(Nothing, "大学生協")
     End Sub
 
+    Private Sub menu研究開発_prirelia_ライセンス認証_新_Click(sender As Object, e As EventArgs) Handles menu研究開発_prirelia_ライセンス認証_新.Click
+        ライセンス認証(Nothing, "prirelia")
+    End Sub
+
     ''' <summary>The user cancels this PC's activation of every activated subject, where the activation allows it.</summary>
     Private Sub menuライセンス認証取消_Click(sender As Object, e As EventArgs) Handles menuライセンス認証取消.Click
         If Not Dalrorio.ユーザーによる認証取消有効 Then

@@ -12,6 +12,7 @@ Partial Public Class frm_スタートメニュー
 
     Private Sub オプション_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         menuOffce起動の問題をWin7用にする.Checked = CBool(GetRegistry(サブキー区分.CurrentUser_Staff, "OfficeStartForWin7", False))
+        menu試験を無効にする.Checked = Dalrorio.試験を無効にする
     End Sub
 
 #Region " オプション "
@@ -96,6 +97,17 @@ Partial Public Class frm_スタートメニュー
 #End Region
 
 #Region " 開発ツール "
+    ''' <summary>Staff: HKCU Staff DisableTestMode_Staff (Dalrorio.試験を無効にする).</summary>
+    Private Sub menu試験を無効にする_CheckedChanged(sender As Object, e As EventArgs) Handles menu試験を無効にする.CheckedChanged
+        Dalrorio.試験を無効にする = menu試験を無効にする.Checked
+    End Sub
+
+    ''' <summary>This PC's key (Dalrorio.DalrorioUniqueKey, a staff's temporary key where one is current) to the clipboard, with the identifier the services receive.</summary>
+    Private Sub menuDalrorioUniqueKey_Click(sender As Object, e As EventArgs) Handles menuDalrorioUniqueKey.Click
+        クリップボードにコピー(Dalrorio.DalrorioUniqueKey)
+        MsgBox(Dalrorio.利用者識別区分文字列表現 & vbCrLf & vbCrLf & "DalrorioUniqueKeyをクリップボードにコピーしました", MsgBoxStyle.Information, menuDalrorioUniqueKey.Text)
+    End Sub
+
     ''' <summary>This PC's clock against the service's, as the service received and answered the readings.</summary>
     Private Sub menuAzure時刻検証_Click(sender As Object, e As EventArgs) Handles menuAzure時刻検証.Click
         Dim x = psApp.Azure時刻検証()

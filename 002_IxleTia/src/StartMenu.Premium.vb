@@ -17,6 +17,11 @@ Partial Public Class frm_スタートメニュー
         Call New psアクセス管理(Nothing).ShowDialog(Me)
     End Sub
 
+    ''' <summary>The login logs, as the staff tool's ログインログ lists them (the latest of every school).</summary>
+    Private Sub menu研究開発_prirelia_ログインログ_Click(sender As Object, e As EventArgs) Handles menu研究開発_prirelia_ログインログ.Click
+        Call New psログインログ(Nothing).ShowDialog(Me)
+    End Sub
+
     Private Sub menu学習時間データ取得_Click(sender As Object, e As EventArgs) Handles menu学習時間データ取得.Click
         Call New ps学習時間データ().ShowDialog(Me)
     End Sub

@@ -69,6 +69,27 @@ Public Class LicenceTests
     End Sub
 
     <Fact>
+    Public Sub TheResearchPartnersActivationIsRefusedToo()
+        LayOut()
+        Using menu As New frm_スタートメニュー(False)
+            Dim reason As String = Nothing
+            Dim shown = Boxes(Sub() Handler(menu, "menu研究開発_prirelia_ライセンス認証_新_Click"), Sub(f)
+                                                                                                 If TypeOf f IsNot ActivateForm OrElse reason IsNot Nothing Then Exit Sub
+                                                                                                 reason = CType(f, ActivateForm).認証理由
+                                                                                                 Member(f, "txtシリアルNO").Text = "abcde12345"
+                                                                                                 f.BeginInvoke(Sub() ' after this tick: the refusals are answered by the next ones
+                                                                                                                   Handler(f, "btnOK_Click")
+                                                                                                                   f.Close()
+                                                                                                               End Sub)
+                                                                                             End Sub)
+            Assert.Equal("prirelia", reason)
+            Assert.Contains(shown, Function(x) x.Contains("LicenceRefused"))
+            Assert.NotEqual(frm_スタートメニュー.DialogResult区分.ナレロー再起動, Member(menu, "m_MyDialogResult"))
+        End Using
+        Assert.False(File.Exists(Path.Combine(Folder, "Act.ini")))
+    End Sub
+
+    <Fact>
     Public Sub AnEmptyOrMalformedSerialNumberNeverReachesTheService()
         LayOut()
         Using form As New ActivateForm(True)

@@ -100,6 +100,48 @@ Public Class StartMenuOptionsTests
     End Sub
 
     <Fact>
+    Public Sub ThePCsKeyIsCopiedAndShown()
+        Using m As New frm_スタートメニュー(False)
+            Assert.Contains("DalrorioUniqueKey：" & Dalrorio.DalrorioUniqueKey, Answering(Sub() Handler(m, "menuDalrorioUniqueKey_Click")).Single)
+        End Using
+        Assert.Matches("^[0-9a-f]{32}$", Clipboard.GetText)
+    End Sub
+
+    <Fact>
+    Public Sub ThePartnersLoginLogListsTheServicesLatestLogs()
+        Dim shown As String = Nothing
+        Using m As New frm_スタートメニュー(False)
+            Answering(Sub() Handler(m, "menu研究開発_prirelia_ログインログ_Click"), Sub(f)
+                                                                                Dim l = Member(Of Label)(f, "lblダウンロード件数")
+                                                                                Dim limit = Now.AddSeconds(30)
+                                                                                While l.Text = "ダウンロード件数：" AndAlso Now < limit
+                                                                                    Application.DoEvents()
+                                                                                End While
+                                                                                shown = l.Text
+                                                                                f.Close()
+                                                                            End Sub)
+        End Using
+        Dim logs = New ServiceClientRun().RunFunc(Of psService.LoginLogData())(AddressOf psApp.Service.GetLatestLoginLogs, "")
+        Assert.Equal("ダウンロード件数：" & logs.Length, shown)
+    End Sub
+
+    <Fact>
+    Public Sub TheTestSwitchIsKeptForTheNextStart()
+        Try
+            Using m As New frm_スタートメニュー(False)
+                Member(Of ToolStripMenuItem)(m, "menu試験を無効にする").PerformClick()
+            End Using
+            Assert.True(Dalrorio.試験を無効にする)
+            Using m As New frm_スタートメニュー(False)
+                m.Show()
+                Assert.True(Member(Of ToolStripMenuItem)(m, "menu試験を無効にする").Checked)
+            End Using
+        Finally
+            Dalrorio.試験を無効にする = False
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TheGuideShowsTheMenuAndStudyGuides()
         Dim shown As New List(Of String)
         Using m As New frm_スタートメニュー(False)
