@@ -90,12 +90,12 @@ Partial Public Class ps学習計画
                     Next
 
                     'サービスでタスク登録
-                    Await stcr.RunFunc1Async(Of psService.学習計画タスク(), psService.学習計画タスク())(AddressOf psApp.Service.AddRange学習計画タスクAsync,
+                    Dim nkt = Await stcr.RunFunc1Async(Of psService.学習計画タスク(), psService.学習計画タスク())(AddressOf psApp.Service.AddRange学習計画タスクAsync,
                                                                                         kt.ToArray, "")
 
                     ' Local lists change only after both service calls have succeeded.
                     CommonCode.配列の末尾に値を追加(Of psService.学習計画)(psApp.学習計画c, nk)
-                    CommonCode.配列の末尾に値を追加(Of psService.学習計画タスク)(psApp.学習計画タスクc, kt.ToArray)
+                    CommonCode.配列の末尾に値を追加(Of psService.学習計画タスク)(psApp.学習計画タスクc, nkt)
                     psApp.学習計画バインド()
 
                     Call lv学習計画バインド(Nothing)

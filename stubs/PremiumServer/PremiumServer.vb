@@ -490,7 +490,10 @@ Partial Public Class PremiumService
     Public Function Addクリア(NID As String, NPWD As String, 利用者ID As Integer, 科目ID As String) As クリア Implements IServiceCalled.Addクリア
         Login(NID, NPWD)
         Dim c As New クリア With {.利用者ID = 利用者ID, .科目ID = 科目ID, .クリア日 = Date.UtcNow}
-        Return Add({c}, Function(x) x.クリアID, Sub(x, n) x.クリアID = n)(0)
+        Add({c}, Function(x) x.クリアID, Sub(x, n) x.クリアID = n)
+        ' The user's points count the new clear (as Deleteクリア takes the removed ones out).
+        ポイントサマリー修正(NID, NPWD, 利用者ID, 科目ID)
+        Return c
     End Function
 
     Public Function Addボーナス(NID As String, NPWD As String, ボーナス As ボーナス) As ボーナス Implements IServiceCalled.Addボーナス

@@ -162,6 +162,58 @@ Public Class StudyPlanTests
         Assert.Null(計画c()(0).提出日)
     End Sub
 
+    ''' <summary>The plan from a published template keeps the service's task IDs: one task deleted goes on the service, the other stays.</summary>
+    <Fact>
+    Public Sub テンプレートから作成した計画のタスクを一つ削除する()
+        ログイン()
+        Dim t = sc.RunFunc1(Of 学習計画テンプレート, 学習計画テンプレート)(AddressOf psApp.Service.Add学習計画テンプレート, New 学習計画テンプレート With {.コースID = psApp.コース.コースID, .学習計画テンプレート名 = "前期", .作成日 = Now, .公開済 = True})
+        sc.RunFunc1(Of 学習計画タスクテンプレート(), 学習計画タスクテンプレート())(AddressOf psApp.Service.AddRange学習計画タスクテンプレート, {
+            New 学習計画タスクテンプレート With {.学習計画テンプレートID = t.学習計画テンプレートID, .科目ID = "S03", .期日 = Today.AddDays(1)},
+            New 学習計画タスクテンプレート With {.学習計画テンプレートID = t.学習計画テンプレートID, .科目ID = "S04", .期日 = Today.AddDays(2)}})
+        Using form = 開く()
+            Dialogs(Sub() Handler(form, "btn学習計画テンプレートから作成_Click"), New Dictionary(Of String, Action(Of Form)) From {{"ps選択", Sub(f)
+                                                                                                                               C(Of ListView)(f, "lv選択").Items(0).Selected = True
+                                                                                                                               C(Of Button)(f, "btnOK").PerformClick()
+                                                                                                                           End Sub}})
+            C(Of ListView)(form, "lv学習計画").Items(0).Selected = True
+            Dim all = C(Of ListView)(form, "lv学習計画タスクALL")
+            all.Items.Cast(Of ListViewItem).First(Function(x) x.SubItems(2).Text = Format(Today.AddDays(2), "yyyy/MM/dd")).Selected = True
+            Dialogs(Sub() Handler(form, "btn学習計画タスク削除ALL_Click"), Nothing, "OK")
+            Assert.Equal(1, all.Items.Count)
+        End Using
+        Assert.Equal({"S03"}, タスクc.Select(Function(x) x.科目ID))
+    End Sub
+
+    ''' <summary>
+    ''' A subject cleared on the service (Addクリア, as 管理ツール's 習熟度をクリアに移行 records it) is the goal met of its
+    ''' first task once the learner's session has loaded the course's clears and points (非同期処理 after login).
+    ''' </summary>
+    <Fact>
+    Public Sub クリアした科目のタスクは達成になる()
+        ログイン()
+        psApp.コースc = {psApp.コース}
+        計画(T("S03", 1))
+        sc.RunFunc5(Of 利用者, String, Integer, Integer, Integer, ポイントサマリー())(AddressOf psApp.Service.Setポイントサマリー2, psApp.利用者, "S03", 0, 0, 0)
+        sc.RunFunc2(Of Integer, String, クリア)(AddressOf psApp.Service.Addクリア, psApp.利用者.利用者ID, "S03")
+        Dim 元の科目c = Dalrorio.科目c.ToList
+        Dalrorio.科目c.Clear()
+        Dalrorio.科目c.Add("S03")
+        If Dalrorio.科目マスターc.FindBy科目ID("S03") Is Nothing Then Dalrorio.科目マスターc.Add(New 科目マスター With {.科目ID = "S03", .科目名 = "S03"})
+        Dim 元の有効 = psApp.プレミアムシステム有効
+        psApp.プレミアムシステム有効 = True
+        Try
+            Assert.Equal(DialogResult.OK, New 非同期処理(非同期処理.非同期処理タイプ.psApp_初期設定Async_ログイン).ShowDialog())
+            Using form = 開く()
+                Assert.Equal(CommonCode.GetResourceString("r161120110008226", "IxleTia.LocalizeResourceString") & "（" & CommonCode.GetResourceString("r161122160946966", "IxleTia.LocalizeResourceString") & "）",
+                             C(Of ListView)(form, "lv学習計画タスクALL").Items(0).SubItems(4).Text)
+            End Using
+        Finally
+            psApp.プレミアムシステム有効 = 元の有効
+            Dalrorio.科目c.Clear()
+            Dalrorio.科目c.AddRange(元の科目c)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub タスクと計画を削除する()
         ログイン()
