@@ -270,6 +270,7 @@ Partial Public Class PremiumService
         Dim a = all.FirstOrDefault(Function(x) x.AccessID = AccessID)
         If a IsNot Nothing Then
             a.Status = "Logout"
+            a.ログアウト時刻 = Date.UtcNow
             Save(all)
         End If
         Return a

@@ -121,7 +121,12 @@ Public Class StaffToolTests
             If DirectCast(セッション.GetValue(Nothing), アクセス).Status <> "Accessing" Then Exit For
             Threading.Thread.Sleep(100)
         Next
-        Assert.Equal("Logout", sc.RunFunc1(Of String, アクセス())(AddressOf psApp.Service.Getアクセス, id).Single.Status)
+        Using 管理 As New psアクセス管理({id}) ' the staff tool's アクセス管理 of the school: status and logout time
+            管理.Show()
+            Dim 行 = Member(Of ListView)(管理, "lv").Items(0)
+            Assert.Equal("Logout", 行.SubItems(5).Text)
+            Assert.NotEqual("", 行.SubItems(7).Text)
+        End Using
         Assert.Contains(sc.RunFunc1(Of String, LoginLogData())(AddressOf psApp.Service.GetLoginLogsBySchoolID, id), Function(x) x.LoginType = "メイン運用者")
     End Sub
 
