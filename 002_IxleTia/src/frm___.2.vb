@@ -142,7 +142,9 @@ Partial Public Class frm_問題
             Timer1.Enabled = True
 
             '問題表示
-            問題表示(問題の設定区分.最初の問題の設定)
+            ' Once ShowDialog's modal loop runs, as 次へ and リセット show theirs: under Mono the loop disables every
+            ' form already open when it starts, and a simulation's form shown here would take no clicks.
+            BeginInvoke(Sub() 問題表示(問題の設定区分.最初の問題の設定))
 
             suspend.Start()
 

@@ -23,8 +23,16 @@ Public Class QuestionPracticeTests
         Return d.FullName
     End Function
 
-    ''' <summary>Installs the package's subject here as ValraDex lays it out, binds it and starts study from the index screen.</summary>
+    ''' <summary>The question screen shown; its Load shows the first question once messages run.</summary>
     Private Shared Function 問題画面(科目ID As String) As frm_問題
+        Dim f = 学習開始(科目ID)
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>Installs the package's subject here as ValraDex lays it out, binds it and starts study from the index screen.</summary>
+    Private Shared Function 学習開始(科目ID As String) As frm_問題
         Dim pkg = Path.Combine(Repo(), "tests", "ValraDex.Tests", "Package")
         Environment.SetEnvironmentVariable("PATH", Path.Combine(Repo(), "stubs", "Office") & ":" & Environment.GetEnvironmentVariable("PATH"))
         File.Copy(Path.Combine(pkg, "SetupSettings.ini"), Path.Combine(Folder, "SetupSettings.ini"), True)
@@ -45,15 +53,14 @@ Public Class QuestionPracticeTests
         Dalrorio.科目.コメントc.データバインド(dir, 科目ID & ".Comment.xml")
         Dalrorio.科目.LearningRecord.データバインド(dir, "LearningRecord.xml")
         Dalrorio.SetRegistry(サブキー区分.CurrentUser_Dalrorio, "NotDisplayHowToLearn", True)
+        Dalrorio.SetRegistry(サブキー区分.CurrentUser_Dalrorio, "NotDisplayWellcomeDalrorio", True)
         Dalrorio.SetRegistry(サブキー区分.CurrentUser_Dalrorio, "ButtonFloating", False)
         Using index As New frm_Index
             index.Show()
             Handler(index, "btn学習開始_Click")
             Assert.Equal(DialogResult.OK, index.DialogResult)
         End Using
-        Dim f As New frm_問題
-        f.Show()
-        Return f
+        Return New frm_問題
     End Function
 
     Private Shared Function Field(target As Object, name As String) As Object
@@ -154,6 +161,29 @@ Public Class QuestionPracticeTests
             Dalrorio.判定機能拡張_有効 = False
             閉じる(f)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The simulation of the question screen's first display, shown as the program shows it (ShowDialog), is not among
+    ''' the windows the modal loop disables: its slide takes the clicks.
+    ''' </summary>
+    <Fact>
+    Public Sub FirstSimulationOfTheModalQuestionScreenTakesClicks()
+        Dim f = 学習開始("S02")
+        Dim 有効 As Boolean? = Nothing, 前 = Dalrorio.App構造.Simulation構造?.Simulation基準
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim sim = Dalrorio.App構造.Simulation構造?.Simulation基準
+                               If sim Is Nothing OrElse sim Is 前 OrElse Not sim.Visible Then Exit Sub
+                               t.Stop()
+                               有効 = CBool(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("IsEnabled", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, {sim.Handle}))
+                               Dalrorio.App構造.App操作.終了()
+                               f.Close()
+                           End Sub
+        t.Start()
+        f.ShowDialog()
+        f.Dispose()
+        Assert.True(有効)
     End Sub
 
     ''' <summary>
