@@ -89,13 +89,18 @@ Partial Public Class psApp
         End Try
     End Sub
 
-    ''' <summary>After a learner's login: the learner's course out of コースc, and the course's clears and points (the study plan's goals read them).</summary>
-    Public Shared Async Function 初期設定Async_ログイン() As Task
+    ''' <summary>
+    ''' After a learner's login: the learner's course out of コースc, and the course's clears and points (the study plan's
+    ''' goals read them), by subject as ps管理ツール keeps them; the subjects are not bound yet at login.
+    ''' </summary>
+    Public Shared Function 初期設定Async_ログイン() As Task
         コース = コースc?.FirstOrDefault(Function(x) x.コースID = 利用者.コースID)
-        If コース Is Nothing Then Exit Function
-        Dim 科目ID As String() = Nothing
-        クリアc = ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Integer, String(), psService.クリア())(AddressOf Service.GetクリアByコースID, コース.コースID, 科目ID, ""))
-        Await ポイントサマリー科目cバインド_すべての科目Async(ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Integer, String(), psService.ポイントサマリー())(AddressOf Service.GetRangeポイントサマリーByコースID, コース.コースID, 科目ID, "")))
+        If コース IsNot Nothing Then
+            Dim 科目ID As String() = Nothing
+            クリアc = ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Integer, String(), psService.クリア())(AddressOf Service.GetクリアByコースID, コース.コースID, 科目ID, ""))
+            ポイントサマリー科目c = ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Integer, String(), psService.ポイントサマリー())(AddressOf Service.GetRangeポイントサマリーByコースID, コース.コースID, 科目ID, "")).GroupBy(Function(x) x.科目ID).ToDictionary(Function(g) g.Key, Function(g) g.ToArray)
+        End If
+        Return Task.CompletedTask
     End Function
 
 End Class

@@ -195,23 +195,11 @@ Public Class StudyPlanTests
         計画(T("S03", 1))
         sc.RunFunc5(Of 利用者, String, Integer, Integer, Integer, ポイントサマリー())(AddressOf psApp.Service.Setポイントサマリー2, psApp.利用者, "S03", 0, 0, 0)
         sc.RunFunc2(Of Integer, String, クリア)(AddressOf psApp.Service.Addクリア, psApp.利用者.利用者ID, "S03")
-        Dim 元の科目c = Dalrorio.科目c.ToList
-        Dalrorio.科目c.Clear()
-        Dalrorio.科目c.Add("S03")
-        If Dalrorio.科目マスターc.FindBy科目ID("S03") Is Nothing Then Dalrorio.科目マスターc.Add(New 科目マスター With {.科目ID = "S03", .科目名 = "S03"})
-        Dim 元の有効 = psApp.プレミアムシステム有効
-        psApp.プレミアムシステム有効 = True
-        Try
-            Assert.Equal(DialogResult.OK, New 非同期処理(非同期処理.非同期処理タイプ.psApp_初期設定Async_ログイン).ShowDialog())
-            Using form = 開く()
-                Assert.Equal(CommonCode.GetResourceString("r161120110008226", "IxleTia.LocalizeResourceString") & "（" & CommonCode.GetResourceString("r161122160946966", "IxleTia.LocalizeResourceString") & "）",
-                             C(Of ListView)(form, "lv学習計画タスクALL").Items(0).SubItems(4).Text)
-            End Using
-        Finally
-            psApp.プレミアムシステム有効 = 元の有効
-            Dalrorio.科目c.Clear()
-            Dalrorio.科目c.AddRange(元の科目c)
-        End Try
+        Assert.Equal(DialogResult.OK, New 非同期処理(非同期処理.非同期処理タイプ.psApp_初期設定Async_ログイン).ShowDialog())
+        Using form = 開く()
+            Assert.Equal(CommonCode.GetResourceString("r161120110008226", "IxleTia.LocalizeResourceString") & "（" & CommonCode.GetResourceString("r161122160946966", "IxleTia.LocalizeResourceString") & "）",
+                         C(Of ListView)(form, "lv学習計画タスクALL").Items(0).SubItems(4).Text)
+        End Using
     End Sub
 
     <Fact>
