@@ -89,9 +89,17 @@ Partial Public Class psApp
         End Try
     End Sub
 
-    ''' <summary>After a learner's login: the learner's course out of コースc.</summary>
+    ''' <summary>
+    ''' After a learner's login: the learner's course out of コースc, and the course's clears and points (the study plan's
+    ''' goals read them), by subject as ps管理ツール keeps them; the subjects are not bound yet at login.
+    ''' </summary>
     Public Shared Function 初期設定Async_ログイン() As Task
         コース = コースc?.FirstOrDefault(Function(x) x.コースID = 利用者.コースID)
+        If コース IsNot Nothing Then
+            Dim 科目ID As String() = Nothing
+            クリアc = ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Integer, String(), psService.クリア())(AddressOf Service.GetクリアByコースID, コース.コースID, 科目ID, ""))
+            ポイントサマリー科目c = ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Integer, String(), psService.ポイントサマリー())(AddressOf Service.GetRangeポイントサマリーByコースID, コース.コースID, 科目ID, "")).GroupBy(Function(x) x.科目ID).ToDictionary(Function(g) g.Key, Function(g) g.ToArray)
+        End If
         Return Task.CompletedTask
     End Function
 
