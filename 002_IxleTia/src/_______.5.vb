@@ -10,7 +10,13 @@ Public Class コンテンツ追加
 
     End Sub
 
+    ''' <summary>
+    ''' Content already bought: this PC is activated with its serial number (アクティベイト.認証する, as the
+    ''' activation form does), and the dialog ends with OK so that the start menu starts again.
+    ''' </summary>
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-
+        If Not アクティベイト.認証する(txtシリアルNO.Text, Nothing, "") Then Exit Sub
+        MsgBox("ライセンス認証が完了しました", MsgBoxStyle.Information)
+        Me.DialogResult = DialogResult.OK
     End Sub
 End Class

@@ -383,7 +383,7 @@ Partial Public Class frm_スタートメニュー
 
     Private Sub btnコンテンツを追加_Click(sender As Object, e As EventArgs) Handles btnコンテンツを追加.Click, btnAddCntents.Click
         Dim frm = New コンテンツ追加
-        frm.ShowDialog()
+        If frm.ShowDialog() = DialogResult.OK Then 認証後に再起動()
     End Sub
 
     Private Sub menuシリアルNO検索_Click(sender As Object, e As EventArgs) Handles menuシリアルNO検索.Click

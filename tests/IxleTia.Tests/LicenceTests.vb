@@ -90,6 +90,26 @@ Public Class LicenceTests
     End Sub
 
     <Fact>
+    Public Sub ContentAddedBySerialNumberIsActivatedThroughTheServiceAndRefused()
+        LayOut()
+        Using menu As New frm_スタートメニュー(False)
+            Dim entered = False
+            Dim shown = Boxes(Sub() Handler(menu, "btnコンテンツを追加_Click"), Sub(f)
+                                                                             If TypeOf f IsNot コンテンツ追加 OrElse entered Then Exit Sub
+                                                                             entered = True
+                                                                             Member(f, "txtシリアルNO").Text = "abcde12345"
+                                                                             f.BeginInvoke(Sub()
+                                                                                               Handler(f, "btnOK_Click")
+                                                                                               f.Close()
+                                                                                           End Sub)
+                                                                         End Sub)
+            Assert.Contains(shown, Function(x) x.Contains("LicenceRefused"))
+            Assert.NotEqual(frm_スタートメニュー.DialogResult区分.ナレロー再起動, Member(menu, "m_MyDialogResult"))
+        End Using
+        Assert.False(File.Exists(Path.Combine(Folder, "Act.ini")))
+    End Sub
+
+    <Fact>
     Public Sub AnEmptyOrMalformedSerialNumberNeverReachesTheService()
         LayOut()
         Using form As New ActivateForm(True)
