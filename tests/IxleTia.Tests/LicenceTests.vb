@@ -70,44 +70,39 @@ Public Class LicenceTests
 
     <Fact>
     Public Sub TheResearchPartnersActivationIsRefusedToo()
-        LayOut()
-        Using menu As New frm_スタートメニュー(False)
-            Dim reason As String = Nothing
-            Dim shown = Boxes(Sub() Handler(menu, "menu研究開発_prirelia_ライセンス認証_新_Click"), Sub(f)
-                                                                                                 If TypeOf f IsNot ActivateForm OrElse reason IsNot Nothing Then Exit Sub
-                                                                                                 reason = CType(f, ActivateForm).認証理由
-                                                                                                 Member(f, "txtシリアルNO").Text = "abcde12345"
-                                                                                                 f.BeginInvoke(Sub() ' after this tick: the refusals are answered by the next ones
-                                                                                                                   Handler(f, "btnOK_Click")
-                                                                                                                   f.Close()
-                                                                                                               End Sub)
-                                                                                             End Sub)
-            Assert.Equal("prirelia", reason)
-            Assert.Contains(shown, Function(x) x.Contains("LicenceRefused"))
-            Assert.NotEqual(frm_スタートメニュー.DialogResult区分.ナレロー再起動, Member(menu, "m_MyDialogResult"))
-        End Using
-        Assert.False(File.Exists(Path.Combine(Folder, "Act.ini")))
+        Dim form = RefusedFromTheStartMenu(Of ActivateForm)("menu研究開発_prirelia_ライセンス認証_新_Click")
+        Assert.Equal("prirelia", form.認証理由)
     End Sub
 
     <Fact>
     Public Sub ContentAddedBySerialNumberIsActivatedThroughTheServiceAndRefused()
+        RefusedFromTheStartMenu(Of コンテンツ追加)("btnコンテンツを追加_Click")
+    End Sub
+
+    ''' <summary>
+    ''' The start menu's handler opens a form of type T, a serial number is entered there and OK'd: the service's refusal
+    ''' is shown, the program does not restart and no activation is recorded. Returns the form met.
+    ''' </summary>
+    Private Shared Function RefusedFromTheStartMenu(Of T As Form)(handlerName As String) As T
         LayOut()
+        Dim met As T = Nothing
         Using menu As New frm_スタートメニュー(False)
-            Dim entered = False
-            Dim shown = Boxes(Sub() Handler(menu, "btnコンテンツを追加_Click"), Sub(f)
-                                                                             If TypeOf f IsNot コンテンツ追加 OrElse entered Then Exit Sub
-                                                                             entered = True
-                                                                             Member(f, "txtシリアルNO").Text = "abcde12345"
-                                                                             f.BeginInvoke(Sub()
-                                                                                               Handler(f, "btnOK_Click")
-                                                                                               f.Close()
-                                                                                           End Sub)
-                                                                         End Sub)
+            Dim shown = Boxes(Sub() Handler(menu, handlerName), Sub(f)
+                                                                   If TypeOf f IsNot T OrElse met IsNot Nothing Then Exit Sub
+                                                                   met = CType(f, T)
+                                                                   Member(f, "txtシリアルNO").Text = "abcde12345"
+                                                                   f.BeginInvoke(Sub() ' after this tick: the refusals are answered by the next ones
+                                                                                     Handler(f, "btnOK_Click")
+                                                                                     f.Close()
+                                                                                 End Sub)
+                                                               End Sub)
             Assert.Contains(shown, Function(x) x.Contains("LicenceRefused"))
             Assert.NotEqual(frm_スタートメニュー.DialogResult区分.ナレロー再起動, Member(menu, "m_MyDialogResult"))
         End Using
         Assert.False(File.Exists(Path.Combine(Folder, "Act.ini")))
-    End Sub
+        Assert.NotNull(met)
+        Return met
+    End Function
 
     <Fact>
     Public Sub AnEmptyOrMalformedSerialNumberNeverReachesTheService()
