@@ -96,13 +96,7 @@ Partial Public Class ps運用ツール
 
     ''' <summary>The course list as shown (CourseInfo.csv), as the administrators' list is written.</summary>
     Private Sub menuコース情報をダウンロード_Click(sender As Object, e As EventArgs) Handles menuコース情報をダウンロード.Click
-        Dim Form1 As New SaveFileDialog With {.FileName = "CourseInfo.csv", .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal),
-            .Filter = GetResourceString("r161119162138681", "IxleTia.LocalizeResourceString") & "(*.csv)|*.csv|" & GetResourceString("r161116110224828", "IxleTia.LocalizeResourceString") & "(*.*)|*.*",
-            .FilterIndex = 1, .Title = "コース一覧をCSVファイルに保存", .RestoreDirectory = True, .OverwritePrompt = True, .CheckPathExists = True}
-        If Form1.ShowDialog() = DialogResult.OK Then
-            CommonCode.ExportCSVFromListViewItems(lvコースc, Form1.FileName, Nothing, Nothing, True, Nothing)
-            MsgBox(GetResourceString("r161119171449464", "IxleTia.LocalizeResourceString"))
-        End If
+        一覧をCSVファイルに保存(lvコースc, "CourseInfo.csv", "コース一覧をCSVファイルに保存")
     End Sub
 
     ''' <summary>Lists the courses again (selecting コースID) with the course lists of the user tab.</summary>

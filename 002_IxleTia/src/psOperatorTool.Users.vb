@@ -441,11 +441,16 @@ Partial Public Class ps運用ツール
 
     ''' <summary>The users of the list as shown (UserInfo.csv).</summary>
     Private Sub menu利用者情報をダウンロード_Click(sender As Object, e As EventArgs) Handles menu利用者情報をダウンロード.Click
-        Dim Form1 As New SaveFileDialog With {.FileName = "UserInfo.csv", .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal),
+        一覧をCSVファイルに保存(lv利用者u, "UserInfo.csv", "利用者一覧をCSVファイルに保存")
+    End Sub
+
+    ''' <summary>A list as shown, to the CSV file chosen (starting in Documents).</summary>
+    Private Sub 一覧をCSVファイルに保存(ByVal lv As ListView, ByVal ファイル名 As String, ByVal タイトル As String)
+        Dim Form1 As New SaveFileDialog With {.FileName = ファイル名, .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal),
             .Filter = GetResourceString("r161119162138681", "IxleTia.LocalizeResourceString") & "(*.csv)|*.csv|" & GetResourceString("r161116110224828", "IxleTia.LocalizeResourceString") & "(*.*)|*.*",
-            .FilterIndex = 1, .Title = "利用者一覧をCSVファイルに保存", .RestoreDirectory = True, .OverwritePrompt = True, .CheckPathExists = True}
+            .FilterIndex = 1, .Title = タイトル, .RestoreDirectory = True, .OverwritePrompt = True, .CheckPathExists = True}
         If Form1.ShowDialog() = DialogResult.OK Then
-            CommonCode.ExportCSVFromListViewItems(lv利用者u, Form1.FileName, Nothing, Nothing, True, Nothing)
+            CommonCode.ExportCSVFromListViewItems(lv, Form1.FileName, Nothing, Nothing, True, Nothing)
             MsgBox(GetResourceString("r161119171449464", "IxleTia.LocalizeResourceString"))
         End If
     End Sub
