@@ -91,18 +91,8 @@ Namespace psService
         <OperationContract> Function Get学習問題ログByスクールIDAsync(NID As String, NPWD As String, スクールID() As String) As Task(Of 学習問題ログ())
         <OperationContract> Function Get学習問題ログByコースID(NID As String, NPWD As String, コースID As Integer) As 学習問題ログ()
         <OperationContract> Function Get学習問題ログByコースIDAsync(NID As String, NPWD As String, コースID As Integer) As Task(Of 学習問題ログ())
-        <OperationContract> Function Get学習問題ログByコースID_科目ID(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As 学習問題ログ()
-        <OperationContract> Function Get学習問題ログByコースID_科目IDAsync(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As Task(Of 学習問題ログ())
-        <OperationContract> Function Get学習問題ログByコース利用者ID_科目ID(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As 学習問題ログ()
-        <OperationContract> Function Get学習問題ログByコース利用者ID_科目IDAsync(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As Task(Of 学習問題ログ())
-        <OperationContract> Sub Set学習問題ログ(NID As String, NPWD As String, 学習問題ログc() As 学習問題ログ)
-        <OperationContract> Function Set学習問題ログAsync(NID As String, NPWD As String, 学習問題ログc() As 学習問題ログ) As Task
         <OperationContract> Sub Delete学習問題ログ(NID As String, NPWD As String, 利用者ID() As Integer)
         <OperationContract> Function Delete学習問題ログAsync(NID As String, NPWD As String, 利用者ID() As Integer) As Task
-        <OperationContract> Function Get学習問題ログ_解説数0判定数1(NID As String, NPWD As String, 科目ID() As String, スクールID() As String) As 学習問題ログ()
-        <OperationContract> Function Get学習問題ログ_解説数0判定数1Async(NID As String, NPWD As String, 科目ID() As String, スクールID() As String) As Task(Of 学習問題ログ())
-        <OperationContract> Function Get学習問題ログ_解説数0誤答数0(NID As String, NPWD As String, 科目ID() As String, スクールID() As String) As 学習問題ログ()
-        <OperationContract> Function Get学習問題ログ_解説数0誤答数0Async(NID As String, NPWD As String, 科目ID() As String, スクールID() As String) As Task(Of 学習問題ログ())
         <OperationContract> Function Get習熟度データByUsersID(NID As String, NPWD As String, UsersID() As Integer) As 習熟度データ()
         <OperationContract> Function Get習熟度データByUsersIDAsync(NID As String, NPWD As String, UsersID() As Integer) As Task(Of 習熟度データ())
         <OperationContract> Function Get習熟度(NID As String, NPWD As String, 利用者ID As Integer, 科目ID As String) As 習熟度()
@@ -155,8 +145,6 @@ Namespace psService
         <OperationContract> Function Get試験ログByコースID_科目IDAsync(NID As String, NPWD As String, コースID As Integer, 科目ID() As String) As Task(Of 試験ログ())
         <OperationContract> Function Get試験ログByコース利用者ID_科目ID(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As 試験ログ()
         <OperationContract> Function Get試験ログByコース利用者ID_科目IDAsync(NID As String, NPWD As String, コース利用者ID() As Integer, 科目ID() As String) As Task(Of 試験ログ())
-        <OperationContract> Function Add試験ログ(NID As String, NPWD As String, 試験ログ As 試験ログ) As 試験ログ
-        <OperationContract> Function Add試験ログAsync(NID As String, NPWD As String, 試験ログ As 試験ログ) As Task(Of 試験ログ)
         <OperationContract> Sub Delete試験ログ(NID As String, NPWD As String, 試験ログID() As Integer)
         <OperationContract> Function Delete試験ログAsync(NID As String, NPWD As String, 試験ログID() As Integer) As Task
         <OperationContract> Function GetCATログForCATログ分析ByCATログID(NID As String, NPWD As String, 科目ID As String, CATログID() As Integer) As CATログ()
