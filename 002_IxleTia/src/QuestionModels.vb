@@ -575,6 +575,8 @@ Public Class 問題c
             q.不正解あり = False
             q.解説を見た = False
             q.問題滞在時間 = 0
+            q.正答数_問題ログ = 0
+            q.誤答数_問題ログ = 0
             q.問題タイムオーバー = False
         Next
         スキップ数 = 0

@@ -164,6 +164,49 @@ Public Class QuestionPracticeTests
     End Sub
 
     ''' <summary>
+    ''' Issue 37: a logged-in user's run sends its questions as 学習問題ログ (premium replacement): question 1 right,
+    ''' question 2 wrong and its explanation seen. 復習 ends the run; the review run of question 2 starts its counts
+    ''' over, so its end sends them no second time. The R&amp;D tool's 解説数0・判定数1 lists question 1.
+    ''' </summary>
+    <Fact>
+    Public Sub StudyRunOfALoggedInUserSendsItsQuestionLogs()
+        Dim sc As New ServiceClientRun, r As frm_問題 = Nothing
+        psApp.スクール = New psService.スクール With {.スクールID = "11009037", .利用者による認証取消不可 = False}
+        psApp.利用者 = sc.RunFunc1(Of psService.利用者(), psService.利用者())(AddressOf psApp.Service.AddUsersReturn,
+            {New psService.利用者 With {.スクールID = "11009037", .利用者ログインID = "q" & Now.Ticks}})(0)
+        psApp.ログイン区分 = ログイン区分.利用者
+        psApp.プレミアムシステム有効 = True
+        Dim f = 問題画面("S04")
+        Try
+            Dim q1 = Dalrorio.問題c.現在の問題
+            Dalrorio.App構造.Office構造.App.ActiveDocument.Content.Text = "ナレローで学ぶ"
+            f.次へ_Click(Nothing, EventArgs.Empty)
+            Dim q2 = Dalrorio.問題c.現在の問題
+            f.次へ_Click(Nothing, EventArgs.Empty)
+            f.解説_Click(Nothing, EventArgs.Empty)
+            Handler(f, "menu復習_Click")
+            r = New frm_問題
+            r.Show()
+            Application.DoEvents()
+            r.終了_Click(Nothing, EventArgs.Empty)
+            Dim logs = sc.RunFunc2(Of Integer(), String(), psService.学習問題ログ())(AddressOf psApp.Service.Get学習問題ログByコース利用者ID_科目ID, {psApp.利用者.利用者ID}, {"S04"})
+            Assert.Equal({q1.問題ID & " 1 0 0", q2.問題ID & " 0 1 1"}, logs.Select(Function(x) x.問題ID & " " & x.正答数 & " " & x.誤答数 & " " & x.解説数).OrderBy(Function(x) x))
+            Using t As New ps研究開発_学習問題ログ_条件2
+                t.Show()
+                Member(Of TextBox)(t, "txt科目ID").Text = "S04"
+                Member(Of TextBox)(t, "txtスクールID").Text = "11009037"
+                Member(Of FlowLayoutPanel)(t, "pnButtons").Controls.OfType(Of Button).First(Function(b) b.Text = "取得").PerformClick()
+                Assert.Equal({CStr(q1.問題ID)}, Member(Of ListView)(t, "lv").Items.Cast(Of ListViewItem).Where(Function(x) x.Text = CStr(psApp.利用者.利用者ID)).Select(Function(x) x.SubItems(2).Text))
+            End Using
+        Finally
+            psApp.ログイン区分 = ログイン区分.未ログイン
+            psApp.プレミアムシステム有効 = False
+            r?.Dispose()
+            閉じる(f)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The simulation of the question screen's first display, shown as the program shows it (ShowDialog), is not among
     ''' the windows the modal loop disables: its slide takes the clicks.
     ''' </summary>
