@@ -9,6 +9,10 @@ Public Class 科目
 
     Public Sub New(ByVal 科目ID As String)
         Me.科目ID = 科目ID
+        ' The user's clears of the subject so far: the point summary the premium login loaded (psApp.初期設定Async_ログイン).
+        If psApp.利用者 IsNot Nothing AndAlso psApp.ポイントサマリー科目c.ContainsKey(科目ID) Then
+            クリア = If(psApp.ポイントサマリー科目c(科目ID).FirstOrDefault(Function(x) x.利用者ID = psApp.利用者.利用者ID)?.クリア, 0)
+        End If
     End Sub
 
     Public Property 科目ID As String

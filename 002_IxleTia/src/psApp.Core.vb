@@ -55,6 +55,8 @@ Partial Public Class psApp
     Public Shared Sub クリア(ByVal 科目ID As String, ByVal ボーナスポイント As Integer?)
         If Not 習熟度を送信する Then Exit Sub
         ServiceClientRun.再試行(Sub(srv) srv.RunFunc2(Of Integer, String, psService.クリア)(AddressOf Service.Addクリア, 利用者.利用者ID, 科目ID, ""))
+        ' 科目.クリア, which ポイントサマリー_アップロード sends at the end of the run, counts it.
+        Dalrorio.科目c.FindBy科目ID(科目ID).クリア += 1
         If ボーナスポイント IsNot Nothing Then
             Dim b As New psService.ボーナス With {.利用者ID = 利用者.利用者ID, .科目ID = 科目ID, .ボーナスポイント = ボーナスポイント, .ボーナス日 = Now}
             ServiceClientRun.再試行(Sub(srv) srv.RunFunc1(Of psService.ボーナス, psService.ボーナス)(AddressOf Service.Addボーナス, b, ""))

@@ -212,12 +212,15 @@ Partial Public Class PremiumService
         Return r.ToArray
     End Function
 
-    ''' <summary>Sets the summary's クリア to the count of クリア records and its bonus to the sum of the bonuses.</summary>
+    ''' <summary>Sets the summary's クリア to the count of クリア records and its bonus to the sum of the bonuses (a user without one gets it).</summary>
     Public Function ポイントサマリー修正(NID As String, NPWD As String, 利用者ID As Integer, 科目ID As String) As ポイントサマリー Implements IServiceCalled.ポイントサマリー修正
         Login(NID, NPWD)
         Dim all = Load(Of ポイントサマリー)()
         Dim p = all.FirstOrDefault(Function(x) x.利用者ID = 利用者ID AndAlso x.科目ID = 科目ID)
-        If p Is Nothing Then Return Nothing
+        If p Is Nothing Then
+            p = New ポイントサマリー With {.利用者ID = 利用者ID, .科目ID = 科目ID}
+            all.Add(p)
+        End If
         Dim id As Integer? = 利用者ID
         p.クリア = Load(Of クリア)().Where(Function(x) Nullable.Equals(x.利用者ID, id) AndAlso x.科目ID = 科目ID).Count
         p.ボーナスポイント = Load(Of ボーナス)().Where(Function(x) Nullable.Equals(x.利用者ID, id) AndAlso x.科目ID = 科目ID).Sum(Function(x) x.ボーナスポイント.GetValueOrDefault)

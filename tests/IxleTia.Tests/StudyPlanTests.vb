@@ -185,7 +185,7 @@ Public Class StudyPlanTests
     End Sub
 
     ''' <summary>
-    ''' A subject cleared on the service (Addクリア, as 管理ツール's 習熟度をクリアに移行 records it) is the goal met of its
+    ''' A subject cleared on the service (Addクリア, as 管理ツール's 習熟度をクリアに移行 records it, for a user with no point summary yet) is the goal met of its
     ''' first task once the learner's session has loaded the course's clears and points (非同期処理 after login).
     ''' </summary>
     <Fact>
@@ -193,9 +193,39 @@ Public Class StudyPlanTests
         ログイン()
         psApp.コースc = {psApp.コース}
         計画(T("S03", 1))
-        sc.RunFunc5(Of 利用者, String, Integer, Integer, Integer, ポイントサマリー())(AddressOf psApp.Service.Setポイントサマリー2, psApp.利用者, "S03", 0, 0, 0)
         sc.RunFunc2(Of Integer, String, クリア)(AddressOf psApp.Service.Addクリア, psApp.利用者.利用者ID, "S03")
         Assert.Equal(DialogResult.OK, New 非同期処理(非同期処理.非同期処理タイプ.psApp_初期設定Async_ログイン).ShowDialog())
+        Using form = 開く()
+            Assert.Equal(CommonCode.GetResourceString("r161120110008226", "IxleTia.LocalizeResourceString") & "（" & CommonCode.GetResourceString("r161122160946966", "IxleTia.LocalizeResourceString") & "）",
+                         C(Of ListView)(form, "lv学習計画タスクALL").Items(0).SubItems(4).Text)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Issue 38: a user with no point summary yet clears S03 in a study run (MasterLevel.クリア, as the clear mode's
+    ''' 「クリアです！」 does); the run's end (学習ログ_アップロード) leaves the clear in the point summary, so the next login reads the goal met.
+    ''' </summary>
+    <Fact>
+    Public Sub 学習でクリアした科目のタスクは次のログインで達成になる()
+        ログイン()
+        psApp.コースc = {psApp.コース}
+        計画(T("S03", 1))
+        Dalrorio.科目c.RemoveAll(Function(x) x.科目ID = "S03")
+        Dim k = Dalrorio.科目c.Add("S03")
+        k.DalrorioCloudQuestionData = New DalrorioCloudService.QuestionData With {.問題 = {New DalrorioCloudService.問題 With {.科目ID = "S03", .問題ID = 1}}}
+        Dim dir = Path.Combine(Path.GetTempPath(), "sp" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(dir)
+        k.習熟度c.データバインド(dir, "S03.MasterLevel.xml")
+        psApp.プレミアムシステム有効 = True
+        Try
+            k.習熟度c.クリア(Nothing)
+            psApp.学習ログ_アップロード(k, 60)
+        Finally
+            psApp.プレミアムシステム有効 = False
+            Dalrorio.科目c.Remove(k)
+        End Try
+        Assert.Equal(DialogResult.OK, New 非同期処理(非同期処理.非同期処理タイプ.psApp_初期設定Async_ログイン).ShowDialog())
+        Assert.Equal(1, New 科目("S03").クリア)
         Using form = 開く()
             Assert.Equal(CommonCode.GetResourceString("r161120110008226", "IxleTia.LocalizeResourceString") & "（" & CommonCode.GetResourceString("r161122160946966", "IxleTia.LocalizeResourceString") & "）",
                          C(Of ListView)(form, "lv学習計画タスクALL").Items(0).SubItems(4).Text)
