@@ -104,6 +104,12 @@ Partial Public Class セットアップBuilder
         If Not ck自動アップデート有効.Checked Then ck準自動.Checked = False
     End Sub
 
+    ''' <summary>Cloud subjects are named for a cloud product.</summary>
+    Private Sub ckクラウド製品_CheckedChanged(sender As Object, e As EventArgs) Handles ckクラウド製品.CheckedChanged
+        ckクラウド科目を指定する.Enabled = ckクラウド製品.Checked
+        If Not ckクラウド製品.Checked Then ckクラウド科目を指定する.Checked = False
+    End Sub
+
     Private Sub ckクラウド科目を指定する_CheckedChanged(sender As Object, e As EventArgs) Handles ckクラウド科目を指定する.CheckedChanged
         txtクラウド科目を指定する.Enabled = ckクラウド科目を指定する.Checked
         btnクラウド科目を指定する.Enabled = ckクラウド科目を指定する.Checked

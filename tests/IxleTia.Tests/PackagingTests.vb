@@ -177,6 +177,21 @@ Public Class PackagingTests
         End Using
     End Sub
 
+    ''' <summary>Issue 38: クラウド科目を指定する can be ticked while クラウド製品 is; unticking the product unticks it.</summary>
+    <Fact>
+    Public Sub クラウド科目はクラウド製品のときに指定できる()
+        LayOut(Date.UtcNow)
+        Using form = Builder()
+            Dim 製品 = Member(Of CheckBox)(form, "ckクラウド製品"), 科目 = Member(Of CheckBox)(form, "ckクラウド科目を指定する")
+            Assert.False(科目.Enabled)
+            製品.Checked = True
+            科目.Checked = True
+            Assert.True(科目.Enabled AndAlso Member(Of TextBox)(form, "txtクラウド科目を指定する").Enabled AndAlso Member(Of Button)(form, "btnクラウド科目を指定する").Enabled)
+            製品.Checked = False
+            Assert.False(科目.Enabled OrElse 科目.Checked OrElse Member(Of TextBox)(form, "txtクラウド科目を指定する").Enabled)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub 製品を選ばずにビルドするとパッケージを作らない()
         LayOut(Date.UtcNow)
