@@ -313,7 +313,10 @@ Public Class psメールサポート管理ツール
     Public Sub New()
         MyBase.New("メールサポート管理ツール", "メールメッセージID", "Subject", "Body")
         AddButton("追加", Sub()
-                            scr.RunSub1(Of psService.メールメッセージ)(AddressOf psApp.Service.AddMailMessage, New psService.メールメッセージ With {.メールメッセージID = Guid.NewGuid.ToString, .Subject = "", .Body = ""}, "登録しています")
+                            ' The new message's ID: the lowest number not yet used ("1", "2", …; the mail support asks for them by number).
+                            Dim ids = lv.Items.Cast(Of ListViewItem).Select(Function(x) x.Text).ToArray
+                            Dim id = CStr(Enumerable.Range(1, ids.Length + 1).First(Function(n) Not ids.Contains(CStr(n))))
+                            scr.RunSub1(Of psService.メールメッセージ)(AddressOf psApp.Service.AddMailMessage, New psService.メールメッセージ With {.メールメッセージID = id, .Subject = "", .Body = ""}, "登録しています")
                             再読み込み()
                         End Sub)
         AddButton("保存", Sub()

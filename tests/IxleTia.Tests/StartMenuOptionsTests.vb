@@ -67,6 +67,24 @@ Public Class StartMenuOptionsTests
         End Try
     End Sub
 
+    ''' <summary>Issue 38: メールサポート管理ツール's 追加 gives the lowest free number, the IDs the mail support asks for.</summary>
+    <Fact>
+    Public Sub TheMailSupportToolAddsMessagesUnderTheLowestFreeNumber()
+        Dim sc As New ServiceClientRun
+        Dim ids = Function() sc.RunFunc(Of psService.メールメッセージ())(AddressOf psApp.Service.GetMailMessages, "").Select(Function(x) x.メールメッセージID).OrderBy(Function(x) x).ToArray
+        sc.RunSub1(Of String())(AddressOf psApp.Service.DeleteMailMessages, ids(), "")
+        sc.RunSub1(Of psService.メールメッセージ)(AddressOf psApp.Service.AddMailMessage, New psService.メールメッセージ With {.メールメッセージID = "2"}, "")
+        Using m As New frm_スタートメニュー(False)
+            Answering(Sub() Handler(m, "menuメールサポート管理ツール_Click"), Sub(f)
+                                                                                 Dim 追加 = Member(Of FlowLayoutPanel)(f, "pnButtons").Controls.OfType(Of Button).First(Function(b) b.Text = "追加")
+                                                                                 追加.PerformClick()
+                                                                                 追加.PerformClick()
+                                                                                 f.Close()
+                                                                             End Sub)
+        End Using
+        Assert.Equal({"1", "2", "3"}, ids())
+    End Sub
+
     <Fact>
     Public Sub AFileIsEncryptedFoundEncryptedAndDecryptedBack()
         Dim file = Path.Combine(Temp, "plain.txt")
