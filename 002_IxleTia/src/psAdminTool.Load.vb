@@ -56,8 +56,13 @@ Partial Public Class ps管理ツール
         Dim 計画ID = 学習計画c.Select(Function(x) x.学習計画ID).ToArray
         学習計画タスクc = ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer(), psService.学習計画タスク())(AddressOf psApp.Service.GetRange学習計画タスク, 計画ID, "学習計画タスクを取得しています"))
         スケジュールc = ids.SelectMany(Function(id) ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer, psService.スケジュール())(AddressOf psApp.Service.Getスケジュール, id, "スケジュールを取得しています"))).ToArray
-        試験ログc = ids.SelectMany(Function(id) ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer, psService.試験ログ())(AddressOf psApp.Service.Get試験ログByコースID, id, "試験ログを取得しています"))).ToArray
+        試験ログc = If(ダウンロードする("試験ログ"), ids.SelectMany(Function(id) ServiceClientRun.再試行(Function(sc) sc.RunFunc1(Of Integer, psService.試験ログ())(AddressOf psApp.Service.Get試験ログByコースID, id, "試験ログを取得しています"))).ToArray, {})
     End Sub
+
+    ''' <summary>One course has every log; several courses have the question and exam logs ps複数コースダウンロードアイテム追加 ticked (追加ダウンロードアイテム).</summary>
+    Private Function ダウンロードする(ByVal アイテム As String) As Boolean
+        Return CurrentCourseIDc_Multiple.Length = 1 OrElse If(追加ダウンロードアイテム, {}).Contains(アイテム)
+    End Function
 
     ''' <summary>Pending mail-support changes are offered for saving before the tool closes.</summary>
     Private Sub ps管理ツール_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
@@ -124,7 +129,7 @@ Partial Public Class ps管理ツール
         Return New ListViewItem(値.Select(Function(x) If(x Is Nothing, "", CStr(x))).ToArray)
     End Function
 
-    Private Sub 一覧_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles lv利用者.ColumnClick, lv最新の学習ログ.ColumnClick, lv学習ログ.ColumnClick, lv学習ログ_最新.ColumnClick, lv学習ログなし.ColumnClick, lv問題ログ科目選択.ColumnClick, lv学習計画.ColumnClick, lv学習計画タスク.ColumnClick, lv学習計画タスクALL.ColumnClick, lv常に正解にする問題.ColumnClick, lvカスタム科目.ColumnClick, lvカスタム問題.ColumnClick
+    Private Sub 一覧_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles lv利用者.ColumnClick, lv最新の学習ログ.ColumnClick, lv学習ログ.ColumnClick, lv学習ログ_最新.ColumnClick, lv学習ログなし.ColumnClick, lv問題ログ科目選択.ColumnClick, lv問題ログ.ColumnClick, lv学習計画.ColumnClick, lv学習計画タスク.ColumnClick, lv学習計画タスクALL.ColumnClick, lv常に正解にする問題.ColumnClick, lvカスタム科目.ColumnClick, lvカスタム問題.ColumnClick
         Dim lv = DirectCast(sender, ListView)
         DirectCast(lv.ListViewItemSorter, ListViewItemComparer).Column = e.Column
         lv.Sort()
@@ -138,6 +143,7 @@ Partial Public Class ps管理ツール
         lv学習ログ_最新ItemSorter = 一覧の列(lv学習ログ_最新, "利用者ID=0", "ログインID", "利用者名", "科目", "最終学習日@", "習熟度A#", "習熟度B#")
         lv学習ログ_最新の合計ItemSorter = 一覧の列(lv学習ログ_最新の合計, "利用者ID=0", "ログインID", "利用者名", "学習時間", "学習回数#")
         lv問題ログ科目選択ItemSorter = 一覧の列(lv問題ログ科目選択, "科目ID", "科目名")
+        lv問題ログItemSorter = 一覧の列(lv問題ログ, "問題ID#", "学習内容", "正答数#", "誤答数#", "解説数#", "問題時間_秒#")
         lvランキング科目選択ItemSorter = 一覧の列(lvランキング科目選択, "科目ID", "科目名")
         lvランキングItemSorter = 一覧の列(lvランキング, "順位#", "ログインID", "利用者名", "学部", "クリア#", "A#", "B#", "ボーナス#")
         lv学部ランキングItemSorter = 一覧の列(lv学部ランキング, "順位#", "学部", "人数#", "クリア#", "A#", "B#", "ボーナス#")

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms.DataVisualization.Charting
 
-' ps管理ツール: the learning logs of the courses' users (学習ログ tab), the rankings (and per faculty)
-' from their points, and the graphs of their logs.
+' ps管理ツール: the learning logs of the courses' users (学習ログ tab), their question logs (問題ログ tab),
+' the rankings (and per faculty) from their points, and the graphs of their logs.
 Partial Public Class ps管理ツール
 
 #Region "学習ログ"
@@ -46,10 +46,7 @@ Partial Public Class ps管理ツール
         lbl学習ログありません_最新の合計.Visible = lv学習ログ_最新の合計.Items.Count = 0
         lbl学習ログのある利用者.Text = "学習ログのある利用者（" & lv最新の学習ログ.Items.Count & "人）"
         lbl学習ログの無い利用者.Text = "学習ログの無い利用者（" & lv学習ログなし.Items.Count & "人）"
-        lv問題ログ科目選択.Items.Clear()
-        For Each id In コース科目c
-            lv問題ログ科目選択.Items.Add(行(id, 科目名(id)))
-        Next
+        問題ログバインド()
     End Sub
 
     Private Sub btnツール_学習ログ_Click(sender As Object, e As EventArgs) Handles btnツール_学習ログ.Click
@@ -78,6 +75,71 @@ Partial Public Class ps管理ツール
         Dim 行c = lv最新の学習ログ.Items.Cast(Of ListViewItem).Select(Function(x) 列.Select(Function(c, i) CObj(x.SubItems(i).Text)).ToArray).
             Concat(lv学習ログなし.Items.Cast(Of ListViewItem).Select(Function(x) 列.Select(Function(c, i) CObj(If(i < 3, x.SubItems(i).Text, ""))).ToArray))
         行をCSV出力("最新の学習ログ_すべての利用者", 列, 行c)
+    End Sub
+#End Region
+
+#Region "問題ログ"
+    ''' <summary>The question screen's explanation window, of the question chosen last (one at a time, as the question screen keeps it).</summary>
+    Private m_解説 As frm_デモ解説
+
+    ''' <summary>The page reads the question logs from the service; for several courses only when ps複数コースダウンロードアイテム追加 ticked 問題ログ.</summary>
+    Private ReadOnly Property 問題ログを読む As Boolean
+        Get
+            Return Not m_ローカル AndAlso ダウンロードする("問題ログ")
+        End Get
+    End Property
+
+    Private Sub 問題ログバインド()
+        lv問題ログ科目選択.Items.Clear()
+        For Each id In コース科目c
+            lv問題ログ科目選択.Items.Add(行(id, 科目名(id)))
+        Next
+        cmb問題ログ利用者選択.DisplayMember = "利用者名"
+        cmb問題ログ利用者選択.Items.Clear()
+        cmb問題ログ利用者選択.Items.AddRange(コース利用者c)
+        If コース利用者c.Length <> 0 Then cmb問題ログ利用者選択.SelectedIndex = 0
+        If Not rb問題ログ利用者選択.Checked Then rb問題ログすべての利用者.Checked = True
+        lbl問題ログメッセージ.Text = If(問題ログを読む, "科目を選択してください", "問題ログはダウンロードしていません")
+        問題ログ一覧()
+    End Sub
+
+    ''' <summary>The chosen subject's questions that have logs, the logs summed over the courses' users or over the chosen user's.</summary>
+    Private Sub 問題ログ一覧() Handles lv問題ログ科目選択.SelectedIndexChanged, rb問題ログ利用者選択.CheckedChanged, cmb問題ログ利用者選択.SelectedIndexChanged
+        lv問題ログ.Items.Clear()
+        txt問題文.Text = ""
+        Dim u = TryCast(cmb問題ログ利用者選択.SelectedItem, psService.利用者)
+        If 問題ログを読む AndAlso lv問題ログ科目選択.SelectedItems.Count <> 0 AndAlso (u IsNot Nothing OrElse Not rb問題ログ利用者選択.Checked) Then
+            Dim 科目ID = {lv問題ログ科目選択.SelectedItems(0).Text}
+            Dim logs = If(rb問題ログ利用者選択.Checked,
+                ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Integer(), String(), psService.学習問題ログ())(AddressOf psApp.Service.Get学習問題ログByコース利用者ID_科目ID, {u.利用者ID}, 科目ID, "問題ログを取得しています")),
+                CurrentCourseIDc_Multiple.SelectMany(Function(id) ServiceClientRun.再試行(Function(sc) sc.RunFunc2(Of Integer, String(), psService.学習問題ログ())(AddressOf psApp.Service.Get学習問題ログByコースID_科目ID, id, 科目ID, "問題ログを取得しています"))).ToArray)
+            Dim 問題c = Dalrorio.科目c.FindBy科目ID(科目ID(0))?.問題ALLc
+            For Each g In logs.GroupBy(Function(x) x.問題ID).OrderBy(Function(x) x.Key)
+                lv問題ログ.Items.Add(行(g.Key, 問題c?.FindBy問題ID(g.Key)?.学習内容, g.Sum(Function(x) x.正答数.GetValueOrDefault), g.Sum(Function(x) x.誤答数.GetValueOrDefault),
+                                       g.Sum(Function(x) x.解説数.GetValueOrDefault), g.Sum(Function(x) x.問題時間_秒.GetValueOrDefault)))
+            Next
+        End If
+        lbl問題ログありません.Visible = lv問題ログ.Items.Count = 0
+    End Sub
+
+    ''' <summary>The question chosen in lv問題ログ, out of the subject's question data here (Nothing when none is chosen or the subject has no data).</summary>
+    Private Function 選択問題() As 問題
+        If lv問題ログ.SelectedItems.Count = 0 OrElse lv問題ログ科目選択.SelectedItems.Count = 0 Then Return Nothing
+        Return Dalrorio.科目c.FindBy科目ID(lv問題ログ科目選択.SelectedItems(0).Text)?.問題ALLc.FindBy問題ID(CInt(lv問題ログ.SelectedItems(0).Text))
+    End Function
+
+    Private Sub lv問題ログ_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lv問題ログ.SelectedIndexChanged
+        txt問題文.Text = If(選択問題()?.問題文, "")
+    End Sub
+
+    ''' <summary>The chosen question's explanation, in the window the question screen shows it in.</summary>
+    Private Sub btn解説_Click(sender As Object, e As EventArgs) Handles btn解説.Click
+        Dim q = 選択問題()
+        If q Is Nothing Then MsgBox("問題を選択してください") : Exit Sub
+        If m_解説 IsNot Nothing Then m_解説.Close()
+        m_解説 = New frm_デモ解説("デモ解説", q.解説見出)
+        m_解説.Owner = Me
+        m_解説.Show()
     End Sub
 #End Region
 

@@ -184,13 +184,20 @@ Partial Public Class psスタッフツール
 #End Region
 
 #Region " 管理ツール・運用ツール・分析ツール "
-    ''' <summary>The administration tool over every course of the school.</summary>
+    ''' <summary>The administration tool over every course of the school; for several courses, with the logs ps複数コースダウンロードアイテム追加 ticks (キャンセル opens no tool).</summary>
     Private Sub menu管理ツール_Click(sender As Object, e As EventArgs) Handles menu管理ツール.Click
         Dim s = 選択スクール()
         If s Is Nothing Then Exit Sub
         スクールで開く(s, Sub()
                           If If(psApp.コースc, {}).Length = 0 Then MsgBox("このスクールにはコースがありません") : Exit Sub
-                          Call New ps管理ツール(psApp.コースc.Select(Function(x) x.コースID).ToArray, Nothing, False).ShowDialog()
+                          Dim 追加 As String() = Nothing
+                          If psApp.コースc.Length > 1 Then
+                              Using dlg As New ps複数コースダウンロードアイテム追加
+                                  If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+                                  追加 = dlg.追加ダウンロードアイテム
+                              End Using
+                          End If
+                          Call New ps管理ツール(psApp.コースc.Select(Function(x) x.コースID).ToArray, 追加, False).ShowDialog()
                       End Sub)
     End Sub
 

@@ -9,4 +9,11 @@ Public Class ps複数コースダウンロードアイテム追加
     ' 学習ログ is mandatory: an uncheck is undone at once, so it always stays checked.
     If Not ck.Checked Then ck.Checked = True
   End Sub
+
+  ''' <summary>The ticked items besides 学習ログ ("問題ログ", "試験ログ"), as ps管理ツール takes them (追加ダウンロードアイテム).</summary>
+  Public ReadOnly Property 追加ダウンロードアイテム As String()
+    Get
+      Return {ck問題ログ, ck試験ログ}.Where(Function(x) x.Checked).Select(Function(x) x.Name.Substring(2)).ToArray
+    End Get
+  End Property
 End Class

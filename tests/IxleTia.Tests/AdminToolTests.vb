@@ -384,6 +384,70 @@ Public Class AdminToolTests
         Assert.Equal({"一組" & vbCrLf & "二組"}, 表示)
     End Sub
 
+    ''' <summary>
+    ''' Issue 37: a subject's questions with their logs summed over the course's users, or one user's; a subject
+    ''' without logs says so; the chosen question's text, and its explanation in the question screen's window.
+    ''' </summary>
+    <Fact>
+    Public Sub 問題ログを全員と一人で合計し問題文と解説を見る()
+        Dim u1 = 利用者c(0).利用者ID, u2 = 利用者c(1).利用者ID
+        sc.RunSub1(Of 学習問題ログ())(AddressOf psApp.Service.Set学習問題ログ, {
+            New 学習問題ログ With {.利用者ID = u1, .科目ID = "S01", .問題ID = 901, .正答数 = 1, .誤答数 = 2, .解説数 = 1, .問題時間_秒 = 60},
+            New 学習問題ログ With {.利用者ID = u2, .科目ID = "S01", .問題ID = 901, .正答数 = 1, .誤答数 = 0, .解説数 = 0, .問題時間_秒 = 30},
+            New 学習問題ログ With {.利用者ID = u2, .科目ID = "S01", .問題ID = 902, .正答数 = 0, .誤答数 = 1, .解説数 = 0, .問題時間_秒 = 10}})
+        Dim k As New 科目("S01") With {.DalrorioCloudQuestionData = New DalrorioCloudService.QuestionData With {
+            .問題 = {New DalrorioCloudService.問題 With {.科目ID = "S01", .問題ID = 901, .学習内容 = "太字", .問題文 = "A1を太字にしてください"}}}}
+        Dim guide = Path.Combine(Directory.CreateDirectory(Dalrorio.GetPath(DalrorioPath.Guide, "")).FullName, "S01.901.1.解答.mht")
+        File.WriteAllText(guide, "")
+        Dalrorio.科目c.Insert(0, k)
+        Try
+            Using t = 開く()
+                タブ(t, "tp問題ログ")
+                Dim 科目 = 項目(Of ListView)(t, "lv問題ログ科目選択"), logs = 項目(Of ListView)(t, "lv問題ログ")
+                Dim 選ぶ = Sub(id As String) 科目.Items.Cast(Of ListViewItem).ToList.ForEach(Sub(x) x.Selected = x.Text = id)
+                選ぶ("S01")
+                Assert.Equal({"901|太字|2|2|1|90", "902||0|1|0|10"}, logs.Items.Cast(Of ListViewItem).Select(Function(x) String.Join("|", x.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))))
+                Dim cmb = 項目(Of ComboBox)(t, "cmb問題ログ利用者選択")
+                cmb.SelectedItem = cmb.Items.Cast(Of 利用者).First(Function(x) x.利用者ID = u1)
+                項目(Of RadioButton)(t, "rb問題ログ利用者選択").Checked = True
+                Assert.Equal({"901|太字|1|2|1|60"}, logs.Items.Cast(Of ListViewItem).Select(Function(x) String.Join("|", x.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))))
+                Assert.False(項目(Of Label)(t, "lbl問題ログありません").Visible)
+                logs.Items(0).Selected = True
+                Assert.Equal("A1を太字にしてください", 項目(Of TextBox)(t, "txt問題文").Text)
+                押す(t, "btn解説_Click")
+                Dim 解説 = Application.OpenForms.OfType(Of frm_デモ解説).Single
+                Assert.Equal({"解答"}, 項目(Of ListBox)(解説, "lst見出").Items.Cast(Of String))
+                選ぶ("S03")
+                Assert.True(項目(Of Label)(t, "lbl問題ログありません").Visible)
+            End Using
+        Finally
+            Dalrorio.科目c.Remove(k)
+            File.Delete(guide)
+        End Try
+    End Sub
+
+    ''' <summary>Issue 37: the staff tool's 管理ツール over several courses asks what to download; unticked, the tool has no exam or question logs.</summary>
+    <Fact>
+    Public Sub 複数コースでは選ばなかったログをダウンロードしない()
+        sc.RunFunc1(Of コース, コース)(AddressOf psApp.Service.AddCourseReturn, New コース With {.スクールID = 学校.スクールID, .コース名 = "二組"})
+        sc.RunFunc1(Of 試験ログ, 試験ログ)(AddressOf psApp.Service.Add試験ログ, New 試験ログ With {.利用者ID = 利用者c(0).利用者ID, .科目ID = "S03", .問題数 = 20, .正答数 = 15, .試験開始時間 = Date.UtcNow})
+        Dim 試験ログ件数 = -1, メッセージ = ""
+        応答("ps複数コースダウンロードアイテム追加") = Sub(f) 項目(Of Button)(f, "btnOK").PerformClick()
+        応答("ps管理ツール") = Sub(f)
+                               試験ログ件数 = 項目(Of 試験ログ())(f, "試験ログc").Length
+                               メッセージ = 項目(Of Label)(f, "lbl問題ログメッセージ").Text
+                               f.Close()
+                           End Sub
+        監視 = New Timer With {.Interval = 200}
+        監視.Start()
+        Using tool As New psスタッフツール
+            tool.Show()
+            項目(Of ListView)(tool, "lvスクール").Items.Cast(Of ListViewItem).First(Function(x) x.Text = 学校.スクールID).Selected = True
+            押す(tool, "menu管理ツール_Click")
+        End Using
+        Assert.Equal({"0", "問題ログはダウンロードしていません"}, {CStr(試験ログ件数), メッセージ})
+    End Sub
+
     ''' <summary>No label, button or frame on a tab shows its design name (Label7, GroupBox1, cmdPrev, すべて選択_利用者, 更新c).</summary>
     <Fact>
     Public Sub 設計時の名前を表示しない()
