@@ -188,6 +188,13 @@ Partial Public Class frm_問題
         If Dalrorio.学習.学習モード = 学習モード区分.CATモード Then
             CAT試験を終える()
         Else
+            If Dalrorio.学習.学習モード = 学習モード区分.試験モード Then
+                Try
+                    Dalrorio.学習.試験ログを送信する()
+                Catch ex As Exception
+                    エラーを記録する(ex, "")
+                End Try
+            End If
             Close()
         End If
     End Sub

@@ -61,6 +61,8 @@ Module StartUp
             End If
 
             Dim 画面遷移区分 As 画面遷移区分
+            ' Set while the question screen runs the start-up skill check's exam.
+            Dim スタートアップスキルチェック試験 As Boolean
 
             If argument <> "" Then
                 ' The argument must look like "narerodirectlink:<payload>". An argument with no
@@ -538,6 +540,7 @@ Module StartUp
                         End If
 
                         If 試験開始.ShowDialog = DialogResult.OK Then
+                            スタートアップスキルチェック試験 = 画面遷移区分 = 画面遷移区分.試験開始_スタートアップスキルチェック
                             画面遷移区分 = 画面遷移区分.問題
                         Else
                             画面遷移区分 = 画面遷移区分.スタートメニュー
@@ -559,6 +562,17 @@ Module StartUp
                         ' The question form decides the next screen itself.
                         Form問題.ShowDialog()
                         画面遷移区分 = Form問題.次の画面遷移区分
+
+                        ' After the start-up skill check's exam (not CAT): the run is counted and the survey
+                        ' opens with the exam's log (its 送信 sends the survey through the log).
+                        If スタートアップスキルチェック試験 AndAlso Dalrorio.学習.試験ログ IsNot Nothing Then
+                            Dalrorio.スタートアップスキルチェック実施回数 += 1
+                            Dalrorio.学習.試験ログ.試験実施回数 = Dalrorio.スタートアップスキルチェック実施回数
+                            Using アンケート As New スタートアップスキルチェックアンケート(Dalrorio.学習.試験ログ)
+                                アンケート.ShowDialog()
+                            End Using
+                        End If
+                        スタートアップスキルチェック試験 = False
 
                     Case 画面遷移区分.管理ツール
 

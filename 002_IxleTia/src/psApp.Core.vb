@@ -28,7 +28,7 @@ Partial Public Class psApp
 
 #Region "習熟度の同期"
     ''' <summary>Mastery changes go to the premium server only for a logged-in user; standalone keeps them local.</summary>
-    Private Shared ReadOnly Property 習熟度を送信する As Boolean
+    Friend Shared ReadOnly Property 習熟度を送信する As Boolean
         Get
             Return プレミアムシステム有効 AndAlso ログイン区分 = ログイン区分.利用者 AndAlso 利用者 IsNot Nothing
         End Get

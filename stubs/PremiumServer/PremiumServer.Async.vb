@@ -187,6 +187,9 @@ Partial Public Class PremiumService
     Public Function AddスキルチェックアンケートAsync(NID As String, NPWD As String, スキルチェックアンケート As スキルチェックアンケート) As Task(Of スキルチェックアンケート) Implements IServiceCalled.AddスキルチェックアンケートAsync
         Return Task.FromResult(Addスキルチェックアンケート(NID, NPWD, スキルチェックアンケート))
     End Function
+    Public Function GetスキルチェックアンケートAsync(NID As String, NPWD As String) As Task(Of スキルチェックアンケート()) Implements IServiceCalled.GetスキルチェックアンケートAsync
+        Return Task.FromResult(Getスキルチェックアンケート(NID, NPWD))
+    End Function
     Public Function Set習熟度Async(NID As String, NPWD As String, 習熟度 As 習熟度) As Task Implements IServiceCalled.Set習熟度Async
         Set習熟度(NID, NPWD, 習熟度)
         Return Task.FromResult(0)

@@ -368,6 +368,11 @@ Partial Public Class PremiumService
         Return Add({スキルチェックアンケート}, Function(x) x.スキルチェックアンケートID, Sub(x, n) x.スキルチェックアンケートID = n)(0)
     End Function
 
+    Public Function Getスキルチェックアンケート(NID As String, NPWD As String) As スキルチェックアンケート() Implements IServiceCalled.Getスキルチェックアンケート
+        Login(NID, NPWD)
+        Return Load(Of スキルチェックアンケート)().ToArray
+    End Function
+
     ''' <summary>Nothing when the value is not stored.</summary>
     Public Function Getレジストリ(NID As String, NPWD As String, サブキー区分 As String, レジストリ名 As String) As レジストリ Implements IServiceCalled.Getレジストリ
         Login(NID, NPWD)

@@ -348,11 +348,9 @@ Public Class AdminToolTests
                              詳細 = 全部(f).OfType(Of ListView).First
                              f.Close()
                          End Sub
+        sc.RunFunc1(Of 試験ログ, 試験ログ)(AddressOf psApp.Service.Add試験ログ, New 試験ログ With {
+            .利用者ID = 利用者c(1).利用者ID, .科目ID = "S03", .問題数 = 20, .正答数 = 15, .試験終了区分 = "試験時間内", .試験開始時間 = Date.UtcNow})
         Using t = 開く()
-            ' The replacement takes no exam log (the program sends none): the tool is given the one it would read.
-            t.GetType.GetField("試験ログc", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(t, {New 試験ログ With {
-                .試験ログID = 1, .利用者ID = 利用者c(1).利用者ID, .科目ID = "S03", .問題数 = 20, .正答数 = 15, .試験終了区分 = "終了", .試験開始時間 = Date.UtcNow}})
-            押す(t, "ck中断した試験を表示しない_CheckedChanged")
             タブ(t, "tp試験ログ")
             押す(t, "btn試験の詳細を表示_Click")
             項目(Of ListView)(t, "lv試験ログ").Items(0).Selected = True

@@ -31,8 +31,19 @@ Public Class QuestionPracticeTests
         Return f
     End Function
 
-    ''' <summary>Installs the package's subject here as ValraDex lays it out, binds it and starts study from the index screen.</summary>
+    ''' <summary>Installs the package's subject and starts study from the index screen.</summary>
     Private Shared Function 学習開始(科目ID As String) As frm_問題
+        インストール(科目ID)
+        Using index As New frm_Index
+            index.Show()
+            Handler(index, "btn学習開始_Click")
+            Assert.Equal(DialogResult.OK, index.DialogResult)
+        End Using
+        Return New frm_問題
+    End Function
+
+    ''' <summary>Installs the package's subject here as ValraDex lays it out and binds it.</summary>
+    Private Shared Sub インストール(科目ID As String)
         Dim pkg = Path.Combine(Repo(), "tests", "ValraDex.Tests", "Package")
         Environment.SetEnvironmentVariable("PATH", Path.Combine(Repo(), "stubs", "Office") & ":" & Environment.GetEnvironmentVariable("PATH"))
         File.Copy(Path.Combine(pkg, "SetupSettings.ini"), Path.Combine(Folder, "SetupSettings.ini"), True)
@@ -55,13 +66,7 @@ Public Class QuestionPracticeTests
         Dalrorio.SetRegistry(サブキー区分.CurrentUser_Dalrorio, "NotDisplayHowToLearn", True)
         Dalrorio.SetRegistry(サブキー区分.CurrentUser_Dalrorio, "NotDisplayWellcomeDalrorio", True)
         Dalrorio.SetRegistry(サブキー区分.CurrentUser_Dalrorio, "ButtonFloating", False)
-        Using index As New frm_Index
-            index.Show()
-            Handler(index, "btn学習開始_Click")
-            Assert.Equal(DialogResult.OK, index.DialogResult)
-        End Using
-        Return New frm_問題
-    End Function
+    End Sub
 
     Private Shared Function Field(target As Object, name As String) As Object
         Return target.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
@@ -211,6 +216,83 @@ Public Class QuestionPracticeTests
         Finally
             閉じる(f)
         End Try
+    End Sub
+
+    ''' <summary>Excel question 1 of S03 made right through the stand-in's object model.</summary>
+    Private Shared Sub S03の問題1を解く()
+        Dim App As Object = Dalrorio.App構造.Office構造.App
+        App.Worksheets(1).Range("A1").Formula = "=SUM(B1:B2)"
+    End Sub
+
+    ''' <summary>
+    ''' Issue 37: S03 as an exam (not CAT) of a logged-in user, started as frm_試験開始 starts it: question 1 right, 次へ on the
+    ''' untouched question 2 ends the exam, which leaves its 試験ログ on the premium service for the user's course.
+    ''' </summary>
+    <Fact>
+    Public Sub AnExamLeavesItsLogOnThePremiumService()
+        Dim f = 学習開始("S03")
+        Dim sc As New ServiceClientRun
+        Dim c = sc.RunFunc1(Of psService.コース, psService.コース)(AddressOf psApp.Service.AddCourseReturn, New psService.コース With {.スクールID = "11009001", .コース名 = "試験"})
+        psApp.利用者 = sc.RunFunc1(Of psService.利用者(), psService.利用者())(AddressOf psApp.Service.AddUsersReturn, {New psService.利用者 With {.スクールID = "11009001", .利用者ログインID = "e" & Now.Ticks, .コースID = c.コースID}})(0)
+        psApp.プレミアムシステム有効 = True : psApp.ログイン区分 = ログイン区分.利用者
+        Dalrorio.科目マスター.試験 = True : Dalrorio.科目マスター.試験時間_分 = 30
+        Try
+            Dalrorio.学習.試験開始(False).Wait()
+            f.Show()
+            Application.DoEvents()
+            S03の問題1を解く()
+            f.次へ_Click(Nothing, EventArgs.Empty)
+            f.次へ_Click(Nothing, EventArgs.Empty)
+        Finally
+            psApp.初期設定_未ログイン()
+            Dalrorio.科目マスター.試験 = False
+            閉じる(f)
+        End Try
+        Dim log = sc.RunFunc1(Of Integer, psService.試験ログ())(AddressOf psApp.Service.Get試験ログByコースID, c.コースID).Single
+        Assert.Equal({CStr(psApp.利用者.利用者ID), "S03", "2", "1", "試験時間内", "30"}, {CStr(log.利用者ID), log.科目ID, CStr(log.問題数), CStr(log.正答数), log.試験終了区分, CStr(log.試験時間_分)})
+        Assert.Equal({"正解", "不正解"}, CommonCode.DataContract非シリアル化FromString(Of CAT詳細ログ())(log.試験詳細ログ).Select(Function(x) x.問題状態))
+    End Sub
+
+    ''' <summary>
+    ''' Issue 37: the start-up skill check (StartUpSkillCheck.ini) on S03 as an exam, from the program's start: after the exam
+    ''' the survey opens with the exam's 試験ログ (the first run counted) and 送信 stores the survey on the premium service.
+    ''' </summary>
+    <Fact>
+    Public Sub TheSkillCheckExamOpensTheSurveyWithItsLog()
+        インストール("S03")
+        Dalrorio.科目マスター.試験 = True
+        Dim ini = Path.Combine(Folder, "StartUpSkillCheck.ini")
+        File.WriteAllText(ini, "S03,False")
+        Dalrorio.スタートアップスキルチェック実施回数 = 0
+        Dalrorio.ナレロー二重起動チェックを無効にする = True
+        Dim 回答 As Action(Of Form) =
+            Sub(d)
+                Select Case d.GetType.Name
+                    Case "スタートアップスキルチェックへようこそ" : d.DialogResult = DialogResult.Yes
+                    Case "frm_試験開始" : d.Controls.OfType(Of Button).First(Function(b) b.Text = "試験開始").PerformClick()
+                    Case "frm_問題"
+                        S03の問題1を解く()
+                        CType(d, frm_問題).次へ_Click(Nothing, EventArgs.Empty)
+                        CType(d, frm_問題).次へ_Click(Nothing, EventArgs.Empty)
+                        CType(d, frm_問題).次の画面遷移区分 = 画面遷移区分.ナレロー終了
+                    Case "スタートアップスキルチェックアンケート"
+                        Member(Of ComboBox)(d, "cmb学年").SelectedIndex = 2
+                        Member(Of RadioButton)(d, "rb文系").Checked = True
+                        Member(Of RadioButton)(d, "rb国公立").Checked = True
+                        d.BeginInvoke(New Action(Sub() Member(Of Button)(d, "btn送信").PerformClick()))
+                    Case Else : d.Close()
+                End Select
+            End Sub
+        Dim shown As List(Of String)
+        Try
+            shown = Answering(Sub() GetType(Dalrorio).Assembly.GetType("IxleTia.StartUp").GetMethod("Main", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(Nothing, {New String() {}}),
+                              Enumerable.Repeat(回答, 6).ToArray)
+        Finally
+            File.Delete(ini)
+        End Try
+        Assert.Contains(shown, Function(x) x.EndsWith("アンケートへご協力いただきありがとうございました。"))
+        Dim a = New ServiceClientRun().RunFunc(Of psService.スキルチェックアンケート())(AddressOf psApp.Service.Getスキルチェックアンケート).OrderBy(Function(x) x.スキルチェックアンケートID).Last
+        Assert.Equal({"S03", "2", "1", "試験時間内", "1", "2年", "文系", "国公立"}, {a.科目ID, CStr(a.問題数), CStr(a.正答数), a.試験終了区分, CStr(a.試験実施回数), a.学年, a.文系理系, a.国立私立})
     End Sub
 
 End Class

@@ -344,8 +344,6 @@ Namespace psService
         <OperationContract> Function SendRegularMailSupportAsync(NID As String, NPWD As String) As Task
         <OperationContract> Function GetRegularMailSupport(NID As String, NPWD As String, UnivarsalTime As Date, CourseID() As Integer) As RegularMailSupportData
         <OperationContract> Function GetRegularMailSupportAsync(NID As String, NPWD As String, UnivarsalTime As Date, CourseID() As Integer) As Task(Of RegularMailSupportData)
-        <OperationContract> Function Getスキルチェックアンケート(NID As String, NPWD As String) As スキルチェックアンケート()
-        <OperationContract> Function GetスキルチェックアンケートAsync(NID As String, NPWD As String) As Task(Of スキルチェックアンケート())
         <OperationContract> Sub Deleteスキルチェックアンケート(NID As String, NPWD As String, スキルチェックアンケートID() As Integer)
         <OperationContract> Function DeleteスキルチェックアンケートAsync(NID As String, NPWD As String, スキルチェックアンケートID() As Integer) As Task
         <OperationContract> Function GetアクセスByStatus(NID As String, NPWD As String, SchoolID As String, Status() As String) As アクセス()

@@ -123,6 +123,8 @@ Namespace psService
         <OperationContract> Function SendMailWithDotNetAsync(NID As String, NPWD As String, Mail As InfomationOfMail, Option1 As Boolean, Option2 As Boolean, Option3 As String) As Task
         <OperationContract> Function Addスキルチェックアンケート(NID As String, NPWD As String, スキルチェックアンケート As スキルチェックアンケート) As スキルチェックアンケート
         <OperationContract> Function AddスキルチェックアンケートAsync(NID As String, NPWD As String, スキルチェックアンケート As スキルチェックアンケート) As Task(Of スキルチェックアンケート)
+        <OperationContract> Function Getスキルチェックアンケート(NID As String, NPWD As String) As スキルチェックアンケート()
+        <OperationContract> Function GetスキルチェックアンケートAsync(NID As String, NPWD As String) As Task(Of スキルチェックアンケート())
         <OperationContract> Sub Set習熟度(NID As String, NPWD As String, 習熟度 As 習熟度)
         <OperationContract> Function Set習熟度Async(NID As String, NPWD As String, 習熟度 As 習熟度) As Task
         <OperationContract> Sub SetRange習熟度(NID As String, NPWD As String, 習熟度c() As 習熟度)
