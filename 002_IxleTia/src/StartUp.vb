@@ -181,6 +181,10 @@ Module StartUp
                 If Dalrorio.スタートアップスキルチェック有効 AndAlso Not Dalrorio.スタートアップスキルチェック表示しない Then
                     Dim dlg = New スタートアップスキルチェックへようこそ
                     If dlg.ShowDialog = DialogResult.Yes Then
+                        ' Nothing is bound yet at this point of a start (the start menu binds the subjects): the
+                        ' skill check's subject is bound first, as for a direct link.
+                        Dalrorio.科目バインド(Dalrorio.スタートアップスキルチェック科目ID)
+                        Dalrorio.XML関連バインド()
                         Dim 科目 = Dalrorio.科目マスターc.FindBy科目ID(Dalrorio.スタートアップスキルチェック科目ID)
                         If 科目.科目.クラウド_インターネット未接続 Then
                             MsgBox(CommonCode.GetResourceString("r180216112056582", "IxleTia.LocalizeResourceString"))

@@ -260,7 +260,8 @@ Public Class QuestionPracticeTests
     <Fact>
     Public Sub TheSkillCheckExamOpensTheSurveyWithItsLog()
         インストール("S03")
-        Dalrorio.科目マスター.試験 = True
+        Dalrorio.科目マスター.試験 = True : Dalrorio.科目マスター.試験時間_分 = 10
+        Dalrorio.科目c.Clear() ' as at the program's start, where the start menu binds the subjects
         Dim ini = Path.Combine(Folder, "StartUpSkillCheck.ini")
         File.WriteAllText(ini, "S03,False")
         Dalrorio.スタートアップスキルチェック実施回数 = 0
