@@ -262,6 +262,7 @@ Public Class QuestionPracticeTests
         インストール("S03")
         Dalrorio.科目マスター.試験 = True : Dalrorio.科目マスター.試験時間_分 = 10
         Dalrorio.科目c.Clear() ' as at the program's start, where the start menu binds the subjects
+        Dalrorio.ダイレクト問題表示 = False ' a direct link's start earlier in this process leaves it set
         Dim ini = Path.Combine(Folder, "StartUpSkillCheck.ini")
         File.WriteAllText(ini, "S03,False")
         Dalrorio.スタートアップスキルチェック実施回数 = 0
