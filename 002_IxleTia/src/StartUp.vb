@@ -61,6 +61,8 @@ Module StartUp
             End If
 
             Dim 画面遷移区分 As 画面遷移区分
+            ' Set while the question screen runs the start-up skill check's exam.
+            Dim スタートアップスキルチェック試験 As Boolean
 
             If argument <> "" Then
                 ' The argument must look like "narerodirectlink:<payload>". An argument with no
@@ -179,6 +181,10 @@ Module StartUp
                 If Dalrorio.スタートアップスキルチェック有効 AndAlso Not Dalrorio.スタートアップスキルチェック表示しない Then
                     Dim dlg = New スタートアップスキルチェックへようこそ
                     If dlg.ShowDialog = DialogResult.Yes Then
+                        ' Nothing is bound yet at this point of a start (the start menu binds the subjects): the
+                        ' skill check's subject is bound first, as for a direct link.
+                        Dalrorio.科目バインド(Dalrorio.スタートアップスキルチェック科目ID)
+                        Dalrorio.XML関連バインド()
                         Dim 科目 = Dalrorio.科目マスターc.FindBy科目ID(Dalrorio.スタートアップスキルチェック科目ID)
                         If 科目.科目.クラウド_インターネット未接続 Then
                             MsgBox(CommonCode.GetResourceString("r180216112056582", "IxleTia.LocalizeResourceString"))
@@ -538,6 +544,7 @@ Module StartUp
                         End If
 
                         If 試験開始.ShowDialog = DialogResult.OK Then
+                            スタートアップスキルチェック試験 = 画面遷移区分 = 画面遷移区分.試験開始_スタートアップスキルチェック
                             画面遷移区分 = 画面遷移区分.問題
                         Else
                             画面遷移区分 = 画面遷移区分.スタートメニュー
@@ -559,6 +566,17 @@ Module StartUp
                         ' The question form decides the next screen itself.
                         Form問題.ShowDialog()
                         画面遷移区分 = Form問題.次の画面遷移区分
+
+                        ' After the start-up skill check's exam (not CAT): the run is counted and the survey
+                        ' opens with the exam's log (its 送信 sends the survey through the log).
+                        If スタートアップスキルチェック試験 AndAlso Dalrorio.学習.試験ログ IsNot Nothing Then
+                            Dalrorio.スタートアップスキルチェック実施回数 += 1
+                            Dalrorio.学習.試験ログ.試験実施回数 = Dalrorio.スタートアップスキルチェック実施回数
+                            Using アンケート As New スタートアップスキルチェックアンケート(Dalrorio.学習.試験ログ)
+                                アンケート.ShowDialog()
+                            End Using
+                        End If
+                        スタートアップスキルチェック試験 = False
 
                     Case 画面遷移区分.管理ツール
 
