@@ -194,6 +194,11 @@ Public Class StudyPlanTests
         psApp.コースc = {psApp.コース}
         計画(T("S03", 1))
         sc.RunFunc2(Of Integer, String, クリア)(AddressOf psApp.Service.Addクリア, psApp.利用者.利用者ID, "S03")
+        次のログインで最初のタスクは達成()
+    End Sub
+
+    ''' <summary>The learner's session loads the course's clears and points (非同期処理 after login); the first task then reads 達成（期日前）.</summary>
+    Private Sub 次のログインで最初のタスクは達成()
         Assert.Equal(DialogResult.OK, New 非同期処理(非同期処理.非同期処理タイプ.psApp_初期設定Async_ログイン).ShowDialog())
         Using form = 開く()
             Assert.Equal(CommonCode.GetResourceString("r161120110008226", "IxleTia.LocalizeResourceString") & "（" & CommonCode.GetResourceString("r161122160946966", "IxleTia.LocalizeResourceString") & "）",
@@ -224,12 +229,8 @@ Public Class StudyPlanTests
             psApp.プレミアムシステム有効 = False
             Dalrorio.科目c.Remove(k)
         End Try
-        Assert.Equal(DialogResult.OK, New 非同期処理(非同期処理.非同期処理タイプ.psApp_初期設定Async_ログイン).ShowDialog())
+        次のログインで最初のタスクは達成()
         Assert.Equal(1, New 科目("S03").クリア)
-        Using form = 開く()
-            Assert.Equal(CommonCode.GetResourceString("r161120110008226", "IxleTia.LocalizeResourceString") & "（" & CommonCode.GetResourceString("r161122160946966", "IxleTia.LocalizeResourceString") & "）",
-                         C(Of ListView)(form, "lv学習計画タスクALL").Items(0).SubItems(4).Text)
-        End Using
     End Sub
 
     <Fact>
