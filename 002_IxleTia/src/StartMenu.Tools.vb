@@ -10,7 +10,7 @@ Public Class ps一覧ツールBase
 
     Protected WithEvents lv As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .HideSelection = False}
     Protected grid As New PropertyGrid With {.Dock = DockStyle.Right, .Width = 320, .ToolbarVisible = False}
-    Protected pnButtons As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .Height = 36}
+    Protected pnButtons As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .Height = 36, .AutoSize = True, .MinimumSize = New Size(0, 36)}
     Protected scr As New ServiceClientRun
 
     Protected Sub New(ByVal title As String, ParamArray columns() As String)

@@ -58,4 +58,26 @@ Public Class ToolsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Issue 41: 学習問題ログ2, opened as the start menu opens it, shows every control of its bottom row, CSV出力 too,
+    ''' although they wrap to a second row; a tool whose row fits keeps the one-row height.
+    ''' </summary>
+    <Fact>
+    Public Sub TheBottomRowOfAListToolShowsEveryControl()
+        Dim hidden As List(Of String) = Nothing
+        Using menu As New frm_スタートメニュー(False)
+            Answering(Sub() Handler(menu, "menu研究開発_学習問題ログ2_Click"),
+                      Sub(f)
+                          Dim p = Member(Of FlowLayoutPanel)(f, "pnButtons")
+                          hidden = p.Controls.Cast(Of Control).Where(Function(c) Not p.ClientRectangle.Contains(c.Bounds)).Select(Function(c) c.GetType.Name & " " & c.Text).ToList
+                          f.Close()
+                      End Sub)
+        End Using
+        Assert.Equal(New String() {}, hidden)
+        Using f As New psクーポン管理
+            f.Show()
+            Assert.Equal(36, Member(Of FlowLayoutPanel)(f, "pnButtons").Height)
+        End Using
+    End Sub
+
 End Class
