@@ -33,8 +33,9 @@ Public Class レポート_印刷_列数
     Public Overrides Function 判定検査(ByVal Argments As String) As String
         Try
             Dim Args = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
-            ' This does not open the report first, so if it is closed the exception message is
-            ' reported instead.
+            ' App.Reports only holds open reports, so the report is first opened hidden in
+            ' preview.
+            Access操作.レポートを開く(CStr(Args(1)), Access.AcWindowMode.acHidden, Access.AcView.acViewPreview)
             Return Get判定検査(Argments, CStr(App.Reports(Args(1)).Printer.ItemsAcross))
         Catch ex As Exception
             Return Get判定検査(Argments, ex.Message)
