@@ -32,7 +32,7 @@ Public Class テーブル_フィールド_主キー
 			Dim args As ArrayList = GetArgments(Argments, m_ArgmentsPattern判定)
 			Dim strArgmentsFieldName As String = args(1)
 
-			' Only the first primary index found is examined, because Exit For stops the loop
+			' Only the first primary index found is examined, because Return stops the loop
 			' after it.
 			For Each index As DAO.Index In App.CurrentDb.TableDefs(args(0)).Indexes
                 If Not index.Primary Then Continue For
@@ -48,10 +48,10 @@ Public Class テーブル_フィールド_主キー
                 If Not bResult Then
                     Return False
                 End If
-                Exit For
+                Return True
             Next
 
-			Return True
+			Return False
 
 		Catch ex As Exception
 			Return False
