@@ -67,6 +67,7 @@ Public Class テーブル_フィールド_ルックアップフィールド
 			strActual &= "値集合ソース：" & Access操作.SQL文よりセミコロン削除(objComboBox.RowSource) & vbNewLine
 			strActual &= "連結列：" & objComboBox.BoundColumn & vbNewLine
 			strActual &= "列数：" & objComboBox.ColumnCount & vbNewLine
+			strActual &= "列幅：" & objComboBox.ColumnWidths & vbNewLine
 
 			Return Get判定検査(Argments, strActual)
 
