@@ -149,7 +149,7 @@ Public Class CALManager
         ' Example with D = 1.7, 識別力 = 1, target 0.8: 1/0.8 - 1 = 0.25 and ln 0.25 ≈ -1.386,
         ' giving 難易度 + 0.815. A target of 0.5 returns 難易度 unchanged, and targets outside (0,
         ' 1) give infinite or NaN results.
-        Return 難易度 - (Math.Log(1 / 目標正答確率結果 - 1, Math.E) / CAT環境設定.D * 識別力)
+        Return 難易度 - (Math.Log(1 / 目標正答確率結果 - 1, Math.E) / (CAT環境設定.D * 識別力))
     End Function
 
     ''' <summary>基準CAT指定有効</summary>
