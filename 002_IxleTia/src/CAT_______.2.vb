@@ -190,21 +190,18 @@ Partial Public Class CATログ分析ツール
 
             Select Case x("gpフィルタ条件_利用者毎にログを抽出する")
                 Case "rbフィルタ条件_最初に実施した試験"
-                    For Each grp In logs.GroupBy(Function(y) New With {Key y.Office区分, Key y.利用者識別区分, Key y.スクールID, Key y.利用者ID, Key y.DalrorioUniqueKey, Key y.CATログID})
-                        Dim utid = New psService.利用者識別子 With {.利用者識別区分 = grp.Key.利用者識別区分, .スクールID = grp.Key.スクールID, .利用者ID = grp.Key.利用者ID, .DalrorioUniqueKey = grp.Key.DalrorioUniqueKey}
-                        Dim log = logs.Where((Function(y) y.Is利用者識別子(utid))).FirstOrDefault()
+                    For Each grp In logs.GroupBy(Function(y) New With {Key y.Office区分, Key y.利用者識別区分, Key y.スクールID, Key y.利用者ID, Key y.DalrorioUniqueKey})
+                        Dim log = grp.FirstOrDefault()
                         抽出したログ.Add(log)
                     Next
                 Case "rbフィルタ条件_最後に実施した試験"
-                    For Each grp In logs.GroupBy(Function(y) New With {Key y.Office区分, Key y.利用者識別区分, Key y.スクールID, Key y.利用者ID, Key y.DalrorioUniqueKey, Key y.CATログID})
-                        Dim utid = New psService.利用者識別子 With {.利用者識別区分 = grp.Key.利用者識別区分, .スクールID = grp.Key.スクールID, .利用者ID = grp.Key.利用者ID, .DalrorioUniqueKey = grp.Key.DalrorioUniqueKey}
-                        Dim log = logs.Where((Function(y) y.Is利用者識別子(utid))).FirstOrDefault()
+                    For Each grp In logs.GroupBy(Function(y) New With {Key y.Office区分, Key y.利用者識別区分, Key y.スクールID, Key y.利用者ID, Key y.DalrorioUniqueKey})
+                        Dim log = grp.LastOrDefault()
                         抽出したログ.Add(log)
                     Next
                 Case "rbフィルタ条件_偏差値が最も高いログ"
-                    For Each grp In logs.GroupBy(Function(y) New With {Key y.Office区分, Key y.利用者識別区分, Key y.スクールID, Key y.利用者ID, Key y.DalrorioUniqueKey, Key y.偏差値, Key y.CATログID})
-                        Dim utid = New psService.利用者識別子 With {.利用者識別区分 = grp.Key.利用者識別区分, .スクールID = grp.Key.スクールID, .利用者ID = grp.Key.利用者ID, .DalrorioUniqueKey = grp.Key.DalrorioUniqueKey}
-                        Dim log = logs.Where((Function(y) y.Is利用者識別子(utid))).FirstOrDefault()
+                    For Each grp In logs.GroupBy(Function(y) New With {Key y.Office区分, Key y.利用者識別区分, Key y.スクールID, Key y.利用者ID, Key y.DalrorioUniqueKey})
+                        Dim log = grp.OrderByDescending(Function(y) y.偏差値).FirstOrDefault()
                         抽出したログ.Add(log)
                     Next
                 Case Else
