@@ -156,6 +156,7 @@ Partial Public Class CATログ分析ツール
             Catch ex As Exception
                 ' Only ServiceClientRunException is swallowed and retried. Any other error ends
                 ' the whole update.
+                dpform.Close()
                 Throw ex
 
             End Try
@@ -198,6 +199,7 @@ Partial Public Class CATログ分析ツール
                 Catch ex As ServiceClientRunException
 
                 Catch ex As Exception
+                    dpform.Close()
                     Throw ex
 
                 End Try
@@ -250,6 +252,7 @@ Partial Public Class CATログ分析ツール
             Catch ex As ServiceClientRunException
 
             Catch ex As Exception
+                dpform.Close()
                 Throw ex
 
             End Try
@@ -308,6 +311,7 @@ Partial Public Class CATログ分析ツール
             Catch ex As ServiceClientRunException
 
             Catch ex As Exception
+                dpform.Close()
                 Throw ex
 
             End Try
@@ -330,8 +334,8 @@ Partial Public Class CATログ分析ツール
         'jsonに保存
         Await ローカルファイルに保存()
 
-        ' The waiting form is closed only when every step has finished. An exception thrown above
-        ' skips this line.
+        ' The waiting form is closed here when every step has finished, or by a download step that
+        ' fails before it rethrows. An exception thrown above skips this line.
         dpform.Close()
 
     End Function
