@@ -377,7 +377,9 @@ Partial Public Class CommonCode
 
     Public Shared Sub SendMail(ByVal msg As System.Net.Mail.MailMessage, ByVal IsBodyHtml As Boolean, ByVal 自動配信メッセージ付与 As Boolean)
         MailMassage共通処理(msg, IsBodyHtml, 自動配信メッセージ付与)
-        SendMailClient取得.Send(msg)
+        Using smtp As System.Net.Mail.SmtpClient = SendMailClient取得()
+            smtp.Send(msg)
+        End Using
     End Sub
 
     Private Shared Sub MailMassage共通処理(ByRef msg As System.Net.Mail.MailMessage, ByVal IsBodyHtml As Boolean, ByVal 自動配信メッセージ付与 As Boolean)
@@ -496,7 +498,9 @@ Partial Public Class CommonCode
     Public Shared Function CSVToList_エンコード取得(csvFileName As String) As List(Of String())
 
         'テキストファイルの読み込み（カンマ区切り）
-        Dim csvFile = New FileIO.TextFieldParser(csvFileName, エンコード取得(csvFileName))
+        Dim csvEnc As Encoding = エンコード取得(csvFileName)
+        If csvEnc Is Nothing Then Return Nothing
+        Dim csvFile = New FileIO.TextFieldParser(csvFileName, csvEnc)
         Try
             Dim csvRecord As List(Of String()) = New List(Of String())
             csvFile.TextFieldType = FileIO.FieldType.Delimited
@@ -525,6 +529,7 @@ Partial Public Class CommonCode
         'BOMもバイト列の一部とする
         Dim bytes As Byte() = System.IO.File.ReadAllBytes(テキストファイルパス)
         Dim enc As Encoding = エンコード取得(bytes)
+        If enc Is Nothing Then enc = Encoding.Default
         Dim oneString As String = enc.GetString(bytes)
 
         Return oneString
