@@ -34,14 +34,17 @@ Partial Public Class CommonCode
         End If
         Dim Application As Word.Application = New Word.Application()
         Application.Visible = True
+        Try
         For i As Integer = 0 To WordDocuments.Count - 1
             Application.Documents.Open(WordDocuments(i))
             ' ActiveDocument is the document just opened. Export overwrites an existing PDF file.
             Application.ActiveDocument.ExportAsFixedFormat(PdfDocuments(i), Word.WdExportFormat.wdExportFormatPDF,,,,,,,,,,,,)
             Application.ActiveDocument.Close(Type.Missing, Type.Missing, Type.Missing)
         Next i
+        Finally
         ' A value of 0 quits Word without saving changes.
         Application.Quit(0, Type.Missing, Type.Missing)
+        End Try
     End Sub
     Public Shared Function 小数点以下文字列表現(ByVal 数値 As Double, ByVal 小数点以下桁数 As Integer) As String
         Dim Text数値 As String = New String("0"c, 小数点以下桁数)
