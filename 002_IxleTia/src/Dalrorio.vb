@@ -2021,7 +2021,9 @@ Public Class Dalrorio
                         k科目科目.DalrorioCloudQuestionData = k科目CAL科目.DalrorioCloudQuestionData
                     Case クラウド科目区分.クラウドカスタム科目
                         Dim kカスタム科目 As クラウドカスタム科目 = k科目
-                        If k科目科目 IsNot Nothing AndAlso kカスタム科目.カスタム科目(psApp.コース?.コースID) Then
+                        If k科目科目 IsNot Nothing AndAlso (kカスタム科目.カスタム科目(psApp.コース?.コースID) OrElse
+                            (psApp.コース Is Nothing AndAlso psApp.コースIDc_Multiple IsNot Nothing AndAlso
+                             psApp.コースIDc_Multiple.Any(Function(id) kカスタム科目.カスタム科目(id)))) Then
                             k科目科目.DalrorioCloudQuestionData = kカスタム科目.DalrorioCloudQuestionData
                         End If
                     Case クラウド科目区分.クラウド科目
@@ -2038,7 +2040,7 @@ Public Class Dalrorio
 
             For Each k科目 As クラウド科目 In DalrorioCloudManager.クラウド科目c
                 Dim k科目科目 = 科目c.FindBy科目ID(k科目.科目ID)
-                k科目科目.クラウド_インターネット未接続 = True
+                If k科目科目 IsNot Nothing Then k科目科目.クラウド_インターネット未接続 = True
             Next
 
         End If
@@ -2542,9 +2544,9 @@ Public Class Dalrorio
         Try
             Dim spVersion = バージョン.Split(".")
             Dim DateString As String = spVersion(0) & "/" & spVersion(1) & "/" & spVersion(2) & " "
-            Dim TimeString As String = spVersion(3)
-            ' Six digits are HHmmss, five are Hmmss, and four mean hour 0 with mmss. A revision of
-            ' three digits or fewer, or any parse failure, gives Nothing.
+            Dim TimeString As String = spVersion(3).PadLeft(6, "0"c)
+            ' Six digits are HHmmss, five are Hmmss, and four mean hour 0 with mmss. Shorter
+            ' revisions are padded with leading zeros first. Any parse failure gives Nothing.
             Select Case TimeString.Length
                 Case 6
                     DateString &= TimeString.Substring(0, 2) & ":" & TimeString.Substring(2, 2) & ":" & TimeString.Substring(4, 2)
@@ -2677,8 +2679,8 @@ Public Class Dalrorio
 
         Dim SCR As New ServiceClientRun
         While True
+            Dim WF As New WaitingForm("レジストリを設定しています")
             Try
-                Dim WF As New WaitingForm("レジストリを設定しています")
                 WF.Show()
                 WF.Refresh()
                 Dim レジストリ As psService.レジストリ =
@@ -2697,7 +2699,9 @@ Public Class Dalrorio
                 WF.Close()
                 Exit While
             Catch ex As ServiceClientRunException
+                WF.Close()
             Catch ex As Exception
+                WF.Close()
                 Throw ex
             End Try
         End While
@@ -2922,8 +2926,8 @@ Public Class Dalrorio
 
         Dim SCR As New ServiceClientRun
         While True
+            Dim WF As New WaitingForm("レジストリを設定しています")
             Try
-                Dim WF As New WaitingForm("レジストリを設定しています")
                 WF.Show()
                 WF.Refresh()
                 Dim レジストリ As psService.レジストリ =
@@ -2942,7 +2946,9 @@ Public Class Dalrorio
                 WF.Close()
                 Exit While
             Catch ex As ServiceClientRunException
+                WF.Close()
             Catch ex As Exception
+                WF.Close()
                 Throw ex
             End Try
         End While
