@@ -95,7 +95,7 @@ Partial Public Class ユニットテスト
         With Me.Asserter(New レポート_印刷_印刷方向(App基準()))
             ' The expected layout is given as the enum member, matching the argument type declared
             ' in the pattern.
-            .Assert(Access.AcPrintItemLayout.acPrintItemLayoutVertical, "DalrorioUnitTest001.レポート5")
+            .Assert(Access.AcPrintItemLayout.acPRVerticalColumnLayout, "DalrorioUnitTest001.レポート5")
         End With
     End Sub
 End Class
