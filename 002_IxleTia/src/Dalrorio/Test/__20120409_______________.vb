@@ -21,6 +21,7 @@ Partial Public Class ユニットテスト
         End With
     End Sub
 #End Region
+End Class
 #End Region
 #End Region
 #End Region
