@@ -20,6 +20,7 @@ Public Class DalrorioCloud
     Public Shared ReadOnly Property Service As DalrorioCloudService.DalrorioCloudServiceClient
         Get
             If m_Service Is Nothing OrElse m_Service.State <> System.ServiceModel.CommunicationState.Opened Then
+                If m_Service IsNot Nothing Then m_Service.Abort()
                 m_Service = New DalrorioCloudService.DalrorioCloudServiceClient("BasicHttpBinding_IDalrorioCloudService")
                 ' Under Mono: the Task forms complete (nothing changes on .NET).
                 m_Service.Endpoint.Behaviors.Add(New psService.TaskOperationBehavior)
@@ -116,9 +117,9 @@ Public Class DalrorioCloud
     End Sub
 
     Public Shared Sub DownloadFileWebClientSync(container As DalrorioCloudContainerType, blobFileName As String, localFilePath As String)
-        Dim wc As New System.Net.WebClient()
-        wc.DownloadFile(DalrorioStorageUrl & GetContainerName(container) & "/" & blobFileName, localFilePath)
-        wc.Dispose()
+        Using wc As New System.Net.WebClient()
+            wc.DownloadFile(DalrorioStorageUrl & GetContainerName(container) & "/" & blobFileName, localFilePath)
+        End Using
     End Sub
     Public Shared Function GetBlobList(containerName As String, msg As String) As String()
         Dim w As New WaitingForm(msg)
@@ -338,7 +339,7 @@ Public Class DalrorioCloud
         If MsgBox(UpdateMessage, vbOKCancel) <> MsgBoxResult.Ok Then Return False
 
         'アップデートがある場合、それがValraDexに含まれていて、アップデートシステムがダウンロードされていない場合はダウンロードする
-        If updates.Where(Function(x) x.アップデート区分 = UpdateType.ProgramData AndAlso x.ブロブ名 = "ValraDex.exe").Count <> 0 Then
+        If Dalrorio.Deployment = False AndAlso updates.Where(Function(x) x.アップデート区分 = UpdateType.ProgramData AndAlso x.ブロブ名 = "ValraDex.exe").Count <> 0 Then
             If DalrorioCloud.アップデートシステムをダウンロード() = False Then Return False
         End If
 
@@ -476,11 +477,13 @@ Public Class DalrorioCloud
         w.Refresh()
 
         'アップデートシステムをダウンロード
-        DownloadFileFromBlob(DalrorioCloudContainerType.programfiles, "ValraDex.exe", Dalrorio.GetPath(DalrorioPath.AdminData, "") & "\ValraDex.exe")
-        DownloadFileFromBlob(DalrorioCloudContainerType.programfiles, "ValraDex.exe.config", Dalrorio.GetPath(DalrorioPath.AdminData, "") & "\ValraDex.exe.config")
-        DownloadFileFromBlob(DalrorioCloudContainerType.programfiles, "ValraDex.xml", Dalrorio.GetPath(DalrorioPath.AdminData, "") & "\ValraDex.xml")
-
-        w.Close()
+        Try
+            DownloadFileFromBlob(DalrorioCloudContainerType.programfiles, "ValraDex.exe", Dalrorio.GetPath(DalrorioPath.AdminData, "") & "\ValraDex.exe")
+            DownloadFileFromBlob(DalrorioCloudContainerType.programfiles, "ValraDex.exe.config", Dalrorio.GetPath(DalrorioPath.AdminData, "") & "\ValraDex.exe.config")
+            DownloadFileFromBlob(DalrorioCloudContainerType.programfiles, "ValraDex.xml", Dalrorio.GetPath(DalrorioPath.AdminData, "") & "\ValraDex.xml")
+        Finally
+            w.Close()
+        End Try
 
         '管理者権限を使用して[ダウンロードフォルダ\アップデートシステム]から[プログラムフォルダ]へ上書き
         Dim AdminDataFolder As String = """" & Dalrorio.GetPath(DalrorioPath.AdminData, "") & """"
