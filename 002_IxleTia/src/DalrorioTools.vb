@@ -32,7 +32,7 @@ Public Class 同期時刻
             Exit Sub
         End If
 
-        Dim frm As New Form
+        Using frm As New Form
         frm.StartPosition = FormStartPosition.CenterScreen
         Dim dtp As New DateTimePicker
         dtp.MinDate = New DateTime(1985, 6, 20)
@@ -63,6 +63,7 @@ Public Class 同期時刻
                 CommonCode.DataContractシリアル化(Of Nullable(Of DateTime))(New Nullable(Of DateTime)(dtp.Value), Dalrorio.GetPath(DalrorioPath.SyncTime, "") + "\" + lvi.Text + ".SyncTime.xml")
             End If
         Next
+        End Using
 
         ' Restart runs only after the loop, so every selected entry is written first; this form
         ' never reloads the values itself.
