@@ -9,7 +9,7 @@ Public Class Excel終了
     Private m_Excelが終了 As Boolean
 
     Protected Overrides Sub 初期設定()
-        m_Simulation基準ID = "Excel2007.Word終了"
+        m_Simulation基準ID = "Excel2007.Excel終了"
         m_ArgmentsPattern判定 = ""
         m_ArgmentsPatternSetup = ""
 
