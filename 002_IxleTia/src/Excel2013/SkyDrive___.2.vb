@@ -3,7 +3,7 @@ Public Class SkyDriveを開く
     Inherits IxleTia.Simulation基準
 
     ''' <summary>
-    ''' Starts on a single press and ticks after the system double-click time. A second press before
+    ''' Starts on a single press on slide 3 or 5 and ticks after the system double-click time. A second press before
     ''' then stops it, so slides 3 and 5 can react differently to single and double clicks.
     ''' </summary>
     WithEvents tm As Timer
@@ -66,7 +66,7 @@ Public Class SkyDriveを開く
         ' Slides 3 and 5 do nothing on the first press. Their single-click step waits for tm_Tick,
         ' so a double click can take the other path.
         If e.Clicks = 1 Then
-            tm.Enabled = True
+            tm.Enabled = (Me.ステージ.スライドc.Currentスライド.スライドID = 3 OrElse Me.ステージ.スライドc.Currentスライド.スライドID = 5)
 
             Select Case Me.ステージ.スライドc.Currentスライド.スライドID
                 Case 0
