@@ -401,6 +401,7 @@ Namespace Microsoft.Office.Interop.Excel
         xlSecondary = 2
     End Enum
     Public Enum XlBuiltInDialog
+        xlDialogPrint = 8
         xlDialogFormatLegend = 88
     End Enum
     Public Enum XlRemoveDocInfoType

@@ -67,7 +67,7 @@ Namespace Excel基準
             CancelDefault = True
 
             Dim MagAdrress As String = ""
-            Dim dg As Object = App.Dialogs(Microsoft.Office.Interop.Excel.XlBuiltInDialog.xlDialogFormatLegend)
+            Dim dg As Object = App.Dialogs(Microsoft.Office.Interop.Excel.XlBuiltInDialog.xlDialogPrint)
 
             Dim hanni As Integer
             ' Display returns -1 on confirm. On cancel the message stays empty and the range
