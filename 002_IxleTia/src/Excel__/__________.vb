@@ -24,9 +24,9 @@ Namespace Excel基準
         Public Overrides Function 判定(Argments As String) As Boolean
             Try
                 Dim Arg = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
-                ' This passes when the split is at or beyond 位置, so 位置 3 passes for SplitColumn 5.
+                ' This passes only when the split is exactly at 位置.
                 ' SplitColumn is 0 when there is no column split. Any failure returns False.
-                Return App.ActiveWindow.SplitColumn >= Integer.Parse(Arg(0))
+                Return App.ActiveWindow.SplitColumn = Integer.Parse(Arg(0))
 
             Catch ex As Exception
                 Return False
