@@ -23,7 +23,7 @@ Public Class グラフ_プロットエリア_塗りつぶし
             ' The plot-area fill is compared as a palette index, and any error while reaching it
             ' yields False.
             Return ( _
-            App.Worksheets(Integer.Parse(arList1(2))).ChartObjects(arList1(1)).Chart.PlotArea.Interior.ColorIndex = arList1(0) _
+            App.Worksheets(Integer.Parse(arList1(2))).ChartObjects(Integer.Parse(arList1(1))).Chart.PlotArea.Interior.ColorIndex = arList1(0) _
              )
         Catch ex As Exception
             Return False
@@ -36,7 +36,7 @@ Public Class グラフ_プロットエリア_塗りつぶし
             Dim arList1 As ArrayList = GetArgments(Argments, m_ArgmentsPattern判定)
 
             Return (Get判定検査(Argments, CStr( _
-            App.Worksheets(Integer.Parse(arList1(2))).ChartObjects(arList1(1)).Chart.PlotArea.Interior.ColorIndex _
+            App.Worksheets(Integer.Parse(arList1(2))).ChartObjects(Integer.Parse(arList1(1))).Chart.PlotArea.Interior.ColorIndex _
              )))
         Catch ex As Exception
             ' The error message is reported in place of the found value, so the reason still
