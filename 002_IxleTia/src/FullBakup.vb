@@ -47,6 +47,7 @@ Public Class FullBakup
         win.DalrorioSettings無効 = True
         win.Show()
         win.Refresh()
+        Try
 
         ' Returns "" when the folder dialog is cancelled or the chosen folder fails the checks.
         Dim targetOneDrivePath As String = 保存先を指定する()
@@ -84,6 +85,7 @@ Public Class FullBakup
                 ' Cancelling the picker skips only SubjectData. The other checked folders are
                 ' still backed up.
                 If Not frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    frm.Dispose()
                     Continue For
                 End If
 
@@ -100,6 +102,7 @@ Public Class FullBakup
                     End If
                     IO.File.Copy(sourcePathS & "\" & selected.Text, filesX)
                 Next
+                frm.Dispose()
 
             Else
 
@@ -144,7 +147,9 @@ Public Class FullBakup
             IO.File.Copy(sourcePath, fileX)
         Next
 
-        win.Close()
+        Finally
+            win.Close()
+        End Try
 
         MsgBox("フルバックアップが完了しました")
     End Sub
