@@ -130,9 +130,13 @@ Public Class MSIBuilder
     Private Sub btn開く_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn開く.Click
 
         ' Opens the folder that holds the MSI file.
-        Dim strExePath As String = System.IO.Path.GetDirectoryName(Me.txtMSI.Text)
+        Try
+            Dim strExePath As String = System.IO.Path.GetDirectoryName(Me.txtMSI.Text)
 
-        Call System.Diagnostics.Process.Start(strExePath)
+            Call System.Diagnostics.Process.Start(strExePath)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
 
     End Sub
 
@@ -161,9 +165,14 @@ Public Class MSIBuilder
         Dim dic As New Dictionary(Of String, String)
 
         For Each li As ListViewItem In lvMSIBuilder.Items
-            ' Item texts are the dictionary keys, so two items with the same text make Add throw
-            ' and nothing is saved.
-            dic.Add(li.Text, li.SubItems(1).Text)
+            ' Item texts are the dictionary keys, so a repeated text gets a suffix to keep each
+            ' key unique.
+            Dim strKey As String = li.Text
+            Do While dic.ContainsKey(strKey)
+                strKey &= "_"
+            Loop
+            li.Text = strKey
+            dic.Add(strKey, li.SubItems(1).Text)
         Next
 
         CommonCode.DataContractシリアル化(dic, GetPath(DalrorioPath.MSIBuilderItems_xml, ""))
