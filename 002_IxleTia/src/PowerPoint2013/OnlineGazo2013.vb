@@ -140,12 +140,14 @@ Public Class オンライン画像
 
                     Case "検索"
 
+                        If キーワード.Text Like m_キーワード Then
                         ステージ.スライドc.SetCurrentスライド(4)
                         ステージ.Show()
 
                         キーワード.Visible = False
                         画像コメント.Text = ""
                         画像コメント.Visible = True
+                        End If
 
                 End Select
 
