@@ -19,7 +19,7 @@ Public Class Officeのカスタムテンプレートをコピー
   ''' </summary>
   Public Overrides Sub Setup(ByVal [Argments] As String)
     Try
-      Dim callerArgments As ArrayList = GetArgments(Argments, m_ArgmentsPatternSetupRemove)
+      Dim callerArgments As ArrayList = GetArgments(Argments, m_ArgmentsPatternSetup)
       Dim copyFrom As String = Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") & "\" & callerArgments(0)
       Dim copyTo As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Office のカスタム テンプレート\" & callerArgments(0)
       If File.Exists(copyFrom) = True Then File.Copy(copyFrom, copyTo, True)
@@ -32,7 +32,7 @@ Public Class Officeのカスタムテンプレートをコピー
   ''' </summary>
   Public Overrides Sub Remove(ByVal [Argments] As String)
     Try
-      Dim callerArgments As ArrayList = GetArgments(Argments, m_ArgmentsPatternSetupRemove)
+      Dim callerArgments As ArrayList = GetArgments(Argments, m_ArgmentsPatternRemove)
       Dim linkPath As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Office のカスタム テンプレート\" & callerArgments(0)
       If File.Exists(linkPath) Then File.Delete(linkPath)
     Catch ex As Exception
