@@ -68,15 +68,14 @@ Namespace PowerPoint基準
         End Sub
 
         Private Sub m_eApp_SlideSelectionChanged(ByVal SldRange As Microsoft.Office.Interop.PowerPoint.SlideRange) Handles m_eApp.SlideSelectionChanged
-            ' Keeps the most recently selected slide so that SlideShowBegin can take it over. If
+            ' Keeps the most recently selected slide. If
             ' nothing has been selected yet, this is still 0.
             m_SlideNumber = SldRange.SlideNumber
         End Sub
 
         Private Sub eApp_SlideShowBegin(ByVal Wn As Microsoft.Office.Interop.PowerPoint.SlideShowWindow) Handles m_eApp.SlideShowBegin
-            ' The start slide is the last slide selected in the editing view, not one read from
-            ' the show window. This handler relies on the selection event having fired first.
-            m_開始スライド = m_SlideNumber
+            ' The start slide is the position the show window opens on.
+            m_開始スライド = Wn.View.CurrentShowPosition
         End Sub
     End Class
     ''' <summary>
