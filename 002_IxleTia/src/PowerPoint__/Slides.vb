@@ -234,7 +234,7 @@ Public Class スライド_グラデーションのスタイル
     Public Sub New(Office構造 As PowerPoint構造)
         MyBase.New(Office構造)
         m_Office基準ID = "スライド_グラデーションのスタイル"
-        m_ArgmentsPattern判定 = "ByVal タイプ As MsoGradientColorType, ByVal スライド番号 As Integer"
+        m_ArgmentsPattern判定 = "ByVal タイプ As MsoGradientStyle, ByVal スライド番号 As Integer"
         m_ArgmentsPatternSetup = ""
         m_ArgmentsPatternRemove = ""
         m_備考 = ""
