@@ -23,6 +23,7 @@ Namespace PowerPoint設定
                 If Dalrorio.科目.クラウド Then
                     Dim Waiting As New WaitingForm("イメージをダウンロードしています")
                     Waiting.Show()
+                    Try
                     ' Refresh paints the form now, because the download below is synchronous and
                     ' blocks the UI thread.
                     Waiting.Refresh()
@@ -35,7 +36,9 @@ Namespace PowerPoint設定
                             Dim aaa As Exception = ex
                         End Try
                     End If
+                    Finally
                     Waiting.Close()
+                    End Try
                 Else
                     SorceFileFullPath = Dalrorio.GetPath(DalrorioPath.Resource, "") & "\" & Parts.Item(0)
                     FileCopy(SorceFileFullPath, DestFileFullPath)
