@@ -16,7 +16,7 @@ Public Class テンプレートの作成
   ''' </summary>
   Public Overrides Sub SetupRemove(ByVal [Argments] As String)
     Try
-      Dim callerArgments As ArrayList = GetArgments(Argments, m_ArgmentsPatternSetup)
+      Dim callerArgments As ArrayList = GetArgments(Argments, m_ArgmentsPatternSetupRemove)
       Dim path As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Microsoft\Templates\" & callerArgments(0)
       If Dir(path) <> "" Then Kill(path)
     Catch ex As Exception
