@@ -55,11 +55,13 @@ Public Class スライドショー_実行3
         ' fails.
         m_開始スライド = 0
         m_終了スライド = 0
+        m_eApp = App
     End Sub
 
     Public Overrides Sub Remove(ByVal Argments As String)
         m_開始スライド = 0
         m_終了スライド = 0
+        m_eApp = Nothing
     End Sub
 
 
