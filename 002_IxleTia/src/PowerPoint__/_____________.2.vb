@@ -22,7 +22,7 @@ Public Class スライド_配色の設定
 			Dim _Argments As ArrayList = CommonCode.GetArgments(Argments, Me.m_ArgmentsPattern判定)
 			' RGB packs the channels as R + G*256 + B*65536, so 255,0,0 gives 255 and 0,0,255
 			' gives 16711680.
-			Return (Me.App.ActivePresentation.Slides(_Argments(4)).ColorScheme(CType(_Argments(3), Microsoft.Office.Interop.PowerPoint.PpColorSchemeIndex)).RGB = RGB(CInt(_Argments(0)), CInt(_Argments(1)), CInt(_Argments(2))))
+			Return (Me.App.ActivePresentation.Slides(CInt(_Argments(4))).ColorScheme(CType(_Argments(3), Microsoft.Office.Interop.PowerPoint.PpColorSchemeIndex)).RGB = RGB(CInt(_Argments(0)), CInt(_Argments(1)), CInt(_Argments(2))))
 		Catch ex As Exception
 			Return False
 		End Try
@@ -33,7 +33,7 @@ Public Class スライド_配色の設定
 			Dim _Argments As ArrayList = CommonCode.GetArgments(Argments, Me.m_ArgmentsPattern判定)
 			' The actual colour is reported as that packed decimal number, not as separate
 			' channels.
-			Return Me.Get判定検査(Argments, CStr(Me.App.ActivePresentation.Slides(_Argments(4)).ColorScheme(CType(_Argments(3), Microsoft.Office.Interop.PowerPoint.PpColorSchemeIndex)).RGB))
+			Return Me.Get判定検査(Argments, CStr(Me.App.ActivePresentation.Slides(CInt(_Argments(4))).ColorScheme(CType(_Argments(3), Microsoft.Office.Interop.PowerPoint.PpColorSchemeIndex)).RGB))
 		Catch ex As Exception
 			Return Me.Get判定検査(Argments, ex.Message)
 		End Try
