@@ -150,14 +150,24 @@ Partial Public Class frm_スタートメニュー
                 Dim waiting = New WaitingForm("削除しています：")
                 waiting.Show()
                 waiting.Refresh()
+                Dim failed = New List(Of String)
                 For Each item As Windows.Forms.ListViewItem In listリスト.listリスト.SelectedItems
                     waiting.msg.Text = "削除しています：" & item.SubItems(2).Text
                     waiting.Refresh()
-                    ' An exception here ends the loop, and the remaining selected files are not
-                    ' deleted.
-                    IO.File.Delete(item.Text)
+                    ' A file that cannot be deleted is skipped, and the remaining selected files are
+                    ' still deleted.
+                    Try
+                        IO.File.Delete(item.Text)
+                    Catch ex As IO.IOException
+                        failed.Add(item.Text)
+                    Catch ex As UnauthorizedAccessException
+                        failed.Add(item.Text)
+                    End Try
                 Next
                 waiting.Close()
+                If failed.Count > 0 Then
+                    MsgBox("削除できませんでした：" & vbCrLf & String.Join(vbCrLf, failed))
+                End If
             End If
         End If
     End Sub
@@ -313,14 +323,14 @@ Partial Public Class frm_スタートメニュー
                     lvItem.Selected = True
                     lvItem.SubItems.Add(IO.Path.GetFileName(itm.FolderOrContainer))
                     lvItem.SubItems.Add(IO.Path.GetFileName(itm.FileName))
+                    lvItem.Tag = itm.FileName
                     listリスト.listリスト.Items.Add(lvItem)
                 Next
                 listリスト.listリスト.Select()
                 If listリスト.ShowDialog = Windows.Forms.DialogResult.OK Then
                     For Each item As Windows.Forms.ListViewItem In listリスト.listリスト.SelectedItems
-                        ' The path is rebuilt from the root folder and the bare file name. The
-                        ' subfolder part of the listed path is not used.
-                        IO.File.Delete(item.Text & "\" & item.SubItems(2).Text)
+                        ' The full path of the listed file, including any subfolder, is used.
+                        IO.File.Delete(CStr(item.Tag))
                     Next
                 End If
             End If
