@@ -95,7 +95,7 @@ Module StartUp
 
                             Dim 科目Row = Dalrorio.科目c.FindBy科目ID(科目ID)
                             If 科目Row Is Nothing Then
-                                MsgBox("次の科目がインストールされていないため利用できません：" & vbCrLf & 科目.科目名)
+                                MsgBox("次の科目がインストールされていないため利用できません：" & vbCrLf & If(科目 Is Nothing, 科目ID, 科目.科目名))
                                 Return
                             End If
 
