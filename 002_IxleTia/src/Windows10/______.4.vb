@@ -112,7 +112,7 @@ Public Class アプリの検索
             Case 1
                 ' Checked on each keystroke. Like treats the name as a pattern and LCase ignores
                 ' case, so a name "note*" is met by typing "Notepad".
-                If Me.m_アプリ名 <> "" AndAlso LCase(Me.txtアプリ名.Text) Like LCase(Me.m_アプリ名) Then
+                If Me.m_アプリ名 = "" OrElse LCase(Me.txtアプリ名.Text) Like LCase(Me.m_アプリ名) Then
                     Me.ステージ.スライドc.SetCurrentスライド(2)
                     Me.ステージ.Show()
                     Me.txtアプリ名.Visible = False
