@@ -422,6 +422,13 @@ Public Class ごみ箱を空にする
                         Me.ステージ.スライドc.SetCurrentスライド(4)
                         Me.ステージ.Show()
                 End Select
+
+            Case 6
+                Select Case Me.ステージ.スライドc.Currentスライド.エリア判定(e.X, e.Y).Name
+                    Case "閉じる"
+                        Me.ステージ.スライドc.SetCurrentスライド(7)
+                        Me.ステージ.Show()
+                End Select
         End Select
 
     End Sub
