@@ -53,6 +53,10 @@ Public Class 単語の登録
                 For i = 0 To 単語.Length - 1
                     '最初の1回は無視
                     If i <> 0 Then
+                        If TextChangedObjects.Count - 1 - i < 0 Then
+                            出力 += "一発で変換されていません"
+                            Exit For
+                        End If
                         Dim S1 = TextChangedObjects(TextChangedObjects.Count - i)
                         Dim S2 = TextChangedObjects(TextChangedObjects.Count - 1 - i)
                         Dim SipanObject = S1.TextChengedTime.Subtract(S2.TextChengedTime)
