@@ -103,8 +103,8 @@ Public Class アプリの検索
         Select Case ステージ.スライドc.Currentスライド.スライドID
             Case 2
                 ' Like treats the configured name as a pattern, and LCase on both sides makes the
-                ' match case-insensitive. An empty name never matches, so slide 2 cannot advance.
-                If m_アプリ名 <> "" AndAlso LCase(txtアプリ名.Text) Like LCase(m_アプリ名) Then
+                ' match case-insensitive. With an empty name any typed text advances slide 2.
+                If m_アプリ名 = "" OrElse LCase(txtアプリ名.Text) Like LCase(m_アプリ名) Then
                     ステージ.スライドc.SetCurrentスライド(3)
                     ステージ.Show()
                     Me.txtアプリ名.Visible = False
