@@ -69,7 +69,7 @@ Partial Public Class キーワード検索
         Dim 返答 As String
         Dim list指定 As ArrayList
 
-        list指定 = CommonCode.GetArgments(Argments, m_ArgmentsPatternSetup)
+        list指定 = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
 
         返答 = ""
         ' Each missing or wrong item goes on its own line; an unsearched run with the wrong
