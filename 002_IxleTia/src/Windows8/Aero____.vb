@@ -193,11 +193,11 @@ Public Class Aeroシェイク
     Private Sub frm2_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles frm1.Move, frm2.Move, frm3.Move
         Select Case sender.text
             Case "ウィンドウ1"
-                ' A move with no change in X, such as a purely vertical drag, falls to 左へ and can
-                ' count as a change.
+                ' A move with no change in X, such as a purely vertical drag, leaves the direction
+                ' as it was.
                 If x1 < frm1.Location.X Then
                     Status1 = Status区分.右へ
-                Else
+                ElseIf x1 > frm1.Location.X Then
                     Status1 = Status区分.左へ
                 End If
                 ' Stored after the comparison so the next Move compares against this position.
@@ -205,14 +205,14 @@ Public Class Aeroシェイク
             Case "ウィンドウ2"
                 If x2 < frm2.Location.X Then
                     Status2 = Status区分.右へ
-                Else
+                ElseIf x2 > frm2.Location.X Then
                     Status2 = Status区分.左へ
                 End If
                 x2 = frm2.Location.X
             Case "ウィンドウ3"
                 If x3 < frm3.Location.X Then
                     Status3 = Status区分.右へ
-                Else
+                ElseIf x3 > frm3.Location.X Then
                     Status3 = Status区分.左へ
                 End If
                 x3 = frm3.Location.X
