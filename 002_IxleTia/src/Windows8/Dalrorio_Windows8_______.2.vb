@@ -40,7 +40,7 @@ Public Class ファイルの移動
                 Try
                     DalrorioCloud.DownloadFileWebClientSync(DalrorioCloudContainerType.resource, lstrファイル名, lstrPath)
                 Catch ex As Exception
-
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                 End Try
             End If
             waitForm.Close()
