@@ -36,7 +36,7 @@ Public Class ファイルの削除
                 Try
                     DalrorioCloud.DownloadFileWebClientSync(DalrorioCloudContainerType.resource, lstrファイル名, lstrPath)
                 Catch ex As Exception
-
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                 End Try
             End If
             waitForm.Close()
