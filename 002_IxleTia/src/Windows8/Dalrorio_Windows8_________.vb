@@ -45,7 +45,7 @@ Public Class ファイルのコピー
                 Try
                     DalrorioCloud.DownloadFileWebClientSync(DalrorioCloudContainerType.resource, lstrファイル名, lstrPath)
                 Catch ex As Exception
-
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                 End Try
             End If
             waitForm.Close()
