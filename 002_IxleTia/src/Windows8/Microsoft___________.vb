@@ -148,7 +148,7 @@ Public Class Microsoftアカウントへの切り替え
                         t1.PasswordChar = "" : コントロール非表示All()
                         コントロールの設定({"pt1"}, {New Point(172, 141)})
                     Case "キャンセル"
-                        t1.PasswordChar = ""
+                        t1.PasswordChar = "" : コントロール非表示All()
                         ステージ.スライドc.SetCurrentスライド(5)
                         ステージ.Show()
                 End Select
@@ -236,6 +236,7 @@ Public Class Microsoftアカウントへの切り替え
                 Select Case エリア
                     ' Slides 14 and 16 both finish on slide 17 when Start is clicked.
                     Case "スタート"
+                        m_Microsoftアカウントへの切り替え = True
                         ステージ.スライドc.SetCurrentスライド(17)
                         ステージ.Show()
                 End Select
@@ -244,6 +245,7 @@ Public Class Microsoftアカウントへの切り替え
                 Dim エリア As String = ステージ.スライドc.Currentスライド.エリア判定(e.X, e.Y).Name
                 Select Case エリア
                     Case "スタート"
+                        m_Microsoftアカウントへの切り替え = True
                         ステージ.スライドc.SetCurrentスライド(17)
                         ステージ.Show()
                     ' Clicking outside the charm on slide 16 goes back to slide 13, the hover
@@ -315,7 +317,7 @@ Public Class Microsoftアカウントへの切り替え
                     If location(i) <> Nothing Then ctrl.Location = location(i)
                     ctrl.BackColor = Color.FromArgb(210, 204, 225)
                     For Each f As Control In ctrl.Controls
-                        If Not (f.GetType Is Type.GetType("CobmoBox")) Then f.Text = ""
+                        If Not (TypeOf f Is ComboBox) Then f.Text = ""
                         If f.GetType Is Type.GetType("TextBox") Then CType(f, TextBox).Select(0, 0)
                         f.BackColor = Color.FromArgb(210, 204, 225)
                         ' Only the children of the first listed name get focus, so list the field
