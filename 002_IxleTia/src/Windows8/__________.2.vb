@@ -157,6 +157,8 @@ Public Class タスクバーにピン留め
                 End If
             Case 5
                 If e.KeyValue = Keys.Escape Then
+                    MainPanel.AutoScroll = True
+                    MainPanel.Size = New Size(1024, 615)
                     Me.ステージ.スライドc.SetCurrentスライド(4)
                     Me.ステージ.Show()
                 End If
