@@ -15,7 +15,7 @@ Public Class Windowsメールの初期設定
 
 #Region "初期設定"
     Protected Overrides Sub 初期設定()
-        m_Simulation基準ID = "WindowsVista.WindowsVistaの終了"
+        m_Simulation基準ID = "WindowsVista.Windowsメールの初期設定"
         ' 判定 reads the six patterns by position, so this order must match the index order used
         ' there.
         m_ArgmentsPattern判定 = "表示名 As String," & _
