@@ -66,7 +66,7 @@ Public Class フォルダの作成
         Dim Ret As String = ""
 
         ' Only existence is checked. Contents are ignored.
-        If Dir(NewFolder, FileAttribute.Directory) = "" Then
+        If Not Directory.Exists(NewFolder) Then
             Ret += "フォルダの作成"
         End If
 
