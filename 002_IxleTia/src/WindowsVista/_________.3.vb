@@ -12,7 +12,7 @@ Public Class ホームページの印刷
     Private m_ホームページの印刷 As Boolean
 
     Protected Overrides Sub 初期設定()
-        Me.m_Simulation基準ID = "WindowsVista.WindowsVistaの終了"
+        Me.m_Simulation基準ID = "WindowsVista.ホームページの印刷"
         Me.m_ArgmentsPattern判定 = ""
         Me.m_ArgmentsPatternSetup = ""
 
