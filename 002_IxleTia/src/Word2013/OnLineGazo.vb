@@ -186,6 +186,14 @@ Public Class オンライン画像
                 End Select
                 Exit Select
             Case 4
+                '画像1のダブルクリック（2回目の押下）での挿入
+                If e.Clicks = 2 AndAlso ステージ.スライドc(3).エリア判定(e.X, e.Y).Name = "画像1" Then
+                    ステージ.スライドc.SetCurrentスライド(5)
+                    ステージ.Show()
+                    画像コメント.Visible = False
+                    m_オンライン画像の挿入 = True
+                    Exit Select
+                End If
                 str = ステージ.スライドc.Currentスライド.エリア判定(e.X, e.Y).Name
                 Select Case str
                     Case "挿入"
