@@ -340,18 +340,21 @@ Public Class リサーチ_保護者による制限_Like
         Try
             Items = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
 
-            Dim val As String
+            Dim val As String = ""
 
             Dim REG_VAL As Microsoft.Win32.RegistryKey
 
-            ' CreateSubKey opens the key and creates it if it is absent, so a missing key ends in
-            ' an empty value rather than Nothing. It opens the key for writing, and where that is
-            ' refused the exception makes the check fail.
-            REG_VAL = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\\Microsoft\\Office\\12.0\\Common\\Research\\PC")
+            ' OpenSubKey opens the key read-only and returns Nothing if it is absent, so a missing
+            ' key ends in an empty value.
+            REG_VAL = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\Microsoft\\Office\\12.0\\Common\\Research\\PC")
 
             ' A missing "PD" value reads as "", so the pattern is then matched against an empty
             ' string.
-            val = CStr(REG_VAL.GetValue("PD", ""))
+            Using REG_VAL
+                If REG_VAL IsNot Nothing Then
+                    val = CStr(REG_VAL.GetValue("PD", ""))
+                End If
+            End Using
 
             Return val Like Items.Item(0)
         Catch ex As Exception
@@ -371,7 +374,9 @@ Public Class リサーチ_保護者による制限_Like
 
             REG_VAL = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\\Microsoft\\Office\\12.0\\Common\\Research\\PC")
 
-            val = CStr(REG_VAL.GetValue("PD", ""))
+            Using REG_VAL
+                val = CStr(REG_VAL.GetValue("PD", ""))
+            End Using
 
             Return Get判定検査(Argments, val)
         Catch ex As Exception
