@@ -54,7 +54,7 @@ Public Class 複数選択
                 ' may fall either inside or outside a range.
                 If (objMojiRange.Text <> "") AndAlso (objMojiRange.Text <> " ") AndAlso (objMojiRange.Text <> "　") Then
 
-                    ' A position equal to a range's end counts as inside.
+                    ' A position equal to a range's end counts as outside.
                     If objRange.範囲かどうか(i) Then
 
                         If objMojiRange.Bold = False Then Return False
@@ -79,7 +79,7 @@ Public Class 複数選択
 
             ' Runs on every exit, including failure, so the marker bold does not stay; any bold
             ' already in that span is cleared as well.
-            App.ActiveDocument.Range(objRange.全範囲.開始, objRange.全範囲.終了).Bold = False
+            If objRange.Count > 0 Then App.ActiveDocument.Range(objRange.全範囲.開始, objRange.全範囲.終了).Bold = False
 
         End Try
 
@@ -178,7 +178,7 @@ Public Class 複数選択
 
             For Each objRange As 範囲 In List
 
-                If Position >= objRange.開始 AndAlso Position <= objRange.終了 Then Return True
+                If Position >= objRange.開始 AndAlso Position < objRange.終了 Then Return True
 
             Next
 
