@@ -50,7 +50,7 @@ Namespace Word基準
                     Kill(srcFileFullPath)
                 End If
             Catch ex As Exception
-                Dim aaa As Exception = ex
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             End Try
         End Sub
 
