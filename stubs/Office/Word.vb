@@ -436,6 +436,7 @@ Namespace Microsoft.Office.Interop.Word
         Public Property Color As WdColor = WdColor.wdColorAutomatic
         Public Property ColorIndex As WdColorIndex = WdColorIndex.wdAuto
         Public Property Shadow As Integer
+        Public Property Animation As Integer
         Public Property Superscript As Integer
         Public Property Subscript As Integer
         Friend Sub CopyFrom(f As Font)

@@ -19,7 +19,7 @@ Namespace Word基準
             Try
                 Dim ArraysArgments As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
                 Dim Rng As Word.Range = App.ActiveDocument.Range(ArraysArgments.Item(0), ArraysArgments.Item(1))
-                Return (Rng.Font.Shadow = ArraysArgments.Item(2))
+                Return (Rng.Font.Animation = ArraysArgments.Item(2))
             Catch ex As Exception
                 Return False
             End Try
@@ -30,7 +30,7 @@ Namespace Word基準
                 Dim Rng As Word.Range = App.ActiveDocument.Range(ArraysArgments.Item(0), ArraysArgments.Item(1))
                 ' The value is reported as Word returns it, without CInt. A range with mixed
                 ' settings reports wdUndefined.
-                Return Get判定検査(Argments, Rng.Font.Shadow)
+                Return Get判定検査(Argments, Rng.Font.Animation)
             Catch ex As Exception
                 Return Get判定検査(Argments, ex.Message)
             End Try
