@@ -115,7 +115,7 @@ Public Class Xml判定検査Builder
             MsgBox("ファイルを指定してください")
             Exit Sub
         End If
-        Process.Start(Dalrorio.GetPath(DalrorioPath.DevelopmentFolder, "") + "\XMLEDITOR.NET\xml.exe", lvXmlFiles.SelectedItems(0).Text)
+        Process.Start(Dalrorio.GetPath(DalrorioPath.DevelopmentFolder, "") + "\XMLEDITOR.NET\xml.exe", """" + lvXmlFiles.SelectedItems(0).Text + """")
     End Sub
     '新規//未選択時msgbox
     Private Sub btn新規_Click(sender As Object, e As EventArgs) Handles btn新規.Click, menu新規.Click
