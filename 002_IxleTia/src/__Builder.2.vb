@@ -97,12 +97,17 @@ Public Class 設問Builder
     End Sub
 
     Private Sub btn設問登録_Click(sender As Object, e As EventArgs) Handles btn設問登録.Click
+        Dim 基礎問題ID As Integer
+        If Not Integer.TryParse(txt基礎問題ID.Text, 基礎問題ID) Then
+            MsgBox("基礎問題IDには数値を入力してください", MsgBoxStyle.OkOnly, "登録")
+            Exit Sub
+        End If
         ' With no task chosen, the stored skill and task IDs stay as they were.
         If cmb評価タスク.Text <> "" Then
             設問.評価スキルID = cmb評価タスク.SelectedItem.評価スキルID
             設問.評価タスクID = cmb評価タスク.SelectedItem.評価タスクID
         End If
-        設問.基礎問題ID = CInt(txt基礎問題ID.Text)
+        設問.基礎問題ID = 基礎問題ID
         設問.設問判定結合 = txt設問判定結合.Text
         設問.Arg1 = txtArg1.Text
         設問.Arg2 = txtArg2.Text
