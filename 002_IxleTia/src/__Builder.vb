@@ -267,6 +267,8 @@ Public Class 試験Builder
         wf.Show()
         wf.Refresh()
 
+        Try
+
         For Each oto科目名 In (From col In tests Where (col.from科目ID <> "From科目ID" AndAlso col.to科目ID <> "") Select col.to科目ID).Distinct
             For Each ofrom In (From col In tests Where (col.to科目ID = oto科目名) Order By col.from科目ID Select New With {Key .科目ID = col.from科目ID, Key .科目名 = col.from科目名}).Distinct
                 For Each otest In (From col In tests Where (col.to科目ID = oto科目名 AndAlso col.from科目ID = ofrom.科目ID))
@@ -278,7 +280,9 @@ Public Class 試験Builder
             Next
         Next
 
-        wf.Close()
+        Finally
+            wf.Close()
+        End Try
     End Sub
 
 #Region "問題インポート関連"
@@ -328,7 +332,7 @@ Public Class 試験Builder
         End If
 
         '学習分野のさがす---------------------------
-        Dim os1 = (From col In OutputData.学習分野 Where col.学習分野名 Like "*" & 学習分野名).FirstOrDefault
+        Dim os1 = (From col In OutputData.学習分野 Where col.学習分野名 = 学習分野名 OrElse col.学習分野名.EndsWith("章　" & 学習分野名, StringComparison.Ordinal)).FirstOrDefault
         If os1 Is Nothing Then
             'os1が存在しない場合は、学習分野を作成する
             Dim 学習分野ID As Integer
@@ -380,12 +384,12 @@ Public Class 試験Builder
             End If
         End If
 
-        ' Only the subject part of the task file name changes, and the middle part keeps the
-        ' source value; for example, "00012.7.xlsx" becomes "00034.7.xlsx".
+        ' The task file name gets the target subject ID and the new question ID; for example,
+        ' "00012.7.xlsx" becomes "00034.15.xlsx".
         If iq1.課題ファイル名 IsNot Nothing AndAlso iq1.課題ファイル名 <> "" Then
             Dim lst = Split(iq1.課題ファイル名, ".")
             Dim 拡張子 = lst(2)
-            oq1_new.課題ファイル名 = インポート先の科目ID & "." & lst(1) & "." & 拡張子
+            oq1_new.課題ファイル名 = インポート先の科目ID & "." & 問題ID & "." & 拡張子
         End If
 
         ' The child rows are the objects of InputData, changed in place. The source file is not
