@@ -42,7 +42,7 @@ Public Class 学習分野
         Get
             Dim 構成 As New 習熟度構成
 
-            For Each 問題 In DalrorioCloudQuestionData.問題
+            For Each 問題 In DalrorioCloudQuestionData.問題.Where(Function(x) x.学習分野ID = 学習分野ID)
                 ' Only the grades "A", "B" and "C" are counted. Any other value adds to no
                 ' counter.
                 Dim 習熟度 = Dalrorio.習熟度c.Get習熟度(問題.問題ID)
