@@ -37,10 +37,10 @@ Public Class 随時処理
 
         Dim 設定 As String = CStr(GetRegistry(サブキー区分.CurrentUser_Staff, "随時処理設定", ""))
         If 設定 <> "" Then
-            ' The setting is stored as application & "." & preset, so only the first two
-            ' dot-separated parts are read back here.
+            ' The setting is stored as application & "." & preset, so it is split at the first
+            ' dot only and the rest is read back as the preset name.
             Me.cmbアプリケーション.Text = 設定.Split(New Char() {CChar(".")})(0)
-            Me.cmbサイズ.Text = 設定.Split(New Char() {CChar(".")})(1)
+            Me.cmbサイズ.Text = 設定.Split(New Char() {CChar(".")}, 2)(1)
         End If
 
     End Sub
