@@ -17,7 +17,8 @@ Partial Public Class ps学習計画
         End If
 
         'ダイアログインスタンスを生成
-        With New ps選択()
+        Using dlg As New ps選択()
+        With dlg
             '「後で登録する」を非表示
             .ck後で登録する.Visible = False
             'マルチセレクトを禁止
@@ -68,12 +69,15 @@ Partial Public Class ps学習計画
             }
 
             Dim stcr As New ServiceClientRun
-            ' Any ServiceClientRunException repeats the whole block from adding the plan; other
-            ' exceptions are rethrown.
+            Dim nk As psService.学習計画 = Nothing
+            ' Any ServiceClientRunException repeats the block; a plan already added is not added
+            ' again. Other exceptions are rethrown.
             Do
                 Try
-                    Dim nk As psService.学習計画 = Await stcr.RunFunc1Async(Of psService.学習計画, psService.学習計画)(AddressOf psApp.Service.Add学習計画Async,
+                    If nk Is Nothing Then
+                        nk = Await stcr.RunFunc1Async(Of psService.学習計画, psService.学習計画)(AddressOf psApp.Service.Add学習計画Async,
                                                                                 k, "")
+                    End If
 
                     Dim kt As New List(Of psService.学習計画タスク)
 
@@ -108,6 +112,7 @@ Partial Public Class ps学習計画
 
             wf.Close()
         End With
+        End Using
     End Sub
 
 #End Region
