@@ -32,6 +32,7 @@ Public Class 問題エリア
         End Get
         Set(value As Integer)
             Me.DalrorioCloudObj.問題ID = value
+            m_Keys(0) = value
         End Set
     End Property
     Public Property 問題スライドID As Integer
@@ -40,6 +41,7 @@ Public Class 問題エリア
         End Get
         Set(value As Integer)
             Me.DalrorioCloudObj.問題スライドID = value
+            m_Keys(1) = value
         End Set
     End Property
     Public Property 問題エリアID As String
@@ -48,6 +50,7 @@ Public Class 問題エリア
         End Get
         Set(value As String)
             Me.DalrorioCloudObj.問題エリアID = value
+            m_Keys(2) = value
         End Set
     End Property
     Public Property エリア As String
