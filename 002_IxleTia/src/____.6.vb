@@ -194,7 +194,7 @@ Public Class 随時処理
 
         ' Set after the list is rebuilt so the new name is already an item. The index change then
         ' refills the text boxes.
-        Me.cmbサイズ.SelectedItem = 追加ウィンドウ名
+        Me.cmbサイズ.SelectedItem = Me.ウィンドウc.Item(Me.ウィンドウc.Count - 1).Name
 
     End Sub
 

@@ -70,7 +70,8 @@ Public Class ウィンドウc
     '新規
     Public Sub 新規(ByVal name As String)
         Dim NewWin As New ウィンドウ
-        NewWin.Name = name
+        ' Spaces and commas separate saved entries and fields, so store full-width forms instead.
+        NewWin.Name = Replace(Replace(name, " ", "　"), ",", "，")
         NewWin.Location = New System.Drawing.Point(0, 0)
         NewWin.Size = New System.Drawing.Size(800, 600)
         Me.Add(NewWin)
