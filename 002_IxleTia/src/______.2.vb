@@ -31,10 +31,10 @@ Public Class 講座単元設定
         lbl講座名.Text = "講座名：" & 出席管理Model.講座c.Where(Function(x) x.講座ID = 講座ID).FirstOrDefault.講座名
         lbl単元名.Text = "単元名：" & 出席管理Model.単元c.Where(Function(x) x.単元ID = 単元ID).FirstOrDefault.単元名
 
-        For i As Integer = 0 To 24
+        For i As Integer = 0 To 23
             cmb時.Items.Add(i)
         Next
-        For i As Integer = 0 To 60
+        For i As Integer = 0 To 59
             cmb分.Items.Add(Format(i, "00"))
         Next
 
