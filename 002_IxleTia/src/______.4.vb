@@ -32,6 +32,7 @@ Public Class 問題スライド
         End Get
         Set(value As Integer)
             Me.DalrorioCloudObj.問題ID = value
+            m_Keys(0) = value
         End Set
     End Property
     Public Property 問題スライドID As Integer
@@ -40,6 +41,7 @@ Public Class 問題スライド
         End Get
         Set(value As Integer)
             Me.DalrorioCloudObj.問題スライドID = value
+            m_Keys(1) = value
         End Set
     End Property
 
