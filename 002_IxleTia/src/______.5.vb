@@ -111,9 +111,20 @@ Public Class ナレロー色設定
 
         'ダイアログを表示する
         If IMPORT.ShowDialog() = DialogResult.OK Then
-            ' The file text goes into the registry unparsed, so it must use the export format; the
-            ' redraw then parses it.
-            SetRegistry(サブキー区分.CurrentUser_Staff, "DalrorioBackgroundColor", テキストファイルを読み込み(IMPORT.FileName, False))
+            ' The file text must use the export format; it is parsed as the redraw does before it
+            ' goes into the registry.
+            Dim 読込文字列 As String = テキストファイルを読み込み(IMPORT.FileName, False)
+            If 読込文字列 <> "" Then
+                Try
+                    For Each tmpstr As String In 読込文字列.Split(",")
+                        Dim 色値 As Integer = CInt(tmpstr)
+                    Next
+                Catch ex As Exception
+                    MsgBox("ファイルの内容が正しくありません。", MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End Try
+            End If
+            SetRegistry(サブキー区分.CurrentUser_Staff, "DalrorioBackgroundColor", 読込文字列)
             背景色リスト再描画()
         End If
     End Sub
