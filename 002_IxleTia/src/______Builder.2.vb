@@ -67,9 +67,9 @@ Partial Public Class セットアップBuilder
         ' MultiSelect is off, so SelectedItems(0) is the only selection.
         With Dalrorio.製品マスターc.FindBy製品ID(CInt(lv製品.SelectedItems(0).Text))
 
-            ' The course list is a comma-separated string of course IDs. An empty string still
-            ' splits into one element, "", and that element is looked up too.
-            For Each i As String In .科目文字列.Split(","c)
+            ' The course list is a comma-separated string of course IDs. Empty elements are
+            ' dropped, so an empty string yields no courses.
+            For Each i As String In .科目文字列.Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
 
                 With Dalrorio.科目マスターc.FindBy科目ID(i)
 
