@@ -17,13 +17,15 @@ Public Class 習熟度バー描画テスト
         m_習熟度バー.文字列 = txt文字列.Text
         m_習熟度バー.文字列配置降順 = ck文字列配置降順.Checked
         m_習熟度バー.文字列を付ける = ck文字列を付ける.Checked
-        m_習熟度バー.文字列 = CStr(999)
+        m_習熟度バー.文字列 = txt文字列.Text
     End Sub
 
     Private Sub btn習熟度バーWithキャンバス_Click(sender As Object, e As EventArgs) Handles btn習熟度バーWithキャンバス.Click
         設定()
         Dim b = m_習熟度バー.Get習熟度バーWithキャンバス(10, 10, 10)
         lblサイズ.Text = b.Size.ToString
+        Dim old = pb習熟度バー.Image
         pb習熟度バー.Image = b
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 End Class
