@@ -54,8 +54,8 @@ Public Class 正解不正解フォーム表示
 
                 フォーム.ShowDialog()
                 フォーム.Close()
-            ' Unlike the 正解 case, the sound and wait here run only after the preview is closed,
-            ' and the wait uses 待機時間不正解.
+            ' As in the 正解 case, the sound and wait run before the preview opens; the wait uses
+            ' 待機時間不正解, as the question screen does for this result.
             Case "正解（連続アップ不可）"
                 Dim フォーム As New 正解アップダミー
                 フォーム.Text = "正解"
@@ -72,11 +72,12 @@ Public Class 正解不正解フォーム表示
                 フォーム.アップコメント.ForeColor = DalrorioSettings.MasterLevelC_ForeColor
 
                 フォーム.Owner = Me
-                フォーム.ShowDialog()
 
                 CommonCode.サウンド再生(Dalrorio.GetPath(DalrorioPath.正解wav, ""))
 
                 CommonCode.一定時間待機する(待機時間不正解 / 10)
+
+                フォーム.ShowDialog()
 
                 フォーム.Close()
             Case "正解（アップ）"
