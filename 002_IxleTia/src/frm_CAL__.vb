@@ -173,6 +173,7 @@ Public Class frm_CAL開始
 
         Dim WaitingForm As New WaitingForm("CALを設定しています")
         WaitingForm.Show()
+        Try
         WaitingForm.Refresh()
         Me.lvCATログ.Items.Clear()
 
@@ -225,7 +226,9 @@ Public Class frm_CAL開始
         ' label.
         Me.lvCATログ.Items.Item(0).Selected = True
         Me.lvCATログ.Select()
-        WaitingForm.Close()
+        Finally
+            WaitingForm.Close()
+        End Try
 
         Return
 
