@@ -53,17 +53,18 @@ Partial Public Class frm_Index
         Try
             If myListView.SelectedItems.Count = 0 Then Exit Sub
             Dim 問題 As 問題 = Dalrorio.問題c.FindBy問題ID(CInt(myListView.SelectedItems(0).Text))
-            Dim 解説見出 As ArrayList = Dalrorio.問題c.現在の問題.解説見出
+            Dim 解説見出 As ArrayList = 問題.解説見出
             Dim フォーム As New frm_デモ解説("デモ解説", 解説見出)
             フォーム.ShowDialog()
         Catch ex As System.Exception
             ' Only a "class not registered" failure is matched, by its Japanese message text, and
-            ' it opens FlashPlayer instead. Any other exception is dropped without a message.
+            ' it opens FlashPlayer instead. Any other exception is shown with its message and stack trace.
             If ex.Message Like "*クラスが登録されていません*" Then
                 Dim pWMP As New FlashPlayer
                 pWMP.ShowDialog()
                 Exit Sub
             End If
+            MsgBox(ex.Message & vbCrLf & vbCrLf & ex.StackTrace)
         End Try
     End Sub
 
