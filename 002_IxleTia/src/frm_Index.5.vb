@@ -240,6 +240,10 @@ Partial Public Class frm_Index
                 App.Visible = True
                 ウィンドウをアクティブにする("OpusApp")
             Catch ex As Exception
+                waiting.Close()
+                If Not App.Visible Then
+                    App.Quit(Word.WdSaveOptions.wdDoNotSaveChanges)
+                End If
                 MsgBox(ex.Message)
             Finally
             End Try
