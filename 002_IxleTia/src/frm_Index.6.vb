@@ -54,7 +54,8 @@ Partial Public Class frm_Index
         waitingForm.Refresh()
 
         'Wordオブジェクトを作成します
-        Dim WDobj As Word.Application
+        Dim WDobj As Word.Application = Nothing
+        Try
         WDobj = New Word.Application()
         '新しいWord文書を開きます
         Dim newDoc As Word.Document = WDobj.Documents.Add
@@ -92,7 +93,7 @@ Partial Public Class frm_Index
                 ' The subject ID is the first dot-separated part of the name, so the second part
                 ' is read as the question ID. For example, a file named 7.105.<text>.docx matches
                 ' question 105.
-                Dim id_str As String = items(1)
+                Dim id_str As String = If(items.Length > 1, items(1), "")
                 If IsNumeric(id_str) Then
                     If CDbl(id_str) = p.問題ID AndAlso fileName Like "*" & GetResourceString("r161116142956816", "IxleTia.LocalizeResourceString") & "*" Then
                         Dim doc As Word.Document
@@ -134,6 +135,13 @@ neko:
         newDoc.Sections(1).Headers(Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).Range.
             ParagraphFormat.Alignment =
             Word.WdParagraphAlignment.wdAlignParagraphRight
+        Catch
+            If WDobj IsNot Nothing Then
+                WDobj.Quit(Word.WdSaveOptions.wdDoNotSaveChanges)
+            End If
+            waitingForm.Close()
+            Throw
+        End Try
 
         waitingForm.Close()
 
