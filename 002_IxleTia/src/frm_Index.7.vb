@@ -70,6 +70,7 @@ Partial Public Class frm_Index
                     dialog.Show()
                     dialog.Refresh()
                     Dim w As New Word.Application
+                    Try
                     Dim WOC As Word.Documents = w.Documents
                     Dim WoD As Word.Document = WOC.Add
                     Dim cnt As Integer = 0
@@ -114,6 +115,7 @@ Partial Public Class frm_Index
                         Dim search = Directory.GetFiles(GetPath(DalrorioPath.Guide, ""), Dalrorio.科目.科目ID + ".*")
                         For Each file In search
                             Dim file_name As String = Path.GetFileNameWithoutExtension(file)
+                            Dim twod As Word.Document = Nothing
                             Try
                                 ' The file name without extension is split on "."; part 1 is the
                                 ' question ID and part 3 the content name. For example, a name
@@ -172,7 +174,7 @@ Partial Public Class frm_Index
                                         End With
                                         '解説ファイルの開く
                                         Dim at As Word.Document = w.Documents.Open(FileName:=file, ReadOnly:=True)
-                                        Dim twod As Word.Document = at
+                                        twod = at
                                         ' Opening the file makes it the active document, so
                                         ' w.Selection now refers to the explanation file, not the
                                         ' output.
@@ -191,7 +193,10 @@ Partial Public Class frm_Index
                                     End If
                                 End If
                             Catch ex As Exception
-
+                                If twod IsNot Nothing Then
+                                    twod.Close(SaveChanges:=Word.WdSaveOptions.wdDoNotSaveChanges)
+                                End If
+                                WoD.Activate()
                             End Try
                         Next
                         ' cnt counts the rows handled so far, so no page break is added after the
@@ -220,11 +225,14 @@ Partial Public Class frm_Index
                     dialog.Close()
 
                     w.ActiveDocument.SaveAs2(sfd.FileName)
+                    Finally
+                    If Not dialog.IsDisposed Then dialog.Close()
                     Dim doc As Word.Documents = w.Documents
-                    ' The output has already been saved by SaveAs2, so every open document is
-                    ' closed without saving before Word quits.
+                    ' When reached after SaveAs2 the output is already saved, so every open
+                    ' document is closed without saving before Word quits.
                     doc.Close(SaveChanges:=0)
                     w.Quit()
+                    End Try
 
                     MsgBox(CommonCode.GetResourceString("r161116181643532", "IxleTia.LocalizeResourceString"), MsgBoxStyle.SystemModal)
                 End If

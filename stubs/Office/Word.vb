@@ -221,6 +221,9 @@ Namespace Microsoft.Office.Interop.Word
             If IsNumeric(SaveChanges) AndAlso CInt(SaveChanges) = WdSaveOptions.wdSaveChanges Then Save()
             App.Documents.Remove(Me)
         End Sub
+        Public Sub Activate()
+            App.m_Active = Me
+        End Sub
         Public Sub Unprotect(Optional Password As Object = Nothing)
             ProtectionType = WdProtectionType.wdNoProtection
         End Sub
