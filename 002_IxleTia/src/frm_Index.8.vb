@@ -234,7 +234,7 @@ Partial Public Class frm_Index
 
         ' Excel is created outside the Try, so a failure to start it reaches the caller.
         Dim aplXls As New Excel.Application
-        Dim WaitingForm As WaitingForm
+        Dim WaitingForm As WaitingForm = Nothing
 
         Try
 
@@ -335,6 +335,12 @@ Partial Public Class frm_Index
             Call API.ウィンドウをアクティブにする("XLMAIN")
 
         Catch ex As Exception
+            If WaitingForm IsNot Nothing AndAlso Not WaitingForm.IsDisposed Then WaitingForm.Close()
+            If Not aplXls.Visible Then
+                aplXls.DisplayAlerts = False
+                aplXls.Quit()
+            End If
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
 
         Finally
 

@@ -8,6 +8,7 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Application
         Public ReadOnly Property Workbooks As New Workbooks(Me)
         Public Property Visible As Boolean
+        Public Property DisplayAlerts As Boolean = True
         Public ReadOnly Property AddIns As New AddIns
         Public ReadOnly Property Dialogs As New Dialogs
         Friend m_Active As Workbook
