@@ -25,11 +25,14 @@ Public Class frm_判定経過
         Dim y As Integer = IxleTia.画面情報.高さ - Me.Size.Height
         Me.Location = New System.Drawing.Point(x, y)
         ' Style 1 is Bold, and the text outline starts at the form's top-left.
-        gpath.AddString(表示文字列, New FontFamily(フォント名), 1 _
+        Dim ff As New FontFamily(フォント名)
+        gpath.AddString(表示文字列, ff, 1 _
         , 文字サイス, New Point(0, 0), StringFormat.GenericDefault)
+        ff.Dispose()
         ' Only the glyph shapes stay visible, and the red back color fills them, so the text shows
         ' red.
         Me.Region = New Region(gpath)
+        gpath.Dispose()
         Me.BackColor = Color.Red
     End Sub
 #End Region
