@@ -204,7 +204,7 @@ Partial Public Class frm_スタートメニュー
             ' Cancel leaves the registry value unchanged.
             If result <> MsgBoxResult.Ok Then Exit Sub
 
-            Dim openFileDialog1 As New OpenFileDialog() '新しいインスタンスを生成
+            Using openFileDialog1 As New OpenFileDialog() '新しいインスタンスを生成
 
             'はじめに表示されるフォルダを指定する
             openFileDialog1.InitialDirectory = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal)
@@ -240,6 +240,7 @@ Partial Public Class frm_スタートメニュー
                 Exit Sub
 
             End If
+            End Using
         Else
             System.Diagnostics.Process.Start(m_ControlsPropertiesManagerPath)
 
