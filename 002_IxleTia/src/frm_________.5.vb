@@ -37,6 +37,7 @@ Partial Public Class frm_スタートメニュー
             Dim msgForm = New WaitingForm
             msgForm.DalrorioSettings無効 = True
             Dim リストファイル名 = New ArrayList
+            Try
             For Each 科目ID As String In リスト科目ID
                 Dim s科目マスター = Dalrorio.科目マスターc.FindBy科目ID(科目ID)
                 ' The pattern "ID.*" matches only names whose ID is followed by a dot. For ID 12
@@ -54,6 +55,7 @@ Partial Public Class frm_スタートメニュー
                         Case ".docx"
                             'ワードアプリケーションオブジェクト取得
                             Dim obj1 As New Microsoft.Office.Interop.Word.Application
+                            Try
                             'オブジェクト作成（ワードブックを読み込み）
                             obj1.Documents.Open(f)
                             'ドキュメントのプロパティ削除
@@ -63,11 +65,14 @@ Partial Public Class frm_スタートメニュー
                             obj1.ActiveDocument.Save()
                             'アクティブブックを閉じる(保存なし)
                             obj1.ActiveDocument.Close()
+                            Finally
                             'ワードアプリケーションを閉じる
-                            obj1.Quit()
+                            obj1.Quit(Microsoft.Office.Interop.Word.WdSaveOptions.wdDoNotSaveChanges)
+                            End Try
                         Case ".xlsx"
                             'エクセルアプリケーションオブジェクト取得
                             Dim obj1 As New Microsoft.Office.Interop.Excel.Application
+                            Try
                             'オブジェクト作成（エクセルブックを読み込み）
                             obj1.Workbooks.Open(f)
                             'ドキュメントのプロパティを削除
@@ -75,12 +80,16 @@ Partial Public Class frm_スタートメニュー
                             obj1.ActiveWorkbook.Save()
                             'アクティブブックを閉じる(保存なし)
                             obj1.ActiveWorkbook.Close()
+                            Finally
                             'エクセルアプリケーションを閉じる
+                            obj1.DisplayAlerts = False
                             obj1.Quit()
+                            End Try
                         Case ".pptx"
                             'パワーポイントアプリケーションオブジェクト取得
                             Dim pointApp1 As New Microsoft.Office.Interop.PowerPoint.Application
                             pointApp1.Visible = True
+                            Try
                             'オブジェクト作成（パワーポイントブックを読み込み）
                             pointApp1.Presentations.Open(f, , , True)
                             'ドキュメントのプロパティ削除
@@ -88,13 +97,17 @@ Partial Public Class frm_スタートメニュー
                             pointApp1.ActivePresentation.Save()
                             'アクティブブックを閉じる(保存なし)
                             pointApp1.ActivePresentation.Close()
+                            Finally
                             'パワーポイントアプリケーションを閉じる
                             pointApp1.Quit()
+                            End Try
                     End Select
                 Next
             Next
+            Finally
             '待ち画面の終了
             msgForm.Close()
+            End Try
             ' SystemModal keeps the message on top of other windows.
             MsgBox("完了", MsgBoxStyle.SystemModal, Nothing)
         End If
@@ -132,6 +145,7 @@ Partial Public Class frm_スタートメニュー
                 msgForm.Refresh()
                 'ワードアプリケーションオブジェクト取得
                 Dim obj1 As New Microsoft.Office.Interop.Word.Application
+                Try
                 '【_Documentクラスからのオブジェクト作成】
                 'ドキュメントの作成
                 Dim WordDoc As Microsoft.Office.Interop.Word.Document = obj1.Documents.Add()
@@ -181,6 +195,11 @@ Partial Public Class frm_スタートメニュー
                 WordDoc.Sections(1).Headers(Microsoft.Office.Interop.Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).Range.ParagraphFormat.Alignment = Microsoft.Office.Interop.Word.WdParagraphAlignment.wdAlignParagraphRight
                 WordDoc.Sections(1).Footers(Microsoft.Office.Interop.Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).PageNumbers.Add()
                 WordDoc.Sections(1).Footers(Microsoft.Office.Interop.Word.WdHeaderFooterIndex.wdHeaderFooterPrimary).PageNumbers(1).Alignment = Microsoft.Office.Interop.Word.WdPageNumberAlignment.wdAlignPageNumberCenter
+                Catch
+                    msgForm.Close()
+                    obj1.Quit(Microsoft.Office.Interop.Word.WdSaveOptions.wdDoNotSaveChanges)
+                    Throw
+                End Try
                 msgForm.Close()
                 ' The Word document is left open and unsaved for the user; only PowerPoint is quit
                 ' in Finally.
