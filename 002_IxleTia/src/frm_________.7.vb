@@ -162,18 +162,17 @@ Partial Public Class frm_スタートメニュー
                 listSelecter.listリスト.Items.Add(lvi)
             End If
         Next
-        ' When no text names the source ID, the method returns before writing, so the destination
-        ' file is left as it was.
-        If listSelecter.listリスト.Items.Count = 0 Then
-            Exit Sub
-        End If
-        ' Focusing the list makes the preselected rows visible as highlighted when the dialog
-        ' opens.
-        listSelecter.listリスト.Select()
+        ' When no text names the source ID, the dialog is skipped and every row is still copied
+        ' with the destination 科目ID.
+        If listSelecter.listリスト.Items.Count <> 0 Then
+            ' Focusing the list makes the preselected rows visible as highlighted when the dialog
+            ' opens.
+            listSelecter.listリスト.Select()
 
-        ' Cancelling also leaves the destination file untouched.
-        If listSelecter.ShowDialog() <> DialogResult.OK Then
-            Exit Sub
+            ' Cancelling also leaves the destination file untouched.
+            If listSelecter.ShowDialog() <> DialogResult.OK Then
+                Exit Sub
+            End If
         End If
 
         ' Every table starts as an empty array rather than Nothing, so a table with no source rows
@@ -305,6 +304,7 @@ Partial Public Class frm_スタートメニュー
         ' The destination is written before the compare, so a failed compare is only reported. The
         ' file stays written.
         DataContractシリアル化(新QuestionData, インポート先フォルダパス)
+        インポート元QuestionData = DataContract非シリアル化(Of QuestionData)(インポート元フォルダパス)
 
 
         If インポート_QuestionDataコンペア(インポート元QuestionData, 新QuestionData) = False Then
