@@ -92,7 +92,10 @@ Public Class 習熟度バー
                     img = クリアバー描画()
                 Else
                     img2 = クリアバー描画()
-                    img = 画像結合_Vertical(img, img2)
+                    Dim _前img As Bitmap = img
+                    img = 画像結合_Vertical(_前img, img2)
+                    _前img.Dispose()
+                    img2.Dispose()
                 End If
 
             Next
@@ -144,7 +147,11 @@ Public Class 習熟度バー
         Dim img1 As Bitmap = キャンバス描画()
         Dim img2 As Bitmap = Get習熟度バー()
 
-        Return 画像重ねる(img1, img2)
+        Dim _result As Bitmap = 画像重ねる(img1, img2)
+        img1.Dispose()
+        img2.Dispose()
+
+        Return _result
 
     End Function
 
@@ -159,6 +166,7 @@ Public Class 習熟度バー
 
         Dim _brCanvas As New SolidBrush(キャンバスカラー)
         g.FillRectangle(_brCanvas, 0, 0, キャンバスサイズ.Width, キャンバスサイズ.Height)
+        _brCanvas.Dispose()
         g.Dispose()
 
         Return _img
@@ -191,12 +199,12 @@ Public Class 習熟度バー
                     _img.SetPixel(_x, _y, Color.Black)
 
                     '横軸を書き込み済み箇所（Aまで）に達した場合、Aに対応した色に変化
-                ElseIf _x >= 0 And _x <= _Amx Then
+                ElseIf _x >= 0 And _x < _Amx Then
 
                     _img.SetPixel(_x, _y, MasterLevelA_BackColor)
 
                     '横軸を書き込み済み箇所（Bまで）に達した場合、Bに対応した色に変化
-                ElseIf _x > _Amx And _x <= _Amx + _Bmx Then
+                ElseIf _x >= _Amx And _x < _Amx + _Bmx Then
 
                     _img.SetPixel(_x, _y, MasterLevelB_BackColor)
 
@@ -269,6 +277,7 @@ Public Class 習熟度バー
 
         srcimg = b
         g.DrawImage(srcimg, 0, a.Height + 間隔, srcimg.Width, srcimg.Height)
+        g.Dispose()
 
         Return dstimg
     End Function
@@ -287,6 +296,7 @@ Public Class 習熟度バー
 
         srcimg = CType(b, Bitmap)
         g.DrawImage(srcimg, a.Width + 間隔, 0, srcimg.Width, srcimg.Height)
+        g.Dispose()
 
         Return dstimg
     End Function
@@ -311,6 +321,7 @@ Public Class 習熟度バー
         ' The bar is offset by マージン on both axes, which leaves the margin that キャンバスサイズ
         ' reserved.
         g.DrawImage(srcimg, マージン, マージン, srcimg.Width, srcimg.Height)
+        g.Dispose()
 
         Return dstimg
     End Function
