@@ -69,7 +69,7 @@ Partial Public Class psApp
                 mailAddress.Add(管理者.管理者メールアドレス1)
                 mailAddress.Add(管理者.管理者メールアドレス2)
             Next
-            メール.Cc = GetMailAddressText(mailAddress).Split(",")
+            メール.Cc = GetMailAddressText(mailAddress).Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
         Else
             メール.Cc = {}
         End If
