@@ -215,8 +215,8 @@ Public Class 利用者自動登録Manager
         ' A ServiceClientRunException restarts the whole sequence from GetSchool, with no limit on
         ' attempts; any other exception leaves the method.
         Do
+            Dim w As New WaitingForm
             Try
-                Dim w As New WaitingForm
                 w.msg.Text = GetResourceString("r161119172358631", "IxleTia.LocalizeResourceString") & "：" & GetResourceString("r161121103310563", "IxleTia.LocalizeResourceString")
                 w.Show()
                 w.Refresh()
@@ -235,6 +235,8 @@ Public Class 利用者自動登録Manager
                 Continue Do
             Catch ex As Exception
                 Throw ex
+            Finally
+                w.Dispose()
             End Try
             Exit Do
         Loop
