@@ -41,15 +41,18 @@ Partial Public Class マニュアル
             Dim prefix As String = Me.ファイル名.Split(".")(0)
             ' Starts at 0, so a folder with no matching .docx reports version 0.
             Dim highest As Integer
-            For Each file In IO.Directory.GetFiles(マニュアルサブフォルダパス)
+            Dim folder As String = マニュアルサブフォルダパス
+            If folder = "" Then Return highest
+            For Each file In IO.Directory.GetFiles(folder)
                 Dim ex As String = IO.Path.GetExtension(file)
                 If ex = ".docx" Then
                     Dim filenameNoEx As String = IO.Path.GetFileNameWithoutExtension(file)
                     Dim fprefix As String = filenameNoEx.Split(".")(0)
-                    ' The version is converted before the prefix test, so every .docx in the
-                    ' folder needs a numeric second dot-part or this throws.
-                    Dim version As Integer = filenameNoEx.Split(".")(1)
-                    If fprefix = prefix Then
+                    ' Only files with this prefix are read; a missing or non-numeric second
+                    ' dot-part is skipped.
+                    Dim parts As String() = filenameNoEx.Split(".")
+                    Dim version As Integer
+                    If fprefix = prefix AndAlso parts.Length > 1 AndAlso Integer.TryParse(parts(1), version) Then
                         If version > highest Then
                             highest = version
                         End If
@@ -63,7 +66,7 @@ Partial Public Class マニュアル
     Default Public ReadOnly Property 最新ファイル(manual As マニュアル) As String
         Get
             Dim prefix As String = manual.ファイル名.Split(".")(0)
-            Return マニュアルサブフォルダパス & "\" & prefix & "." & Me.最新Version & ".docx"
+            Return manual.マニュアルサブフォルダパス & "\" & prefix & "." & manual.最新Version & ".docx"
         End Get
     End Property
 
