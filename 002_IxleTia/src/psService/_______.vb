@@ -122,6 +122,7 @@ Namespace psService
         Public ReadOnly Property 目標達成は期日前かどうか() As Boolean
             Get
                 If 目標達成日.HasValue = False Then Return False
+                If 期日.HasValue = False Then Return True
                 ' Compares calendar days only, so reaching the goal on the due date still counts
                 ' as on time. For example, achieved on the 3rd with a due date of the 3rd gives a
                 ' difference of 0, which returns True. Both dates go through a string and back
@@ -131,6 +132,7 @@ Namespace psService
         End Property
         Public ReadOnly Property 本日は目標期日前かどうか() As Boolean
             Get
+                If 期日.HasValue = False Then Return True
                 Return (DateDiff(DateInterval.Day, Today, DateTime.Parse(期日)) >= 0)
             End Get
         End Property
