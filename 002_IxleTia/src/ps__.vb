@@ -57,7 +57,10 @@ Public Class ps科目
         Dim service As New ServiceClientRun
         Try
             '削除してから追加しないと同じキーで追加できないので削除する前にサーバー側の情報を引き出さないといけない
-            Await service.RunSub1Async(Of String())(AddressOf psApp.Service.DeleteSubjectsAsync, Me.m_科目.Select(Function(x) x.科目ID).ToArray, "科目を削除しています")
+            If Me.m_科目 IsNot Nothing Then
+                Await service.RunSub1Async(Of String())(AddressOf psApp.Service.DeleteSubjectsAsync, Me.m_科目.Select(Function(x) x.科目ID).ToArray, "科目を削除しています")
+            End If
+            Me.m_科目 = New psService.科目() {}
 
             ' The add result replaces m_科目, so the list and the next delete follow the server.
             Me.m_科目 = Await service.RunFunc1Async(Of psService.科目(), psService.科目())(AddressOf psApp.Service.AddRangeSubjectAsync, insert科目.ToArray, "科目を追加しています")
