@@ -31,6 +31,7 @@ Public Class psスクールID入力
             End If
         Catch ex As Exception
             ' Any failure while saving closes the dialog as Cancel.
+            MsgBox("スクールIDの保存に失敗しました" & vbCrLf & ex.Message)
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         End Try
     End Sub
