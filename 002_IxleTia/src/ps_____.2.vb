@@ -178,12 +178,15 @@ Partial Public Class ps運用ツール
                 ' When personal data is not stored, the login ID is MD5-hashed first, so the
                 ' comparison with the server's IDs and the stored value both use the hashed form.
                 Dim 管理者ログインID = If(個人情報を登録しない, MD5暗号化(row(0)), row(0))
-                ' IDs already on the server or held locally are skipped silently rather than
-                ' reported.
+                ' IDs already on the server, held locally or queued from an earlier row are skipped
+                ' silently rather than reported.
                 If 管理者ログインIDs.Contains(管理者ログインID) Then
                     Continue For
                 End If
                 If 管理者c.Where(Function(x) x.管理者ログインID = 管理者ログインID).Count <> 0 Then
+                    Continue For
+                End If
+                If 追加管理者s.Where(Function(x) x.管理者ログインID = 管理者ログインID).Count <> 0 Then
                     Continue For
                 End If
 
