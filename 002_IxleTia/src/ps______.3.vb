@@ -233,6 +233,7 @@ Public Class psスクール科目
                 MsgBox("複数のOfficeが混在することはできません")
                 Exit Sub
             End If
+            fr_.Add(ty_)
         Next
 
 
@@ -285,10 +286,29 @@ Public Class psスクール科目
     Private Sub btn科目テンプレート追加_Click(sender As Object, e As EventArgs) Handles btn科目テンプレート追加.Click
 
         Dim st_ As SubjectTemp = cmb科目テンプレート.SelectedItem
+        If st_ Is Nothing Then Exit Sub
 
         ' The template string is comma-separated. Empty pieces are skipped, e.g. "3,7," yields
         ' "3", "7" and "". Subjects already in the right list are skipped too.
         Dim aryst() As String = st_.科目テンプレート文字列.Split(",")
+
+        Dim fr_ As New List(Of 科目マスター)
+        Dim ty_ As 科目マスター
+        For Each item_ As ListViewItem In lv科目右.Items
+            ty_ = (From km As 科目マスター In Dalrorio.科目マスターc.ToArray Where km.科目ID = item_.Text).FirstOrDefault
+            fr_.Add(ty_)
+        Next
+        For Each k As String In aryst
+            If k = "" Then Continue For
+            If lv科目右に含まれているか(k) = True Then Continue For
+            ty_ = (From km As 科目マスター In Dalrorio.科目マスターc.ToArray Where km.科目ID = k).FirstOrDefault
+            If ty_ Is Nothing Then Continue For
+            If Not psApp.OfficeVersion追加可能チェック(fr_.ToArray, ty_.OfficeVersion) Then
+                MsgBox("複数のOfficeが混在することはできません")
+                Exit Sub
+            End If
+            fr_.Add(ty_)
+        Next
 
         For Each k As String In aryst
             If k = "" Then Continue For
@@ -297,12 +317,20 @@ Public Class psスクール科目
                 Continue For
             End If
 
+            ty_ = (From km As 科目マスター In Dalrorio.科目マスターc.ToArray Where km.科目ID = k).FirstOrDefault
+            If ty_ Is Nothing Then Continue For
 
             Dim lvtitem20 As New ListViewItem(k)
             lvtitem20.UseItemStyleForSubItems = True
-            Dim subi21 As New ListViewItem.ListViewSubItem(lvtitem20, (From km As 科目マスター In Dalrorio.科目マスターc.ToArray Where km.科目ID = k).FirstOrDefault.科目名)
+            Dim subi21 As New ListViewItem.ListViewSubItem(lvtitem20, ty_.科目名)
             lvtitem20.SubItems.Add(subi21)
             lv科目右.Items.Add(lvtitem20)
+            For Each itemL_ As ListViewItem In lv科目左.Items
+                If itemL_.Text = k Then
+                    itemL_.Remove()
+                    Exit For
+                End If
+            Next
 
 
 
