@@ -22,7 +22,8 @@ Public Class ps任意メール送信
 
     Private Sub btn宛先_Click(sender As Object, e As EventArgs) Handles btn宛先.Click
 
-        With New ps選択
+        Using picker As New ps選択
+        With picker
             .ck後で登録する.Visible = False
 
             With .lv選択
@@ -67,6 +68,7 @@ Public Class ps任意メール送信
             End If
 
         End With
+        End Using
     End Sub
 
 
