@@ -158,6 +158,19 @@ Public Class psパスワード変更
                     End Try
                 Loop
                 MsgBox(CommonCode.GetResourceString("r161120161646140", "IxleTia.LocalizeResourceString"))    '  無事に更新できました。
+            Case ログイン区分.メイン運用者
+                psApp.スクール.メイン運用者パスワード = txt変更後パスワード.Text
+                Dim cRun As New ServiceClientRun
+                Do
+                    Try
+                        Await cRun.RunSub1Async(Of psService.スクール)(AddressOf psApp.Service.UpdateSchoolAsync, psApp.スクール, CommonCode.GetResourceString("r161119173139701", "IxleTia.LocalizeResourceString"))    '  通信中です。しばらくお待ちください。
+                        Exit Do
+                    Catch ex As ServiceClientRunException
+                    Catch ex As Exception
+                        Throw ex
+                    End Try
+                Loop
+                MsgBox(CommonCode.GetResourceString("r161120161646140", "IxleTia.LocalizeResourceString"))    '  無事に更新できました。
             Case Else
                 psApp.利用者.利用者パスワード = txt変更後パスワード.Text
                 Dim cRun As New ServiceClientRun
