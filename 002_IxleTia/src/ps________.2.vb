@@ -361,12 +361,15 @@ Partial Public Class ps科目テンプレート
         ' 149 characters. Over the limit, nothing is sent.
         If 科目ID.Length > 200 Then
             MsgBox("追加科目が超過しています。最大200文字です。(" & 科目ID.Length & "文字)")
+            lv科目左_データバインド()
+            lv科目右_データバインド()
             Exit Function
 
         End If
 
         ' This edits the cached template object in place before it is sent.
         _科目テンプレート.科目テンプレート文字列 = 科目ID
+        Me.lv科目テンプレート.SelectedItems(0).SubItems(2).Text = 科目ID
 
         Dim service As New ServiceClientRun
         Do
@@ -408,6 +411,7 @@ Partial Public Class ps科目テンプレート
                 MsgBox("複数のOfficeが混在することはできません")
                 Exit Sub
             End If
+            科目右OfficeVersionList.Add(Dalrorio.科目マスターc.ToArray.Where(Function(x) x.科目ID = _lv科目左.Text).FirstOrDefault)
         Next
 
         For Each _lv科目左 As ListViewItem In Me.lv科目左.SelectedItems
