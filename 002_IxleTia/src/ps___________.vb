@@ -69,8 +69,9 @@ Public Class ps利用者情報アップロード
     End Sub
 
     Private Sub llblアップロードログを表示する_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llblアップロードログを表示する.LinkClicked
-        Dim UpLog As New ps利用者情報アップロードログ
-        UpLog.ShowDialog()
+        Using UpLog As New ps利用者情報アップロードログ
+            UpLog.ShowDialog()
+        End Using
     End Sub
 
     Private Sub llbl使い方_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llbl使い方.LinkClicked
