@@ -64,7 +64,12 @@ Public Class DownloadFileByWebClientAsync
             downloadClient.DownloadFileAsync(New Uri(containerUrl + "/" + blobFileName), localTempFilePath)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.SystemModal)
+            Me.DialogResult = DialogResult.Cancel
         End Try
+    End Sub
+
+    Private Sub DownloadFileByWebClientAsync_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        downloadClient.Dispose()
     End Sub
 
     Private Sub downloadClient_DownloadProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles downloadClient.DownloadProgressChanged
