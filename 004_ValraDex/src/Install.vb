@@ -16,15 +16,18 @@ Public Class Install
         Dim Keyコマンドオプション実行フォルダ As Microsoft.Win32.RegistryKey
         Keyコマンドオプション実行フォルダ = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Classes\narerodirectlink")
         Keyコマンドオプション実行フォルダ.SetValue("", "URL:narerodirectlink Protocol")
+        Keyコマンドオプション実行フォルダ.Close()
         Keyコマンドオプション実行フォルダ = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Classes\narerodirectlink")
         Keyコマンドオプション実行フォルダ.SetValue("URL Protocol", "")
+        Keyコマンドオプション実行フォルダ.Close()
         Keyコマンドオプション実行フォルダ = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Classes\narerodirectlink\shell\open\command")
 
         Dim StartupPath As String = GetTargetPath(Path.Target)
         'ValraDexのStartupPathは%SystemRoot%\System32になって
         'しまうため使用できない。
         'そのため、Dalrorio.exeのStartupPathを使用する。
-        Keyコマンドオプション実行フォルダ.SetValue("", StartupPath + "\Dalrorio.exe %1")
+        Keyコマンドオプション実行フォルダ.SetValue("", """" + StartupPath + "\Dalrorio.exe"" %1")
+        Keyコマンドオプション実行フォルダ.Close()
         '▲▲▲レジストリ登録（直リンク用）▲▲▲
 
         'プレミアムシステムのオプション登録

@@ -111,7 +111,7 @@ Public Class ValraDexTests
         Assert.Equal(1, log.Tables(0).Rows(0)("SeihinID"))
         Assert.Equal("S01,S02,S03,S04,S05,S06,50001", log.Tables(0).Rows(0)("SubjectString"))
 
-        Assert.Equal(target & "\Dalrorio.exe %1", Reg("SOFTWARE\Classes\narerodirectlink\shell\open\command", ""))
+        Assert.Equal("""" & target & "\Dalrorio.exe"" %1", Reg("SOFTWARE\Classes\narerodirectlink\shell\open\command", ""))
         Assert.Equal("True", Reg(Key, "psプレミアムシステム有効_初期値"))
         Assert.Equal("SCH01", Reg(Key, "psスクールID"))
     End Sub
@@ -165,7 +165,7 @@ Public Class ValraDexTests
         Assert.False(Directory.Exists(T("Guide\S02")))
         Assert.Equal(6, Subjects().Rows.Count)
         Assert.Equal("2024.5.1", Left(Subjects().Rows.Find("S01")("Version"), 8))
-        Assert.Equal(target & "\Dalrorio.exe %1", Reg("SOFTWARE\Classes\narerodirectlink\shell\open\command", ""))
+        Assert.Equal("""" & target & "\Dalrorio.exe"" %1", Reg("SOFTWARE\Classes\narerodirectlink\shell\open\command", ""))
     End Sub
 
     Private Sub PutBlob(container As String, name As String, text As String)
