@@ -78,6 +78,7 @@ Public Class Update
             Catch ex As ServiceClientRunException
                 Continue Do
             Catch ex As Exception
+                w.Close()
                 Throw ex
             End Try
             Exit Do
