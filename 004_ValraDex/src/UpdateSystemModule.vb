@@ -642,6 +642,7 @@ Module UpdateSystemModule
                     reg = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(フォルダのパス)
             End Select
             value = reg.GetValue(レジストリ名, 既定値)
+            reg.Close()
         Catch ex As Exception
             value = 既定値
         End Try
@@ -664,7 +665,9 @@ Module UpdateSystemModule
             Case Else
                 reg = Microsoft.Win32.Registry.LocalMachine
         End Select
-        reg.CreateSubKey(フォルダのパス).SetValue(レジストリ名, 値)
+        Using key As Microsoft.Win32.RegistryKey = reg.CreateSubKey(フォルダのパス)
+            key.SetValue(レジストリ名, 値)
+        End Using
     End Sub
 
     Public Enum レジストリ種別
@@ -836,7 +839,7 @@ Module UpdateSystemModule
 
             ' サブディレクトリのコピー
             For Each foundDir As System.IO.DirectoryInfo In New System.IO.DirectoryInfo(SourceDirectory).GetDirectories()
-                フォルダをコピー(foundDir.FullName, DestDirectory + DestSeparator + foundDir.Name)
+                フォルダをコピー(foundDir.FullName, DestDirectory + DestSeparator + foundDir.Name, エラーが発生しても続行)
             Next
 
         Catch ex As Exception
@@ -918,6 +921,10 @@ Module UpdateSystemModule
                 プログレス.Close()
             End If
         Catch ex As Exception
+            If プログレス非表示 = False AndAlso プログレス IsNot Nothing Then
+                プログレス.Close()
+            End If
+            Throw
         Finally
         End Try
     End Sub
@@ -1057,10 +1064,6 @@ Module UpdateSystemModule
 
             FileCopy(SourceFile, tempFileName)
 
-            If SourceTargetIsEqual = True Then
-                Kill(SourceFile)
-            End If
-
             'キーをバイト配列にする
             Dim keyBytes As Byte() = Encoding.UTF8.GetBytes(key)
             'キーのサイズに合わせる
@@ -1082,6 +1085,12 @@ Module UpdateSystemModule
                 cryptStream, _
                 System.Text.Encoding.UTF8)
 
+            Dim 復号文字列 As String = sr.ReadToEnd()
+
+            If SourceTargetIsEqual = True Then
+                Kill(SourceFile)
+            End If
+
             '書き込む場所を指定する
             Dim sw As IO.StreamWriter
 
@@ -1091,7 +1100,7 @@ Module UpdateSystemModule
                 sw = New StreamWriter(TargetFile)
             End If
 
-            sw.Write(sr.ReadToEnd())
+            sw.Write(復号文字列)
 
             sr.Close()
             sw.Close()
@@ -1102,6 +1111,7 @@ Module UpdateSystemModule
 
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.Exclamation)
+            Throw
         End Try
     End Sub
 
