@@ -45,6 +45,13 @@ Public Class CATTests
         Assert.False(m.次のOffice区分がある)
     End Sub
 
+    ''' <summary>P = 1 / (1 + e^(-D a (θ - b))) gives θ = b - ln(1/P - 1) / (D a): for P 0.8, a 2, D 1 and b 0, ln 4 / 2.</summary>
+    <Fact>
+    Public Sub TheAbilityForTheTargetRateIsDividedByTheDiscrimination()
+        Dim m As New CALManager With {.CAT環境設定 = New psService.CAT環境設定 With {.D = 1.0, .目標正答確率 = 0.8, .目標正答確率指定有効 = False}}
+        Assert.Equal(Math.Log(4) / 2, m.目標正答確率能力値(0, 2), 6)
+    End Sub
+
     <Fact>
     Public Sub ALanvitroUserGetsTheUnivcoopSurvey()
         Assert.IsType(Of Questionary_Univcoop3)(QuestionaryManager.GetQuestionaryByスクールアンケート区分("Lanvitro"))

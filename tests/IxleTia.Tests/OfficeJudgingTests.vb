@@ -18,4 +18,25 @@ Public Class OfficeJudgingTests
         Assert.IsType(Of PowerPoint設定.Excel起動)(New PowerPoint構造().Office設定Factory("Excel起動"))
     End Sub
 
+    <Fact>
+    Public Sub AFieldIsThePrimaryKeyOnlyWhenTheTablesPrimaryIndexHoldsIt()
+        Dim app As New Microsoft.Office.Interop.Access.Application
+        Try
+            app.OpenCurrentDatabase("主キー.accdb")
+            Dim t = app.CurrentDb.CreateTableDef("会員")
+            t.Fields.Append(t.CreateField("ID"))
+            app.CurrentDb.TableDefs.Append(t)
+            Dim a As New Access構造 With {.App = app}
+            Dim 主キー = a.Office基準Factory("テーブル_フィールド_主キー")
+            Assert.False(主キー.判定("会員,ID")) ' the table has no primary key
+            Dim index = t.CreateIndex("PrimaryKey")
+            index.Primary = True
+            index.Fields.Append(index.CreateField("ID"))
+            t.Indexes.Append(index)
+            Assert.True(主キー.判定("会員,ID"))
+        Finally
+            app.Quit()
+        End Try
+    End Sub
+
 End Class
