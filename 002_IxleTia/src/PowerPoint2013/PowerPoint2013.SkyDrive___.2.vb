@@ -68,7 +68,7 @@ Namespace PowerPoint2013
             ' On slides 3 and 5 a single click acts only from tm_Tick, so a double click can
             ' pre-empt it.
             If e.Clicks = 1 Then
-                tm.Enabled = True
+                tm.Enabled = (ステージ.スライドc.Currentスライド.スライドID = 3 OrElse ステージ.スライドc.Currentスライド.スライドID = 5)
 
                 Select Case ステージ.スライドc.Currentスライド.スライドID
                     Case 0 'ファイル
