@@ -95,7 +95,7 @@ Namespace PowerPoint2013
             ' Slide 4 is left out here so that a single click on the folder is handled later in
             ' tm_Tick, which goes to slide 5. A double click goes straight to slide 6 below.
             If e.Clicks = 1 Then
-                tm.Enabled = True
+                tm.Enabled = (ステージ.スライドc.Currentスライド.スライドID = 4)
 
                 Select Case ステージ.スライドc.Currentスライド.スライドID
                     Case 0 'ファイル
