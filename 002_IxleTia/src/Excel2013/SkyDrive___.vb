@@ -89,10 +89,10 @@ Public Class SkyDriveに保存
         Else
             eMouseDown = e
             hash = e.GetHashCode
-            ' Every single click starts the timer, but tm_Tick acts only on slide 4. Slide 4 has
+            ' A single click starts the timer only on slide 4, where tm_Tick acts. Slide 4 has
             ' no case here, so a single click on its folder is resolved later by the timer.
             If e.Clicks = 1 Then
-                tm.Enabled = True
+                tm.Enabled = (Me.ステージ.スライドc.Currentスライド.スライドID = 4)
                 Select Case Me.ステージ.スライドc.Currentスライド.スライドID
                     Case 0
                         Select Case Me.ステージ.スライドc.Currentスライド.エリア判定(e.X, e.Y).Name
