@@ -85,7 +85,7 @@ Public Class SkyDriveに保存
         ' A first press starts the timer; a second press within the double-click time arrives with
         ' Clicks above 1 and stops it, so single and double clicks take different paths.
         If e.Clicks = 1 Then
-            tm.Enabled = True
+            tm.Enabled = (Me.ステージ.スライドc.Currentスライド.スライドID = 4)
             Select Case Me.ステージ.スライドc.Currentスライド.スライドID
                 Case 0
                     If Me.ステージ.スライドc.Currentスライド.エリア判定(e.X, e.Y).Name = "ファイル" Then
