@@ -70,7 +70,7 @@ Public Class SkyDriveを開く
         ' A second press within the double-click time stops the timer, so tm_Tick only handles
         ' presses that stayed single.
         If e.Clicks = 1 Then
-            tm.Enabled = True
+            tm.Enabled = (Me.ステージ.スライドc.Currentスライド.スライドID = 3 OrElse Me.ステージ.スライドc.Currentスライド.スライドID = 5)
             Select Case Me.ステージ.スライドc.Currentスライド.スライドID
                 Case 0
                     If Me.ステージ.スライドc.Currentスライド.エリア判定(e.X, e.Y).Name = "ファイル" Then
