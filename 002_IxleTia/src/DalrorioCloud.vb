@@ -519,11 +519,13 @@ Public Class DalrorioCloud
         w.Refresh()
 
         'DalrorioDeploymentをダウンロード
-        DownloadFileFromBlob(DalrorioCloudContainerType.programfiles, "DalrorioDeployment.exe", Dalrorio.GetPath(DalrorioPath.AdminData, "") & "\DalrorioDeployment.exe")
-        DownloadFileFromBlob(DalrorioCloudContainerType.programfiles, "DalrorioDeployment.exe.config", Dalrorio.GetPath(DalrorioPath.AdminData, "") & "\DalrorioDeployment.exe.config")
-        DownloadFileFromBlob(DalrorioCloudContainerType.programfiles, "DalrorioDeployment.xml", Dalrorio.GetPath(DalrorioPath.AdminData, "") & "\DalrorioDeployment.xml")
-
-        w.Close()
+        Try
+            DownloadFileFromBlob(DalrorioCloudContainerType.programfiles, "DalrorioDeployment.exe", Dalrorio.GetPath(DalrorioPath.AdminData, "") & "\DalrorioDeployment.exe")
+            DownloadFileFromBlob(DalrorioCloudContainerType.programfiles, "DalrorioDeployment.exe.config", Dalrorio.GetPath(DalrorioPath.AdminData, "") & "\DalrorioDeployment.exe.config")
+            DownloadFileFromBlob(DalrorioCloudContainerType.programfiles, "DalrorioDeployment.xml", Dalrorio.GetPath(DalrorioPath.AdminData, "") & "\DalrorioDeployment.xml")
+        Finally
+            w.Close()
+        End Try
 
         '管理者権限を使用して[ダウンロードフォルダ\アップデートシステム]から[プログラムフォルダ]へ上書き
         Dim AdminDataFolder As String = """" & Dalrorio.GetPath(DalrorioPath.AdminData, "") & """"
