@@ -34,8 +34,8 @@ Public Class SimulationTests
     End Function
 
     ''' <summary>x, y on the slide as captured; the form shows it scaled by App倍率.</summary>
-    Private Shared Sub Press(f As Simulation基準, x As Integer, y As Integer, Optional 右 As Boolean = False)
-        Dim e As New MouseEventArgs(If(右, MouseButtons.Right, MouseButtons.Left), 1, CInt(x * Dalrorio.App倍率), CInt(y * Dalrorio.App倍率), 0)
+    Private Shared Sub Press(f As Simulation基準, x As Integer, y As Integer, Optional 右 As Boolean = False, Optional 回数 As Integer = 1)
+        Dim e As New MouseEventArgs(If(右, MouseButtons.Right, MouseButtons.Left), 回数, CInt(x * Dalrorio.App倍率), CInt(y * Dalrorio.App倍率), 0)
         For Each n In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
             GetType(Control).GetMethod(n, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(スライド画像(f), {e})
         Next
@@ -115,6 +115,50 @@ Public Class SimulationTests
             Press(f, 600, 500)
             Assert.Equal(4, スライドID(f))
             Assert.Equal("", f.判定(""))
+        Finally
+            f.終了()
+        End Try
+    End Sub
+
+    ''' <summary>A double-click on a template: its first press opens slide 5, its second press creates the template.</summary>
+    <Fact>
+    Public Sub DoubleClickOnATemplateCreatesIt()
+        Dim f = Start("PowerPoint2016.オンラインテンプレート", 7, "0,ファイル,0,0,50,20", "1,ホーム,0,30,50,20", "1,新規,0,60,50,20",
+                      "2,ホーム,0,30,50,20", "2,検索,300,10,50,20", "2,分類,300,100,100,20", "3,ホーム,0,30,50,20",
+                      "3,カテゴリ,300,200,100,50", "4,ホーム,0,30,50,20", "4,テンプレート,300,300,100,80", "5,作成,600,400,80,30")
+        Try
+            Press(f, 10, 10)
+            Press(f, 10, 70)
+            Press(f, 310, 110)
+            Press(f, 310, 210)
+            Assert.Equal(4, スライドID(f))
+            Press(f, 320, 320)
+            Press(f, 320, 320, 回数:=2)
+            Assert.Equal(6, スライドID(f))
+            Assert.Equal("", f.判定(""))
+        Finally
+            f.終了()
+        End Try
+    End Sub
+
+    ''' <summary>検索 with a keyword that does not match stays on the search slide; the matching one opens the results.</summary>
+    <Fact>
+    Public Sub SearchingOnlinePicturesNeedsTheKeyword()
+        Dim f = Start("PowerPoint2013.オンライン画像", 8, "0,スライド,0,0,50,20", "1,スライド,0,0,50,20", "1,挿入,100,0,50,20",
+                      "2,オンライン画像,200,50,80,40", "3,検索,500,100,40,20", "4,画像1,100,200,80,60", "5,挿入,600,500,60,20",
+                      "6,選択解除,0,0,50,20")
+        Try
+            f.Setup("猫,1,2,3,4,5,6,7,8,9,10,11,12")
+            Press(f, 10, 10)
+            Press(f, 110, 10)
+            Press(f, 210, 60)
+            Assert.Equal(3, スライドID(f))
+            Member(Of TextBox)(f, "キーワード").Text = "犬"
+            Press(f, 510, 110)
+            Assert.Equal(3, スライドID(f))
+            Member(Of TextBox)(f, "キーワード").Text = "猫"
+            Press(f, 510, 110)
+            Assert.Equal(4, スライドID(f))
         Finally
             f.終了()
         End Try
