@@ -146,6 +146,14 @@ Public Class オンラインテンプレート
                 End Select
 
             Case 5
+                ' The second press of a double-click on the template area of slide 4 arrives here,
+                ' because the first press has already opened slide 5.
+                If e.Clicks = 2 AndAlso Me.ステージ.スライドc.Item(4).エリア判定(e.X, e.Y).Name = "テンプレート" Then
+                    Me.ステージ.スライドc.SetCurrentスライド(6)
+                    Me.ステージ.Show()
+                    m_オンラインテンプレート = True
+                    Exit Sub
+                End If
                 Select Case Me.ステージ.スライドc.Currentスライド.エリア判定(e.X, e.Y).Name
                     Case "作成"
                         Me.ステージ.スライドc.SetCurrentスライド(6)
