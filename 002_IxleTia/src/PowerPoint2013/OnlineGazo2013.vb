@@ -181,6 +181,17 @@ Public Class オンライン画像
 
             Case 5
 
+                ' The second press of a double-click on 画像1 of slide 4 arrives here, because the
+                ' first press has already opened slide 5.
+                If e.Clicks = 2 AndAlso ステージ.スライドc.Item(4).エリア判定(e.X, e.Y).Name = "画像1" Then
+                    ステージ.スライドc.SetCurrentスライド(6)
+                    ステージ.Show()
+
+                    画像コメント.Visible = False
+                    m_オンライン画像の挿入 = True
+                    Exit Sub
+                End If
+
                 str = ステージ.スライドc.Currentスライド.エリア判定(e.X, e.Y).Name
 
                 Select Case str
