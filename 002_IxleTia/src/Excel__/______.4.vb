@@ -24,7 +24,7 @@ Public Class グラフ_凡例
             ' HasLegend is compared with the stored expectation. A missing sheet or chart yields
             ' False instead of an error.
             Return ( _
-            App.Worksheets(Integer.Parse(arList1(2))).ChartObjects(arList1(1)).Chart.HasLegend = arList1(0) _
+            App.Worksheets(Integer.Parse(arList1(2))).ChartObjects(Integer.Parse(arList1(1))).Chart.HasLegend = arList1(0) _
              )
         Catch ex As Exception
             Return False
@@ -37,7 +37,7 @@ Public Class グラフ_凡例
             Dim arList1 As ArrayList = GetArgments(Argments, m_ArgmentsPattern判定)
             ' The found value is reported as True or False text, or else as the error message.
             Return (Get判定検査(Argments, CStr( _
-            App.Worksheets(Integer.Parse(arList1(2))).ChartObjects(arList1(1)).Chart.HasLegend _
+            App.Worksheets(Integer.Parse(arList1(2))).ChartObjects(Integer.Parse(arList1(1))).Chart.HasLegend _
              )))
         Catch ex As Exception
             Return (Get判定検査(Argments, CStr(ex.Message)))
