@@ -24,8 +24,8 @@ Public Class グラフ_上位置
             ' the default tolerance of 0, only an exact match passes. And does not short-circuit,
             ' so both sides are read.
             Return (
-            App.Worksheets(Integer.Parse(arList1(3))).ChartObjects(arList1(2)).Top >= Double.Parse(arList1(0)) - Double.Parse(arList1(1)) And _
-            App.Worksheets(Integer.Parse(arList1(3))).ChartObjects(arList1(2)).Top <= Double.Parse(arList1(0)) + Double.Parse(arList1(1)) _
+            App.Worksheets(Integer.Parse(arList1(3))).ChartObjects(Integer.Parse(arList1(2))).Top >= Double.Parse(arList1(0)) - Double.Parse(arList1(1)) And _
+            App.Worksheets(Integer.Parse(arList1(3))).ChartObjects(Integer.Parse(arList1(2))).Top <= Double.Parse(arList1(0)) + Double.Parse(arList1(1)) _
              )
         Catch ex As Exception
             Return False
@@ -39,7 +39,7 @@ Public Class グラフ_上位置
 
             ' Reports the raw Top in points, with no tolerance applied.
             Return (Get判定検査(Argments, CStr( _
-            App.Worksheets(Integer.Parse(arList1(3))).ChartObjects(arList1(2)).Top _
+            App.Worksheets(Integer.Parse(arList1(3))).ChartObjects(Integer.Parse(arList1(2))).Top _
              )))
         Catch ex As Exception
             Return (Get判定検査(Argments, CStr(ex.Message)))
