@@ -24,7 +24,7 @@ Public Class グラフ_Y軸タイトル
             ' Any failure, such as a missing sheet, chart or axis title, counts as not matching
             ' instead of raising an error.
             Return ( _
-            App.Worksheets(Integer.Parse(arList1(2))).ChartObjects(arList1(1)).Chart.Axes(Excel.XlAxisType.xlValue, Excel.XlAxisGroup.xlPrimary).AxisTitle.Characters.Text = arList1(0) _
+            App.Worksheets(Integer.Parse(arList1(2))).ChartObjects(Integer.Parse(arList1(1))).Chart.Axes(Excel.XlAxisType.xlValue, Excel.XlAxisGroup.xlPrimary).AxisTitle.Characters.Text = arList1(0) _
              )
         Catch ex As Exception
             Return False
@@ -37,7 +37,7 @@ Public Class グラフ_Y軸タイトル
             Dim arList1 As ArrayList = GetArgments(Argments, m_ArgmentsPattern判定)
 
             Return (Get判定検査(Argments, CStr( _
-            App.Worksheets(Integer.Parse(arList1(2))).ChartObjects(arList1(1)).Chart.Axes(Excel.XlAxisType.xlValue, Excel.XlAxisGroup.xlPrimary).AxisTitle.Characters.Text _
+            App.Worksheets(Integer.Parse(arList1(2))).ChartObjects(Integer.Parse(arList1(1))).Chart.Axes(Excel.XlAxisType.xlValue, Excel.XlAxisGroup.xlPrimary).AxisTitle.Characters.Text _
              )))
         Catch ex As Exception
             ' The error message is reported in place of the found value, so the reason still
