@@ -68,9 +68,9 @@ Namespace Excel基準
             Try
                 Dim as_Arg As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
                 ' Arguments follow the pattern order: item 0 is the expected value, item 1 the
-                ' chart number and item 2 the sheet number. Only the sheet number goes through
-                ' Integer.Parse; the chart number is passed to ChartObjects as it stands.
-                Return App.Worksheets(Integer.Parse(as_Arg.Item(2))).ChartObjects(as_Arg.Item(1)).Chart.PlotBy = as_Arg.Item(0)
+                ' chart number and item 2 the sheet number. Both numbers go through Integer.Parse,
+                ' so the chart is taken by position, not by name.
+                Return App.Worksheets(Integer.Parse(as_Arg.Item(2))).ChartObjects(Integer.Parse(as_Arg.Item(1))).Chart.PlotBy = as_Arg.Item(0)
             Catch ex As Exception
                 Return False
             End Try
@@ -81,7 +81,7 @@ Namespace Excel基準
                 Dim as_Arg As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
                 ' PlotBy is reported as its numeric XlRowCol value (xlRows = 1, xlColumns = 2),
                 ' not as a name.
-                Return Get判定検査(Argments, App.Worksheets(Integer.Parse(as_Arg.Item(2))).ChartObjects(as_Arg.Item(1)).Chart.PlotBy)
+                Return Get判定検査(Argments, App.Worksheets(Integer.Parse(as_Arg.Item(2))).ChartObjects(Integer.Parse(as_Arg.Item(1))).Chart.PlotBy)
             Catch ex As Exception
                 Return Get判定検査(Argments, ex.Message)
             End Try
@@ -209,7 +209,7 @@ Namespace Excel基準
                 Dim as_Arg As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
                 ' The primary category axis is the X axis. If that axis has no title, AxisTitle
                 ' throws and the check fails.
-                Return App.Worksheets(Integer.Parse(as_Arg.Item(2))).ChartObjects(as_Arg.Item(1)).Chart.Axes(Microsoft.Office.Interop.Excel.XlAxisType.xlCategory, Microsoft.Office.Interop.Excel.XlAxisGroup.xlPrimary).AxisTitle.Characters.Text Like as_Arg.Item(0)
+                Return App.Worksheets(Integer.Parse(as_Arg.Item(2))).ChartObjects(Integer.Parse(as_Arg.Item(1))).Chart.Axes(Microsoft.Office.Interop.Excel.XlAxisType.xlCategory, Microsoft.Office.Interop.Excel.XlAxisGroup.xlPrimary).AxisTitle.Characters.Text Like as_Arg.Item(0)
             Catch ex As Exception
                 Return False
             End Try
@@ -218,7 +218,7 @@ Namespace Excel基準
         Public Overrides Function 判定検査(ByVal Argments As String) As String
             Try
                 Dim as_Arg As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
-                Return Get判定検査(Argments, App.Worksheets(Integer.Parse(as_Arg.Item(2))).ChartObjects(as_Arg.Item(1)).Chart.Axes(Microsoft.Office.Interop.Excel.XlAxisType.xlCategory, Microsoft.Office.Interop.Excel.XlAxisGroup.xlPrimary).AxisTitle.Characters.Text)
+                Return Get判定検査(Argments, App.Worksheets(Integer.Parse(as_Arg.Item(2))).ChartObjects(Integer.Parse(as_Arg.Item(1))).Chart.Axes(Microsoft.Office.Interop.Excel.XlAxisType.xlCategory, Microsoft.Office.Interop.Excel.XlAxisGroup.xlPrimary).AxisTitle.Characters.Text)
             Catch ex As Exception
                 Return Get判定検査(Argments, ex.Message)
             End Try
@@ -252,7 +252,7 @@ Namespace Excel基準
                 Dim as_Arg As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
                 ' The primary value axis is the Y axis. A chart with no title on it fails, like
                 ' the X-axis check.
-                Return App.Worksheets(Integer.Parse(as_Arg.Item(2))).ChartObjects(as_Arg.Item(1)).Chart.Axes(Microsoft.Office.Interop.Excel.XlAxisType.xlValue, Microsoft.Office.Interop.Excel.XlAxisGroup.xlPrimary).AxisTitle.Characters.Text Like as_Arg.Item(0)
+                Return App.Worksheets(Integer.Parse(as_Arg.Item(2))).ChartObjects(Integer.Parse(as_Arg.Item(1))).Chart.Axes(Microsoft.Office.Interop.Excel.XlAxisType.xlValue, Microsoft.Office.Interop.Excel.XlAxisGroup.xlPrimary).AxisTitle.Characters.Text Like as_Arg.Item(0)
             Catch ex As Exception
                 Return False
             End Try
@@ -261,7 +261,7 @@ Namespace Excel基準
         Public Overrides Function 判定検査(ByVal Argments As String) As String
             Try
                 Dim as_Arg As ArrayList = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
-                Return Get判定検査(Argments, App.Worksheets(Integer.Parse(as_Arg.Item(2))).ChartObjects(as_Arg.Item(1)).Chart.Axes(Microsoft.Office.Interop.Excel.XlAxisType.xlValue, Microsoft.Office.Interop.Excel.XlAxisGroup.xlPrimary).AxisTitle.Characters.Text)
+                Return Get判定検査(Argments, App.Worksheets(Integer.Parse(as_Arg.Item(2))).ChartObjects(Integer.Parse(as_Arg.Item(1))).Chart.Axes(Microsoft.Office.Interop.Excel.XlAxisType.xlValue, Microsoft.Office.Interop.Excel.XlAxisGroup.xlPrimary).AxisTitle.Characters.Text)
             Catch ex As Exception
                 Return Get判定検査(Argments, ex.Message)
             End Try
