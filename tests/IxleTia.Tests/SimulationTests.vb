@@ -33,7 +33,7 @@ Public Class SimulationTests
         Return Dalrorio.App構造.Simulation構造.Simulation基準
     End Function
 
-    ''' <summary>x, y on the slide as captured; the form shows it scaled by App倍率.</summary>
+    ''' <summary>x, y on the slide as captured; the form shows it scaled by App倍率. 回数 2 is a double-click's second press.</summary>
     Private Shared Sub Press(f As Simulation基準, x As Integer, y As Integer, Optional 右 As Boolean = False, Optional 回数 As Integer = 1)
         Dim e As New MouseEventArgs(If(右, MouseButtons.Right, MouseButtons.Left), 回数, CInt(x * Dalrorio.App倍率), CInt(y * Dalrorio.App倍率), 0)
         For Each n In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
@@ -163,4 +163,38 @@ Public Class SimulationTests
             f.終了()
         End Try
     End Sub
+
+    ''' <summary>A word that arrives in one change (fewer changes than its letters) is reported as not converted at once, not thrown.</summary>
+    <Fact>
+    Public Sub AWordEnteredInOneChangeIsReportedAsNotConvertedAtOnce()
+        Dim f = Start("Windows11.単語の登録", 1)
+        Try
+            Member(Of TextBox)(f, "txt単語の登録").Text = "ABC"
+            Assert.Equal("一発で変換されていません", f.判定("ABC"))
+        Finally
+            f.終了()
+        End Try
+    End Sub
+
+    ''' <summary>Word 2013's online pictures: a double-click on 画像1 (its first press selects it, slide 4) inserts it.</summary>
+    <Fact>
+    Public Sub DoubleClickingThePictureInsertsIt()
+        Dim f = Start("Word2013.オンライン画像", 6, "0,挿入,10,10,40,20", "1,オンライン画像,60,10,80,20", "2,検索,700,100,30,20",
+                      "3,画像1,100,100,80,80", "4,挿入,800,500,60,20")
+        Try
+            Press(f, 20, 15)
+            Press(f, 70, 15)
+            Press(f, 710, 105)
+            Assert.Equal(3, スライドID(f))
+            Press(f, 120, 120)
+            Assert.Equal(4, スライドID(f))
+            Press(f, 120, 120, 回数:=2)
+            Assert.Equal(5, スライドID(f))
+            ' The caret was never placed, so only the position step is left.
+            Assert.Equal("オンライン画像の位置", f.判定(""))
+        Finally
+            f.終了()
+        End Try
+    End Sub
+
 End Class
