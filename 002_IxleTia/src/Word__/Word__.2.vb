@@ -368,14 +368,16 @@ Public Class リサーチ_保護者による制限_Like
         Try
             Items = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
 
-            Dim val As String
+            Dim val As String = ""
 
             Dim REG_VAL As Microsoft.Win32.RegistryKey
 
-            REG_VAL = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\\Microsoft\\Office\\12.0\\Common\\Research\\PC")
+            REG_VAL = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\Microsoft\\Office\\12.0\\Common\\Research\\PC")
 
             Using REG_VAL
-                val = CStr(REG_VAL.GetValue("PD", ""))
+                If REG_VAL IsNot Nothing Then
+                    val = CStr(REG_VAL.GetValue("PD", ""))
+                End If
             End Using
 
             Return Get判定検査(Argments, val)
