@@ -203,6 +203,9 @@ Public Class Aeroシェイク
                 ' Stored after the comparison so the next Move compares against this position.
                 x1 = frm1.Location.X
             Case "ウィンドウ2"
+                If frm2.WindowState = FormWindowState.Minimized Then
+                    Exit Select
+                End If
                 If x2 < frm2.Location.X Then
                     Status2 = Status区分.右へ
                 ElseIf x2 > frm2.Location.X Then
