@@ -258,7 +258,7 @@ Partial Public Class frm_スタートメニュー
             Dim result As MsgBoxResult = MsgBox("ResourceManagerを指定してください。", MsgBoxStyle.OkCancel Or MsgBoxStyle.SystemModal)
             If result <> MsgBoxResult.Ok Then Exit Sub
 
-            Dim openFileDialog1 As New OpenFileDialog() '新しいインスタンスを生成
+            Using openFileDialog1 As New OpenFileDialog() '新しいインスタンスを生成
 
             'はじめに表示されるフォルダを指定する
             openFileDialog1.InitialDirectory = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal)
@@ -292,6 +292,7 @@ Partial Public Class frm_スタートメニュー
                 Exit Sub
 
             End If
+            End Using
         Else
             System.Diagnostics.Process.Start(m_ResourceManagerPath)
 
