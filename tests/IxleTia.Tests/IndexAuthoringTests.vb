@@ -294,4 +294,22 @@ Public Class IndexAuthoringTests
         Assert.Equal(2, Dalrorio.科目c.FindBy科目ID(target).問題ALLc.Count)
     End Sub
 
+    <Fact>
+    Public Sub TheStartMenuImportsQuestionDataWhoseTextsDoNotNameTheSourceSubject()
+        Dim target = "IT" & Guid.NewGuid.ToString("N").Substring(0, 6), source = "IS" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        LayOut(False, Data(target, New DalrorioCloudService.問題 With {.問題ID = 1}),
+                      Data(source, New DalrorioCloudService.問題 With {.問題ID = 1}, New DalrorioCloudService.問題 With {.問題ID = 2}))
+        Using menu As New frm_スタートメニュー(False)
+            menu.Show()
+            Member(Of ListView)(menu, "myListView").Items.Cast(Of ListViewItem).First(Function(x) x.Text = target).Selected = True
+            Answering(Sub() Handler(menu, "menu科目_インポート_QuestionData_Click"), Sub(d)
+                                                                                      Dim l = CType(d, リストSelecter).listリスト
+                                                                                      If Not l.Items.Cast(Of ListViewItem).Any(Function(x) x.Selected) Then l.Items.Cast(Of ListViewItem).First(Function(x) x.Text = source).Selected = True
+                                                                                      CType(d, リストSelecter).OK_Button_Click(Nothing, EventArgs.Empty)
+                                                                                  End Sub)
+        End Using
+        Dim imported = CommonCode.DataContract非シリアル化(Of QuestionData)(QuestionDataFile(target))
+        Assert.Equal({target & ".1", target & ".2"}, imported.問題.Select(Function(x) x.科目ID & "." & x.問題ID).ToArray)
+    End Sub
+
 End Class

@@ -58,6 +58,22 @@ Public Class ToolsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AWindowPresetNamedWithASpaceStillLoads()
+        Dalrorio.SetRegistry(サブキー区分.CurrentUser_Staff, "Zuiji", "")
+        Try
+            Dim c As New ウィンドウc
+            c.データバインド()
+            c.新規("デモ 3")
+            Dim d As New ウィンドウc
+            d.データバインド()
+            Assert.Equal(6, d.Count)
+            Assert.Equal(New Drawing.Size(800, 600), d.Item(5).Size)
+        Finally
+            Dalrorio.SetRegistry(サブキー区分.CurrentUser_Staff, "Zuiji", "")
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Issue 41: 学習問題ログ2, opened as the start menu opens it, shows every control of its bottom row, CSV出力 too,
     ''' although they wrap to a second row; a tool whose row fits keeps the one-row height.
