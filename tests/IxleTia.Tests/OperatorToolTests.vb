@@ -125,6 +125,18 @@ Public Class OperatorToolTests
         End Using
     End Sub
 
+    ''' <summary>A login ID that comes twice in the administrators' CSV is registered once, from its first row.</summary>
+    <Fact>
+    Public Sub 管理者をCSVの行で登録し重複した行は飛ばす()
+        School()
+        Using f = Tool()
+            Dim ok As Boolean
+            Dialogs(Sub() ok = Run(f, "管理者アップロード", New List(Of String()) From {New String() {"t1", "先生", "0"}, New String() {"t1", "重複", "1"}}, False))
+            Assert.True(ok)
+            Assert.Equal(1, Field(Of ListView)(f, "lv管理者a").Items.Count)
+        End Using
+    End Sub
+
     ''' <summary>With 利用期限有効 each registration uses the school's PS利用権 (issued in the staff tool); the use is kept on the service.</summary>
     <Fact>
     Public Sub 利用期限有効のスクールはPS利用権を使って登録する()
