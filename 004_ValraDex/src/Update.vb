@@ -156,6 +156,7 @@ Public Class Update
                 Catch ex As ServiceClientRunException
                     Continue Do
                 Catch ex As Exception
+                    w.Close()
                     Throw ex
                 End Try
                 Exit Do
@@ -248,6 +249,7 @@ Public Class Update
                 Catch ex As ServiceClientRunException
                     Continue Do
                 Catch ex As Exception
+                    w.Close()
                     Throw ex
                 End Try
                 Exit Do
