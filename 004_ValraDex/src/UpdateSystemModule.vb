@@ -951,6 +951,10 @@ Module UpdateSystemModule
                 プログレス.Close()
             End If
         Catch ex As Exception
+            If プログレス非表示 = False AndAlso プログレス IsNot Nothing Then
+                プログレス.Close()
+            End If
+            Throw
         Finally
         End Try
     End Sub
