@@ -126,11 +126,11 @@ Public Class DalrorioCloud
         w.Show()
         w.Refresh()
 
-        Dim list = GetBlobList(containerName)
-
-        w.Close()
-
-        Return list
+        Try
+            Return GetBlobList(containerName)
+        Finally
+            w.Close()
+        End Try
     End Function
 
     Public Shared Function GetBlobList(containerName As String) As String()
