@@ -49,7 +49,7 @@ Namespace Windows7
 			Dim Args = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
 			Dim Directory As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) + "\" & Args(0)
 			判定 = ""
-			If Dir(Directory, FileAttribute.Directory) = "" Then
+			If Not System.IO.Directory.Exists(Directory) Then
 				'フォルダがなければ、
 				判定 &= "フォルダの作成"
 			End If

@@ -41,8 +41,8 @@ Public Class フォルダの作成
         Dim lstrfolder As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\" & lstrArgments(0)
 
         Dim lstrMessage As String = ""
-        ' Passes as soon as the name exists in Documents. The folder's contents are not checked.
-        If Dir(lstrfolder, vbDirectory) = "" Then
+        ' Passes as soon as the folder exists in Documents. Its contents are not checked.
+        If Not System.IO.Directory.Exists(lstrfolder) Then
             lstrMessage &= "フォルダの作成"
         End If
 
