@@ -118,7 +118,7 @@ Public Class Aeroシェイク
         Set(value As Status区分)
             ' Only a change counts, and with no time limit. The start value is 右へ, so moves right,
             ' left, right, left trigger on the fourth move, the third change. A move with no X
-            ' change counts as 左へ.
+            ' change leaves the direction as it was.
             If value <> m_Status1 Then
                 n1 += 1
                 If n1 = 3 Then
@@ -200,7 +200,7 @@ Public Class Aeroシェイク
             Case "ウィンドウ1"
                 If x1 < frm1.Location.X Then
                     Status1 = Status区分.右へ
-                Else
+                ElseIf x1 > frm1.Location.X Then
                     Status1 = Status区分.左へ
                 End If
                 x1 = frm1.Location.X
@@ -210,14 +210,14 @@ Public Class Aeroシェイク
                 End If
                 If x2 < frm2.Location.X Then
                     Status2 = Status区分.右へ
-                Else
+                ElseIf x2 > frm2.Location.X Then
                     Status2 = Status区分.左へ
                 End If
                 x2 = frm2.Location.X
             Case "ウィンドウ3"
                 If x3 < frm3.Location.X Then
                     Status3 = Status区分.右へ
-                Else
+                ElseIf x3 > frm3.Location.X Then
                     Status3 = Status区分.左へ
                 End If
                 x3 = frm3.Location.X
