@@ -62,9 +62,11 @@ Namespace PowerPoint基準
         Public Overrides Sub Setup(ByVal Argments As String)
             ' Resetting here means a slideshow started before the check began does not count.
             m_開始スライド = 0
+            m_eApp = App
         End Sub
         Public Overrides Sub Remove(ByVal Argments As String)
             m_開始スライド = 0
+            m_eApp = Nothing
         End Sub
 
         Private Sub m_eApp_SlideSelectionChanged(ByVal SldRange As Microsoft.Office.Interop.PowerPoint.SlideRange) Handles m_eApp.SlideSelectionChanged

@@ -51,10 +51,12 @@ Public Class スライドショー_実行
         ' Nothing sets an Integer to 0. Show positions start at 1, so no real start matches until
         ' a new show begins.
         m_開始スライド = Nothing
+        m_eApp = App
     End Sub
 
     Public Overrides Sub Remove(Argments As String)
         m_開始スライド = Nothing
+        m_eApp = Nothing
     End Sub
 
     Private WithEvents m_eApp As Microsoft.Office.Interop.PowerPoint.Application
