@@ -252,12 +252,15 @@ Partial Public Class frm_スタートメニュー
                     hukikae = New WaitingForm("ブロブを削除しています：")
                     hukikae.Show()
                     hukikae.Refresh()
-                    For Each item As Windows.Forms.ListViewItem In listリスト.listリスト.SelectedItems
-                        hukikae.msg.Text = "ブロブを削除しています：" & item.SubItems(1).Text & " " & item.SubItems(2).Text
-                        hukikae.Refresh()
-                        DalrorioCloud.DeleteFileFromBlob(item.SubItems(1).Text, item.SubItems(2).Text)
-                    Next
-                    hukikae.Close()
+                    Try
+                        For Each item As Windows.Forms.ListViewItem In listリスト.listリスト.SelectedItems
+                            hukikae.msg.Text = "ブロブを削除しています：" & item.SubItems(1).Text & " " & item.SubItems(2).Text
+                            hukikae.Refresh()
+                            DalrorioCloud.DeleteFileFromBlob(item.SubItems(1).Text, item.SubItems(2).Text)
+                        Next
+                    Finally
+                        hukikae.Close()
+                    End Try
                 End If
             End If
         End If
