@@ -29,6 +29,7 @@ Public Class 設問基準
         End Get
         Set(Value As Integer)
             DalrorioCloudObj.問題ID = Value
+            m_Keys(0) = Value
         End Set
     End Property
     Public Property 設問ID() As Integer
@@ -37,6 +38,7 @@ Public Class 設問基準
         End Get
         Set(Value As Integer)
             DalrorioCloudObj.設問ID = Value
+            m_Keys(1) = Value
         End Set
     End Property
     '保存している値にアクセスするためのプロパティ
@@ -46,6 +48,7 @@ Public Class 設問基準
         End Get
         Set(Value As Integer)
             DalrorioCloudObj.設問判定ID = Value
+            m_Keys(2) = Value
         End Set
     End Property
     Public Property 設問基準ID() As Integer
@@ -54,6 +57,7 @@ Public Class 設問基準
         End Get
         Set(Value As Integer)
             DalrorioCloudObj.設問基準ID = Value
+            m_Keys(3) = Value
         End Set
     End Property
     ''' <summary>

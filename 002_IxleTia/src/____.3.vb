@@ -80,6 +80,7 @@ Public Class 学習分野
         End Get
         Set(ByVal Value As Integer)
             DalrorioCloudObj.学習分野ID = Value
+            m_Keys(0) = Value
         End Set
     End Property
 

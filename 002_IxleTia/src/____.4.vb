@@ -16,8 +16,7 @@ Public Class 設問判定
     End Sub
     Public ReadOnly Property DalrorioCloudObj As DalrorioCloudService.設問判定
         Get
-            ' Returns Nothing once the record is gone, and the accessors then throw. m_Keys stays
-            ' fixed, so changing a key property also loses the record.
+            ' Returns Nothing once the record is gone, and the accessors then throw.
             Return DalrorioCloudQuestionData.設問判定.Where(Function(x) x.問題ID = m_Keys(0) AndAlso _
                                                                       x.設問ID = m_Keys(1) AndAlso _
                                                                       x.設問判定ID = m_Keys(2)).FirstOrDefault
@@ -30,6 +29,7 @@ Public Class 設問判定
         End Get
         Set(Value As Integer)
             DalrorioCloudObj.問題ID = Value
+            m_Keys(0) = Value
         End Set
     End Property
     Public Property 設問ID() As Integer
@@ -38,6 +38,7 @@ Public Class 設問判定
         End Get
         Set(Value As Integer)
             DalrorioCloudObj.設問ID = Value
+            m_Keys(1) = Value
         End Set
     End Property
     '保存している値にアクセスするためのプロパティ
@@ -47,6 +48,7 @@ Public Class 設問判定
         End Get
         Set(Value As Integer)
             DalrorioCloudObj.設問判定ID = Value
+            m_Keys(2) = Value
         End Set
     End Property
     Public Property 判定コメント() As String

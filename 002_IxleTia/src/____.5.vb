@@ -35,6 +35,7 @@ Public Class 設問設定
         End Get
         Set(value As Integer)
             DalrorioCloudObj.問題ID = value
+            m_Keys(0) = value
         End Set
     End Property
     Public Property 設問ID As Integer
@@ -43,6 +44,7 @@ Public Class 設問設定
         End Get
         Set(value As Integer)
             DalrorioCloudObj.設問ID = value
+            m_Keys(1) = value
         End Set
     End Property
     Public Property 設問設定ID As Integer
@@ -51,6 +53,7 @@ Public Class 設問設定
         End Get
         Set(value As Integer)
             DalrorioCloudObj.設問設定ID = value
+            m_Keys(2) = value
         End Set
     End Property
     Public Property Office設定ID As String
