@@ -24,7 +24,7 @@ Namespace Excel基準
         Public Overrides Function 判定(Argments As String) As Boolean
             Try
                 Dim Arg = CommonCode.GetArgments(Argments, m_ArgmentsPattern判定)
-                ' This needs an exact match, unlike the column check, so 位置 3 fails for SplitRow
+                ' This needs an exact match, as the column check does, so 位置 3 fails for SplitRow
                 ' 5. SplitRow is 0 when there is no row split. Any failure returns False.
                 Return (App.ActiveWindow.SplitRow = Integer.Parse(Arg(0)))
 
