@@ -26,7 +26,7 @@ Partial Class ブラウザ起動
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.ClientSize = New System.Drawing.Size(1016, 608)
-        Me.Name = "Word起動"
+        Me.Name = "ブラウザ起動"
         Me.ShowInTaskbar = False
         CType(Me.MainPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -29,7 +29,7 @@ Partial Class WindowsUpdate手動実行
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.ClientSize = New System.Drawing.Size(1016, 608)
-        Me.Name = "Word起動"
+        Me.Name = "WindowsUpdate手動実行"
         Me.ShowInTaskbar = False
         CType(Me.MainPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
