@@ -57,7 +57,7 @@ Public Class Excel起動2
     End Sub
 
     Protected Overrides Sub 初期設定()
-        m_Simulation基準ID = "Excel2013.Excel起動"
+        m_Simulation基準ID = "Excel2013.Excel起動2"
         m_ArgmentsPattern判定 = ""
         m_ArgmentsPatternSetup = ""
         ステージ.スライドc.Add(New スライド(0))

@@ -22,7 +22,7 @@ Public Class SkyDriveに保存
         ' One double-click interval: a single click on the folder at slide 4 waits this long to
         ' see whether a second click follows.
         tm.Interval = System.Windows.Forms.SystemInformation.DoubleClickTime
-        m_Simulation基準ID = "Excel.SkyDriveに保存"
+        m_Simulation基準ID = "Excel2013.SkyDriveに保存"
         m_ArgmentsPattern判定 = ""
         m_ArgmentsPatternSetup = "元ファイル名 As String,ファイル名 As String"
         '

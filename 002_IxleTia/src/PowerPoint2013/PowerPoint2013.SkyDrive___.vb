@@ -18,7 +18,7 @@ Namespace PowerPoint2013
             ' single-click action before tm_Tick runs it.
             tm.Interval = SystemInformation.DoubleClickTime
 
-            m_Simulation基準ID = "PowerPoint.SkyDriveに保存"
+            m_Simulation基準ID = "PowerPoint2013.SkyDriveに保存"
             m_ArgmentsPattern判定 = ""
             ' Setup expects two arguments: first the name pre-filled in the box, then the name 判定
             ' accepts.

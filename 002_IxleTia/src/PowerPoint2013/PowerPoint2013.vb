@@ -45,7 +45,7 @@ Partial Public Class PowerPoint起動2
     End Sub
 
     Protected Overrides Sub 初期設定()
-        m_Simulation基準ID = "PowerPoint2013.PowerPoint起動"
+        m_Simulation基準ID = "PowerPoint2013.PowerPoint起動2"
         m_ArgmentsPattern判定 = ""
         m_ArgmentsPatternSetup = ""
 
