@@ -318,7 +318,7 @@ Public Class Microsoftアカウントへの切り替え
                     ctrl.BackColor = Color.FromArgb(210, 204, 225)
                     For Each f As Control In ctrl.Controls
                         If Not (TypeOf f Is ComboBox) Then f.Text = ""
-                        If f.GetType Is Type.GetType("TextBox") Then CType(f, TextBox).Select(0, 0)
+                        If TypeOf f Is TextBox Then CType(f, TextBox).Select(0, 0)
                         f.BackColor = Color.FromArgb(210, 204, 225)
                         ' Only the children of the first listed name get focus, so list the field
                         ' that should take input first.
