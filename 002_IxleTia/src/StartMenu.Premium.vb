@@ -1,4 +1,4 @@
-' The start menu's premium and staff items of the staff-tool part (issue 20): PS利用権, access management of
+' The start menu's premium and staff items of the staff-tool part: PS利用権, access management of
 ' every school, the co-op login, study-time data, the custom-subject tool and the survey; and the staff-login
 ' item's check mark, which shows the setting kept for the next start.
 Imports IxleTia.psService

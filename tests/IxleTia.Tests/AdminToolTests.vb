@@ -4,7 +4,7 @@ Imports IxleTia
 Imports IxleTia.psService
 
 ''' <summary>
-''' Issue 22: ps管理ツール, an administrator's tool, on data a school's users left on the premium
+''' ps管理ツール, an administrator's tool, on data a school's users left on the premium
 ''' replacement (services.sh starts it). Each test makes its own school, course and users there, opens
 ''' the tool for the course and runs the form's own handlers; dialogs and messages are answered as
 ''' they open.
@@ -253,7 +253,7 @@ Public Class AdminToolTests
         Assert.Equal("一組", sc.RunFunc1(Of String, コース())(AddressOf psApp.Service.GetCoursesBySchoolID, 学校.スクールID).Single.コース名)
     End Sub
 
-    ''' <summary>Issue 33: Mono's save dialog (CommonDialog+DialogForm) given the file name and saved.</summary>
+    ''' <summary>Mono's save dialog (CommonDialog+DialogForm) given the file name and saved.</summary>
     Private Sub CSVの保存先(csv As String)
         File.Delete(csv)
         応答("DialogForm") = Sub(f)
@@ -266,7 +266,7 @@ Public Class AdminToolTests
         Return File.ReadAllLines(path, Text.Encoding.GetEncoding("Shift_JIS")).Select(Function(x) x.Replace(ChrW(34), "").Split(","c)).ToArray
     End Function
 
-    ''' <summary>Issue 33: the learning-log page's ツール menu and the lists' menus write the lists; すべての利用者 adds the users without a log.</summary>
+    ''' <summary>The learning-log page's ツール menu and the lists' menus write the lists; すべての利用者 adds the users without a log.</summary>
     <Fact>
     Public Sub 学習ログをCSVに出力する()
         Dim csv1 = Path.Combine(Path.GetTempPath, "admin33-学習ログ.csv"), csv2 = Path.Combine(Path.GetTempPath, "admin33-すべての利用者.csv")
@@ -288,7 +288,7 @@ Public Class AdminToolTests
         Assert.Equal({"u2", "二郎", "", ""}, {all(2)(1), all(2)(2), all(2)(3), all(2)(6)})
     End Sub
 
-    ''' <summary>Issue 33: 既定値 sets a new course's settings, 開始する sends them with mail support on, テスト asks the service about today.</summary>
+    ''' <summary>既定値 sets a new course's settings, 開始する sends them with mail support on, テスト asks the service about today.</summary>
     <Fact>
     Public Sub メールサポートを既定値で開始してテストする()
         Using t = 開く()
@@ -307,7 +307,7 @@ Public Class AdminToolTests
         Assert.StartsWith("一組：" & Date.UtcNow.ToString("yyyy/MM/dd") & " は", 表示.Last)
     End Sub
 
-    ''' <summary>Issue 33: プレビュー5 shows message 5 as a user with a mail address gets it.</summary>
+    ''' <summary>プレビュー5 shows message 5 as a user with a mail address gets it.</summary>
     <Fact>
     Public Sub メールをプレビューする()
         sc.RunSub1(Of メールメッセージ)(AddressOf psApp.Service.AddMailMessage, New メールメッセージ With {.メールメッセージID = "5", .Subject = "習熟度A", .Body = "すべての問題がAです"}, "")
@@ -324,7 +324,7 @@ Public Class AdminToolTests
         Assert.Equal({"宛先：u2@example.jp", "件名：習熟度A", "", "すべての問題がAです"}, 内容.Split({vbCrLf}, StringSplitOptions.None))
     End Sub
 
-    ''' <summary>Issue 33: the course's automatic exam lock set in ps試験のロックと解除 is sent with the course.</summary>
+    ''' <summary>The course's automatic exam lock set in ps試験のロックと解除 is sent with the course.</summary>
     <Fact>
     Public Sub 試験のロックと解除で自動ロックを設定する()
         応答("ps試験のロックと解除") = Sub(f)
@@ -340,7 +340,7 @@ Public Class AdminToolTests
         Assert.True(c.psTestUnlocksObject.AutomaticLock)
     End Sub
 
-    ''' <summary>Issue 33: the selected exam log's fields; without a selection a message says so.</summary>
+    ''' <summary>The selected exam log's fields; without a selection a message says so.</summary>
     <Fact>
     Public Sub 試験の詳細を表示する()
         Dim 詳細 As ListView = Nothing
@@ -361,7 +361,7 @@ Public Class AdminToolTests
         Assert.Equal("15", 詳細.Items.Cast(Of ListViewItem).Single.SubItems(列名.IndexOf("正答数")).Text)
     End Sub
 
-    ''' <summary>Issue 33: すべて選択 / すべて解除 of the courses a custom subject is published to, and the header's link of the courses.</summary>
+    ''' <summary>すべて選択 / すべて解除 of the courses a custom subject is published to, and the header's link of the courses.</summary>
     <Fact>
     Public Sub 公開するコースをすべて選択して解除する_コース名の一覧()
         Dim c2 = sc.RunFunc1(Of コース, コース)(AddressOf psApp.Service.AddCourseReturn, New コース With {.スクールID = 学校.スクールID, .コース名 = "二組"})
@@ -383,7 +383,7 @@ Public Class AdminToolTests
     End Sub
 
     ''' <summary>
-    ''' Issue 37: a subject's questions with their logs summed over the course's users, or one user's; a subject
+    ''' A subject's questions with their logs summed over the course's users, or one user's; a subject
     ''' without logs says so; the chosen question's text, and its explanation in the question screen's window.
     ''' </summary>
     <Fact>
@@ -424,7 +424,7 @@ Public Class AdminToolTests
         End Try
     End Sub
 
-    ''' <summary>Issue 37: the staff tool's 管理ツール over several courses asks what to download; unticked, the tool has no exam or question logs.</summary>
+    ''' <summary>The staff tool's 管理ツール over several courses asks what to download; unticked, the tool has no exam or question logs.</summary>
     <Fact>
     Public Sub 複数コースでは選ばなかったログをダウンロードしない()
         sc.RunFunc1(Of コース, コース)(AddressOf psApp.Service.AddCourseReturn, New コース With {.スクールID = 学校.スクールID, .コース名 = "二組"})

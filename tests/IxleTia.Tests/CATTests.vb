@@ -1,7 +1,7 @@
 Imports IxleTia
 
 ''' <summary>
-''' M16 CAT exam: 学習.試験開始 picks the most informative item at θ = 0, each answer moves θ and
+''' CAT exam: 学習.試験開始 picks the most informative item at θ = 0, each answer moves θ and
 ''' the next item, and the exam ends at 項目数. The survey for a 大学生協 (Lanvitro) user.
 ''' </summary>
 <Collection("ProductFolder")>

@@ -4,7 +4,7 @@ Imports IxleTia
 Imports IxleTia.psService
 
 ''' <summary>
-''' Issue 24 (M17, M16 input): the end of a CAT exam sends its CAT log and goes on to the next Office区分;
+''' The end of a CAT exam sends its CAT log and goes on to the next Office区分;
 ''' CATログ分析ツール, CAT可視化ツール and ps研究開発_アイテムバンク through their own handlers on logs and
 ''' items the tests lay out (local files, the premium and cloud replacements that services.sh starts);
 ''' the start menu's skill-check reset. Forms with charts need stubs/DataVisualization beside the tests.

@@ -5,7 +5,7 @@ Imports IxleTia
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The rules of the core model (issue 10): installed subjects from Subjects.ini with the subject
+''' The rules of the core model: installed subjects from Subjects.ini with the subject
 ''' master, question lookup by ID, mastery up and down, the learning record's columns.
 ''' Subjects.ini and SetupSettings.ini are read from the program folder (the runner's folder here),
 ''' so the class runs in the "ProductFolder" collection with other tests that write there.

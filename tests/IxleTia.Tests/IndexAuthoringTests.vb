@@ -4,7 +4,7 @@ Imports IxleTia
 Imports IxleTia.DalrorioCloudService
 
 ''' <summary>
-''' Issue 25: the index screen's staff menus (question authoring, QuestionData up to and down from the
+''' The index screen's staff menus (question authoring, QuestionData up to and down from the
 ''' cloud-service replacement, the direct link StartUp reads, the judgment inspection and its result file)
 ''' and the start menu's QuestionData import, through the forms' own handlers.
 ''' </summary>

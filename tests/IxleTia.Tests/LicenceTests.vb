@@ -3,8 +3,8 @@ Imports System.Windows.Forms
 Imports IxleTia
 
 ''' <summary>
-''' Issue 17: activation through the activation form, its checks before the service, the user's cancel of an
-''' activation Act.ini records, and the direct-link start (M7). The cloud-service replacement (services.sh)
+''' Activation through the activation form, its checks before the service, the user's cancel of an
+''' activation Act.ini records, and the direct-link start. The cloud-service replacement (services.sh)
 ''' refuses every licence operation, so activating and cancelling end in its refusal.
 ''' </summary>
 <Collection("ProductFolder")>

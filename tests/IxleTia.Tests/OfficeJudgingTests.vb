@@ -1,7 +1,7 @@
 Imports IxleTia
 
 ''' <summary>
-''' M4: the checks a question's criteria name are made by Office構造's factories (QuestionPracticeTests
+''' The checks a question's criteria name are made by Office構造's factories (QuestionPracticeTests
 ''' judges the package's questions through the question screen).
 ''' </summary>
 <Collection("ProductFolder")>

@@ -4,7 +4,7 @@ Imports IxleTia
 Imports IxleTia.psService
 
 ''' <summary>
-''' Issue 21: ps運用ツール, logged in as a new school's main operator, through its own handlers against
+''' ps運用ツール, logged in as a new school's main operator, through its own handlers against
 ''' the premium replacement (services.sh); each result is read back from the service.
 ''' </summary>
 <Collection("ProductFolder")>

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports IxleTia
 
 ''' <summary>
-''' Issue 27: the setup builder makes a package of this program folder that ValraDex (run as a process, HKLM in a
+''' The setup builder makes a package of this program folder that ValraDex (run as a process, HKLM in a
 ''' folder of the test's own, written by DorteRio as the README does) installs; a service pack that ValraDex applies
 ''' as ServicePack; an upload to the blob server registered as a DL file; the batch. The start menu's demo check and
 ''' the MSI builder. The forms' own handlers run.
@@ -177,7 +177,7 @@ Public Class PackagingTests
         End Using
     End Sub
 
-    ''' <summary>Issue 38: クラウド科目を指定する can be ticked while クラウド製品 is; unticking the product unticks it.</summary>
+    ''' <summary>クラウド科目を指定する can be ticked while クラウド製品 is; unticking the product unticks it.</summary>
     <Fact>
     Public Sub クラウド科目はクラウド製品のときに指定できる()
         LayOut(Date.UtcNow)

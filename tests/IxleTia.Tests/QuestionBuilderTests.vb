@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports IxleTia
 
 ''' <summary>
-''' Issue 26: the question screen's staff builder menus (frm_問題 → スタッフ専用) on the package's questions,
+''' The question screen's staff builder menus (frm_問題 → スタッフ専用) on the package's questions,
 ''' through the screen's own handlers: the resource builder's correct answer and the judging of it, an
 ''' explanation made, uploaded to the blob server and deleted there, a simulation's areas added and measured,
 ''' the XML judgment. Needs the blob server and the cloud-service replacement.

@@ -1,7 +1,7 @@
 Imports IxleTia
 
 ''' <summary>
-''' M4/M5 rules under the question screen: the result of judging decides how the mastery moves
+''' Rules under the question screen: the result of judging decides how the mastery moves
 ''' (C to B, B to A as 正解アップSpecial, nothing past A), and the run counts from 1 with a question
 ''' left unanswered counted as skipped.
 ''' </summary>

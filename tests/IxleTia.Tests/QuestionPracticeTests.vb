@@ -3,11 +3,11 @@ Imports System.Windows.Forms
 Imports IxleTia
 
 ''' <summary>
-''' Issue 16: the install package's questions (tests/ValraDex.Tests/Package) studied as a learner does:
-''' the index screen's 学習開始, then frm_問題 with its own handlers. M4: 次へ judges the Office stand-in's
+''' The install package's questions (tests/ValraDex.Tests/Package) studied as a learner does:
+''' the index screen's 学習開始, then frm_問題 with its own handlers. 次へ judges the Office stand-in's
 ''' document (right after a change through its object model, wrong untouched), mastery moves, the next
-''' question opens its exercise file. M5: the run's moves, the detached panel, the keys, timed judging,
-''' the review run. M6: the simulation's slides and areas. Needs the cloud-service replacement (binding).
+''' question opens its exercise file. The run's moves, the detached panel, the keys, timed judging,
+''' the review run, and the simulation's slides and areas. Needs the cloud-service replacement (binding).
 ''' </summary>
 <Collection("ProductFolder")>
 Public Class QuestionPracticeTests
@@ -169,7 +169,7 @@ Public Class QuestionPracticeTests
     End Sub
 
     ''' <summary>
-    ''' Issue 37: a logged-in user's run sends its questions as 学習問題ログ (premium replacement): question 1 right,
+    ''' A logged-in user's run sends its questions as 学習問題ログ (premium replacement): question 1 right,
     ''' question 2 wrong and its explanation seen. 復習 ends the run; the review run of question 2 starts its counts
     ''' over, so its end sends them no second time. The R&amp;D tool's 解説数0・判定数1 lists question 1.
     ''' </summary>
@@ -235,7 +235,7 @@ Public Class QuestionPracticeTests
     End Sub
 
     ''' <summary>
-    ''' M6, the Windows subject's simulation: its first slide shows the package's picture; 次へ before the
+    ''' The Windows subject's simulation: its first slide shows the package's picture; 次へ before the
     ''' steps names the one missing and sets the simulation again; presses on the areas move through the
     ''' slides and 次へ judges it right.
     ''' </summary>
@@ -268,7 +268,7 @@ Public Class QuestionPracticeTests
     End Sub
 
     ''' <summary>
-    ''' Issue 37: S03 as an exam (not CAT) of a logged-in user, started as frm_試験開始 starts it: question 1 right, 次へ on the
+    ''' S03 as an exam (not CAT) of a logged-in user, started as frm_試験開始 starts it: question 1 right, 次へ on the
     ''' untouched question 2 ends the exam, which leaves its 試験ログ on the premium service for the user's course.
     ''' </summary>
     <Fact>
@@ -297,7 +297,7 @@ Public Class QuestionPracticeTests
     End Sub
 
     ''' <summary>
-    ''' Issue 37: the start-up skill check (StartUpSkillCheck.ini) on S03 as an exam, from the program's start: after the exam
+    ''' The start-up skill check (StartUpSkillCheck.ini) on S03 as an exam, from the program's start: after the exam
     ''' the survey opens with the exam's 試験ログ (the first run counted) and 送信 stores the survey on the premium service.
     ''' </summary>
     <Fact>

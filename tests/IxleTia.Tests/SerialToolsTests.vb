@@ -4,7 +4,7 @@ Imports IxleTia
 Imports IxleTia.DalrorioCloudService
 
 ''' <summary>
-''' Issue 19 (M10): the staff serial tools through their forms' own handlers, against the local services (services.sh):
+''' The staff serial tools through their forms' own handlers, against the local services (services.sh):
 ''' the cloud replacement refuses every serial and activation operation, and the tools show its fault; the offline
 ''' serial numbers, their encrypted CSV/XML, the list exports and the mail merge run here.
 ''' </summary>

@@ -4,7 +4,7 @@ Imports IxleTia
 Imports Xunit
 
 ''' <summary>
-''' M6: App構造 builds a simulation question's form from its Simulation基準ID; presses on the areas of the question's
+''' App構造 builds a simulation question's form from its Simulation基準ID; presses on the areas of the question's
 ''' 問題エリア data move through the slides, and 判定 names the steps not done.
 ''' </summary>
 <Collection("ProductFolder")>

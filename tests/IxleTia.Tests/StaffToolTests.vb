@@ -4,7 +4,7 @@ Imports IxleTia
 Imports IxleTia.psService
 
 ''' <summary>
-''' Issue 20 (M14, M11): the staff tool registers a school and its main operator, the school's people log in
+''' The staff tool registers a school and its main operator, the school's people log in
 ''' through psApp.Login (RegisterSchoolID.ini names the school, as DorteRio psInitialSettings would), the staff
 ''' login checks the staff member, the session is opened and closed, the privacy consent is kept. The forms'
 ''' own handlers run against the premium replacement (services.sh); the dialogs they open are answered by a

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports IxleTia
 
 ''' <summary>
-''' Issue 28: the start menu's options, help and developer utilities through the form's own handlers, each setting
+''' The start menu's options, help and developer utilities through the form's own handlers, each setting
 ''' read back by the code that uses it; the clock check asks the premium-service replacement (services.sh).
 ''' </summary>
 <Collection("ProductFolder")>
@@ -67,7 +67,7 @@ Public Class StartMenuOptionsTests
         End Try
     End Sub
 
-    ''' <summary>Issue 38: メールサポート管理ツール's 追加 gives the lowest free number, the IDs the mail support asks for.</summary>
+    ''' <summary>メールサポート管理ツール's 追加 gives the lowest free number, the IDs the mail support asks for.</summary>
     <Fact>
     Public Sub TheMailSupportToolAddsMessagesUnderTheLowestFreeNumber()
         Dim sc As New ServiceClientRun

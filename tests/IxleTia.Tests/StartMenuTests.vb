@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports IxleTia
 
 ''' <summary>
-''' Issue 12: the start menu lists the subjects of Subjects.ini with their master, choosing an exam
+''' The start menu lists the subjects of Subjects.ini with their master, choosing an exam
 ''' subject leads to the exam start, and the index screen refuses to start study without
 ''' questions. The forms' own handlers run; the binding asks the cloud-service replacement (services.sh).
 ''' </summary>

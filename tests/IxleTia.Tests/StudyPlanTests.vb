@@ -4,7 +4,7 @@ Imports IxleTia
 Imports IxleTia.psService
 
 ''' <summary>
-''' Issue 23 (M15): the learner's study plan, ps学習計画, through its own handlers against the premium
+''' The learner's study plan, ps学習計画, through its own handlers against the premium
 ''' replacement (services.sh): plans made (new with tasks on a calendar day, wizard) and read back by the
 ''' form's Load, a due date moved, submission and its cancelling (a submitted plan is locked), tasks and
 ''' the plan deleted. Each test is a new user of a new course; dialogs are answered by a timer.
@@ -207,7 +207,7 @@ Public Class StudyPlanTests
     End Sub
 
     ''' <summary>
-    ''' Issue 38: a user with no point summary yet clears S03 in a study run (MasterLevel.クリア, as the clear mode's
+    ''' A user with no point summary yet clears S03 in a study run (MasterLevel.クリア, as the clear mode's
     ''' 「クリアです！」 does); the run's end (学習ログ_アップロード) leaves the clear in the point summary, so the next login reads the goal met.
     ''' </summary>
     <Fact>

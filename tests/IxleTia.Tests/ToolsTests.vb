@@ -2,8 +2,8 @@ Imports System.Windows.Forms
 Imports IxleTia
 
 ''' <summary>
-''' M18 authoring: the judgement builder adds criteria under the next ID and deletes the selected one from the
-''' saved question data. M21 window presets: the defaults while none are stored, a new preset kept in the registry.
+''' Authoring: the judgement builder adds criteria under the next ID and deletes the selected one from the
+''' saved question data. Window presets: the defaults while none are stored, a new preset kept in the registry.
 ''' </summary>
 <Collection("ProductFolder")>
 Public Class ToolsTests
@@ -75,7 +75,7 @@ Public Class ToolsTests
     End Sub
 
     ''' <summary>
-    ''' Issue 41: 学習問題ログ2, opened as the start menu opens it, shows every control of its bottom row, CSV出力 too,
+    ''' 学習問題ログ2, opened as the start menu opens it, shows every control of its bottom row, CSV出力 too,
     ''' although they wrap to a second row; a tool whose row fits keeps the one-row height.
     ''' </summary>
     <Fact>

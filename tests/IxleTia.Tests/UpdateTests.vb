@@ -4,7 +4,7 @@ Imports IxleTia
 Imports IxleTia.DalrorioCloudService
 
 ''' <summary>
-''' Issue 18: the staff screen アップデートと同期 registers an update (its file as a blob), lists it against
+''' The staff screen アップデートと同期 registers an update (its file as a blob), lists it against
 ''' this PC's sync times, changes, dry-runs and deletes it through the cloud-service replacement and the
 ''' blob server (services.sh); it opens the sync-time editor; the start menu's install menus hand on to
 ''' DorteRio beside the program. The forms' own handlers run.
