@@ -274,11 +274,11 @@ Public Class IndexAuthoringTests
         IO.File.Delete(file)
     End Sub
 
-    <Fact>
-    Public Sub TheStartMenuImportsTheQuestionDataOfAnotherSubject()
-        Dim target = "IT" & Guid.NewGuid.ToString("N").Substring(0, 6), source = "IS" & Guid.NewGuid.ToString("N").Substring(0, 6)
+    ''' <summary>Lays out target (question 1) and source (questions 1 and 問題2), imports source's QuestionData into target
+    ''' through the start menu's インポート, and reads target's QuestionData back.</summary>
+    Private Function ImportedQuestionData(target As String, source As String, 問題2 As DalrorioCloudService.問題) As QuestionData
         LayOut(False, Data(target, New DalrorioCloudService.問題 With {.問題ID = 1}),
-                      Data(source, New DalrorioCloudService.問題 With {.問題ID = 1}, New DalrorioCloudService.問題 With {.問題ID = 2, .ファイル名 = source & ".2.xlsx"}))
+                      Data(source, New DalrorioCloudService.問題 With {.問題ID = 1}, 問題2))
         Using menu As New frm_スタートメニュー(False)
             menu.Show()
             Member(Of ListView)(menu, "myListView").Items.Cast(Of ListViewItem).First(Function(x) x.Text = target).Selected = True
@@ -288,7 +288,13 @@ Public Class IndexAuthoringTests
                                                                                       CType(d, リストSelecter).OK_Button_Click(Nothing, EventArgs.Empty)
                                                                                   End Sub)
         End Using
-        Dim imported = CommonCode.DataContract非シリアル化(Of QuestionData)(QuestionDataFile(target))
+        Return CommonCode.DataContract非シリアル化(Of QuestionData)(QuestionDataFile(target))
+    End Function
+
+    <Fact>
+    Public Sub TheStartMenuImportsTheQuestionDataOfAnotherSubject()
+        Dim target = "IT" & Guid.NewGuid.ToString("N").Substring(0, 6), source = "IS" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim imported = ImportedQuestionData(target, source, New DalrorioCloudService.問題 With {.問題ID = 2, .ファイル名 = source & ".2.xlsx"})
         Assert.Equal({target & ".1", target & ".2"}, imported.問題.Select(Function(x) x.科目ID & "." & x.問題ID).ToArray)
         Assert.Equal(target & ".2.xlsx", imported.問題(1).ファイル名)
         Assert.Equal(2, Dalrorio.科目c.FindBy科目ID(target).問題ALLc.Count)
@@ -297,18 +303,7 @@ Public Class IndexAuthoringTests
     <Fact>
     Public Sub TheStartMenuImportsQuestionDataWhoseTextsDoNotNameTheSourceSubject()
         Dim target = "IT" & Guid.NewGuid.ToString("N").Substring(0, 6), source = "IS" & Guid.NewGuid.ToString("N").Substring(0, 6)
-        LayOut(False, Data(target, New DalrorioCloudService.問題 With {.問題ID = 1}),
-                      Data(source, New DalrorioCloudService.問題 With {.問題ID = 1}, New DalrorioCloudService.問題 With {.問題ID = 2}))
-        Using menu As New frm_スタートメニュー(False)
-            menu.Show()
-            Member(Of ListView)(menu, "myListView").Items.Cast(Of ListViewItem).First(Function(x) x.Text = target).Selected = True
-            Answering(Sub() Handler(menu, "menu科目_インポート_QuestionData_Click"), Sub(d)
-                                                                                      Dim l = CType(d, リストSelecter).listリスト
-                                                                                      If Not l.Items.Cast(Of ListViewItem).Any(Function(x) x.Selected) Then l.Items.Cast(Of ListViewItem).First(Function(x) x.Text = source).Selected = True
-                                                                                      CType(d, リストSelecter).OK_Button_Click(Nothing, EventArgs.Empty)
-                                                                                  End Sub)
-        End Using
-        Dim imported = CommonCode.DataContract非シリアル化(Of QuestionData)(QuestionDataFile(target))
+        Dim imported = ImportedQuestionData(target, source, New DalrorioCloudService.問題 With {.問題ID = 2})
         Assert.Equal({target & ".1", target & ".2"}, imported.問題.Select(Function(x) x.科目ID & "." & x.問題ID).ToArray)
     End Sub
 
