@@ -209,6 +209,17 @@ Public Class psスクール科目
     End Sub
 
     ''' <summary>
+    ''' The masters of the subjects in the right list, the school's subjects.
+    ''' </summary>
+    Private Function 右の科目マスター() As List(Of 科目マスター)
+        Dim fr_ As New List(Of 科目マスター)
+        For Each item_ As ListViewItem In lv科目右.Items
+            fr_.Add((From km As 科目マスター In Dalrorio.科目マスターc.ToArray Where km.科目ID = item_.Text).FirstOrDefault)
+        Next
+        Return fr_
+    End Function
+
+    ''' <summary>
     ''' A double-click in the left list also runs this handler.
     ''' </summary>
     Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click, lv科目左.DoubleClick
@@ -220,12 +231,8 @@ Public Class psスクール科目
 
         ' Collects the masters of the subjects the school already has, so each selected subject's
         ' OfficeVersion can be checked against them.
-        Dim fr_ As New List(Of 科目マスター)
+        Dim fr_ As List(Of 科目マスター) = 右の科目マスター()
         Dim ty_ As 科目マスター
-        For Each item_ As ListViewItem In lv科目右.Items
-            ty_ = (From km As 科目マスター In Dalrorio.科目マスターc.ToArray Where km.科目ID = item_.Text).FirstOrDefault
-            fr_.Add(ty_)
-        Next
         ' All selected subjects are checked before any is moved. One failure aborts the whole add.
         For Each item_ As ListViewItem In lv科目左.SelectedItems
             ty_ = (From km As 科目マスター In Dalrorio.科目マスターc.ToArray Where km.科目ID = item_.Text).FirstOrDefault
@@ -292,12 +299,8 @@ Public Class psスクール科目
         ' "3", "7" and "". Subjects already in the right list are skipped too.
         Dim aryst() As String = st_.科目テンプレート文字列.Split(",")
 
-        Dim fr_ As New List(Of 科目マスター)
+        Dim fr_ As List(Of 科目マスター) = 右の科目マスター()
         Dim ty_ As 科目マスター
-        For Each item_ As ListViewItem In lv科目右.Items
-            ty_ = (From km As 科目マスター In Dalrorio.科目マスターc.ToArray Where km.科目ID = item_.Text).FirstOrDefault
-            fr_.Add(ty_)
-        Next
         For Each k As String In aryst
             If k = "" Then Continue For
             If lv科目右に含まれているか(k) = True Then Continue For
