@@ -143,7 +143,7 @@ Partial Public Class CommonCode
 
         Dim proc As New System.Diagnostics.Process()
         proc.StartInfo.FileName = ExFreezeExe
-        proc.StartInfo.Arguments = """" & File & """"""
+        proc.StartInfo.Arguments = """" & File & """"
         proc.Start()
         proc.WaitForExit()
 

@@ -241,6 +241,18 @@ Public Class PackagingTests
         Assert.True(CommonCode.DataContract非シリアル化(Of Dictionary(Of String, Boolean))(Path.Combine(pkg, "VirtualDesktopEnabled.ini"))("RegisterSchoolIDIndividually"))
     End Sub
 
+    ''' <summary>The compression tool (the one kept in the registry) gets the file as one argument, as it is named.</summary>
+    <Fact>
+    Public Sub 圧縮ツールウィザードはファイル名をそのまま渡す()
+        Directory.CreateDirectory(tmp)
+        Dim exe = Path.Combine(tmp, "ExFreeze.exe"), args = Path.Combine(tmp, "args.txt")
+        File.WriteAllText(exe, "#!/bin/sh" & vbLf & "printf '%s\n' ""$@"" > '" & args & "'" & vbLf)
+        Process.Start("chmod", "+x """ & exe & """").WaitForExit()
+        Dalrorio.SetRegistry(サブキー区分.CurrentUser_Staff, "圧縮ツール", exe)
+        CommonCode.圧縮ツールウィザード(Path.Combine(tmp, "パッケージ 1.sed"))
+        Assert.Equal({Path.Combine(tmp, "パッケージ 1.sed")}, File.ReadAllLines(args))
+    End Sub
+
     <Fact>
     Public Sub デモがあるかチェックはデモのない問題を挙げる()
         LayOut(Date.UtcNow)
