@@ -45,6 +45,7 @@ Partial Public Class CommonCode
             End Using
 
         Catch ex As Exception
+            Throw
         Finally
             プログレス.Close()
         End Try
@@ -65,6 +66,7 @@ Partial Public Class CommonCode
             End Using
 
         Catch ex As Exception
+            Throw
         Finally
             プログレス.Close()
         End Try

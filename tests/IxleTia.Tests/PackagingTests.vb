@@ -241,6 +241,12 @@ Public Class PackagingTests
         Assert.True(CommonCode.DataContract非シリアル化(Of Dictionary(Of String, Boolean))(Path.Combine(pkg, "VirtualDesktopEnabled.ini"))("RegisterSchoolIDIndividually"))
     End Sub
 
+    ''' <summary>A compression that fails reaches the caller, which would else take the archive as made.</summary>
+    <Fact>
+    Public Sub 圧縮に失敗すると呼び出し元に伝わる()
+        Assert.ThrowsAny(Of Exception)(Sub() CommonCode.Zipファイル圧縮(Path.Combine(tmp, "ない"), Path.Combine(tmp, "ない.zip")))
+    End Sub
+
     ''' <summary>The compression tool (the one kept in the registry) gets the file as one argument, as it is named.</summary>
     <Fact>
     Public Sub 圧縮ツールウィザードはファイル名をそのまま渡す()
