@@ -62,10 +62,9 @@ Partial Public Class CommonCode
         Try
             da.Update(DataTable)
         Catch ex As DBConcurrencyException
-            ' When an update or delete hits zero rows, AcceptChanges marks every pending change in
-            ' the table as unchanged, including rows not yet sent, so none of them is retried by a
-            ' later Update.
-            DataTable.AcceptChanges()
+            ' An update or delete that hits zero rows is passed on; the rows not saved keep their
+            ' pending changes.
+            Throw
         End Try
 
     End Sub
@@ -74,9 +73,8 @@ Partial Public Class CommonCode
         Try
             da.Update(DataSet, TableName)
         Catch ex As DBConcurrencyException
-            ' DataSet.AcceptChanges accepts pending changes in every table of the set, not only in
-            ' TableName.
-            DataSet.AcceptChanges()
+            ' Passed on as above; no table of the set loses its pending changes.
+            Throw
         End Try
     End Sub
 
