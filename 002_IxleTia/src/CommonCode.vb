@@ -702,9 +702,8 @@ Partial Public Class CommonCode
             request.Method = "RETR"
             'UseBinaryをFalseにするとASCIIモードとなる
             request.KeepAlive = True
-            ' ASCII mode lets the server convert line endings, so the written file and
-            ' trancferSize can differ from the SIZE value shown as the total.
-            request.UseBinary = False
+            ' Binary mode receives the file bytes unchanged.
+            request.UseBinary = True
             request.UsePassive = True
 
             'ファイルをダウンロードする
