@@ -132,7 +132,7 @@ Public Class ListViewItemComparer
                 ElseIf a <> "" And b = "" Then
                     result = 1
                 Else
-                    result = CInt(Single.Parse(itemx.SubItems(Me._column).Text) -
+                    result = Single.Parse(itemx.SubItems(Me._column).Text).CompareTo(
                                   Single.Parse(itemy.SubItems(Me._column).Text))
                 End If
             '単精度浮動小数点数として比較

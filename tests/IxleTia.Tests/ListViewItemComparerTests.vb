@@ -17,6 +17,12 @@ Public Class ListViewItemComparerTests
     End Sub
 
     <Fact>
+    Public Sub SingleColumnSortsValuesLessThanHalfApart()
+        Dim c As New ListViewItemComparer(1, SortOrder.Ascending, ListViewItemComparer.ComparerMode.Single)
+        Assert.Equal(New String() {"0.1", "0.2", "0.3"}, Sorted(c, "0.2", "0.1", "0.3"))
+    End Sub
+
+    <Fact>
     Public Sub ClickingTheSameColumnAgainReversesTheOrder()
         Dim c As New ListViewItemComparer(1, SortOrder.Ascending, ListViewItemComparer.ComparerMode.String)
         c.Column = 1
