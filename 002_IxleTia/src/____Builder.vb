@@ -80,9 +80,12 @@ Public Class スライドBuilder
 
     Private Sub btnスライド表示_Click(sender As System.Object, e As System.EventArgs) Handles btnスライド表示.Click, listスライド.DoubleClick
         If listスライド.SelectedItems.Count = 0 Then Exit Sub
+        Dim 問題スライドID As String = listスライド.SelectedItems(0).Text
         Dalrorio.App構造.Simulation構造.Simulation基準.ステージ.スライドc.SetCurrentスライド(listスライド.SelectedItems(0).Text)
         Dalrorio.App構造.Simulation構造.Simulation基準.ステージ.Show()
         スライドリスト再描画()
+        ' The redraw clears the selection; the slide shown is chosen again, so エリア設定 has its slide.
+        listスライド.Items.Cast(Of ListViewItem).First(Function(x) x.Text = 問題スライドID).Selected = True
     End Sub
 
     Private Sub btnエリア設定_Click(sender As System.Object, e As System.EventArgs) Handles btnエリア設定.Click, listエリア.DoubleClick

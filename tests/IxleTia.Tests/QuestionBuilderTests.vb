@@ -108,7 +108,7 @@ Public Class QuestionBuilderTests
     ''' <summary>
     ''' The Windows 10 simulation without slide and area data: エリア測定 says there are none; 追加 adds the
     ''' simulation's slides and areas; a drag on the first slide measures the start button, and the slide
-    ''' builder's エリア設定 gives the area that rectangle.
+    ''' builder shows that slide and its エリア設定 gives the area that rectangle.
     ''' </summary>
     <Fact>
     Public Sub SimulationAreasAreAddedAndMeasured()
@@ -136,6 +136,7 @@ Public Class QuestionBuilderTests
             Handler(f, "menuシミュレーションビルダエリア測定_Click")
             Dim b = f.OwnedForms.OfType(Of スライドBuilder).Single()
             CType(Member(b, "listスライド"), ListView).Items(0).Selected = True
+            Handler(b, "btnスライド表示_Click") ' the slide list is drawn again, its slide still chosen
             CType(Member(b, "listエリア"), ListView).Items(0).Selected = True
             Handler(b, "btnエリア設定_Click")
             Assert.Matches("^0,56[78],4[789],(39|40|41)$", q.問題スライドc.FindBy問題スライドID(0).問題エリアc.FindBy問題エリアID("スタートボタン").エリア) ' App倍率 rounds
