@@ -152,6 +152,7 @@ Public Class FullBakup
         End Try
 
         MsgBox("フルバックアップが完了しました")
+        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     ''' <summary>

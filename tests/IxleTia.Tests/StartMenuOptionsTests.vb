@@ -186,4 +186,16 @@ Public Class StartMenuOptionsTests
         End Using
     End Sub
 
+    ''' <summary>The full backup ends with OK, what the start menu's shutdown waits for; the box is left off, so nothing shuts down.</summary>
+    <Fact>
+    Public Sub TheFullBackupClosesWithOKWhenDone()
+        Dim target = Path.Combine(Temp, "OneDrive", "DalrorioBack")
+        Directory.CreateDirectory(target)
+        Dalrorio.SetRegistry(サブキー区分.CurrentUser_Staff, "DalrorioDevBackupOneDrivePath", target)
+        Using f As New FullBakup
+            Assert.EndsWith("|フルバックアップが完了しました", Answering(Sub() Handler(f, "btnOK_Click")).Single)
+            Assert.Equal(DialogResult.OK, f.DialogResult)
+        End Using
+    End Sub
+
 End Class
