@@ -48,7 +48,7 @@ Public Class 動画ファイルサイズ分析
         Next
     End Sub
 
-    Private Sub lv科目_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub lv科目_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lv科目.ColumnClick
         ' クリックされた列が現在設定されている列と同じ場合
         ' ソートの昇順と降順を入れ替える
         lv科目ItemSorter.Column = e.Column

@@ -198,4 +198,21 @@ Public Class StartMenuOptionsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheVideoSizeAnalysisSortsByTheClickedColumn()
+        Directory.CreateDirectory(Dalrorio.GetPath(DalrorioPath.Demo))
+        Dim ids As String() = Nothing
+        Using m As New frm_スタートメニュー(False)
+            Answering(Sub() Handler(m, "menu動画ファイルサイズ分析_Click"), Sub(f)
+                                                                          Dim lv = Member(Of ListView)(f, "lv科目")
+                                                                          lv.Items.Add("S01")
+                                                                          lv.Items.Add("S02")
+                                                                          GetType(ListView).GetMethod("OnColumnClick", Flags).Invoke(lv, {New ColumnClickEventArgs(0)})
+                                                                          ids = lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray
+                                                                          f.Close()
+                                                                      End Sub)
+        End Using
+        Assert.Equal(ids.OrderByDescending(Function(x) x).ToArray, ids) ' 科目ID clicked again: descending
+    End Sub
+
 End Class
