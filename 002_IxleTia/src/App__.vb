@@ -416,7 +416,7 @@ Public Class App構造
       End If
 
     Catch ex As Exception
-
+      エラーを記録する(ex, "")
     End Try
 
     Try

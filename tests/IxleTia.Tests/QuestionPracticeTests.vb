@@ -261,6 +261,21 @@ Public Class QuestionPracticeTests
         End Try
     End Sub
 
+    ''' <summary>S03's question 2 without its exercise file in Resource: the failed copy is in the error log.</summary>
+    <Fact>
+    Public Sub FilesThatCannotBeLaidOutAreLogged()
+        Dim f = 問題画面("S03")
+        Dim 開始 = Now.AddSeconds(-1)
+        Try
+            File.Delete(Dalrorio.GetPath(DalrorioPath.Resource, "") & "\S03.2.xlsx")
+            f.次_Click(Nothing, EventArgs.Empty)
+            Dim logs = Directory.GetFiles(Dalrorio.GetPath(DalrorioPath.ErrorLog)).Where(Function(x) File.GetLastWriteTime(x) >= 開始).Select(Function(x) File.ReadAllText(x))
+            Assert.Contains(logs, Function(x) x.Contains("S03.2.xlsx"))
+        Finally
+            閉じる(f)
+        End Try
+    End Sub
+
     ''' <summary>Excel question 1 of S03 made right through the stand-in's object model.</summary>
     Private Shared Sub S03の問題1を解く()
         Dim App As Object = Dalrorio.App構造.Office構造.App
