@@ -426,16 +426,20 @@ Public Class App構造
         Dim TempFiles As String() = (現在の問題.課題ファイル名).Split(","c)
 
         For i = 0 To UBound(TempFiles)
-          If Dalrorio.科目.クラウド Then
+          Try
+            If Dalrorio.科目.クラウド Then
 
-            DalrorioCloud.DownloadFileWebClientSync(
-              DalrorioCloudContainerType.resource,
-            TempFiles(i),
-            GetPath(DalrorioPath.既定のフォルダ, "") & "\" & TempFiles(i))
+              DalrorioCloud.DownloadFileWebClientSync(
+                DalrorioCloudContainerType.resource,
+              TempFiles(i),
+              GetPath(DalrorioPath.既定のフォルダ, "") & "\" & TempFiles(i))
 
-          Else
-            FileCopy(GetPath(DalrorioPath.Resource, "") & "\" & TempFiles(i), GetPath(DalrorioPath.既定のフォルダ, "") & "\" & TempFiles(i))
-          End If
+            Else
+              FileCopy(GetPath(DalrorioPath.Resource, "") & "\" & TempFiles(i), GetPath(DalrorioPath.既定のフォルダ, "") & "\" & TempFiles(i))
+            End If
+          Catch ex As Exception
+            エラーを記録する(ex, "")
+          End Try
         Next
       End If
 

@@ -261,16 +261,22 @@ Public Class QuestionPracticeTests
         End Try
     End Sub
 
-    ''' <summary>S03's question 2 without its exercise file in Resource: the failed copy is in the error log.</summary>
+    ''' <summary>
+    ''' S03's question 2 without its exercise file in Resource and with a first task file that is not there either:
+    ''' both failed copies are in the error log, and the task file after them is still laid out.
+    ''' </summary>
     <Fact>
-    Public Sub FilesThatCannotBeLaidOutAreLogged()
+    Public Sub FilesThatCannotBeLaidOutAreLoggedAndTheOthersStillLaidOut()
         Dim f = 問題画面("S03")
         Dim 開始 = Now.AddSeconds(-1)
         Try
             File.Delete(Dalrorio.GetPath(DalrorioPath.Resource, "") & "\S03.2.xlsx")
+            Dalrorio.問題c.Single(Function(x) x.出題順 = 2).課題ファイル名 = "無い.xlsx,S03.1.xlsx"
             f.次_Click(Nothing, EventArgs.Empty)
             Dim logs = Directory.GetFiles(Dalrorio.GetPath(DalrorioPath.ErrorLog)).Where(Function(x) File.GetLastWriteTime(x) >= 開始).Select(Function(x) File.ReadAllText(x))
             Assert.Contains(logs, Function(x) x.Contains("S03.2.xlsx"))
+            Assert.Contains(logs, Function(x) x.Contains("無い.xlsx"))
+            Assert.True(File.Exists(既定のフォルダ("S03.1.xlsx")))
         Finally
             閉じる(f)
         End Try
