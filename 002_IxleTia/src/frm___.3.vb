@@ -179,6 +179,7 @@ Partial Public Class frm_問題
 
         Catch ex As Exception
             エラーを記録する(ex, "")
+            Show()
         Finally
             fa.Close()
             Dalrorio.問題c.問題準備中 = False

@@ -282,6 +282,21 @@ Public Class QuestionPracticeTests
         End Try
     End Sub
 
+    ''' <summary>A simulation this program does not have: the question screen, hidden while the question is set up, is shown again.</summary>
+    <Fact>
+    Public Sub TheQuestionScreenIsShownAgainWhenItsApplicationCannotBeBuilt()
+        Dim f = 学習開始("S02")
+        Dalrorio.問題c.現在の問題.Simulation基準ID = "Windows10.無い"
+        Try
+            f.Show()
+            Application.DoEvents()
+            Assert.True(f.Visible)
+        Finally
+            f.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>Excel question 1 of S03 made right through the stand-in's object model.</summary>
     Private Shared Sub S03の問題1を解く()
         Dim App As Object = Dalrorio.App構造.Office構造.App
