@@ -367,7 +367,7 @@ L0:
     Public Sub すべてのフォームを閉じる(Optional ByVal 保存モード As Microsoft.Office.Interop.Access.AcCloseSave = Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         Dim frm As Microsoft.Office.Interop.Access.Form
         Try
-            For Each frm In App.Forms
+            For Each frm In App.Forms.Cast(Of Microsoft.Office.Interop.Access.Form).ToList()
                 App.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, frm.Name, 保存モード)
             Next
         Catch ex As Exception
@@ -376,7 +376,7 @@ L0:
     Public Sub すべてのレポートを閉じる(Optional ByVal 保存モード As Microsoft.Office.Interop.Access.AcCloseSave = Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         Dim rpt As Microsoft.Office.Interop.Access.Report
         Try
-            For Each rpt In App.Reports
+            For Each rpt In App.Reports.Cast(Of Microsoft.Office.Interop.Access.Report).ToList()
                 App.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acReport, rpt.Name, 保存モード)
             Next
         Catch ex As Exception

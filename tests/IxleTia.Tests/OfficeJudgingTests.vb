@@ -39,4 +39,17 @@ Public Class OfficeJudgingTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ClosingAllDatabaseObjectsClosesEveryOpenFormAndReport()
+        Dim app As New Microsoft.Office.Interop.Access.Application
+        Try
+            app.OpenCurrentDatabase("閉じる.accdb")
+            app.CreateForm() : app.CreateForm() : app.CreateReport() : app.CreateReport()
+            Call New Access操作(New Access構造 With {.App = app}).すべてのデータベースオブジェクトを閉じる(Microsoft.Office.Interop.Access.AcCloseSave.acSaveNo)
+            Assert.Equal({0, 0}, {app.Forms.Count, app.Reports.Count})
+        Finally
+            app.Quit()
+        End Try
+    End Sub
+
 End Class
