@@ -52,4 +52,19 @@ Public Class OfficeJudgingTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TheTabCycleOfAClosedFormIsJudgedFromTheForm()
+        Dim app As New Microsoft.Office.Interop.Access.Application
+        Try
+            app.OpenCurrentDatabase("タブ.accdb")
+            app.CreateForm().Cycle = 1
+            app.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, "Form1")
+            Dalrorio.App構造.Office構造 = New Access構造 With {.App = app}
+            GetType(App構造).GetField("m_アプリケーション区分", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, アプリケーション区分.Access)
+            Assert.True(Dalrorio.App構造.Office構造.Office基準Factory("フォーム_Tabキー移動").判定("1,Form1"))
+        Finally
+            app.Quit()
+        End Try
+    End Sub
+
 End Class

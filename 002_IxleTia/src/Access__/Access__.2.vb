@@ -468,6 +468,7 @@ Public Class フォーム_Tabキー移動
     Public Overrides Function 判定(Argments As String) As Boolean
         Try
             Dim arlArgments As ArrayList = GetArgments(Argments, Me.m_ArgmentsPattern判定)
+            Me.Access操作.フォームを開く(arlArgments.Item(1), Access.AcWindowMode.acHidden, Access.AcFormView.acNormal)
             ' Byte.Parse throws on negative numbers or on values above 255, and that is caught as
             ' False.
             Return Me.App.Forms(arlArgments.Item(1)).Cycle = Byte.Parse(arlArgments.Item(0))
