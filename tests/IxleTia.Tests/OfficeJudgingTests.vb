@@ -67,4 +67,25 @@ Public Class OfficeJudgingTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Sheet 1 is protected with abc (SHA-512, 1000 rounds), sheet 2 with abc (Excel's 16-bit hash),
+    ''' sheet 3 without a password.
+    ''' </summary>
+    <Fact>
+    Public Sub TheSheetPasswordCheckPassesOnlyForTheSheetsPassword()
+        Dim xlsx = Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") & "\保護.xlsx"
+        Directory.CreateDirectory(Dalrorio.GetPath(DalrorioPath.既定のフォルダ, ""))
+        Dim シート = Function(保護 As String) "<worksheet xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main""><sheetData/><sheetProtection " & 保護 & " sheet=""1""/></worksheet>"
+        Using z As New Ionic.Zip.ZipFile
+            z.AddEntry("xl/worksheets/sheet1.xml", シート("algorithmName=""SHA-512"" hashValue=""OPa8sXZF6LVuWBPSlol1v+64JJxhJco4vkxXazTrgLgz8shMj+jAAf1ELJA9MTxQR78ZOxIE9umdrKJwEZ50mA=="" saltValue=""AAECAwQFBgcICQoLDA0ODw=="" spinCount=""1000"""))
+            z.AddEntry("xl/worksheets/sheet2.xml", シート("password=""CC1A"""))
+            z.AddEntry("xl/worksheets/sheet3.xml", シート(""))
+            z.Save(xlsx)
+        End Using
+        Dim app As New Microsoft.Office.Interop.Excel.Application
+        app.Workbooks.Open(xlsx)
+        Dim 基準 = New Excel構造 With {.App = app}.Office基準Factory("シートの保護_パスワード")
+        Assert.Equal({True, False, True, False, False}, {"abc,1", "xyz,1", "abc,2", "xyz,2", "abc,3"}.Select(Function(x) 基準.判定(x)))
+    End Sub
+
 End Class

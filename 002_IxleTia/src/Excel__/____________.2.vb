@@ -4,7 +4,7 @@ Namespace Excel基準
 
     ''' <summary>
     ''' Decides protection from the saved file, not the live workbook. The workbook is treated as a
-    ''' zip package and its sheet XML is searched for protection markup.
+    ''' zip package, and its sheet XML is searched for protection markup and the password's hash.
     ''' </summary>
     Public Class シートの保護_パスワード
         Inherits Office基準
@@ -35,10 +35,10 @@ Namespace Excel基準
                 'フォルダに解凍する
                 Zipファイル展開(GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FileName + ".zip", GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FolderName, True)
                 'シートの情報を取得
-                Dim Data As String = XML読み込み(GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FolderName + "\xl\worksheets\sheet" & Argment(1) & ".xml")
-                ' Either text anywhere in the sheet XML counts as protected. A sheet protected
-                ' without a password still matches through sheetProtection.
-                If Data Like "*password=*" OrElse Data Like "*sheetProtection*" Then
+                Dim 保護 As XElement = XDocument.Load(GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FolderName + "\xl\worksheets\sheet" & CStr(Argment(1)) & ".xml").Descendants().FirstOrDefault(Function(x) x.Name.LocalName = "sheetProtection")
+                ' The sheet must be protected with the expected password. A sheet protected
+                ' without a password, or with another one, does not match.
+                If 保護 IsNot Nothing AndAlso パスワードが一致するか(保護, Argment(0)) Then
                     Return True
                 Else
                     Return False
@@ -107,6 +107,30 @@ Namespace Excel基準
                     End Try
                 End If
             End Try
+        End Function
+
+        ''' <summary>
+        ''' The sheet keeps only a hash of its password: with hashValue, the hash named by algorithmName
+        ''' (SHA-512) over the salt and the password (UTF-16), then spinCount rounds over the hash and the
+        ''' round number; else Excel's 16-bit hash in password (hex). Neither is there without a password.
+        ''' </summary>
+        Private Shared Function パスワードが一致するか(ByVal 保護 As XElement, ByVal パスワード As String) As Boolean
+            If 保護.Attribute("hashValue") IsNot Nothing Then
+                Using 関数 As Security.Cryptography.HashAlgorithm = Security.Cryptography.HashAlgorithm.Create(保護.Attribute("algorithmName").Value)
+                    Dim ハッシュ As Byte() = 関数.ComputeHash(Convert.FromBase64String(保護.Attribute("saltValue").Value).Concat(Text.Encoding.Unicode.GetBytes(パスワード)).ToArray())
+                    For i As Integer = 0 To CInt(保護.Attribute("spinCount").Value) - 1
+                        ハッシュ = 関数.ComputeHash(ハッシュ.Concat(BitConverter.GetBytes(i)).ToArray())
+                    Next
+                    Return Convert.ToBase64String(ハッシュ) = 保護.Attribute("hashValue").Value
+                End Using
+            End If
+            If 保護.Attribute("password") Is Nothing Then Return False
+            Dim 値 As Integer = 0
+            For i As Integer = 1 To パスワード.Length
+                Dim c As Integer = AscW(パスワード(i - 1)) << i
+                値 = 値 Xor (c And &H7FFF) Xor (c >> 15)
+            Next
+            Return (値 Xor パスワード.Length Xor &HCE4B) = Convert.ToInt32(保護.Attribute("password").Value, 16)
         End Function
 
         Protected ReadOnly Property App As Excel.Application
