@@ -88,4 +88,19 @@ Public Class OfficeJudgingTests
         Assert.Equal({True, False, True, False, False}, {"abc,1", "xyz,1", "abc,2", "xyz,2", "abc,3"}.Select(Function(x) 基準.判定(x)))
     End Sub
 
+    <Fact>
+    Public Sub TheFullTextCheckShowsTheTextItJudges()
+        Dim docx = Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") & "\全文.docx"
+        Directory.CreateDirectory(Dalrorio.GetPath(DalrorioPath.既定のフォルダ, ""))
+        Using z As New Ionic.Zip.ZipFile
+            z.AddEntry("word/document.xml", "<w:document xmlns:w=""http://schemas.openxmlformats.org/wordprocessingml/2006/main""><w:body><w:p><w:r><w:t>Dalrorio</w:t></w:r></w:p></w:body></w:document>")
+            z.Save(docx)
+        End Using
+        Dim app As New Microsoft.Office.Interop.Word.Application
+        app.Documents.Open(docx)
+        Dim 基準 = New Word構造 With {.App = app}.Office基準Factory("XML判定_文字列スペース区切り_Like")
+        Assert.True(基準.判定("\word\document.xml,*<w:t>Dalrorio</w:t>*"))
+        Assert.EndsWith("<w:t>Dalrorio</w:t></w:r></w:p></w:body></w:document>", 基準.判定検査("\word\document.xml,*<w:t>Dalrorio</w:t>*"))
+    End Sub
+
 End Class

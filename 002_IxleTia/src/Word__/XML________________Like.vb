@@ -60,7 +60,7 @@ Public Class XML全文判定_文字列スペース区切り_Like : Inherits Offi
             FileCopy(Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FileName, Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FileName + ".zip")
             CommonCode.Zipファイル展開(Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FileName + ".zip", Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FolderName, True)
 
-            Dim MyResult = CommonCode.XML読み込み(Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FolderName & As1(0))
+            Dim MyResult = CommonCode.テキストファイルを読み込み(Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") + "\" + FolderName & As1(0), False)
             Return Get判定検査(Argments, MyResult)
         Catch ex As Exception
             Return Get判定検査(Argments, ex.Message)
