@@ -135,21 +135,22 @@ Public Class ps試験のロックと解除
     End Sub
 
     ''' <summary>
-    ''' Clearing the checkboxes here raises their CheckedChanged handlers. Those handlers write
-    ''' False into the Office entry of the newly selected subject.
+    ''' Setting the checkboxes here raises their CheckedChanged handlers. For a CAT subject those
+    ''' handlers write back the values just read from the newly selected subject's Office entry.
     ''' </summary>
     Private Sub lv試験_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lv試験.SelectedIndexChanged
         If lv試験.SelectedItems.Count = 0 Then Exit Sub
 
         Dim 科目 As 科目マスター = Dalrorio.科目マスターc.FindBy科目ID(lv試験.SelectedItems(0).Text)
 
-        ' Unchecking the per-Office box disables the three application boxes through its own
+        ' The per-Office box enables or disables the three application boxes through its own
         ' handler. That is why this branch only re-enables the parent box.
         If 科目 IsNot Nothing AndAlso 科目.CAT Then
-            Me.ckOfficeごとにロックを解除する.Checked = False
-            Me.ckWordロック解除.Checked = False
-            Me.ckExcelロック解除.Checked = False
-            Me.ckPowerPointロック解除.Checked = False
+            Dim psOfficeUnlock As psOfficeUnlock = Me.psOfficeUnlocksObject.FindBySubjectID(科目.科目ID)
+            Me.ckOfficeごとにロックを解除する.Checked = psOfficeUnlock.OfficeUnlockEnabled
+            Me.ckWordロック解除.Checked = psOfficeUnlock.WordUnlock
+            Me.ckExcelロック解除.Checked = psOfficeUnlock.ExcelUnlock
+            Me.ckPowerPointロック解除.Checked = psOfficeUnlock.PowerPointUnlock
             Me.ckOfficeごとにロックを解除する.Enabled = True
         Else
             Me.ckOfficeごとにロックを解除する.Checked = False

@@ -238,6 +238,26 @@ Public Class OperatorToolTests
         End Using
     End Sub
 
+    ''' <summary>The Office unlocks ticked for a CAT exam in ps試験のロックと解除 stay when its lock is toggled (the list is bound again).</summary>
+    <Fact>
+    Public Sub 試験のロックと解除でOfficeごとの解除は試験の解除後も残る()
+        Dim s = School()
+        Dalrorio.科目マスターc.FindBy科目ID("X01").CAT = True
+        Using f = Tool()
+            SelectItems(Field(Of ListView)(f, "lvコースc"), "A組")
+            Answering(Sub() Run(f, "menu試験のロックと解除_Click"),
+                      Sub(d) d.BeginInvoke(Sub()
+                                               Field(Of CheckBox)(d, "ckOfficeごとにロックを解除する").Checked = True
+                                               Field(Of CheckBox)(d, "ckWordロック解除").Checked = True
+                                               Handler(d, "btn試験のロックと解除_Click")
+                                               Handler(d, "btnOK_Click")
+                                           End Sub))
+        End Using
+        Dim u = Course(s, "A組").psOfficeUnlocksObject.FindBySubjectID("X01")
+        Assert.Equal({True, True}, {u.OfficeUnlockEnabled, u.WordUnlock})
+        Assert.True(Course(s, "A組").psTestUnlocksObject.IsUnlocked("X01", Date.UtcNow))
+    End Sub
+
     <Fact>
     Public Sub 利用者を削除する()
         Dim s = School()
