@@ -146,6 +146,14 @@ Public Class StudyPlanTests
         Assert.Equal({Today.AddDays(1), Today.AddDays(7)}, タスクc.Select(Function(x) x.期日.Value.Date))
     End Sub
 
+    ''' <summary>A task due in three days has three days left; one past its due date has none.</summary>
+    <Fact>
+    Public Sub タスクの期日まで残り日数()
+        ログイン()
+        計画(T("S03", 3), T("S04", -1))
+        Assert.Equal({0, 3}, タスクc.Select(Function(x) x.本日の目標期日まで残り日数))
+    End Sub
+
     <Fact>
     Public Sub 提出した計画は変更できず提出を取り消せる()
         ログイン()

@@ -138,12 +138,12 @@ Namespace psService
         End Property
         Public ReadOnly Property 本日の目標期日まで残り日数() As Integer
             Get
-                ' Returns 0 whenever today is on or before the due date. Past the due date it
-                ' returns the negative day difference, so a due date of yesterday gives -1.
-                If 本日は目標期日前かどうか Then
-                    Return 0
-                Else
+                ' Returns the day difference while today is on or before the due date, so a due
+                ' date of tomorrow gives 1. Past the due date (or with none) it returns 0.
+                If 期日.HasValue AndAlso 本日は目標期日前かどうか Then
                     Return DateDiff(DateInterval.Day, Today, DateTime.Parse(期日))
+                Else
+                    Return 0
                 End If
             End Get
         End Property
