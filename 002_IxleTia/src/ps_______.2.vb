@@ -104,20 +104,20 @@ Public Class ps任意メール送信
 
             Dim runner = New ServiceClientRun()
 
-            Try
+            Do : Try
 
                 ' Sends are awaited one at a time, so recipients are mailed in list order.
                 Await runner.RunSub4Async(Of psService.InfomationOfMail, Boolean, Boolean, String)(
                      AddressOf psApp.Service.SendMailWithDotNetAsync, umail,
                      True, True, "", "")
+                Exit Do
 
             Catch ex As ServiceClientRunException
-                ' A service failure skips only this recipient, while any other exception ends the
-                ' loop before the confirmation.
-                Continue For
+                ' ServiceClientRun asks for another attempt, so this recipient is sent again, while
+                ' any other exception (the user cancelled) ends the loop before the confirmation.
             Catch ex As Exception
                 Throw ex
-            End Try
+            End Try : Loop
 
         Next
 
