@@ -73,34 +73,37 @@ Public Class OfficeJudgingTests
     ''' </summary>
     <Fact>
     Public Sub TheSheetPasswordCheckPassesOnlyForTheSheetsPassword()
-        Dim xlsx = Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") & "\保護.xlsx"
-        Directory.CreateDirectory(Dalrorio.GetPath(DalrorioPath.既定のフォルダ, ""))
         Dim シート = Function(保護 As String) "<worksheet xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main""><sheetData/><sheetProtection " & 保護 & " sheet=""1""/></worksheet>"
-        Using z As New Ionic.Zip.ZipFile
-            z.AddEntry("xl/worksheets/sheet1.xml", シート("algorithmName=""SHA-512"" hashValue=""OPa8sXZF6LVuWBPSlol1v+64JJxhJco4vkxXazTrgLgz8shMj+jAAf1ELJA9MTxQR78ZOxIE9umdrKJwEZ50mA=="" saltValue=""AAECAwQFBgcICQoLDA0ODw=="" spinCount=""1000"""))
-            z.AddEntry("xl/worksheets/sheet2.xml", シート("password=""CC1A"""))
-            z.AddEntry("xl/worksheets/sheet3.xml", シート(""))
-            z.Save(xlsx)
-        End Using
         Dim app As New Microsoft.Office.Interop.Excel.Application
-        app.Workbooks.Open(xlsx)
+        app.Workbooks.Open(既定のフォルダのOfficeファイル("保護.xlsx",
+            ("xl/worksheets/sheet1.xml", シート("algorithmName=""SHA-512"" hashValue=""OPa8sXZF6LVuWBPSlol1v+64JJxhJco4vkxXazTrgLgz8shMj+jAAf1ELJA9MTxQR78ZOxIE9umdrKJwEZ50mA=="" saltValue=""AAECAwQFBgcICQoLDA0ODw=="" spinCount=""1000""")),
+            ("xl/worksheets/sheet2.xml", シート("password=""CC1A""")),
+            ("xl/worksheets/sheet3.xml", シート(""))))
         Dim 基準 = New Excel構造 With {.App = app}.Office基準Factory("シートの保護_パスワード")
         Assert.Equal({True, False, True, False, False}, {"abc,1", "xyz,1", "abc,2", "xyz,2", "abc,3"}.Select(Function(x) 基準.判定(x)))
     End Sub
 
     <Fact>
     Public Sub TheFullTextCheckShowsTheTextItJudges()
-        Dim docx = Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") & "\全文.docx"
-        Directory.CreateDirectory(Dalrorio.GetPath(DalrorioPath.既定のフォルダ, ""))
-        Using z As New Ionic.Zip.ZipFile
-            z.AddEntry("word/document.xml", "<w:document xmlns:w=""http://schemas.openxmlformats.org/wordprocessingml/2006/main""><w:body><w:p><w:r><w:t>Dalrorio</w:t></w:r></w:p></w:body></w:document>")
-            z.Save(docx)
-        End Using
         Dim app As New Microsoft.Office.Interop.Word.Application
-        app.Documents.Open(docx)
+        app.Documents.Open(既定のフォルダのOfficeファイル("全文.docx",
+            ("word/document.xml", "<w:document xmlns:w=""http://schemas.openxmlformats.org/wordprocessingml/2006/main""><w:body><w:p><w:r><w:t>Dalrorio</w:t></w:r></w:p></w:body></w:document>")))
         Dim 基準 = New Word構造 With {.App = app}.Office基準Factory("XML判定_文字列スペース区切り_Like")
         Assert.True(基準.判定("\word\document.xml,*<w:t>Dalrorio</w:t>*"))
         Assert.EndsWith("<w:t>Dalrorio</w:t></w:r></w:p></w:body></w:document>", 基準.判定検査("\word\document.xml,*<w:t>Dalrorio</w:t>*"))
     End Sub
+
+    ''' <summary>An Office file (a zip of the given parts) in the default folder, where the checks save and unpack it.</summary>
+    Private Shared Function 既定のフォルダのOfficeファイル(名前 As String, ParamArray 部分 As (名前 As String, 内容 As String)()) As String
+        Dim ファイル = Dalrorio.GetPath(DalrorioPath.既定のフォルダ, "") & "\" & 名前
+        Directory.CreateDirectory(Dalrorio.GetPath(DalrorioPath.既定のフォルダ, ""))
+        Using z As New Ionic.Zip.ZipFile
+            For Each p In 部分
+                z.AddEntry(p.名前, p.内容)
+            Next
+            z.Save(ファイル)
+        End Using
+        Return ファイル
+    End Function
 
 End Class
