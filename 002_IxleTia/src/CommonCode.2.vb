@@ -123,6 +123,10 @@ Partial Public Class CommonCode
                 プログレス.Close()
             End If
         Catch ex As Exception
+            If Not プログレス非表示 AndAlso プログレス IsNot Nothing Then
+                プログレス.Close()
+            End If
+            Throw
         Finally
         End Try
     End Sub
@@ -156,6 +160,10 @@ Partial Public Class CommonCode
                 プログレス.Close()
             End If
         Catch ex As Exception
+            If Not プログレス非表示 AndAlso プログレス IsNot Nothing Then
+                プログレス.Close()
+            End If
+            Throw
         Finally
         End Try
     End Sub
@@ -262,7 +270,7 @@ Partial Public Class CommonCode
 
                 CommonCode.フォルダをコピー(subdir.FullName, _
                           DestDirectory & _
-                          dPath & subdir.Name)
+                          dPath & subdir.Name, エラーが発生しても続行)
             Next
         Catch ex As System.Exception
             Throw New ArgumentException(ex.Message)

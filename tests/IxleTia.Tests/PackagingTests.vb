@@ -247,6 +247,31 @@ Public Class PackagingTests
         Assert.ThrowsAny(Of Exception)(Sub() CommonCode.Zipファイル圧縮(Path.Combine(tmp, "ない"), Path.Combine(tmp, "ない.zip")))
     End Sub
 
+    ''' <summary>An archive that can't be read reaches the caller (a judge counts it as not met), and the progress shown is closed.</summary>
+    <Fact>
+    Public Sub 展開に失敗すると呼び出し元に伝わりプログレスが閉じる()
+        Directory.CreateDirectory(tmp)
+        Dim 壊れ = Path.Combine(tmp, "壊れ.zip")
+        File.WriteAllText(壊れ, "zip ではない")
+        For Each 展開 In New Action(Of String, String, Boolean)() {AddressOf CommonCode.Zipファイル展開, AddressOf CommonCode.Zipファイル展開ByUTF8}
+            Assert.ThrowsAny(Of Exception)(Sub() 展開(壊れ, Path.Combine(tmp, "展開先"), False))
+            Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is プログレス AndAlso f.Visible)
+        Next
+    End Sub
+
+    ''' <summary>A copy that goes on after errors does so in subfolders too: the file in use is told, the rest are copied.</summary>
+    <Fact>
+    Public Sub 続行するコピーはサブフォルダのファイルが失敗しても残りをコピーする()
+        Dim 元 = Path.Combine(tmp, "元"), 先 = Path.Combine(tmp, "先")
+        Directory.CreateDirectory(Path.Combine(元, "sub"))
+        File.WriteAllText(Path.Combine(元, "sub", "a.txt"), "a")
+        File.WriteAllText(Path.Combine(元, "sub", "b.txt"), "b")
+        Using 使用中 As New FileStream(Path.Combine(元, "sub", "a.txt"), FileMode.Open, FileAccess.ReadWrite, FileShare.None) ' open in another program
+            Assert.Single(Answering(Sub() CommonCode.フォルダをコピー(元, 先, True)))
+        End Using
+        Assert.Equal("b", File.ReadAllText(Path.Combine(先, "sub", "b.txt")))
+    End Sub
+
     ''' <summary>The compression tool (the one kept in the registry) gets the file as one argument, as it is named.</summary>
     <Fact>
     Public Sub 圧縮ツールウィザードはファイル名をそのまま渡す()
