@@ -406,7 +406,7 @@ Partial Public Class CommonCode
 
     Public Shared Function MD5暗号化(ByVal 文字列 As String) As String
         Dim calcstr = 文字列
-        Dim b As [Byte]() = System.Text.Encoding.ASCII.GetBytes(calcstr)
+        Dim b As [Byte]() = System.Text.Encoding.UTF8.GetBytes(calcstr)
         Dim md5 As New System.Security.Cryptography.MD5CryptoServiceProvider()
         Dim result As Byte() = md5.ComputeHash(b)
         Dim sb As New System.Text.StringBuilder()

@@ -138,6 +138,12 @@ Public Class StaffToolTests
         Dim shown = Dialogs(Sub() r = psApp.Login(), ログイン入力("administrator", "wrong"), キャンセル)
         Assert.Equal("False", r)
         Assert.Equal({"ログインIDまたはパスワードが違います"}, shown)
+        ' A school that keeps no personal data stores the password's MD5: another password of as many kana is still wrong.
+        Dim s = sc.RunFunc1(Of String, スクール)(AddressOf psApp.Service.GetSchool, id)
+        s.個人情報を登録しない = True : s.メイン運用者パスワード = CommonCode.MD5暗号化("さくらさく")
+        sc.RunSub1(Of スクール)(AddressOf psApp.Service.UpdateSchool, s)
+        shown = Dialogs(Sub() r = psApp.Login(), ログイン入力("administrator", "もみじもみ"), キャンセル)
+        Assert.Equal({"False", "ログインIDまたはパスワードが違います"}, {r, shown.Single})
         登録スクール("19999999")
         shown = Dialogs(Sub() r = psApp.Login())
         Assert.Equal("False", r)
