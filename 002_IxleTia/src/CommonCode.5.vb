@@ -570,6 +570,8 @@ Partial Public Class CommonCode
             result = serialize.Deserialize(fs)
         Catch ex As SerializationException
             result = Nothing
+        Catch ex As InvalidOperationException
+            result = Nothing
         Finally
             fs.Close()
         End Try

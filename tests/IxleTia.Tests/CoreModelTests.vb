@@ -120,4 +120,12 @@ Public Class CoreModelTests
         Assert.Equal(10, again.問題数)
     End Sub
 
+    ''' <summary>XML非シリアル化 reads what it can't type (a root other than anyType, as XMLシリアル化 writes) as Nothing.</summary>
+    <Fact>
+    Public Sub XML非シリアル化は型の分からないXMLをNothingとして返す()
+        Dim f = Path.Combine(TempDir(), "値.xml")
+        CommonCode.XMLシリアル化("値", f)
+        Assert.Null(CommonCode.XML非シリアル化(f))
+    End Sub
+
 End Class
